@@ -1,0 +1,6 @@
+Namespace My.Resources
+
+    Friend Class TrayIcon
+
+    End Class
+End Namespace

@@ -1,0 +1,53 @@
+Partial Class Panel_Cartography
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MDD_TXT_Allegiance As Label
+    Friend WithEvents MDD_TXT_EconomyA As Label
+    Friend WithEvents MDD_TXT_Update As Label
+    Friend WithEvents MDD_Date As Label
+    Friend WithEvents MDD_MarketType As Label
+    Friend WithEvents MDD_EcoA As Label
+    Friend WithEvents MDD_Pad As Label
+    Friend WithEvents MDD_Allegiance As Label
+    Friend WithEvents MDD_Distance As Label
+    Friend WithEvents SunPicture6 As PictureBox
+    Friend WithEvents SunPicture5 As PictureBox
+    Friend WithEvents SunPicture4 As PictureBox
+    Friend WithEvents SunPicture3 As PictureBox
+    Friend WithEvents SunPicture2 As PictureBox
+    Friend WithEvents SunPicture1 As PictureBox
+    Friend WithEvents BodyLongBar As Label
+    Friend WithEvents Obj_Highlight As Label
+    Friend WithEvents TXT_Sun5 As Label
+    Friend WithEvents TXT_Sun4 As Label
+    Friend WithEvents TXT_Sun3 As Label
+    Friend WithEvents TXT_Sun2 As Label
+    Friend WithEvents TXT_Sun1 As Label
+    Friend WithEvents TXT_Sun6 As Label
+    Friend WithEvents TXT_Sun7 As Label
+    Friend WithEvents SunPicture7 As PictureBox
+    Friend WithEvents TXT_Row1Body6 As Label
+    Friend WithEvents Row1Body6 As PictureBox
+    Friend WithEvents TXT_Row1Body5 As Label
+    Friend WithEvents TXT_Row1Body4 As Label
+    Friend WithEvents TXT_Row1Body3 As Label
+    Friend WithEvents TXT_Row1Body2 As Label
+    Friend WithEvents TXT_Row1Body1 As Label
+    Friend WithEvents Row1Body5 As PictureBox
+    Friend WithEvents Row1Body4 As PictureBox
+    Friend WithEvents Row1Body3 As PictureBox
+    Friend WithEvents Row1Body2 As PictureBox
+    Friend WithEvents Row1Body1 As PictureBox
+    Friend WithEvents Distance2 As Label
+    Friend WithEvents BodyBar2 As Label
+    Friend WithEvents TXT_Row7Body1 As Label
+    Friend WithEvents Distance8 As Label
+    Friend WithEvents TXT_Row7Body6 As Label
+    Friend WithEvents Row7Body6 As PictureBox
+    Friend WithEvents TXT_Row7Body5 As Label
+    Friend WithEvents TXT_Row7Body4 As Label
+    Friend WithEvents TXT_Row7Body3 As Label
+    Friend WithEvents TXT_Row7Body2 As Label
+    Friend WithEvents Row7Body5 As PictureBox
+    Friend WithEvents Row7Body4 As PictureBox
+End Class

@@ -1,0 +1,49 @@
+Partial Class Panel_Cartography
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Row4Body1 As PictureBox
+    Friend WithEvents BodyBar5 As Label
+    Friend WithEvents TXT_Row3Body1 As Label
+    Friend WithEvents Distance4 As Label
+    Friend WithEvents TXT_Row3Body6 As Label
+    Friend WithEvents Row3Body6 As PictureBox
+    Friend WithEvents TXT_Row3Body5 As Label
+    Friend WithEvents TXT_Row3Body4 As Label
+    Friend WithEvents TXT_Row3Body3 As Label
+    Friend WithEvents TXT_Row3Body2 As Label
+    Friend WithEvents Row3Body5 As PictureBox
+    Friend WithEvents Row3Body4 As PictureBox
+    Friend WithEvents Row3Body3 As PictureBox
+    Friend WithEvents Row3Body2 As PictureBox
+    Friend WithEvents Row3Body1 As PictureBox
+    Friend WithEvents BodyBar4 As Label
+    Friend WithEvents TXT_Row2Body1 As Label
+    Friend WithEvents Distance3 As Label
+    Friend WithEvents TXT_Row2Body6 As Label
+    Friend WithEvents Row2Body6 As PictureBox
+    Friend WithEvents TXT_Row2Body5 As Label
+    Friend WithEvents TXT_Row2Body4 As Label
+    Friend WithEvents TXT_Row2Body3 As Label
+    Friend WithEvents TXT_Row2Body2 As Label
+    Friend WithEvents Row2Body5 As PictureBox
+    Friend WithEvents Row2Body4 As PictureBox
+    Friend WithEvents Row2Body3 As PictureBox
+    Friend WithEvents Row2Body2 As PictureBox
+    Friend WithEvents Row2Body1 As PictureBox
+    Friend WithEvents BodyBar3 As Label
+    Friend WithEvents SB_SystemX As HScrollBar
+    Friend WithEvents SB_SystemY As VScrollBar
+    Friend WithEvents HExtender_WD3 As Label
+    Friend WithEvents BTN_SystemInfo As Label
+    Friend WithEvents TXT_Row8Body1 As Label
+    Friend WithEvents Distance9 As Label
+    Friend WithEvents TXT_Row8Body6 As Label
+    Friend WithEvents Row8Body6 As PictureBox
+    Friend WithEvents TXT_Row8Body5 As Label
+    Friend WithEvents TXT_Row8Body4 As Label
+    Friend WithEvents TXT_Row8Body3 As Label
+    Friend WithEvents TXT_Row8Body2 As Label
+    Friend WithEvents Row8Body5 As PictureBox
+    Friend WithEvents Row8Body4 As PictureBox
+    Friend WithEvents Row8Body3 As PictureBox
+End Class

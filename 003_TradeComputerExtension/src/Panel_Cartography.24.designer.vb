@@ -1,0 +1,52 @@
+Partial Class Panel_Cartography
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LB_Filter As ListBox
+    Friend WithEvents Clear_FLT_RingType As PictureBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents Value_FLT_RingType As Label
+    Friend WithEvents TXT_FLT_RingType As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Clear_FLT_ReserveLevel As PictureBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Value_FLT_ReserveLevel As Label
+    Private WithEvents TXT_FLT_ReserveLevel As Label
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Clear_FLT_Composition As PictureBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Value_FLT_Composition As Label
+    Friend WithEvents TXT_FLT_Composition As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Clear_FLT_StarClass As PictureBox
+    Friend WithEvents Clear_FLT_SystemState As PictureBox
+    Friend WithEvents Label31 As Label
+    Friend WithEvents Label30 As Label
+    Friend WithEvents Value_FLT_StarClass As Label
+    Friend WithEvents TXT_FLT_StarClass As Label
+    Friend WithEvents Label21 As Label
+    Friend WithEvents Value_FLT_SystemState As Label
+    Friend WithEvents TXT_FLT_SystemState As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Clear_FLT_ObjectName As PictureBox
+    Friend WithEvents Label15 As Label
+    Friend WithEvents Label115 As Label
+    Friend WithEvents Value_FLT_ObjectName As Label
+    Friend WithEvents TXT_FLT_ObjectName As Label
+    Friend WithEvents BTN_ClearFilter2 As Label
+    Friend WithEvents Value_FLT_JumpRangeOnly As Label
+    Friend WithEvents TXT_FLT_ScoopableOnly As Label
+    Friend WithEvents CBX_FLT_ScoopableOnly As Label
+    Friend WithEvents TXT_FLT_PopulatedOnly As Label
+    Friend WithEvents CBX_FLT_PopulatedOnly As Label
+    Friend WithEvents Value_FLT_JumpRange As Label
+    Friend WithEvents TXT_FLT_JumpRange As Label
+    Friend WithEvents BTN_FLT_JumpDec_WD3 As Label
+    Friend WithEvents BTN_FLT_JumpInc_WD3 As Label
+    Friend WithEvents TXT_FLT_JumpRangeOnly As Label
+    Friend WithEvents CBX_FLT_JumpRangeOnly As Label
+    Friend WithEvents TXT_FLT_HasLandables As Label
+    Friend WithEvents CBX_FLT_HasLandables As Label
+    Friend WithEvents PIC_Body10 As PictureBox
+    Friend WithEvents PIC_Body9 As PictureBox
+    Friend WithEvents PIC_Body8 As PictureBox
+End Class

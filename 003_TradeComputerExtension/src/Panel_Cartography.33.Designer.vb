@@ -1,0 +1,56 @@
+Partial Class Panel_Cartography
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BTN_Down_WP4_WD3 As Label
+    Friend WithEvents Value_FP_Waypoint4 As Label
+    Friend WithEvents BTN_Up_WP4_WD3 As Label
+    Friend WithEvents BTN_Remove_WP3 As PictureBox
+    Friend WithEvents BTN_Down_WP3_WD3 As Label
+    Friend WithEvents Value_FP_Waypoint3 As Label
+    Friend WithEvents BTN_Up_WP3_WD3 As Label
+    Friend WithEvents BTN_Remove_WP2 As PictureBox
+    Friend WithEvents BTN_Down_WP2_WD3 As Label
+    Friend WithEvents Value_FP_Waypoint2 As Label
+    Friend WithEvents BTN_Up_WP2_WD3 As Label
+    Friend WithEvents BTN_Remove_WP1 As PictureBox
+    Friend WithEvents BTN_Down_WP1_WD3 As Label
+    Friend WithEvents Value_FP_Waypoint1 As Label
+    Friend WithEvents BTN_Up_WP1_WD3 As Label
+    Friend WithEvents Value_FP_StartSystem As Label
+    Friend WithEvents TLine_FlightPlan As Label
+    Friend WithEvents TXT_FlightPlan As Label
+    Friend WithEvents Value_StartSystem As Label
+    Friend WithEvents TXT_StartSystem As Label
+    Friend WithEvents Label204 As Label
+    Friend WithEvents TXT_AddWaypoints As Label
+    Friend WithEvents Label184 As Label
+    Friend WithEvents TXT_ExplorationData As Label
+    Friend WithEvents BLine_FlightPlan As Label
+    Friend WithEvents Value_EndSystem As Label
+    Friend WithEvents TXT_EndSystem As Label
+    Friend WithEvents Value_DB_Z As Label
+    Friend WithEvents Value_DB_Y As Label
+    Friend WithEvents Value_DB_X As Label
+    Friend WithEvents TXT_DB_Coordinates As Label
+    Friend WithEvents Value_DB_StarSystemName As Label
+    Friend WithEvents TXT_DB_StarSystemName As Label
+    Friend WithEvents Label217 As Label
+    Friend WithEvents TXT_StarSystemDB As Label
+    Friend WithEvents Label75 As Label
+    Friend WithEvents BTN_Remove_EndSystem As PictureBox
+    Friend WithEvents BTN_Remove_StartSystem As PictureBox
+    Friend WithEvents TB_ExploreData As TextBox
+    Friend WithEvents BTN_MoveWaypointToFlightPlan_WD3 As Label
+    Friend WithEvents BTN_MoveEndSystemToFlightPlan_WD3 As Label
+    Friend WithEvents BTN_MoveStartSystemToFlightPlan_WD3 As Label
+    Friend WithEvents Panel_ExplorationSystemInfo As Panel
+    Friend WithEvents Value_SystemNotes As TextBox
+    Friend WithEvents Label215 As Label
+    Friend WithEvents TXT_SystemNotes As Label
+    Friend WithEvents Label228 As Label
+    Friend WithEvents Value_NumberEarth As Label
+    Friend WithEvents TXT_NumberEarth As Label
+    Friend WithEvents Label234 As Label
+    Friend WithEvents Value_NumberTerra As Label
+    Friend WithEvents TXT_NumberTerra As Label
+End Class

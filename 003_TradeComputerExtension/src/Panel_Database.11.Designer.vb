@@ -1,0 +1,52 @@
+Partial Class Panel_Database
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Chk_CommodityFRA As Label
+    Friend WithEvents Value_CommodityFRA As Label
+    Friend WithEvents Label187 As Label
+    Friend WithEvents PIC_CommodityFRA As PictureBox
+    Friend WithEvents LB_Data As ListBox
+    Friend WithEvents TB_Data As TextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Value_MarketRadius As Label
+    Friend WithEvents Chk_MarketRadius As Label
+    Friend WithEvents TXT_MarketRadius As Label
+    Friend WithEvents Panel_ToolTip As ToolTip
+    Friend WithEvents Market_PlanetCover As Label
+    Friend WithEvents BTN18 As Label
+    Friend WithEvents BTN17 As Label
+    Friend WithEvents BTN16 As Label
+    Friend WithEvents BTN15 As Label
+    Friend WithEvents BTN14 As Label
+    Friend WithEvents BTN13 As Label
+    Friend WithEvents BTN12 As Label
+    Friend WithEvents BTN11 As Label
+    Friend WithEvents IMG18 As PictureBox
+    Friend WithEvents IMG17 As PictureBox
+    Friend WithEvents IMG16 As PictureBox
+    Friend WithEvents IMG15 As PictureBox
+    Friend WithEvents IMG14 As PictureBox
+    Friend WithEvents IMG13 As PictureBox
+    Friend WithEvents IMG12 As PictureBox
+    Friend WithEvents IMG11 As PictureBox
+    Friend WithEvents Location_PlanetCover As Label
+    Friend WithEvents BTN_ActualLat As PictureBox
+    Friend WithEvents BTN_ActualLong As PictureBox
+    Friend WithEvents BTN_ActualRadius As PictureBox
+    Friend WithEvents BTN_ActualPlanet As PictureBox
+    Friend WithEvents BTN_ActualSector As PictureBox
+    Friend WithEvents BTN_ActualSystem As PictureBox
+    Friend WithEvents SubLine As Label
+    Friend WithEvents TXT_Help1 As Label
+    Friend WithEvents TXT_Help2 As Label
+    Friend WithEvents TXT_Help3 As Label
+    Friend WithEvents PIC_MBroker As PictureBox
+    Friend WithEvents PIC_TBroker As PictureBox
+    Friend WithEvents BTN19 As Label
+    Friend WithEvents IMG19 As PictureBox
+    Friend WithEvents BTN20 As Label
+    Friend WithEvents IMG20 As PictureBox
+    Friend WithEvents BTN23 As Label
+    Friend WithEvents IMG23 As PictureBox
+    Friend WithEvents BTN22 As Label
+End Class

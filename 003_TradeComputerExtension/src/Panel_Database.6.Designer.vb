@@ -1,0 +1,55 @@
+Partial Class Panel_Database
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BTN_Control As System.Windows.Forms.Label
+    Friend WithEvents BTN_Save As System.Windows.Forms.Label
+    Friend WithEvents Panel_Info As System.Windows.Forms.Label
+    Friend WithEvents Options_Border As System.Windows.Forms.Label
+    Friend WithEvents BTN_Hide As System.Windows.Forms.Label
+    Friend WithEvents PictureDatabase As PictureBox
+    Friend WithEvents MainLine As Label
+    Friend WithEvents BTN_StarSystems As Label
+    Friend WithEvents BTN_TradeMarkets As Label
+    Friend WithEvents BTN_Locations As Label
+    Friend WithEvents BTN_Commodities As Label
+    Friend WithEvents BTN_Delete As Label
+    Friend WithEvents BTN_Modify As Label
+    Friend WithEvents BTN_New As Label
+    Friend WithEvents FRM_StarSystems As Panel
+    Friend WithEvents BTN_SystemData As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Chk_StarSystem As Label
+    Friend WithEvents Value_StarSystem As Label
+    Friend WithEvents Label104 As Label
+    Friend WithEvents PIC_StarSystem As PictureBox
+    Friend WithEvents TXT_StarSystem As Label
+    Friend WithEvents TXT_StarClass As Label
+    Friend WithEvents Chk_StarClass As Label
+    Friend WithEvents Value_StarClass As Label
+    Friend WithEvents Label26 As Label
+    Friend WithEvents PIC_StarClass As PictureBox
+    Friend WithEvents TXT_Cartography As Label
+    Friend WithEvents Chk_Cartography As Label
+    Friend WithEvents Value_Cartography As Label
+    Friend WithEvents Label22 As Label
+    Friend WithEvents PIC_Cartography As PictureBox
+    Friend WithEvents TXT_Z As Label
+    Friend WithEvents Chk_Z As Label
+    Friend WithEvents Value_Z As Label
+    Friend WithEvents Label18 As Label
+    Friend WithEvents TXT_Y As Label
+    Friend WithEvents Chk_Y As Label
+    Friend WithEvents Value_Y As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents TXT_X As Label
+    Friend WithEvents Chk_X As Label
+    Friend WithEvents Value_X As Label
+    Friend WithEvents Label10 As Label
+    Friend WithEvents PIC_Coordinates As PictureBox
+    Friend WithEvents TXT_Population As Label
+    Friend WithEvents Chk_Population As Label
+    Friend WithEvents Value_Population As Label
+    Friend WithEvents Label30 As Label
+    Friend WithEvents PIC_Population As PictureBox
+    Friend WithEvents BTN_SystemNotes As Label
+End Class

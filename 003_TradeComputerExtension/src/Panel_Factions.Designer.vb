@@ -1,0 +1,57 @@
+Partial Class Panel_Factions
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label1 As Label
+    Friend WithEvents TXT_FactionsTracking As Label
+    Friend WithEvents BTN_Control As Label
+    Friend WithEvents BTN_Hide As Label
+    Friend WithEvents Panel_Info As Label
+    Friend WithEvents BTN_Factions As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents TXT_SystemSummary As Label
+    Friend WithEvents FRM_SSD_Notes As GroupBox
+    Friend WithEvents SSD_Head_Notes As Label
+    Friend WithEvents SSD_Notebox As TextBox
+    Friend WithEvents SSD_BTN_SSNSave As Label
+    Friend WithEvents FRM_SSD As GroupBox
+    Friend WithEvents SSD_Value_Population As Label
+    Friend WithEvents SSD_TXT_Population As Label
+    Friend WithEvents SSD_PIC_Allegiance As PictureBox
+    Friend WithEvents SSD_Value_SystemEco As Label
+    Friend WithEvents SSD_TXT_SystemEco As Label
+    Friend WithEvents SSD_Value_SystemFaction As Label
+    Friend WithEvents SSD_TXT_SystemFaction As Label
+    Friend WithEvents SSD_Value_SystemFState As Label
+    Friend WithEvents SSD_TXT_SystemFState As Label
+    Friend WithEvents SSD_Value_SystemSec As Label
+    Friend WithEvents SSD_TXT_SystemSec As Label
+    Friend WithEvents SSD_Value_SystemGov As Label
+    Friend WithEvents SSD_TXT_SystemGov As Label
+    Friend WithEvents SSD_Value_SystemAllegiance As Label
+    Friend WithEvents SSD_TXT_SystemAllegiance As Label
+    Friend WithEvents SSD_Value_LVisit As Label
+    Friend WithEvents SSD_TXT_LVisit As Label
+    Friend WithEvents SSD_Value_Scoopable As Label
+    Friend WithEvents SSD_TXT_Scoopable As Label
+    Friend WithEvents SSD_Value_Visits As Label
+    Friend WithEvents SSD_TXT_NoVisits As Label
+    Friend WithEvents SSD_Value_SOK As Label
+    Friend WithEvents SSD_TXT_SOK As Label
+    Friend WithEvents SSD_Value_StarClass As Label
+    Friend WithEvents SSD_TXT_StarClass As Label
+    Friend WithEvents SSD_PIC_Star As PictureBox
+    Friend WithEvents SSD_TXT_StarSystemName As Label
+    Friend WithEvents Label15 As Label
+    Friend WithEvents SSD_Value_Coordinates As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents TXT_FactionSummary As Label
+    Friend WithEvents FRM_StarSystems As GroupBox
+    Friend WithEvents Rank10 As Label
+    Friend WithEvents Rank9 As Label
+    Friend WithEvents Rank8 As Label
+    Friend WithEvents Rank7 As Label
+    Friend WithEvents Rank6 As Label
+    Friend WithEvents Rank5 As Label
+    Friend WithEvents Rank4 As Label
+    Friend WithEvents Rank3 As Label
+End Class

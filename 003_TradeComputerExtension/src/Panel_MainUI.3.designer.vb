@@ -1,0 +1,56 @@
+Partial Class Panel_MainUI
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents COM_Edit7_WD3 As Label
+    Friend WithEvents COM_Edit8_WD3 As Label
+    Friend WithEvents COM_Edit9_WD3 As Label
+    Friend WithEvents COM_Edit10_WD3 As Label
+    Friend WithEvents LB_Buttons As ListBox
+    Friend WithEvents TXT_ConnectInfo As Label
+    Friend WithEvents Blinking As Timer
+    Friend WithEvents Menu_Routes_BotLine As Label
+    Friend WithEvents Menu_Routes_TopLine As Label
+    Friend WithEvents Menu_Database_BotLine As Label
+    Friend WithEvents Menu_Database_TopLine As Label
+    Friend WithEvents Menu_Control_BotLine As Label
+    Friend WithEvents Menu_Control_Topline As Label
+    Friend WithEvents DES_TopLine As Label
+    Friend WithEvents DES_BottomLine As Label
+    Friend WithEvents Menu_POS_BotLine As Label
+    Friend WithEvents Menu_POS_TopLine As Label
+    Friend WithEvents POS_TopLine As Label
+    Friend WithEvents POS_BottomLine As Label
+    Friend WithEvents Blender1 As PictureBox
+    Friend WithEvents Blender2 As PictureBox
+    Friend WithEvents Blender3 As PictureBox
+    Friend WithEvents COM_Edit12_WD3 As Label
+    Friend WithEvents COM_Edit11_WD3 As Label
+    Friend WithEvents BTN_Command11 As PictureBox
+    Friend WithEvents BTN_Command12 As PictureBox
+    Friend WithEvents TXT_MissionCount As Label
+    Friend WithEvents TopLeftLine As Label
+    Friend WithEvents BotMidLine As Label
+    Friend WithEvents TopMidLine As Label
+    Friend WithEvents BotRightLine As Label
+    Friend WithEvents TopRightLine As Label
+    Friend WithEvents TXT_Date As Label
+    Friend WithEvents TXT_ShoppingCount As Label
+    Friend WithEvents HUD_Large As PictureBox
+    Friend WithEvents HUD_Medium As PictureBox
+    Friend WithEvents HUD_Small As PictureBox
+    Friend WithEvents POS_Warning As Label
+    Friend WithEvents POS_Note As Label
+    Friend WithEvents Panel_PositionDisplay As PictureBox
+    Friend WithEvents DES_Note As Label
+    Friend WithEvents Panel_DestinationDisplay As PictureBox
+    Friend WithEvents POS_Small As PictureBox
+    Friend WithEvents TXT_Time As Label
+    Friend WithEvents TXT_MenuInfo As Label
+    Friend WithEvents BotLeftLine As Label
+    Friend WithEvents POS_GIF As PictureBox
+    Friend WithEvents DES_GIF As PictureBox
+    Friend WithEvents PIC_Fuel As PictureBox
+    Friend WithEvents TXT_Fuel As Label
+    Friend WithEvents DES_ClipStation As PictureBox
+    Friend WithEvents DES_ClipSystem As PictureBox
+End Class

@@ -1,0 +1,57 @@
+Partial Class Panel_Map
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents INFOB_TXT_LocType As Label
+    Friend WithEvents INFOB_TXT_Longitude As Label
+    Friend WithEvents INFOB_Value_Longitude As Label
+    Friend WithEvents Label89 As Label
+    Friend WithEvents INFOB_TXT_DateCreated As Label
+    Friend WithEvents INFOB_Value_DateCreated As Label
+    Friend WithEvents Label101 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label10 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents INFOB_TXT_Distance As Label
+    Friend WithEvents INFOB_Value_Distance As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Line_Bottom As Label
+    Friend WithEvents INFOB_Value_Visits As Label
+    Friend WithEvents BTN_Close As PictureBox
+    Friend WithEvents BTN_Delete As PictureBox
+    Friend WithEvents BTN_Notes As PictureBox
+    Friend WithEvents BTN_Bookmark As PictureBox
+    Friend WithEvents BTN_Destination As PictureBox
+    Friend WithEvents BTN_Legend As PictureBox
+    Friend WithEvents Loc_Notes As TextBox
+    Friend WithEvents Panel_Legend As Panel
+    Friend WithEvents Panel_Add As Panel
+    Friend WithEvents Add_Type4 As PictureBox
+    Friend WithEvents Add_Type3 As PictureBox
+    Friend WithEvents Add_Type2 As PictureBox
+    Friend WithEvents Add_Type1 As PictureBox
+    Friend WithEvents Label26 As Label
+    Friend WithEvents Label27 As Label
+    Friend WithEvents Label28 As Label
+    Friend WithEvents Label29 As Label
+    Friend WithEvents Label30 As Label
+    Friend WithEvents Label31 As Label
+    Friend WithEvents Label32 As Label
+    Friend WithEvents Label33 As Label
+    Friend WithEvents Add_Type0 As PictureBox
+    Friend WithEvents Panel_Filter As Panel
+    Friend WithEvents Opt6 As Label
+    Friend WithEvents Opt5 As Label
+    Friend WithEvents Opt4 As Label
+    Friend WithEvents Opt3 As Label
+    Friend WithEvents Opt2 As Label
+    Friend WithEvents Opt1 As Label
+    Friend WithEvents PICFilter_Settlement As PictureBox
+    Friend WithEvents PICFilter_Port As PictureBox
+    Friend WithEvents Opt0 As Label
+    Friend WithEvents PICFilter_LocType4 As PictureBox
+    Friend WithEvents PICFilter_LocType3 As PictureBox
+End Class

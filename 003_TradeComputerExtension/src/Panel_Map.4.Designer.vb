@@ -1,0 +1,61 @@
+Partial Class Panel_Map
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PICFilter_LocType2 As PictureBox
+    Friend WithEvents PICFilter_LocType0 As PictureBox
+    Friend WithEvents PICFilter_LocType1 As PictureBox
+
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label17 As Label
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Label22 As Label
+    Friend WithEvents Label23 As Label
+    Friend WithEvents Label24 As Label
+    Friend WithEvents Label25 As Label
+    Friend WithEvents TXT_SVLatitude As Label
+    Friend WithEvents Label34 As Label
+    Friend WithEvents TXT_SVLongitude As Label
+    Friend WithEvents Label36 As Label
+    Friend WithEvents Label49 As Label
+    Friend WithEvents Label50 As Label
+    Friend WithEvents Label47 As Label
+    Friend WithEvents Label48 As Label
+    Friend WithEvents Label45 As Label
+    Friend WithEvents Label46 As Label
+    Friend WithEvents Label43 As Label
+    Friend WithEvents Label44 As Label
+    Friend WithEvents TB_Notes As TextBox
+    Friend WithEvents TXT_SVNotes As Label
+    Friend WithEvents Label42 As Label
+    Friend WithEvents Label37 As Label
+    Friend WithEvents Label38 As Label
+    Friend WithEvents Label_Type As Label
+    Friend WithEvents Label40 As Label
+    Friend WithEvents Panel_RangeMeter As Panel
+    Friend WithEvents PIC_RangeMarker As PictureBox
+    Friend WithEvents Value_Range As Label
+    Friend WithEvents Panel_MouseIcons As Panel
+    Friend WithEvents PictureBox3 As PictureBox
+    Friend WithEvents PictureBox9 As PictureBox
+    Friend WithEvents Add_Type10 As PictureBox
+    Friend WithEvents Add_Type9 As PictureBox
+    Friend WithEvents Add_Type8 As PictureBox
+    Friend WithEvents Add_Type7 As PictureBox
+    Friend WithEvents Add_Type5 As PictureBox
+    Friend WithEvents Add_Type6 As PictureBox
+    Friend WithEvents Opt12 As Label
+    Friend WithEvents Opt11 As Label
+    Friend WithEvents Opt10 As Label
+    Friend WithEvents Opt9 As Label
+    Friend WithEvents Opt8 As Label
+    Friend WithEvents PICFilter_LocType6 As PictureBox
+    Friend WithEvents PICFilter_LocType5 As PictureBox
+    Friend WithEvents Opt7 As Label
+    Friend WithEvents PICFilter_LocType10 As PictureBox
+    Friend WithEvents PICFilter_LocType9 As PictureBox
+    Friend WithEvents PICFilter_LocType7 As PictureBox
+    Friend WithEvents PICFilter_LocType8 As PictureBox
+    Friend WithEvents BTN_LocNames As PictureBox
+    Friend WithEvents Opt14 As Label
+End Class

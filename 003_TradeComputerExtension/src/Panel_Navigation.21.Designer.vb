@@ -1,0 +1,54 @@
+Partial Class Panel_Navigation
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents FRM_MDD_Notes As GroupBox
+    Friend WithEvents MDD_Note As TextBox
+    Friend WithEvents MDD_BTN_SaveNotes As Label
+    Friend WithEvents FRM_MDD_Exports As System.Windows.Forms.GroupBox
+    Friend WithEvents MDD_Ex_Balance9 As Label
+    Friend WithEvents MDD_Discount9 As Label
+    Friend WithEvents MDD_Ex9 As Label
+    Friend WithEvents MDD_Ex_Balance8 As Label
+    Friend WithEvents MDD_Discount8 As Label
+    Friend WithEvents MDD_Ex8 As Label
+    Friend WithEvents MDD_Ex_Balance7 As Label
+    Friend WithEvents MDD_Discount7 As Label
+    Friend WithEvents MDD_Ex7 As Label
+    Friend WithEvents MDD_SB_Export As VScrollBar
+    Friend WithEvents MDD_Ex_Balance_Sort_WD3 As Label
+    Friend WithEvents MDD_Ex_Price_Sort_WD3 As Label
+    Friend WithEvents MDD_Ex_Goods_Sort_WD3 As Label
+    Friend WithEvents MDD_Ex_Balance6 As Label
+    Friend WithEvents MDD_Discount6 As Label
+    Friend WithEvents MDD_Ex6 As Label
+    Friend WithEvents MDD_Ex_Balance5 As Label
+    Friend WithEvents MDD_Discount5 As Label
+    Friend WithEvents MDD_Ex5 As Label
+    Friend WithEvents MDD_Ex_Balance4 As Label
+    Friend WithEvents MDD_Discount4 As Label
+    Friend WithEvents MDD_Ex4 As Label
+    Friend WithEvents MDD_Ex_Balance3 As Label
+    Friend WithEvents MDD_Discount3 As Label
+    Friend WithEvents MDD_Ex3 As Label
+    Friend WithEvents MDD_Ex_Balance2 As Label
+    Friend WithEvents MDD_Discount2 As Label
+    Friend WithEvents MDD_Ex2 As Label
+    Friend WithEvents MDD_Ex_Balance1 As Label
+    Friend WithEvents MDD_Discount1 As Label
+    Friend WithEvents MDD_Ex1 As Label
+    Friend WithEvents MDD_Ex_Balance_Sort As Label
+    Friend WithEvents MDD_Ex_Price_Sort As Label
+    Friend WithEvents MDD_Ex_Goods_Sort As Label
+    Friend WithEvents FRM_MDD_Outfitting As GroupBox
+    Friend WithEvents MDD_OutfitView As TreeView
+    Friend WithEvents FRM_MDD_Shipyard As GroupBox
+    Friend WithEvents MDD_LB_Shipyard As CheckedListBox
+    Friend WithEvents MDD_BTN_Shipyard As Label
+    Friend WithEvents MDD_BTN_Outfitting As Label
+    Friend WithEvents MDD_BTN_Notes As Label
+    Friend WithEvents MDD_BTN_Exports As Label
+    Friend WithEvents MDD_BTN_Imports As Label
+    Friend WithEvents FRM_Locations As GroupBox
+    Friend WithEvents SL_Distance10 As Label
+    Friend WithEvents SL_Planetary10 As Label
+End Class

@@ -1,0 +1,52 @@
+Partial Class Panel_Navigation
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents FL_TXT_Distance As Label
+    Friend WithEvents FL_TXT_Date As Label
+    Friend WithEvents FL_TXT_Location As Label
+    Friend WithEvents FL_TXT_Time As Label
+    Friend WithEvents FL_Date9 As Label
+    Friend WithEvents FL_Date8 As Label
+    Friend WithEvents FL_Date7 As Label
+    Friend WithEvents FL_Date6 As Label
+    Friend WithEvents FL_Date5 As Label
+    Friend WithEvents FL_Date4 As Label
+    Friend WithEvents FL_Date3 As Label
+    Friend WithEvents FL_Date2 As Label
+    Friend WithEvents FL_Date1 As Label
+    Friend WithEvents FL_TXT_System As Label
+    Friend WithEvents FL_Row_Highlight As Label
+    Friend WithEvents FL_FTR_Location As TextBox
+    Friend WithEvents FRM_Logbook_Notes As GroupBox
+    Friend WithEvents FLD_TXT_LogNotes As Label
+    Friend WithEvents FLD_LogNotes As TextBox
+    Friend WithEvents FLD_BTN_SaveNote As Label
+    Friend WithEvents BTN_TradeRange As Label
+    Friend WithEvents TXT_SET As Label
+    Friend WithEvents TB_Set As TextBox
+    Friend WithEvents TXT_Set_LY As Label
+    Friend WithEvents Panel_ToolTip As ToolTip
+    Friend WithEvents BTN_Control As Label
+    Friend WithEvents FL_FTR_Notes As TextBox
+    Friend WithEvents BTN_Region As Label
+    Friend WithEvents FRM_RGD_Systems As GroupBox
+    Friend WithEvents RGD_VAL_Explored As Label
+    Friend WithEvents RGD_VAL_Scanned As Label
+    Friend WithEvents RGD_VAL_Unknown As Label
+    Friend WithEvents RGD_VAL_Visited As Label
+    Friend WithEvents RGD_VAL_Range As Label
+    Friend WithEvents RGD_VAL_Systems As Label
+    Friend WithEvents RGD_VAL_Locations As Label
+    Friend WithEvents RGD_VAL_Markets As Label
+    Friend WithEvents RGD_TXT_Explored As Label
+    Friend WithEvents RGD_System_Label As Label
+    Friend WithEvents RGD_TXT_Scanned As Label
+    Friend WithEvents RGD_TXT_Unknown As Label
+    Friend WithEvents RGD_TXT_Visited As Label
+    Friend WithEvents RGD_TXT_Range As Label
+    Friend WithEvents RGD_TXT_Systems As Label
+    Friend WithEvents RGD_SOK_Label As Label
+    Friend WithEvents RGD_TXT_Locations As Label
+    Friend WithEvents RGD_TXT_Markets As Label
+    Friend WithEvents FRM_RGD_Market As GroupBox
+End Class

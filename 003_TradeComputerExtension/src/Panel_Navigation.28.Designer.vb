@@ -1,0 +1,51 @@
+Partial Class Panel_Navigation
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MDD_Security As Label
+    Friend WithEvents MDD_State As Label
+    Friend WithEvents MDD_Faction As Label
+    Friend WithEvents MDD_TXT_Government As Label
+    Friend WithEvents MDD_TXT_Security As Label
+    Friend WithEvents MDD_TXT_FactionState As Label
+    Friend WithEvents MDD_TXT_Faction As Label
+    Friend WithEvents MDD_Service7 As PictureBox
+    Friend WithEvents RGD_VAL_BR As Label
+    Friend WithEvents RGD_TXT_BR As Label
+    Friend WithEvents PictureNavigation As PictureBox
+    Friend WithEvents Label17 As Label
+    Friend WithEvents FRM_SSD As GroupBox
+    Friend WithEvents SSD_TXT_StarSystemName As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents SSD_Value_Coordinates As Label
+    Friend WithEvents SSD_PIC_Star As PictureBox
+    Friend WithEvents SSD_SB_Locs As VScrollBar
+    Friend WithEvents SSD_PIC_Loc7 As PictureBox
+    Friend WithEvents SSD_PIC_Loc6 As PictureBox
+    Friend WithEvents SSD_PIC_Loc5 As PictureBox
+    Friend WithEvents SSD_PIC_Loc4 As PictureBox
+    Friend WithEvents SSD_PIC_Loc3 As PictureBox
+    Friend WithEvents SSD_PIC_Loc2 As PictureBox
+    Friend WithEvents SSD_PIC_Loc1 As PictureBox
+    Friend WithEvents SSD_Value_Loc7 As Label
+    Friend WithEvents SSD_Value_Loc6 As Label
+    Friend WithEvents SSD_Value_SystemEco As Label
+    Friend WithEvents SSD_Value_Loc5 As Label
+    Friend WithEvents SSD_TXT_SystemEco As Label
+    Friend WithEvents SSD_Value_Loc4 As Label
+    Friend WithEvents SSD_Value_SystemFaction As Label
+    Friend WithEvents SSD_Value_Loc3 As Label
+    Friend WithEvents SSD_TXT_SystemFaction As Label
+    Friend WithEvents SSD_Value_Loc2 As Label
+    Friend WithEvents SSD_Value_SystemFState As Label
+    Friend WithEvents SSD_Value_Loc1 As Label
+    Friend WithEvents SSD_HighLightRow As Label
+    Friend WithEvents SSD_TXT_SystemFState As Label
+    Friend WithEvents SSD_Value_SystemSec As Label
+    Friend WithEvents SSD_TXT_SystemSec As Label
+    Friend WithEvents SSD_Value_SystemGov As Label
+    Friend WithEvents SSD_TXT_SystemGov As Label
+    Friend WithEvents SSD_Value_SystemAllegiance As Label
+    Friend WithEvents SSD_TXT_SystemAllegiance As Label
+    Friend WithEvents SSD_Value_LVisit As Label
+    Friend WithEvents SSD_TXT_LVisit As Label
+End Class

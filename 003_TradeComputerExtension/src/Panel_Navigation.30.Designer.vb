@@ -1,0 +1,60 @@
+Partial Class Panel_Navigation
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SLD_TXT_Sector As Label
+    Friend WithEvents SLD_TXT_Type As Label
+    Friend WithEvents SLD_TXT_LVisit As Label
+    Friend WithEvents SLD_Stored As Label
+    Friend WithEvents SLD_Visits As Label
+    Friend WithEvents SLD_Distance As Label
+    Friend WithEvents SLD_Sector As Label
+    Friend WithEvents SLD_Type As Label
+    Friend WithEvents SLD_LVisit As Label
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents SLD_BTN_SetDestination As PictureBox
+    Friend WithEvents SLD_BTN_SetBookmark As PictureBox
+    Friend WithEvents FRM_SLD As GroupBox
+    Friend WithEvents SLD_BTN_Highlight As Label
+    Friend WithEvents MDD_BTN_Highlight As Label
+    Friend WithEvents SSD_BTN_Highlight As Label
+    Friend WithEvents SSD_Pic_Standby As PictureBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents SSD_BTN_Factions As Label
+    Friend WithEvents SSD_Value_Population As Label
+    Friend WithEvents SSD_TXT_Population As Label
+    Friend WithEvents TB_Pop As TextBox
+    Friend WithEvents FRM_FilterStarSystems As Panel
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Clear_SSF_Economy_WD0 As Label
+    Friend WithEvents Value_SSF_Economy As Label
+    Friend WithEvents TXT_SSF_Economy As Label
+    Friend WithEvents Label36 As Label
+    Friend WithEvents Label33 As Label
+    Friend WithEvents Label32 As Label
+    Friend WithEvents Label31 As Label
+    Friend WithEvents Label30 As Label
+    Friend WithEvents Clear_SSF_FactionState_WD0 As Label
+    Friend WithEvents Value_SSF_FactionState As Label
+    Friend WithEvents TXT_SSF_FactionState As Label
+    Friend WithEvents Label29 As Label
+    Friend WithEvents Clear_SSF_Faction_WD0 As Label
+    Friend WithEvents Value_SSF_Faction As Label
+    Friend WithEvents TXT_SSF_Faction As Label
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Clear_SSF_StarClass_WD0 As Label
+    Friend WithEvents Value_SSF_StarClass As Label
+    Friend WithEvents TXT_SSF_StarClass As Label
+    Friend WithEvents Label21 As Label
+    Friend WithEvents LB_FilterSystem As ListBox
+    Friend WithEvents Clear_SSF_SystemState_WD0 As Label
+    Friend WithEvents Value_SSF_SystemState As Label
+    Friend WithEvents TXT_SSF_SystemState As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents TB_FilterSystem As TextBox
+    Friend WithEvents Clear_SSF_StarName_WD0 As Label
+    Friend WithEvents Value_SSF_StarName As Label
+    Friend WithEvents TXT_SSF_StarName As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label4 As Label
+
+End Class

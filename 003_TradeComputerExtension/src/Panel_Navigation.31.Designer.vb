@@ -1,0 +1,54 @@
+Partial Class Panel_Navigation
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Clear_SSF_StarNote_WD0 As Label
+    Friend WithEvents Label66 As Label
+    Friend WithEvents Label42 As Label
+    Friend WithEvents Value_SSF_StarNote As Label
+    Friend WithEvents TXT_SSF_StarNote As Label
+    Friend WithEvents Label46 As Label
+    Friend WithEvents Label47 As Label
+    Friend WithEvents Label48 As Label
+    Friend WithEvents Label49 As Label
+    Friend WithEvents Clear_SSF_Services_WD0 As Label
+    Friend WithEvents Value_SSF_Services As Label
+    Friend WithEvents TXT_SSF_Services As Label
+    Friend WithEvents Label53 As Label
+    Friend WithEvents Clear_SSF_InnerSystemLocs_WD0 As Label
+    Friend WithEvents Value_SSF_InnerSystemLocs As Label
+    Friend WithEvents TXT_SSF_InnerSystemLocs As Label
+    Friend WithEvents Label57 As Label
+    Friend WithEvents Clear_SSF_Allegiance_WD0 As Label
+    Friend WithEvents Value_SSF_Allegiance As Label
+    Friend WithEvents TXT_SSF_Allegiance As Label
+    Friend WithEvents Label61 As Label
+    Friend WithEvents Clear_SSF_Security_WD0 As Label
+    Friend WithEvents Value_SSF_Security As Label
+    Friend WithEvents TXT_SSF_Security As Label
+    Friend WithEvents Label65 As Label
+    Friend WithEvents Clear_SSF_Government_WD0 As Label
+    Friend WithEvents Value_SSF_Government As Label
+    Friend WithEvents TXT_SSF_Government As Label
+    Friend WithEvents Label40 As Label
+    Friend WithEvents Label41 As Label
+    Friend WithEvents TXT_SSF_HasLandables As Label
+    Friend WithEvents CBX_SSF_HasLandables As Label
+    Friend WithEvents TXT_SSF_JumpRangeOnly As Label
+    Friend WithEvents CBX_SSF_JumpRangeOnly As Label
+    Friend WithEvents TXT_SSF_HasExplored As Label
+    Friend WithEvents CBX_SSF_HasExplored As Label
+    Friend WithEvents BTN_SSF_JumpDec_WD3 As Label
+    Friend WithEvents BTN_SSF_JumpInc_WD3 As Label
+    Friend WithEvents Value_SSF_JumpRangeOnly As Label
+    Friend WithEvents Value_SSF_JumpRange As Label
+    Friend WithEvents TXT_SSF_JumpRange As Label
+    Friend WithEvents Value_SSF_TradeRange As Label
+    Friend WithEvents TXT_SSF_TradeRange As Label
+    Friend WithEvents TXT_SSF_HasNotes As Label
+    Friend WithEvents CBX_SSF_HasNotes As Label
+    Friend WithEvents PIC_SSF_Standby As PictureBox
+    Friend WithEvents TXT_SSF_ScoopableOnly As Label
+    Friend WithEvents CBX_SSF_ScoopableOnly As Label
+    Friend WithEvents TXT_SSF_PopulatedOnly As Label
+    Friend WithEvents CBX_SSF_PopulatedOnly As Label
+End Class

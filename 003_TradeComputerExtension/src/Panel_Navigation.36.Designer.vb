@@ -1,0 +1,51 @@
+Partial Class Panel_Navigation
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SS_Back7 As Label
+    Friend WithEvents SS_Back6 As Label
+    Friend WithEvents SS_Back5 As Label
+    Friend WithEvents SS_Back4 As Label
+    Friend WithEvents SS_Back3 As Label
+    Friend WithEvents SS_Back2 As Label
+    Friend WithEvents SS_Back1 As Label
+    Friend WithEvents SS_Locs11 As System.Windows.Forms.Label
+    Friend WithEvents SS_Locs10 As System.Windows.Forms.Label
+    Friend WithEvents SS_Locs9 As System.Windows.Forms.Label
+    Friend WithEvents SS_Locs8 As System.Windows.Forms.Label
+    Friend WithEvents SS_Locs7 As System.Windows.Forms.Label
+    Friend WithEvents SS_Locs6 As System.Windows.Forms.Label
+    Friend WithEvents SS_Locs5 As System.Windows.Forms.Label
+    Friend WithEvents SS_Locs4 As System.Windows.Forms.Label
+    Friend WithEvents SS_Locs3 As System.Windows.Forms.Label
+    Friend WithEvents SS_Locs2 As System.Windows.Forms.Label
+    Friend WithEvents SRT_SS_Locations As System.Windows.Forms.PictureBox
+    Friend WithEvents SS_Locs1 As System.Windows.Forms.Label
+    Friend WithEvents BTN_SS_ClearFilter As Label
+    Friend WithEvents FRM_FilterMarkets As Panel
+    Friend WithEvents BTN_TM_ClearFilter As System.Windows.Forms.Label
+    Friend WithEvents Value_TMF_JumpRangeOnly As Label
+    Friend WithEvents TXT_TMF_VisitedOnly As System.Windows.Forms.Label
+    Friend WithEvents CBX_TMF_VisitedOnly As System.Windows.Forms.Label
+    Friend WithEvents TXT_TMF_HasNote As System.Windows.Forms.Label
+    Friend WithEvents CBX_TMF_HasNote As System.Windows.Forms.Label
+    Friend WithEvents PIC_TMF_Standby As System.Windows.Forms.PictureBox
+    Friend WithEvents Value_TMF_JumpRange As System.Windows.Forms.Label
+    Friend WithEvents TXT_TMF_JumpRange As System.Windows.Forms.Label
+    Friend WithEvents Value_TMF_TradeRange As System.Windows.Forms.Label
+    Friend WithEvents TXT_TMF_TradeRange As System.Windows.Forms.Label
+    Friend WithEvents LB_FilterMarkets As System.Windows.Forms.ListBox
+    Friend WithEvents BTN_TMF_JumpDec_WD3 As System.Windows.Forms.Label
+    Friend WithEvents BTN_TMF_JumpInc_WD3 As System.Windows.Forms.Label
+    Friend WithEvents TXT_TMF_JumpRangeOnly As System.Windows.Forms.Label
+    Friend WithEvents CBX_TMF_JumpRangeOnly As System.Windows.Forms.Label
+    Friend WithEvents TXT_TMF_HasHangar As System.Windows.Forms.Label
+    Friend WithEvents CBX_TMF_HasHangar As System.Windows.Forms.Label
+    Friend WithEvents Clear_TMF_Note_WD0 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Value_TMF_Note As System.Windows.Forms.Label
+    Friend WithEvents TXT_TMF_Note As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+End Class

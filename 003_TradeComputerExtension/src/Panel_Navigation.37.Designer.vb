@@ -1,0 +1,56 @@
+Partial Class Panel_Navigation
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Clear_TMF_Update_WD0 As Label
+    Friend WithEvents Value_TMF_Update As Label
+    Friend WithEvents TXT_TMF_Update As Label
+    Friend WithEvents Label62 As Label
+    Friend WithEvents Clear_TMF_Allegiance_WD0 As Label
+    Friend WithEvents Value_TMF_Allegiance As Label
+    Friend WithEvents TXT_TMF_Allegiance As Label
+    Friend WithEvents Label72 As Label
+    Friend WithEvents Clear_TMF_DistanceLS_WD0 As Label
+    Friend WithEvents Value_TMF_DistanceLS As Label
+    Friend WithEvents TXT_TMF_DistanceLS As Label
+    Friend WithEvents Label76 As Label
+    Friend WithEvents Clear_TMF_Service_WD0 As Label
+    Friend WithEvents Value_TMF_Service As Label
+    Friend WithEvents TXT_TMF_Service As Label
+    Friend WithEvents Label80 As Label
+    Friend WithEvents Label81 As Label
+    Friend WithEvents TXT_TMF_HasRare As Label
+    Friend WithEvents CBX_TMF_HasRare As Label
+    Friend WithEvents Label84 As Label
+    Friend WithEvents Clear_TMF_Economy_WD0 As Label
+    Friend WithEvents Value_TMF_Economy As Label
+    Friend WithEvents TXT_TMF_Economy As Label
+    Friend WithEvents Label88 As Label
+    Friend WithEvents Label89 As Label
+    Friend WithEvents Label90 As Label
+    Friend WithEvents Label91 As Label
+    Friend WithEvents Label92 As Label
+    Friend WithEvents Clear_TMF_FactionState_WD0 As Label
+    Friend WithEvents Value_TMF_FactionState As Label
+    Friend WithEvents TXT_TMF_FactionState As Label
+    Friend WithEvents Label96 As Label
+    Friend WithEvents Clear_TMF_FactionName_WD0 As Label
+    Friend WithEvents Value_TMF_FactionName As Label
+    Friend WithEvents TXT_TMF_FactionName As Label
+    Friend WithEvents Label100 As Label
+    Friend WithEvents Clear_TMF_StationType_WD0 As Label
+    Friend WithEvents Value_TMF_StationType As Label
+    Friend WithEvents TXT_TMF_StationType As Label
+    Friend WithEvents Label104 As Label
+    Friend WithEvents Clear_TMF_StarName_WD0 As Label
+    Friend WithEvents Value_TMF_StarName As Label
+    Friend WithEvents TXT_TMF_StarName As Label
+    Friend WithEvents Label108 As Label
+    Friend WithEvents TB_FilterMarkets As TextBox
+    Friend WithEvents Clear_TMF_MarketName_WD0 As Label
+    Friend WithEvents Value_TMF_MarketName As Label
+    Friend WithEvents TXT_TMF_MarketName As Label
+    Friend WithEvents Label112 As Label
+    Friend WithEvents Label113 As Label
+    Friend WithEvents BTN_FilterMarkets As PictureBox
+    Friend WithEvents MD_Name11 As Label
+End Class

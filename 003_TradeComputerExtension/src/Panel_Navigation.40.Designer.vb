@@ -1,0 +1,52 @@
+Partial Class Panel_Navigation
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MD_State5 As Label
+    Friend WithEvents MD_State4 As Label
+    Friend WithEvents MD_State3 As Label
+    Friend WithEvents MD_State2 As Label
+    Friend WithEvents MD_State1 As Label
+    Friend WithEvents SRT_MD_State As Label
+    Friend WithEvents FRM_FilterLocations As Panel
+    Friend WithEvents LB_FilterLocations As ListBox
+    Friend WithEvents BTN_SLF_ClearFilter As Label
+    Friend WithEvents Value_SLF_JumpRangeOnly As Label
+    Friend WithEvents TXT_SLF_PlanetaryOnly As Label
+    Friend WithEvents CBX_SLF_PlanetaryOnly As Label
+    Friend WithEvents TXT_SLF_HasNotes As Label
+    Friend WithEvents CBX_SLF_HasNotes As Label
+    Friend WithEvents PIC_SLF_Standby As PictureBox
+    Friend WithEvents Value_SLF_JumpRange As Label
+    Friend WithEvents TXT_SLF_JumpRange As Label
+    Friend WithEvents Value_SLF_TradeRange As Label
+    Friend WithEvents TXT_SLF_TradeRange As Label
+    Friend WithEvents BTN_SLF_JumpDec_WD3 As Label
+    Friend WithEvents BTN_SLF_JumpInc_WD3 As Label
+    Friend WithEvents TXT_SLF_JumpRangeOnly As Label
+    Friend WithEvents CBX_SLF_JumpRangeOnly As Label
+    Friend WithEvents Label110 As Label
+    Friend WithEvents Label111 As Label
+    Friend WithEvents Label114 As Label
+    Friend WithEvents Label115 As Label
+    Friend WithEvents Clear_SLF_LocNote_WD0 As Label
+    Friend WithEvents Value_SLF_LocNote As Label
+    Friend WithEvents TXT_SLF_LocNote As Label
+    Friend WithEvents Label119 As Label
+    Friend WithEvents Clear_SLF_Security_WD0 As Label
+    Friend WithEvents Value_SLF_Security As Label
+    Friend WithEvents TXT_SLF_Security As Label
+    Friend WithEvents Label123 As Label
+    Friend WithEvents Clear_SLF_Type_WD0 As Label
+    Friend WithEvents Value_SLF_Type As Label
+    Friend WithEvents TXT_SLF_Type As Label
+    Friend WithEvents Label127 As Label
+    Friend WithEvents Clear_SLF_SystemName_WD0 As Label
+    Friend WithEvents Value_SLF_SystemName As Label
+    Friend WithEvents TXT_SLF_SystemName As Label
+    Friend WithEvents Label131 As Label
+    Friend WithEvents TB_FilterLocations As TextBox
+    Friend WithEvents Clear_SLF_LocName_WD0 As Label
+    Friend WithEvents Value_SLF_LocName As Label
+    Friend WithEvents TXT_SLF_LocName As Label
+    Friend WithEvents Label135 As Label
+End Class

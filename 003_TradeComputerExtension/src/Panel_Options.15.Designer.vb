@@ -1,0 +1,52 @@
+Partial Class Panel_Options
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label_AD_Exploration As Label
+    Friend WithEvents OPT_AD_Exploration As Label
+    Friend WithEvents Label_DeactivateAnimations As Label
+    Friend WithEvents OPT_DeactivateAnimations As Label
+    Friend WithEvents Label_NoPlanetaries As Label
+    Friend WithEvents OPT_NoPlanetaries As Label
+    Friend WithEvents Label_ManualFocus As Label
+    Friend WithEvents OPT_ManualFocus As Label
+    Friend WithEvents BTN_ADSecurity As Label
+    Friend WithEvents BTN_ADAllegiance As Label
+    Friend WithEvents BTN_ADFaction As Label
+    Friend WithEvents Label_ADFaction As Label
+    Friend WithEvents OPT_ADFaction As Label
+    Friend WithEvents BTN_DiscountMinus As Label
+    Friend WithEvents BTN_DiscountPlus As Label
+    Friend WithEvents Value_ADDiscount As Label
+    Friend WithEvents Label_ADDiscount As Label
+    Friend WithEvents OPT_ADDiscount As Label
+    Friend WithEvents BTN_ProfitMinus As Label
+    Friend WithEvents BTN_ProfitPlus As Label
+    Friend WithEvents Value_ADProfit As Label
+    Friend WithEvents Label_ADProfit As Label
+    Friend WithEvents OPT_ADProfit As Label
+    Friend WithEvents Label_ClipboardBTNs As Label
+    Friend WithEvents OPT_ClipboardBTNs As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label_EventTrackerLog As Label
+    Friend WithEvents OPT_EventTrackerLog As Label
+    Friend WithEvents Label_Troubleshooting As Label
+    Friend WithEvents Label_RelayLog As Label
+    Friend WithEvents OPT_RelayLog As Label
+    Friend WithEvents BTN_ADCommodityFilter As Label
+    Friend WithEvents Label_ADCommodities As Label
+    Friend WithEvents OPT_ADCommodities As Label
+    Friend WithEvents Panel_NorriVan As Panel
+    Friend WithEvents GroupBox_InfoSphere As GroupBox
+    Friend WithEvents CB_TradeEff As ComboBox
+    Friend WithEvents Label_Efficiency As Label
+    Friend WithEvents TrackBar_SphereTradeRadius As TrackBar
+    Friend WithEvents TrackBar_TradeRadius As TrackBar
+    Friend WithEvents Value_CenterStarSystem As Label
+    Friend WithEvents Value_TradeRange As Label
+    Friend WithEvents Value_SphereRange As Label
+    Friend WithEvents BTN_SwitchSelector As PictureBox
+    Friend WithEvents Label_SphereCenter As Label
+End Class

@@ -1,0 +1,49 @@
+Partial Class Panel_Options
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BTN_Control As Label
+    Friend WithEvents Panel_info As Label
+    Friend WithEvents BTN_Hide As Label
+    Friend WithEvents Options_Border As Label
+    Friend WithEvents BTN_ConfigPanel As Label
+    Friend WithEvents BTN_AutoDestination As Label
+    Friend WithEvents BTN_Sound As Label
+    Friend WithEvents BTN_Online As Label
+    Friend WithEvents BTN_Color As Label
+    Friend WithEvents BTN_Donate As Label
+    Friend WithEvents BTN_EventReporter As Label
+    Friend WithEvents BTN_General As Label
+    Friend WithEvents BTN_System As Label
+    Friend WithEvents BTN_ResetSColor As Label
+    Friend WithEvents BTN_ResetPColor As Label
+    Friend WithEvents BTN_SColor As Label
+    Friend WithEvents BTN_PColor As Label
+    Friend WithEvents OPT_Tooltip As Label
+    Friend WithEvents Label_Tooltip As Label
+    Friend WithEvents OPT_ClockDisplay As Label
+    Friend WithEvents Label_ClockDisplay As Label
+    Friend WithEvents FRM_General As GroupBox
+    Friend WithEvents Label19 As Label
+    Friend WithEvents OPT_Clock24H As Label
+    Friend WithEvents Label_Clock24H As Label
+    Friend WithEvents OPT_Clock12H As Label
+    Friend WithEvents Label_Clock12H As Label
+    Friend WithEvents OPT_ClockUTC As Label
+    Friend WithEvents Label_ClockUTC As Label
+    Friend WithEvents OPT_ClockLocal As Label
+    Friend WithEvents Label_ClockLocal As Label
+    Friend WithEvents Label23 As Label
+    Friend WithEvents Label_Quickstart As Label
+    Friend WithEvents OPT_Quickstart As Label
+    Friend WithEvents Label20 As Label
+    Friend WithEvents Label_ExportStars As Label
+    Friend WithEvents OPT_ExportStars As Label
+    Friend WithEvents BTN_Keybinds As Label
+    Friend WithEvents FRM_Sound As GroupBox
+    Friend WithEvents Label33 As Label
+    Friend WithEvents Label_Volume As Label
+    Friend WithEvents Label_SoundFX As Label
+    Friend WithEvents OPT_SoundFX As Label
+    Friend WithEvents Label_Text2Speech As Label
+    Friend WithEvents OPT_Text2Speech As Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class Panel_Options
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents VolumeBar As TrackBar
+    Friend WithEvents Value_VolumeLevel As Label
+    Friend WithEvents FRM_Color As GroupBox
+    Friend WithEvents Label_PColor As Label
+    Friend WithEvents Value_SColor_B As Label
+    Friend WithEvents Value_SColor_G As Label
+    Friend WithEvents Value_SColor_R As Label
+    Friend WithEvents Label_RGB2 As Label
+    Friend WithEvents Value_PColor_B As Label
+    Friend WithEvents Value_PColor_G As Label
+    Friend WithEvents Value_PColor_R As Label
+    Friend WithEvents Label_RGB As Label
+    Friend WithEvents Label_StateColor As Label
+    Friend WithEvents OPT_StateColor As Label
+    Friend WithEvents Label29 As Label
+    Friend WithEvents Label_SColor As Label
+    Friend WithEvents ColorDialog1 As ColorDialog
+    Friend WithEvents ColorDialog2 As ColorDialog
+    Friend WithEvents Panel_ToolTip As ToolTip
+    Friend WithEvents TB_Value As TextBox
+    Friend WithEvents Value_ColorExplored_B As Label
+    Friend WithEvents Value_ColorExplored_G As Label
+    Friend WithEvents Value_ColorExplored_R As Label
+    Friend WithEvents Label_RGB5 As Label
+    Friend WithEvents Label_ColorExplored As Label
+    Friend WithEvents BTN_ColorExplored As Label
+    Friend WithEvents BTN_ResetColorExplored As Label
+    Friend WithEvents Value_ColorScanned_B As Label
+    Friend WithEvents Value_ColorScanned_G As Label
+    Friend WithEvents Value_ColorScanned_R As Label
+    Friend WithEvents Label_RGB4 As Label
+    Friend WithEvents Value_ColorVisited_B As Label
+    Friend WithEvents Value_ColorVisited_G As Label
+    Friend WithEvents Value_ColorVisited_R As Label
+    Friend WithEvents Label_RGB3 As Label
+    Friend WithEvents Label_ColorScanned As Label
+    Friend WithEvents Label_ColorVisited As Label
+    Friend WithEvents BTN_ColorVisited As Label
+    Friend WithEvents BTN_ColorScanned As Label
+    Friend WithEvents BTN_ResetColorVisited As Label
+    Friend WithEvents BTN_ResetColorScanned As Label
+    Friend WithEvents FRM_Online As GroupBox
+    Friend WithEvents Label_EDDN As Label
+    Friend WithEvents OPT_EDDN As Label
+    Friend WithEvents Value_LastEDDBUpdate As Label
+    Friend WithEvents Label_LastEDDBUpdate As Label
+    Friend WithEvents Label68 As Label
+End Class

@@ -1,0 +1,4 @@
+Partial Class Panel_Personal
+    Inherits System.Windows.Forms.Form
+
+End Class

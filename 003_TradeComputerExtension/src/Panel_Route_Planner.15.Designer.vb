@@ -1,0 +1,50 @@
+Partial Class Panel_Route_Planner
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Value_Unit As Label
+    Friend WithEvents TXT_ProfitpU As Label
+    Friend WithEvents Label127 As Label
+    Friend WithEvents Value_Distance As Label
+    Friend WithEvents TXT_Distance2Markets As Label
+    Friend WithEvents Label131 As Label
+    Friend WithEvents Value_Range As Label
+    Friend WithEvents TXT_Range As Label
+    Friend WithEvents Label135 As Label
+    Friend WithEvents Label136 As Label
+    Friend WithEvents TF_Space As Label
+    Friend WithEvents TXT_Space As Label
+    Friend WithEvents TF_Planetary As Label
+    Friend WithEvents TXT_Planetary As Label
+    Friend WithEvents TF_Pad_large As Label
+    Friend WithEvents TXT_Large As Label
+    Friend WithEvents TF_Pad_medium As Label
+    Friend WithEvents TXT_Medium As Label
+    Friend WithEvents TF_Pad_small As Label
+    Friend WithEvents TXT_Small As Label
+    Friend WithEvents TF_Juris_Ind As Label
+    Friend WithEvents TXT_Independent As Label
+    Friend WithEvents TF_Juris_Fed As Label
+    Friend WithEvents TXT_Federation As Label
+    Friend WithEvents TF_Juris_Emp As Label
+    Friend WithEvents TXT_Empire As Label
+    Friend WithEvents TF_Juris_All As Label
+    Friend WithEvents TXT_Alliance As Label
+    Friend WithEvents TF_Juris_Ana As Label
+    Friend WithEvents TXT_Anarchy As Label
+    Friend WithEvents TopLine As Label
+    Friend WithEvents TXT_Filter As Label
+    Friend WithEvents Value_StarDistance As Label
+    Friend WithEvents BTN_MoveToExcluded As PictureBox
+    Friend WithEvents BTN_MoveToSelected As PictureBox
+    Friend WithEvents BTN_Filter As Label
+    Friend WithEvents Options_Border As Label
+    Friend WithEvents Panel_Values As Panel
+    Friend WithEvents Label_CBDiscount As Label
+    Friend WithEvents Label_CBPrice As Label
+    Friend WithEvents Label_CSProfit As Label
+    Friend WithEvents Label_CSPrice As Label
+    Friend WithEvents Label_StationEco As Label
+    Friend WithEvents Label_StationAllegiance As Label
+    Friend WithEvents Label_ListControl As Label
+    Friend WithEvents Label_StationType As Label
+End Class

@@ -1,0 +1,50 @@
+Partial Class Panel_Summary
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Notebox As System.Windows.Forms.TextBox
+    Friend WithEvents TXT_X As System.Windows.Forms.Label
+    Friend WithEvents Value_StarClass As System.Windows.Forms.Label
+    Friend WithEvents Value_AllegiancePic As System.Windows.Forms.PictureBox
+    Friend WithEvents StarPicture As System.Windows.Forms.PictureBox
+    Friend WithEvents BTN_Control As System.Windows.Forms.Label
+    Friend WithEvents Panel_Info As System.Windows.Forms.Label
+    Friend WithEvents BTN_Hide As System.Windows.Forms.Label
+    Friend WithEvents Summary_BG As System.Windows.Forms.Label
+    Friend WithEvents Value_StarSOK As System.Windows.Forms.Label
+    Friend WithEvents TXT_Y As System.Windows.Forms.Label
+    Friend WithEvents TXT_Z As System.Windows.Forms.Label
+    Friend WithEvents Value_StarScoop As System.Windows.Forms.Label
+    Friend WithEvents Value_StarZ As System.Windows.Forms.Label
+    Friend WithEvents Value_StarY As System.Windows.Forms.Label
+    Friend WithEvents Value_StarX As System.Windows.Forms.Label
+    Friend WithEvents Value_StarVisits As System.Windows.Forms.Label
+    Friend WithEvents Value_StarCount As System.Windows.Forms.Label
+    Friend WithEvents Value_StarBodies As System.Windows.Forms.Label
+    Friend WithEvents Value_StarLastVisit As System.Windows.Forms.Label
+    Friend WithEvents Value_SystemFactionState As System.Windows.Forms.Label
+    Friend WithEvents Value_URegs As System.Windows.Forms.Label
+    Friend WithEvents Value_RegLocs As System.Windows.Forms.Label
+    Friend WithEvents Value_SystemFaction As System.Windows.Forms.Label
+    Friend WithEvents Value_SystemGovernment As System.Windows.Forms.Label
+    Friend WithEvents Value_SystemSecurity As System.Windows.Forms.Label
+    Friend WithEvents Value_SystemAllegiance As System.Windows.Forms.Label
+    Friend WithEvents Value_SystemEconomy As System.Windows.Forms.Label
+    Friend WithEvents Value_RegSpace As System.Windows.Forms.Label
+    Friend WithEvents Value_RegPlanet As System.Windows.Forms.Label
+    Friend WithEvents SystemSummaryBlock_Panel As System.Windows.Forms.Panel
+    Friend WithEvents StarSystemBlock_Panel As System.Windows.Forms.Panel
+    Friend WithEvents SLB_ScrollBar As System.Windows.Forms.VScrollBar
+    Friend WithEvents Value_LocationPic1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Value_LocationName1 As System.Windows.Forms.Label
+    Friend WithEvents Value_Data1Loc1 As System.Windows.Forms.Label
+    Friend WithEvents Value_LocationType1 As System.Windows.Forms.Label
+    Friend WithEvents PIC1_Service2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Value_Data2Loc1 As System.Windows.Forms.Label
+    Friend WithEvents Value_Data3Loc1 As System.Windows.Forms.Label
+    Friend WithEvents PIC1_Service3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Value_Data4Loc1 As System.Windows.Forms.Label
+    Friend WithEvents Value_Data5Loc1 As System.Windows.Forms.Label
+    Friend WithEvents PIC1_Service4 As System.Windows.Forms.PictureBox
+    Friend WithEvents Value_Data6Loc1 As System.Windows.Forms.Label
+    Friend WithEvents Value_Data7Loc1 As System.Windows.Forms.Label
+End Class

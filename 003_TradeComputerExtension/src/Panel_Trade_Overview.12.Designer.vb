@@ -1,0 +1,55 @@
+Partial Class Panel_Trade_Overview
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BTN_POS_SaveNotes As System.Windows.Forms.Label
+    Friend WithEvents BTN_DES_SaveNotes As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents BTN_FindMarket As System.Windows.Forms.Label
+    Friend WithEvents BTN_SYard As Label
+    Friend WithEvents BTN_Outfit As Label
+    Friend WithEvents Panel_ToolTip As ToolTip
+    Friend WithEvents BTN_Control As Label
+    Friend WithEvents POS_Exports_Highlight As Label
+    Friend WithEvents POS_MarketType As Label
+    Friend WithEvents Label29 As Label
+    Friend WithEvents DES_MarketType As Label
+    Friend WithEvents DES_Market As Label
+    Friend WithEvents POS_Export_Stock10 As Label
+    Friend WithEvents POS_Export_Stock9 As Label
+    Friend WithEvents POS_Export_Stock8 As Label
+    Friend WithEvents POS_Export_Stock7 As Label
+    Friend WithEvents POS_Export_Stock6 As Label
+    Friend WithEvents POS_Export_Stock5 As Label
+    Friend WithEvents POS_Export_Stock4 As Label
+    Friend WithEvents POS_Export_Stock3 As Label
+    Friend WithEvents POS_Export_Stock2 As Label
+    Friend WithEvents POS_Export_Stock1 As Label
+    Friend WithEvents BTN_Rares As Label
+    Friend WithEvents POS_PIC_PEconomy As PictureBox
+    Friend WithEvents POS_PIC_StarSystem As PictureBox
+    Friend WithEvents POS_PIC_Station As PictureBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents POS_Value_Security As Label
+    Friend WithEvents POS_TXT_Security As Label
+    Friend WithEvents Label25 As Label
+    Friend WithEvents POS_PIC_Security As PictureBox
+    Friend WithEvents Label26 As Label
+    Friend WithEvents POS_Value_Government As Label
+    Friend WithEvents POS_TXT_Government As Label
+    Friend WithEvents Label30 As Label
+    Friend WithEvents POS_PIC_Government As PictureBox
+    Friend WithEvents Label21 As Label
+    Friend WithEvents POS_Value_SEconomy As Label
+    Friend WithEvents POS_TXT_SEconomy As Label
+    Friend WithEvents Label24 As Label
+    Friend WithEvents POS_PIC_SEconomy As PictureBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents POS_Value_PEconomy As Label
+    Friend WithEvents POS_TXT_PEconomy As Label
+    Friend WithEvents Label20 As Label
+    Friend WithEvents Label91 As Label
+    Friend WithEvents POS_Value_StarSystem As Label
+    Friend WithEvents POS_TXT_StarSystem As Label
+    Friend WithEvents Label104 As Label
+    Friend WithEvents Label31 As Label
+End Class

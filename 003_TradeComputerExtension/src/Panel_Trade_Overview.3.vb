@@ -1,0 +1,4 @@
+Partial Public Class Panel_Trade_Overview
+    Inherits Form
+
+End Class

@@ -1,0 +1,49 @@
+Partial Class Panel_Waypoints
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BTN_Control As System.Windows.Forms.PictureBox
+    Friend WithEvents BTN_Hide As System.Windows.Forms.PictureBox
+    Friend WithEvents BTN_Bookmarks As System.Windows.Forms.Label
+    Friend WithEvents BTN_FlightPlan As System.Windows.Forms.Label
+    Friend WithEvents Panel_Info As System.Windows.Forms.Label
+    Friend WithEvents Menu_Indicator As System.Windows.Forms.PictureBox
+    Friend WithEvents BTN_Waypoints As System.Windows.Forms.Label
+    Friend WithEvents Bar3 As System.Windows.Forms.Label
+    Friend WithEvents Bar2 As System.Windows.Forms.Label
+    Friend WithEvents Bar1 As System.Windows.Forms.Label
+    Friend WithEvents Panel_ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents FRM_FlightPlan As System.Windows.Forms.Panel
+    Friend WithEvents PIC_WP7_WD1 As System.Windows.Forms.Label
+    Friend WithEvents PIC_WP6_WD1 As System.Windows.Forms.Label
+    Friend WithEvents PIC_WP5_WD1 As System.Windows.Forms.Label
+    Friend WithEvents PIC_WP4_WD1 As System.Windows.Forms.Label
+    Friend WithEvents PIC_WP3_WD1 As System.Windows.Forms.Label
+    Friend WithEvents PIC_WP2_WD1 As System.Windows.Forms.Label
+    Friend WithEvents PIC_WP1_WD1 As System.Windows.Forms.Label
+    Friend WithEvents Scoop7 As System.Windows.Forms.Label
+    Friend WithEvents Class7 As System.Windows.Forms.Label
+    Friend WithEvents Distance7 As System.Windows.Forms.Label
+    Friend WithEvents Scoop6 As System.Windows.Forms.Label
+    Friend WithEvents Class6 As System.Windows.Forms.Label
+    Friend WithEvents Distance6 As System.Windows.Forms.Label
+    Friend WithEvents Scoop5 As System.Windows.Forms.Label
+    Friend WithEvents Class5 As System.Windows.Forms.Label
+    Friend WithEvents Distance5 As System.Windows.Forms.Label
+    Friend WithEvents Scoop4 As System.Windows.Forms.Label
+    Friend WithEvents Class4 As System.Windows.Forms.Label
+    Friend WithEvents Distance4 As System.Windows.Forms.Label
+    Friend WithEvents Scoop3 As System.Windows.Forms.Label
+    Friend WithEvents Class3 As System.Windows.Forms.Label
+    Friend WithEvents Distance3 As System.Windows.Forms.Label
+    Friend WithEvents Scoop2 As System.Windows.Forms.Label
+    Friend WithEvents Class2 As System.Windows.Forms.Label
+    Friend WithEvents Distance2 As System.Windows.Forms.Label
+    Friend WithEvents Scoop1 As System.Windows.Forms.Label
+    Friend WithEvents Class1 As System.Windows.Forms.Label
+    Friend WithEvents TXT_Systems As System.Windows.Forms.Label
+    Friend WithEvents TXT_Class As System.Windows.Forms.Label
+    Friend WithEvents TXT_Distance As System.Windows.Forms.Label
+    Friend WithEvents TXT_Scoop As System.Windows.Forms.Label
+    Friend WithEvents SB_Waypoints As System.Windows.Forms.VScrollBar
+    Friend WithEvents Distance1 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class VELRELIN_Launcher_UI
+    Inherits System.Windows.Forms.Form
+
+End Class
