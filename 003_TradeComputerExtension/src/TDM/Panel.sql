@@ -1,0 +1,28 @@
+-- Template of DB\Panel.db (TDM\Panel.tdm): the tables public_<Name> that the program reads and writes.
+CREATE TABLE public_PanelPosition (`ID` INTEGER PRIMARY KEY, `Name` TEXT, `X-Coord` INTEGER, `Y-Coord` INTEGER, `Z-Coord` INTEGER, `Opacity` INTEGER, `Font` INTEGER);
+INSERT INTO public_PanelPosition VALUES (1, 'Panel1', 60, 60, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (2, 'Panel2', 70, 70, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (3, 'Panel3', 80, 80, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (4, 'Panel4', 90, 90, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (5, 'Panel5', 100, 100, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (6, 'Panel6', 110, 110, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (7, 'Panel7', 120, 120, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (8, 'Panel8', 130, 130, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (9, 'Panel9', 140, 140, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (10, 'Panel10', 150, 150, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (11, 'Panel11', 160, 160, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (12, 'Panel12', 170, 170, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (13, 'Panel13', 180, 180, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (14, 'Panel14', 190, 190, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (15, 'Panel15', 200, 200, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (16, 'Panel16', 210, 210, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (17, 'Panel17', 220, 220, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (18, 'Panel18', 230, 230, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (19, 'Panel19', 240, 240, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (20, 'Panel20', 250, 250, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (21, 'Panel21', 260, 260, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (22, 'Panel22', 270, 270, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (23, 'Panel23', 280, 280, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (24, 'Panel24', 290, 290, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (25, 'Panel25', 300, 300, 100, 100, 100);
+INSERT INTO public_PanelPosition VALUES (26, 'Panel26', 310, 310, 100, 100, 100);

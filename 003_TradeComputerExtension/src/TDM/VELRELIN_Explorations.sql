@@ -1,0 +1,3 @@
+-- Template of DB\VELRELIN_Explorations.db (TDM\VELRELIN_Explorations.tdm): the tables public_<Name> that the program reads and writes.
+CREATE TABLE public_Explorations (`ExplorationName` TEXT, `StarID` INTEGER, `SystemName` TEXT, `Distance` REAL, `VisitDate` TEXT, `VisitTime` TEXT, `Fuel` TEXT, `ScanBasic` TEXT, `ScanDetail` TEXT, `NavScanBasic` TEXT, `NavScanDetail` TEXT, `Profit` TEXT, `ScannedStarsID` TEXT, `ScannedPlanetsID` TEXT, `ShipID` INTEGER, `FlightPlan` TEXT, `Waypoint` TEXT, `Notes` TEXT);
+CREATE TABLE public_Routes (`ExplorationName` TEXT, `StarSystem` TEXT, `BodiesToScan` TEXT, `BodyType` TEXT, `Terraformable` TEXT, `DistanceLS` TEXT, `ScanValue` TEXT, `MapValue` TEXT);

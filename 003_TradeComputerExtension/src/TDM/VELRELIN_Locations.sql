@@ -1,0 +1,2 @@
+-- Template of DB\VELRELIN_Locations.db (TDM\VELRELIN_Locations.tdm): the tables public_<Name> that the program reads and writes.
+CREATE TABLE public_Store (`ID` INTEGER PRIMARY KEY, `LogID` INTEGER, `CategoryID` INTEGER, `StarID` INTEGER, `SectorID` INTEGER, `StarName` TEXT, `Distance` REAL, `LocName` TEXT, `LocNote` TEXT, `StoreDate` TEXT, `Latitude` REAL, `Longitude` REAL, `EDDB_ID` INTEGER, `BodyName` TEXT, `Visits` INTEGER);

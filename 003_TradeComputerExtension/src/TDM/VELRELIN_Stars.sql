@@ -1,0 +1,4 @@
+-- Template of DB\VELRELIN_Stars.db (TDM\VELRELIN_Stars.tdm): the tables public_<Name> that the program reads and writes.
+CREATE TABLE public_Stars (`ID` INTEGER PRIMARY KEY, `StarName` TEXT, `X` REAL, `Y` REAL, `Z` REAL, `State` TEXT, `Note` TEXT, `Class` INTEGER, `Faction` TEXT, `FactionState` TEXT, `Government` TEXT, `Security` TEXT, `Economy` TEXT, `Allegiance` TEXT, `Population` INTEGER, `LastUpdate` TEXT, `PowerID` INTEGER, `SystemAddress` INTEGER, `Visits` INTEGER);
+CREATE TABLE public_NEW_Stars (`ID` INTEGER PRIMARY KEY, `StarName` TEXT, `X` REAL, `Y` REAL, `Z` REAL, `State` TEXT, `Note` TEXT, `Class` INTEGER, `Faction` TEXT, `FactionState` TEXT, `Government` TEXT, `Security` TEXT, `Economy` TEXT, `Allegiance` TEXT, `Population` INTEGER, `LastUpdate` TEXT, `PowerID` INTEGER, `SystemAddress` INTEGER, `Visits` INTEGER);
+CREATE TABLE public_Duplicates (`ID` INTEGER PRIMARY KEY, `StarID` INTEGER, `StarName` TEXT, `X` REAL, `Y` REAL, `Z` REAL);

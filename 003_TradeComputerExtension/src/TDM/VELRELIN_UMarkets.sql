@@ -1,0 +1,2 @@
+-- Template of DB\VELRELIN_UMarkets.db (TDM\VELRELIN_UMarkets.tdm): the tables public_<Name> that the program reads and writes.
+CREATE TABLE public_Markets_UR (`ID` INTEGER PRIMARY KEY, `MarketName` TEXT, `StarID` INTEGER, `StarName` TEXT, `DistanceStar` REAL, `Allegiance` INTEGER, `Eco1` INTEGER, `Eco2` INTEGER, `Type` INTEGER, `Refuel` TEXT, `Rearm` TEXT, `Repair` TEXT, `Outfitting` TEXT, `Shipyard` TEXT, `Blackmarket` TEXT, `Rare` TEXT);
