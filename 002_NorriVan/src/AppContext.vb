@@ -38,7 +38,7 @@ Public Class AppContext
         ' On first start, show Setup and stop here. The error icon marks that the extension
         ' executable is missing from VELRELIN_Path.
         If FirstStart Then
-            If IO.File.Exists($"{Launch.VELRELIN_Path}\Trade Computer Extension MK.II.exe") Then
+            If IO.File.Exists($"{Launch.VELRELIN_Path}\Trade Computer Extension Mk.II.exe") Then
                 Launch.Tray.Icon = My.Resources.NorriVan_Logo_ico
             Else
                 Launch.Tray.Icon = My.Resources.NorriVan_Error_ico

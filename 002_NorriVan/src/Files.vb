@@ -536,12 +536,15 @@ Module Files
 
                 DownloadEDSMStart()
 
-                While Launch.IsDownloading2 = True
+                ' Only the station download's progress handler clears IsDownloading2, so the wait
+                ' follows the systems download itself.
+                While Downloader2.IsBusy
 
                     Application.DoEvents()
 
                 End While
 
+                Launch.IsDownloading2 = False
                 errorlevel = 0
                 Decompress_dump2()
                 Exit Sub
@@ -641,10 +644,10 @@ Module Files
 
         End If
 
-        If File.Exists(Launch.SchemaLocation & "\MiningSites.jsonl") Then
+        If File.Exists(Launch.SchemaLocation & "\MiningSites.csv") Then
 
             Try
-                File.Delete(Launch.SchemaLocation & "\MiningSites.jsonl") ' Dump file is deleted before the update so that no prior defective content exists in the file. The file is completely overwritten with each update run.
+                File.Delete(Launch.SchemaLocation & "\MiningSites.csv") ' Dump file is deleted before the update so that no prior defective content exists in the file. The file is completely overwritten with each update run.
             Catch ex As Exception
 
             End Try
@@ -1032,7 +1035,7 @@ Module Files
         ' again at stage 0.
         File.Delete(Launch.SchemaLocation & "\process.log")
 
-        If Launch.AutostartVELRELIN = True Then Process.Start(Launch.VELRELIN_Path & "\Trade Computer Extension MK.II.exe")
+        If Launch.AutostartVELRELIN = True Then Process.Start(Launch.VELRELIN_Path & "\Trade Computer Extension Mk.II.exe")
 
         Threading.Thread.Sleep(5000)
         Launch.Tray.Visible = False
@@ -2054,7 +2057,7 @@ Module Files
                            Select f
             fi = fiArrBig.Last
 
-            EDLogPath = NetLog_Path & "\" & fi.ToString()
+            EDLogPath = NetLog_Path & "\" & fi.Name
 
         End If
 
@@ -2094,97 +2097,6 @@ Module Files
             EDLog_AzGesamt = index
 
         End If
-
-    End Sub
-
-    ''' <summary>
-    ''' Scans the log from the newest line backwards, and the first line containing " System:"
-    ''' decides the position. If nothing matches or any step throws, StarID keeps its previous
-    ''' value.
-    ''' </summary>
-    Public Sub GetLastPosition()
-
-        Dim i As Long
-
-        Dim startpos, HRNameEndPos, HRNamestart, Legend1Pos As Long
-        Dim StarName As String
-        Dim CurrentSystem As String
-
-
-        Try
-
-            Read_VELRELIN_config()
-            EDLog_bestimmen()
-            EDLog_auslesen()
-
-            StarName = ""
-            CurrentSystem = ""
-
-            Dim searchA, searchB, searchS, searchBody As String, posA, posB, posS, posBody, posRP As Long
-
-            'Welches Sternsystem-Flag?
-            searchA = "StarPos:("
-            searchB = "Body:"
-            searchBody = "Pos:("
-            searchS = " System:"
-
-
-            For i = EDLog_AzGesamt To 1 Step -1
-
-                'Aktuelles Sternsystem als Info für alle danach kommenden Einträge suchen
-                If ArNetLog(i - 1).ToString().Contains(searchS) Then
-
-                    posA = 0
-                    posB = 0
-                    posS = 0
-
-                    posA = InStr(1, ArNetLog(i - 1), searchA)
-                    posB = InStr(1, ArNetLog(i - 1), searchB)
-
-                    If posA <> 0 Then
-
-                        CurrentSystem = "System:"
-                        posS = InStr(1, ArNetLog(i - 1), CurrentSystem)
-
-                        startpos = posA - 2
-                        HRNameEndPos = posB - 4
-                        HRNamestart = posS - 2
-                        Legend1Pos = InStr(1, ArNetLog(i - 1), ")km")
-
-                        ' The name starts 8 characters after "System:" and ends 2 characters
-                        ' before "StarPos:(". For example, with posS 10 and posA 30 this takes 10
-                        ' characters starting at 18.
-                        StarName = UCase(Mid(ArNetLog(i - 1), posS + 8, startpos - posS - 8))
-
-                    Else
-
-                        CurrentSystem = "("
-                        posBody = InStr(1, ArNetLog(i - 1), CurrentSystem)
-                        posRP = InStr(1, ArNetLog(i - 1), searchBody)
-                        HRNameEndPos = posB - 2
-                        startpos = posRP - 2
-
-                        Dim tmp As Long = InStr(Mid(ArNetLog(i - 1), posRP), ")") + posRP
-
-                        ' In this layout the name lies between the first "(" and 2 characters
-                        ' before "Body:".
-                        StarName = UCase(Mid(ArNetLog(i - 1), posBody + 1, HRNameEndPos - posBody - 1))
-
-                    End If
-
-                    CurrentSystem = UCase(StarName)
-
-                    If CurrentSystem <> "" Then StarID = Launch.Stars_FindID(CurrentSystem)
-
-                    Exit For
-
-                End If
-
-            Next
-
-        Catch ex As Exception
-
-        End Try
 
     End Sub
 

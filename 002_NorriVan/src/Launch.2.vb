@@ -40,7 +40,7 @@ Partial Module Launch
     ''' Read once when the module initializes. Load_AppConfig may replace it with the configured
     ''' folder.
     ''' </summary>
-    Public DownloadFolder As String = Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "{374DE290-123F-4565-9164-39C4925E467B}", String.Empty).ToString
+    Public DownloadFolder As String = If(Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "{374DE290-123F-4565-9164-39C4925E467B}", String.Empty), IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads")).ToString
     Public SetupOnly As Boolean
     Public ForceNewExtraction As Boolean
     Public SelectedServerID As Short
@@ -238,8 +238,8 @@ Partial Module Launch
             FirstStart = True
             ' Strips "\VELRELIN-RELAY" from the start folder, so a relay in a VELRELIN-RELAY subfolder finds
             ' the companion one level up. The match is case-sensitive.
-            Dim temp As String = Replace(Apppath, "\VELRELIN-RELAY", "")
-            If System.IO.File.Exists(temp & "\Trade Computer Extension MK.II.exe") Then
+            Dim temp As String = Replace(Apppath, IO.Path.DirectorySeparatorChar & "VELRELIN-RELAY", "")
+            If System.IO.File.Exists(temp & "\Trade Computer Extension Mk.II.exe") Then
                 VELRELIN_Path = temp
             End If
         End If
@@ -322,9 +322,9 @@ Partial Module Launch
             ' that setting. A missing attribute throws on .Value, and every failure sets
             ' Read_Error.
             VELRELIN_Path = Relay_Settings.Attribute("VELRELIN_Path").Value
-            If Not File.Exists(VELRELIN_Path & "\Trade Computer Extension MK.II.exe") Then
-                Dim temp As String = Replace(Apppath, "\VELRELIN-RELAY", "")
-                If System.IO.File.Exists(temp & "\Trade Computer Extension MK.II.exe") Then
+            If Not File.Exists(VELRELIN_Path & "\Trade Computer Extension Mk.II.exe") Then
+                Dim temp As String = Replace(Apppath, IO.Path.DirectorySeparatorChar & "VELRELIN-RELAY", "")
+                If System.IO.File.Exists(temp & "\Trade Computer Extension Mk.II.exe") Then
                     VELRELIN_Path = temp
                 End If
             ElseIf Not Directory.Exists(VELRELIN_Path & "\DUMP") Then
@@ -501,10 +501,10 @@ Partial Module Launch
             ' read again.
             DownloadFolder = Server_Setup.Attribute("BrowserDownloadFolder").Value
             If Not Directory.Exists(DownloadFolder) Then
-                DownloadFolder = Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "{374DE290-123F-4565-9164-39C4925E467B}", String.Empty).ToString
+                DownloadFolder = If(Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "{374DE290-123F-4565-9164-39C4925E467B}", String.Empty), IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads")).ToString
             End If
         Catch ex As Exception
-            DownloadFolder = Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "{374DE290-123F-4565-9164-39C4925E467B}", String.Empty).ToString
+            DownloadFolder = If(Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "{374DE290-123F-4565-9164-39C4925E467B}", String.Empty), IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads")).ToString
             Read_Error = True
         End Try
 
@@ -1495,7 +1495,7 @@ Partial Module Launch
                 dbCmd.Parameters.AddWithValue("@colPop", Ar_DBStars(i, 15))
                 dbCmd.Parameters.AddWithValue("@colLastUpdate", Ar_DBStars(i, 16))
                 dbCmd.Parameters.AddWithValue("@colPID", Ar_DBStars(i, 17))
-                dbCmd.Parameters.AddWithValue("@ColAddress", Ar_DBStars(i, 18))
+                dbCmd.Parameters.AddWithValue("@colAddress", Ar_DBStars(i, 18))
                 dbCmd.Parameters.AddWithValue("@colVisits", Ar_DBStars(i, 19))
                 dbCmd.ExecuteNonQuery()
             End If

@@ -6,6 +6,10 @@ Partial Module Paralell
         ''' receives only the list item and cannot take extra arguments.
         ''' </summary>
         Public Id64 As Long
+
+        Public Function Pred_PowerIndex(P As String) As Boolean
+            Return P.StartsWith(Id64 & ":")
+        End Function
     End Class
 
     ''' <summary>

@@ -81,7 +81,7 @@ Partial Module Paralell
             Dim pwrValid As String = ""
             ' With no match the power stays empty. A matching entry contributes its text between
             ' the first and second colon.
-            Dim FX% = PowerStr.FindIndex(AddressOf findpwr)
+            Dim FX% = PowerStr.FindIndex(Function(p) p.StartsWith(id64 & ":"))
             If FX <> -1 Then
                 pwrValid = PowerStr(FX).Split(":")(1)
             End If
@@ -157,7 +157,7 @@ Partial Module Paralell
             End If
 
             Dim pwrValid As String = ""
-            Dim FX% = PowerStr.FindIndex(AddressOf findpwr)
+            Dim FX% = PowerStr.FindIndex(Function(p) p.StartsWith(id64 & ":"))
             If FX <> -1 Then
                 pwrValid = PowerStr(FX).Split(":")(1)
             End If
@@ -230,7 +230,7 @@ Partial Module Paralell
             End If
 
             Dim pwrValid As String = ""
-            Dim FX% = PowerStr.FindIndex(AddressOf findpwr)
+            Dim FX% = PowerStr.FindIndex(Function(p) p.StartsWith(id64 & ":"))
             If FX <> -1 Then
                 pwrValid = PowerStr(FX).Split(":")(1)
             End If

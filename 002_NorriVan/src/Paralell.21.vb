@@ -142,7 +142,7 @@ Partial Module Paralell
             ' Power is the text after the first ":" of the matching entry, so an entry "A:B" gives
             ' "B". Any text after a second colon is dropped. Power stays empty when nothing
             ' matches.
-            Dim spower As Integer = PowerStr.FindIndex(AddressOf MatchSYSn)
+            Dim spower As Integer = PowerStr.FindIndex(Function(p) p.StartsWith(id64 & ":"))
             If Not spower = -1 Then
                 Power = PowerStr(spower).Split(":")(1)
             End If
@@ -263,7 +263,7 @@ Partial Module Paralell
 
             'Power
             Dim Power As String = ""
-            Dim spower As Integer = PowerStr.FindIndex(AddressOf MatchSYSn)
+            Dim spower As Integer = PowerStr.FindIndex(Function(p) p.StartsWith(id64 & ":"))
             If Not spower = -1 Then
                 Power = PowerStr(spower).Split(":")(1)
 
@@ -381,7 +381,7 @@ Partial Module Paralell
 
             'Power
             Dim Power As String = ""
-            Dim spower As Integer = PowerStr.FindIndex(AddressOf MatchSYSn)
+            Dim spower As Integer = PowerStr.FindIndex(Function(p) p.StartsWith(id64 & ":"))
             If Not spower = -1 Then
                 Power = PowerStr(spower).Split(":")(1)
             End If

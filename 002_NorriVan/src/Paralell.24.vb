@@ -166,7 +166,7 @@ Partial Module Paralell
 
             ' FindIndex returns the first entry matched by this block's own predicate, or -1, in
             ' which case the power stays empty.
-            powerfound = PowerStr.FindIndex(AddressOf CheckContainHash29)
+            powerfound = PowerStr.FindIndex(Function(p) p.StartsWith(id64 & ":"))
             If powerfound <> -1 Then
                 Dim SplitPowerString() As String
                 ' Entries are colon-separated, and only the second field is kept as the power
@@ -329,7 +329,7 @@ Partial Module Paralell
 
             ' Uses this block's own predicate, CheckContainHash30. A result of -1 leaves the power
             ' empty.
-            powerfound = PowerStr.FindIndex(AddressOf CheckContainHash30)
+            powerfound = PowerStr.FindIndex(Function(p) p.StartsWith(id64 & ":"))
             If powerfound <> -1 Then
                 Dim SplitPowerString() As String
                 SplitPowerString = PowerStr(powerfound).Split(CChar(":"))
@@ -487,7 +487,7 @@ Partial Module Paralell
 
             ' Uses this block's own predicate, CheckContainHash31. A result of -1 leaves the power
             ' empty.
-            powerfound = PowerStr.FindIndex(AddressOf CheckContainHash31)
+            powerfound = PowerStr.FindIndex(Function(p) p.StartsWith(id64 & ":"))
             If powerfound <> -1 Then
                 Dim SplitPowerString() As String
                 SplitPowerString = PowerStr(powerfound).Split(CChar(":"))

@@ -9,6 +9,7 @@ Partial Module Paralell
         Dim i As Int32
         Dim x As Int32
         Dim CoreNo As Int32 = 6
+        Dim qte As String = Chr(34)
         PP_Stations_BlockReady(CoreNo) = False
 
         Dim K As Int32

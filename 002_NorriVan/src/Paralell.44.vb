@@ -45,7 +45,7 @@ Partial Module Paralell
                 If Not NoUpdate(BNum) Then
                     ' The whole row is copied first. Any column not set below keeps its stored
                     ' value, such as the rare id when no rare matches.
-                    For t = 1 To UBound(Ar_DBRegMarkets, 2)
+                    For t As Integer = 1 To UBound(Ar_DBRegMarkets, 2)
                         Mdata(BNum, t) = Ar_DBRegMarkets(I, t)
                     Next
                     ' DoUpdate is only ever set to True here and is never cleared.

@@ -25,7 +25,7 @@ Partial Module Paralell
             ' but they still pass the abort check and count as processed.
             If Ar_DBRegMarkets(I, 38) <> 0 Then GoTo NextMarket
             Dim EDDBID As Integer = 0
-            Dim StarID As Integer = Ar_REF_Stars.Item(Ar_DBRegMarkets(I, 3))
+            Dim StarID As Integer = Ar_REF_Stars(Ar_DBRegMarkets(I, 3))
             ' Doubled apostrophes become single ones so the name can equal column 5 of Ar_EDDB.
             ' The cleaned name is kept in the row.
             If Ar_DBRegMarkets(I, 2).ToString.Contains("''") Then Ar_DBRegMarkets(I, 2) = Replace(Ar_DBRegMarkets(I, 2), "''", "'")
@@ -78,7 +78,7 @@ NextMarket:
             StartTime = Now
             If Ar_DBRegMarkets(I, 38) <> 0 Then GoTo NextMarket
             Dim EDDBID As Integer = 0
-            Dim StarID As Integer = Ar_REF_Stars.Item(Ar_DBRegMarkets(I, 3))
+            Dim StarID As Integer = Ar_REF_Stars(Ar_DBRegMarkets(I, 3))
             If Ar_DBRegMarkets(I, 2).ToString.Contains("''") Then Ar_DBRegMarkets(I, 2) = Replace(Ar_DBRegMarkets(I, 2), "''", "'")
             If StarID <> 0 Then
                 For J = 1 To AzEDDB
@@ -119,7 +119,7 @@ NextMarket:
             StartTime = Now
             If Ar_DBRegMarkets(I, 38) <> 0 Then GoTo NextMarket
             Dim EDDBID As Integer = 0
-            Dim StarID As Integer = Ar_REF_Stars.Item(Ar_DBRegMarkets(I, 3))
+            Dim StarID As Integer = Ar_REF_Stars(Ar_DBRegMarkets(I, 3))
             If Ar_DBRegMarkets(I, 2).ToString.Contains("''") Then Ar_DBRegMarkets(I, 2) = Replace(Ar_DBRegMarkets(I, 2), "''", "'")
             If StarID <> 0 Then
                 For J = 1 To AzEDDB
@@ -160,7 +160,7 @@ NextMarket:
             StartTime = Now
             If Ar_DBRegMarkets(I, 38) <> 0 Then GoTo NextMarket
             Dim EDDBID As Integer = 0
-            Dim StarID As Integer = Ar_REF_Stars.Item(Ar_DBRegMarkets(I, 3))
+            Dim StarID As Integer = Ar_REF_Stars(Ar_DBRegMarkets(I, 3))
             If Ar_DBRegMarkets(I, 2).ToString.Contains("''") Then Ar_DBRegMarkets(I, 2) = Replace(Ar_DBRegMarkets(I, 2), "''", "'")
             If StarID <> 0 Then
                 For J = 1 To AzEDDB
@@ -201,7 +201,7 @@ NextMarket:
             StartTime = Now
             If Ar_DBRegMarkets(I, 38) <> 0 Then GoTo NextMarket
             Dim EDDBID As Integer = 0
-            Dim StarID As Integer = Ar_REF_Stars.Item(Ar_DBRegMarkets(I, 3))
+            Dim StarID As Integer = Ar_REF_Stars(Ar_DBRegMarkets(I, 3))
             If Ar_DBRegMarkets(I, 2).ToString.Contains("''") Then Ar_DBRegMarkets(I, 2) = Replace(Ar_DBRegMarkets(I, 2), "''", "'")
             If StarID <> 0 Then
                 For J = 1 To AzEDDB
@@ -243,7 +243,7 @@ NextMarket:
             StartTime = Now
             If Ar_DBRegMarkets(I, 38) <> 0 Then GoTo NextMarket
             Dim EDDBID As Integer = 0
-            Dim StarID As Integer = Ar_REF_Stars.Item(Ar_DBRegMarkets(I, 3))
+            Dim StarID As Integer = Ar_REF_Stars(Ar_DBRegMarkets(I, 3))
             If Ar_DBRegMarkets(I, 2).ToString.Contains("''") Then Ar_DBRegMarkets(I, 2) = Replace(Ar_DBRegMarkets(I, 2), "''", "'")
             If StarID <> 0 Then
                 For J = 1 To AzEDDB
@@ -285,7 +285,7 @@ NextMarket:
             StartTime = Now
             If Ar_DBRegMarkets(I, 38) <> 0 Then GoTo NextMarket
             Dim EDDBID As Integer = 0
-            Dim StarID As Integer = Ar_REF_Stars.Item(Ar_DBRegMarkets(I, 3))
+            Dim StarID As Integer = Ar_REF_Stars(Ar_DBRegMarkets(I, 3))
             If Ar_DBRegMarkets(I, 2).ToString.Contains("''") Then Ar_DBRegMarkets(I, 2) = Replace(Ar_DBRegMarkets(I, 2), "''", "'")
             If StarID <> 0 Then
                 For J = 1 To AzEDDB
@@ -327,7 +327,7 @@ NextMarket:
             StartTime = Now
             If Ar_DBRegMarkets(I, 38) <> 0 Then GoTo NextMarket
             Dim EDDBID As Integer = 0
-            Dim StarID As Integer = Ar_REF_Stars.Item(Ar_DBRegMarkets(I, 3))
+            Dim StarID As Integer = Ar_REF_Stars(Ar_DBRegMarkets(I, 3))
             If Ar_DBRegMarkets(I, 2).ToString.Contains("''") Then Ar_DBRegMarkets(I, 2) = Replace(Ar_DBRegMarkets(I, 2), "''", "'")
             If StarID <> 0 Then
                 For J = 1 To AzEDDB

@@ -141,37 +141,37 @@ Partial Module Paralell
 
                     'Population
                     SSdata(1, 16) = CInt(DBDate)
-                    Dim Population As String = GetSystem("population", Seek:=Ar_REF_Stardata(D))
+                    Dim Population As String = GetSystem("population", "", Ar_REF_Stardata(D), False, "")
                     ' Population is stored as returned. The text fields below are stored in upper
                     ' case.
                     SSdata(1, 15) = Population
 
                     'Get Government
-                    Dim Government As String = GetSystem("government", Seek:=Ar_REF_Stardata(D))
+                    Dim Government As String = GetSystem("government", "", Ar_REF_Stardata(D), False, "")
                     SSdata(1, 11) = UCase(Government)
 
                     'Get Allegiance
-                    Dim Allegiance As String = GetSystem("allegiance", Seek:=Ar_REF_Stardata(D))
+                    Dim Allegiance As String = GetSystem("allegiance", "", Ar_REF_Stardata(D), False, "")
                     SSdata(1, 14) = UCase(Allegiance)
 
                     'Get Controlling Faction
-                    Dim ControllingFaction As String = GetSystem("controllingFaction", Seek:=Ar_REF_Stardata(D))
+                    Dim ControllingFaction As String = GetSystem("controllingFaction", "", Ar_REF_Stardata(D), False, "")
                     SSdata(1, 9) = UCase(ControllingFaction)
 
                     'Get State
-                    Dim State As String = GetSystem("state", Seek:=Ar_REF_Stardata(D))
+                    Dim State As String = GetSystem("state", "", Ar_REF_Stardata(D), False, "")
                     SSdata(1, 10) = UCase(State)
 
                     'Get Security
-                    Dim Security As String = GetSystem("security", Seek:=Ar_REF_Stardata(D))
+                    Dim Security As String = GetSystem("security", "", Ar_REF_Stardata(D), False, "")
                     SSdata(1, 12) = UCase(Security)
 
                     'Get Economy
-                    Dim Economy As String = GetSystem("economy", Seek:=Ar_REF_Stardata(D))
+                    Dim Economy As String = GetSystem("economy", "", Ar_REF_Stardata(D), False, "")
                     SSdata(1, 13) = UCase(Economy)
 
                     'Get Power
-                    Dim Power As String = UCase(GetSystem("power", Seek:=Ar_REF_Stardata(D)))
+                    Dim Power As String = UCase(GetSystem("power", "", Ar_REF_Stardata(D), False, ""))
                     'Propagate Power ID into SS
                     If Power <> "" Then
                         ' Power names are matched in upper case on both sides. If a non-empty
@@ -241,35 +241,35 @@ Partial Module Paralell
 
                     'Population
                     SSdata(2, 16) = CInt(DBDate)
-                    Dim Population As String = GetSystem("population", Seek:=Ar_REF_Stardata(D))
+                    Dim Population As String = GetSystem("population", "", Ar_REF_Stardata(D), False, "")
                     SSdata(2, 15) = Population
 
                     'Get Government
-                    Dim Government As String = GetSystem("government", Seek:=Ar_REF_Stardata(D))
+                    Dim Government As String = GetSystem("government", "", Ar_REF_Stardata(D), False, "")
                     SSdata(2, 11) = UCase(Government)
 
                     'Get Allegiance
-                    Dim Allegiance As String = GetSystem("allegiance", Seek:=Ar_REF_Stardata(D))
+                    Dim Allegiance As String = GetSystem("allegiance", "", Ar_REF_Stardata(D), False, "")
                     SSdata(2, 14) = UCase(Allegiance)
 
                     'Get Controlling Faction
-                    Dim ControllingFaction As String = GetSystem("controllingFaction", Seek:=Ar_REF_Stardata(D))
+                    Dim ControllingFaction As String = GetSystem("controllingFaction", "", Ar_REF_Stardata(D), False, "")
                     SSdata(2, 9) = UCase(ControllingFaction)
 
                     'Get State
-                    Dim State As String = GetSystem("state", Seek:=Ar_REF_Stardata(D))
+                    Dim State As String = GetSystem("state", "", Ar_REF_Stardata(D), False, "")
                     SSdata(2, 10) = UCase(State)
 
                     'Get Security
-                    Dim Security As String = GetSystem("security", Seek:=Ar_REF_Stardata(D))
+                    Dim Security As String = GetSystem("security", "", Ar_REF_Stardata(D), False, "")
                     SSdata(2, 12) = UCase(Security)
 
                     'Get Economy
-                    Dim Economy As String = GetSystem("economy", Seek:=Ar_REF_Stardata(D))
+                    Dim Economy As String = GetSystem("economy", "", Ar_REF_Stardata(D), False, "")
                     SSdata(2, 13) = UCase(Economy)
 
                     'Get Power
-                    Dim Power As String = UCase(GetSystem("power", Seek:=Ar_REF_Stardata(D)))
+                    Dim Power As String = UCase(GetSystem("power", "", Ar_REF_Stardata(D), False, ""))
                     'Propagate Power ID into SS
                     If Power <> "" Then
                         For PE = 1 To AzPowers
@@ -328,35 +328,35 @@ Partial Module Paralell
 
                     'Population
                     SSdata(3, 16) = CInt(DBDate)
-                    Dim Population As String = GetSystem("population", Seek:=Ar_REF_Stardata(D))
+                    Dim Population As String = GetSystem("population", "", Ar_REF_Stardata(D), False, "")
                     SSdata(3, 15) = Population
 
                     'Get Government
-                    Dim Government As String = GetSystem("government", Seek:=Ar_REF_Stardata(D))
+                    Dim Government As String = GetSystem("government", "", Ar_REF_Stardata(D), False, "")
                     SSdata(3, 11) = UCase(Government)
 
                     'Get Allegiance
-                    Dim Allegiance As String = GetSystem("allegiance", Seek:=Ar_REF_Stardata(D))
+                    Dim Allegiance As String = GetSystem("allegiance", "", Ar_REF_Stardata(D), False, "")
                     SSdata(3, 14) = UCase(Allegiance)
 
                     'Get Controlling Faction
-                    Dim ControllingFaction As String = GetSystem("controllingFaction", Seek:=Ar_REF_Stardata(D))
+                    Dim ControllingFaction As String = GetSystem("controllingFaction", "", Ar_REF_Stardata(D), False, "")
                     SSdata(3, 9) = UCase(ControllingFaction)
 
                     'Get State
-                    Dim State As String = GetSystem("state", Seek:=Ar_REF_Stardata(D))
+                    Dim State As String = GetSystem("state", "", Ar_REF_Stardata(D), False, "")
                     SSdata(3, 10) = UCase(State)
 
                     'Get Security
-                    Dim Security As String = GetSystem("security", Seek:=Ar_REF_Stardata(D))
+                    Dim Security As String = GetSystem("security", "", Ar_REF_Stardata(D), False, "")
                     SSdata(3, 12) = UCase(Security)
 
                     'Get Economy
-                    Dim Economy As String = GetSystem("economy", Seek:=Ar_REF_Stardata(D))
+                    Dim Economy As String = GetSystem("economy", "", Ar_REF_Stardata(D), False, "")
                     SSdata(3, 13) = UCase(Economy)
 
                     'Get Power
-                    Dim Power As String = UCase(GetSystem("power", Seek:=Ar_REF_Stardata(D)))
+                    Dim Power As String = UCase(GetSystem("power", "", Ar_REF_Stardata(D), False, ""))
                     'Propagate Power ID into SS
                     If Power <> "" Then
                         For PE = 1 To AzPowers

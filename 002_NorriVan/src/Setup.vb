@@ -84,7 +84,7 @@ Public Class Setup
         If FBD.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' A folder is accepted only if it contains the VELRELIN executable. SchemaLocation is then
             ' derived as "<folder>\DUMP" and created if missing.
-            If File.Exists(FBD.SelectedPath & "\Trade Computer Extension MK.II.exe") = True Then
+            If File.Exists(FBD.SelectedPath & "\Trade Computer Extension Mk.II.exe") = True Then
                 VELRELIN_Path = FBD.SelectedPath
                 Label_VELRELIN_Location.Text = VELRELIN_Path
                 If VELRELIN_Path <> "" Then SchemaLocation = VELRELIN_Path & "\DUMP"

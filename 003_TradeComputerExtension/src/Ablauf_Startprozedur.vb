@@ -22,12 +22,12 @@ Module Ablauf_Startprozedur
 
         ' PresetVars sets abort when the installation check fails. Application.Exit returns to the
         ' caller, so this test is what keeps the launcher from opening.
-        If abort = False Then VELRELIN_Launcher_Login.Show()
+        If abort = False Then VELRELIN_Launcher_UI.Show()
     End Sub
 
     Public Sub VELRELIN_Start_Routine()
 
-        AllowAutoSelectCommodities = False
+        AutoSelect_Commodities = False
 
         ' Both the NetLog and AppConfig.xml must be found. When both are missing, only the NetLog
         ' message appears. Application.Exit returns to the caller, so Exit Sub follows each call.
@@ -761,7 +761,7 @@ Module Ablauf_Startprozedur
     ''' </summary>
     Public Sub Check_Databases()
 
-        If File.Exists(AppPath + "\tdm\Resources.tdm") = False Then
+        If File.Exists(AppPath + "\TDM\Resources.tdm") = False Then
             MsgBox("INVALID START DETECTED!" & vbCrLf & "-------------------------------------" & vbCrLf &
                    "Please copy the executable files of VELRELIN into your actual VELRELIN installation." & vbCrLf & vbCrLf &
                    "Exiting now.", MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "USER ERROR")
@@ -769,54 +769,54 @@ Module Ablauf_Startprozedur
         Else
             Try
 
-                If File.Exists(AppPath + "\DB\Resources.DB") = False Then
+                If File.Exists(AppPath + "\DB\Resources.db") = False Then
                     File.Copy(AppPath + "\TDM\Resources.tdm", AppPath + "\DB\Resources.db")
                 End If
 
-                If File.Exists(AppPath + "\DB\Languages.DB") = False Then
+                If File.Exists(AppPath + "\DB\Languages.db") = False Then
                     File.Copy(AppPath + "\TDM\Languages.tdm", AppPath + "\DB\Languages.db")
                 End If
 
 
-                If File.Exists(AppPath + "\DB\Panel.DB") = False Then
+                If File.Exists(AppPath + "\DB\Panel.db") = False Then
                     File.Copy(AppPath + "\TDM\Panel.tdm", AppPath + "\DB\Panel.db")
                 End If
 
 
-                If File.Exists(AppPath + "\DB\VELRELIN_Bookmarks.DB") = False Then
+                If File.Exists(AppPath + "\DB\VELRELIN_Bookmarks.db") = False Then
                     File.Copy(AppPath + "\TDM\VELRELIN_Bookmarks.tdm", AppPath + "\DB\VELRELIN_Bookmarks.db")
                 End If
 
 
-                If File.Exists(AppPath + "\DB\VELRELIN_Cartography.DB") = False Then
+                If File.Exists(AppPath + "\DB\VELRELIN_Cartography.db") = False Then
                     File.Copy(AppPath + "\TDM\VELRELIN_Cartography.tdm", AppPath + "\DB\VELRELIN_Cartography.db")
                 End If
 
 
-                If File.Exists(AppPath + "\DB\VELRELIN_Factions.DB") = False Then
+                If File.Exists(AppPath + "\DB\VELRELIN_Factions.db") = False Then
                     File.Copy(AppPath + "\TDM\VELRELIN_Factions.tdm", AppPath + "\DB\VELRELIN_Factions.db")
                 End If
 
 
-                If File.Exists(Player.Folder + "\DB\VELRELIN_History.DB") = False Then
+                If File.Exists(Player.Folder + "\DB\VELRELIN_History.db") = False Then
                     File.Copy(AppPath + "\TDM\VELRELIN_History.tdm", Player.Folder + "\DB\VELRELIN_History.db")
                 End If
 
 
-                If File.Exists(AppPath + "\DB\VELRELIN_Locations.DB") = False Then
+                If File.Exists(AppPath + "\DB\VELRELIN_Locations.db") = False Then
                     File.Copy(AppPath + "\TDM\VELRELIN_Locations.tdm", AppPath + "\DB\VELRELIN_Locations.db")
                 End If
 
 
-                If File.Exists(Player.Folder + "\DB\VELRELIN_Logbook.DB") = False Then
+                If File.Exists(Player.Folder + "\DB\VELRELIN_Logbook.db") = False Then
                     File.Copy(AppPath + "\TDM\VELRELIN_Logbook.tdm", Player.Folder + "\DB\VELRELIN_Logbook.db")
                 End If
 
-                If File.Exists(Player.Folder + "\DB\VELRELIN_Explorations.DB") = False Then
+                If File.Exists(Player.Folder + "\DB\VELRELIN_Explorations.db") = False Then
                     File.Copy(AppPath + "\TDM\VELRELIN_Explorations.tdm", Player.Folder + "\DB\VELRELIN_Explorations.db")
                 End If
 
-                If File.Exists(AppPath + "\DB\VELRELIN_Personal.DB") = False Then
+                If File.Exists(AppPath + "\DB\VELRELIN_Personal.db") = False Then
                     File.Copy(AppPath + "\TDM\VELRELIN_Personal.tdm", AppPath + "\DB\VELRELIN_Personal.db")
                 End If
 
@@ -825,14 +825,14 @@ Module Ablauf_Startprozedur
                 ' relay file stays.
                 If File.Exists(AppPath + "\DB\VELRELIN_RMarkets.relay") = False Then
 
-                    If File.Exists(AppPath + "\DB\VELRELIN_RMarkets.DB") = False Then
+                    If File.Exists(AppPath + "\DB\VELRELIN_RMarkets.db") = False Then
                         File.Copy(AppPath + "\TDM\VELRELIN_RMarkets.tdm", AppPath + "\DB\VELRELIN_RMarkets.db")
                     End If
 
 
                 Else
 
-                    If File.Exists(AppPath + "\DB\VELRELIN_RMarkets.DB") = False Then
+                    If File.Exists(AppPath + "\DB\VELRELIN_RMarkets.db") = False Then
                         File.Copy(AppPath + "\DB\VELRELIN_RMarkets.relay", AppPath + "\DB\VELRELIN_RMarkets.db")
                         File.Delete(AppPath + "\DB\VELRELIN_RMarkets.relay")
                     End If
@@ -840,7 +840,7 @@ Module Ablauf_Startprozedur
                 End If
 
 
-                If File.Exists(AppPath + "\DB\VELRELIN_Stars.DB") = False Then
+                If File.Exists(AppPath + "\DB\VELRELIN_Stars.db") = False Then
                     File.Copy(AppPath + "\TDM\VELRELIN_Stars.tdm", AppPath + "\DB\VELRELIN_Stars.db")
                 End If
 
@@ -848,13 +848,13 @@ Module Ablauf_Startprozedur
                 ' file next to an existing database is therefore discarded.
                 If File.Exists(AppPath + "\DB\VELRELIN_UMarkets.relay") = False Then
 
-                    If File.Exists(AppPath + "\DB\VELRELIN_UMarkets.DB") = False Then
+                    If File.Exists(AppPath + "\DB\VELRELIN_UMarkets.db") = False Then
                         File.Copy(AppPath + "\TDM\VELRELIN_UMarkets.tdm", AppPath + "\DB\VELRELIN_UMarkets.db")
                     End If
 
                 Else
 
-                    If File.Exists(AppPath + "\DB\VELRELIN_UMarkets.DB") = False Then
+                    If File.Exists(AppPath + "\DB\VELRELIN_UMarkets.db") = False Then
                         File.Copy(AppPath + "\DB\VELRELIN_UMarkets.relay", AppPath + "\DB\VELRELIN_UMarkets.db")
                     End If
 
@@ -862,7 +862,7 @@ Module Ablauf_Startprozedur
 
                 End If
 
-                If File.Exists(Player.Folder + "\DB\VELRELIN_Missions.DB") = False Then
+                If File.Exists(Player.Folder + "\DB\VELRELIN_Missions.db") = False Then
                     File.Copy(AppPath + "\TDM\VELRELIN_Missions.tdm", Player.Folder + "\DB\VELRELIN_Missions.db")
                 End If
 

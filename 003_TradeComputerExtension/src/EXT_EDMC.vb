@@ -133,7 +133,7 @@ Module EXT_EDMC
         EDMC.ErrorCode_Summary = EDMCproc.ExitCode
         ' IsChecking is cleared only inside this block. While the login form is visible it stays
         ' True after the run.
-        If VELRELIN_Launcher_Login.Visible = False Then
+        If VELRELIN_Launcher_UI.Visible = False Then
             If EDMC.ErrorCode_Summary = 8 Then
                 If ClassicUI = True Then
                     Panel_Classic.BTN_EDMC.Text = CheckLang("CMDR UNKNOWN")

@@ -34,7 +34,7 @@ Partial Module MD_Journal
 
             Current.ShipState = CL_NormalFlight
 
-            If EveRep.Flight = True Then Panel_EventReporter.EventBar(CheckLang("DOCKING TIMEOUT"), ColorType.Left, LamState.Off, 1000)
+            If EveRep.Flight = True Then Panel_EventReporter.EventBar(CheckLang("DOCKING TIMEOUT"), 1, 0, 1000)
 
         End If
 

@@ -393,5 +393,126 @@ Partial Module MD_L1_TradeStations
         StationProfitsReady = True
     End Sub
 
+    Sub L1_PP_TradeStationProfits()
+        ReDim StationProfitsBlockReady(4)
+
+        ' The same split over bubble positions as the discounts: one block for fewer than four
+        ' stations, otherwise four blocks with the last one taking the remainder.
+        If Ar_StationBubble.Count < 4 And Ar_StationBubble.Count > 0 Then
+            BRT(3) = Ar_StationBubble.Count
+            Call New Action(AddressOf C4_TradeStationProfits_Block1).BeginInvoke(Nothing, Nothing)
+            While StationProfitsBlockReady(1) = False
+                Application.DoEvents()
+            End While
+            StationProfitsBlockReady(1) = False
+
+        Else
+            BRT(3) = CInt(Ar_StationBubble.Count \ 4)
+
+            Call New Action(AddressOf C4_TradeStationProfits_Block1).BeginInvoke(Nothing, Nothing)
+            Call New Action(AddressOf C4_TradeStationProfits_Block2).BeginInvoke(Nothing, Nothing)
+            Call New Action(AddressOf C4_TradeStationProfits_Block3).BeginInvoke(Nothing, Nothing)
+            Call New Action(AddressOf C4_TradeStationProfits_Block4).BeginInvoke(Nothing, Nothing)
+
+            Dim t As Integer
+            For t = 1 To 4
+                Do Until StationProfitsBlockReady(t) = True
+                    Application.DoEvents()
+                    If HiddenError = True Then
+                        MsgBox("Error in Subroutine Profit! Please create a bug report at the Options panel.", MsgBoxStyle.Critical, "ERROR")
+                        HiddenError = False
+                    End If
+                Loop
+                StationProfitsBlockReady(t) = False
+            Next
+
+            ' Row 0 records the star the profits were computed from.
+            Ar_MarketProfits(0, 0) = Current.StarID
+        End If
+    End Sub
+
+    Public Sub C4_TradeStationProfits_Block1()
+        C4_TradeStationProfits_Block(1, BRT(3) * 1 - 1)
+    End Sub
+
+    Public Sub C4_TradeStationProfits_Block2()
+        C4_TradeStationProfits_Block(2, BRT(3) * 2 - 1)
+    End Sub
+
+    Public Sub C4_TradeStationProfits_Block3()
+        C4_TradeStationProfits_Block(3, BRT(3) * 3 - 1)
+    End Sub
+
+    Public Sub C4_TradeStationProfits_Block4()
+        C4_TradeStationProfits_Block(4, Ar_StationBubble.Count - 1)
+    End Sub
+
+    ''' <summary>
+    ''' The counterpart of the discount blocks: column 1 gets the largest margin of a sell price
+    ''' over the base price, column 2 the good that gives it. Sell prices 130 and 60 against bases
+    ''' 100 and 50 give +30 and +10, so the station gets 30 with the first good. A station that
+    ''' pays nowhere above base keeps 0.
+    ''' </summary>
+    Sub C4_TradeStationProfits_Block(BR As Integer, LastPos As Integer)
+        Dim StationID As Integer = Nothing
+        StationProfitsBlockReady(BR) = False
+        Dim Profit As Integer = Nothing
+        Dim ProfitGood As Integer = Nothing
+        Dim StopID, StopIDb As Integer
+
+        Try
+            For StopID = (BRT(3) * (BR - 1)) To LastPos
+                StationID = Ar_StationBubble(StopID)
+
+                If Current.StarID = Nothing Or Ar_DBRegMarkets(StationID, 10) = 0 Or Ar_DBRegMarkets(StationID, 7) = 0 Then
+                    Ar_MarketProfits(StationID, 1) = 0
+                    Ar_MarketProfits(StationID, 2) = 0
+
+                Else
+                    Profit = Nothing
+                    ProfitGood = Nothing
+                    For StopIDb = 1 To AzGoods
+                        ' With the commodity filter on, only goods in CommodityList count. A sell
+                        ' price of 0 is skipped in both branches.
+                        If ShipDestination.Filter.Commodities Then
+                            If ShipDestination.Filter.CommodityList.Contains(StopIDb) Then
+                                If ArData_Sell(StopIDb, StationID) <> Nothing AndAlso (ArData_Sell(StopIDb, StationID) - Ar_DBGoods(StopIDb, 4)) > Profit Then
+                                    Profit = ArData_Sell(StopIDb, StationID) - Ar_DBGoods(StopIDb, 4)
+                                    ProfitGood = StopIDb
+                                End If
+                            End If
+                        ElseIf ArData_Sell(StopIDb, StationID) <> Nothing AndAlso (ArData_Sell(StopIDb, StationID) - Ar_DBGoods(StopIDb, 4)) > Profit Then
+                            Profit = ArData_Sell(StopIDb, StationID) - Ar_DBGoods(StopIDb, 4)
+                            ProfitGood = StopIDb
+                        End If
+                    Next
+                    Ar_MarketProfits(StationID, 1) = Profit
+                    Ar_MarketProfits(StationID, 2) = ProfitGood
+                End If
+            Next
+        Catch ex As Exception
+            ' The ready flag below is still set after an error, so the waiting loop ends.
+            HiddenError = True
+            Debug_Errorlog(ex.ToString, "ProfitBlock" & BR & vbNewLine & "StationID: " & StationID & vbNewLine & "StationBubbleSize: " & UBound(Ar_StationBubble) & vbNewLine & "StopID a: " & StopID & vbNewLine & "StopID b: " & StopIDb)
+        End Try
+        StationProfitsBlockReady(BR) = True
+    End Sub
+    '<------------------------------------------------------------>
+    ''' <summary>
+    ''' The route finder's search: the market and good pools are built from the station bubble
+    ''' and the finder's filters, then the six blocks pair the pooled markets. Without a bubble
+    ''' there is nothing to pool and the result list stays empty.
+    ''' </summary>
+    Public Sub L1_Calc_Find_Routes()
+        Ar_MarketList = Nothing
+        If IsNothing(Ar_StationBubble) Then Exit Sub
+
+        L1_Calc_MarketPool()
+        ' Row 0 of each block holds its count; the blocks grow the rows as they fill them.
+        ReDim Ar_FinalPool(6, 1000, 12)
+        PauseProcess = False
+
+        Call L1_PP_FindRoutes()
+    End Sub
 
 End Module

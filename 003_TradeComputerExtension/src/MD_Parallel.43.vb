@@ -129,10 +129,10 @@ Partial Module MD_Parallel
                     Else
                         Mdata(B, 31) = 0
                     End If
-                    Dim MId As String = "has_outfitting"
+                    Dim MId1 As String = "has_outfitting"
                     Dim MEdt As Boolean = False
                     Dim MId2 As String = "selling_modules"
-                    MEdt = Replace(GetSystem(MId, MEdt, AZ, ""), Chr(34), "")
+                    MEdt = Replace(GetSystem(MId1, MEdt, AZ, ""), Chr(34), "")
                     If MEdt = True Then
                         Mdata(B, 16) = 1
                         ' The 3 skips the closing quote, colon and opening bracket after the key.

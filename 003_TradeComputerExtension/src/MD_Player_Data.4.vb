@@ -18,7 +18,7 @@ Partial Module MD_Player_Data
         settings.Indent = True
         settings.NewLineOnAttributes = True
 
-        Using xmlWriter = XmlWriter.Create(stringBuilder, settings)
+        Using xmlWriter = System.Xml.XmlWriter.Create(stringBuilder, settings)
             element.Save(xmlWriter)
         End Using
 

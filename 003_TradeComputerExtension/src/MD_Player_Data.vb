@@ -21,7 +21,7 @@ Partial Module MD_Player_Data
         Dim SearchName As String
         ' Login matching and the file move only happen while the launcher login form is shown.
         ' Otherwise Player.ID and Player.Folder are used as they stand.
-        If VELRELIN_Launcher_Login.Visible = True Then
+        If VELRELIN_Launcher_UI.Visible = True Then
             SearchName = CleanPlayerName(Player.LoginName)
             ' A profile file left in the application folder is moved into CMDR\<clean login
             ' name>\, replacing any profile already there. Nothing moves when the clean name is

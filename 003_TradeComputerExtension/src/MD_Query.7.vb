@@ -251,7 +251,7 @@ Partial Module MD_Query
                         For j = 0 To 2
                             ' The reader's columns start at 0 and the array's columns start at 1,
                             ' so column j goes into slot j + 1.
-                            Query_StarSystemNotes(i + 1, j + 1) = SQLreader.GetValue(j)
+                            Query_StarSystemNotes.SetValue(SQLreader.GetValue(j), i + 1, j + 1)
                         Next
                     Next
                 End Using
@@ -316,7 +316,7 @@ Partial Module MD_Query
                     For i = 0 To Rows - 1
                         SQLreader.Read()
                         For j = 0 To 3
-                            Query_MarketNotes(i + 1, j + 1) = SQLreader.GetValue(j)
+                            Query_MarketNotes.SetValue(SQLreader.GetValue(j), i + 1, j + 1)
                         Next
                     Next
                 End Using
@@ -380,7 +380,7 @@ Partial Module MD_Query
                     For i = 0 To Rows - 1
                         SQLreader.Read()
                         For j = 0 To 3
-                            Query_LocationNotes(i + 1, j + 1) = SQLreader.GetValue(j)
+                            Query_LocationNotes.SetValue(SQLreader.GetValue(j), i + 1, j + 1)
                         Next
                     Next
                 End Using
@@ -447,7 +447,7 @@ Partial Module MD_Query
                     For i = 0 To Rows - 1
                         SQLreader.Read()
                         For j = 0 To 4
-                            Query_ExplorationNotes(i + 1, j + 1) = SQLreader.GetValue(j)
+                            Query_ExplorationNotes.SetValue(SQLreader.GetValue(j), i + 1, j + 1)
                         Next
                     Next
                 End Using

@@ -81,7 +81,7 @@ Partial Module MD_SQLite_Database_Access
             cmd.Parameters.AddWithValue("@colPosX", objMarketData(23))
             cmd.Parameters.AddWithValue("@colPosY", objMarketData(24))
             cmd.Parameters.AddWithValue("@colPosZ", objMarketData(25))
-            cmd.Parameters.AddWithValue("@colFaction", objMarketData(26))
+            cmd.Parameters.AddWithValue("@ColFaction", objMarketData(26))
             cmd.Parameters.AddWithValue("@colFactionState", objMarketData(27))
             cmd.Parameters.AddWithValue("@colGovernment", objMarketData(28))
             cmd.Parameters.AddWithValue("@colSecurity", objMarketData(29))

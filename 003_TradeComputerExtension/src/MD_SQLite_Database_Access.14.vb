@@ -339,7 +339,7 @@ Partial Module MD_SQLite_Database_Access
         DBcmd.Parameters.AddWithValue("@colLastUpdate", Sys(16))
         DBcmd.Parameters.AddWithValue("@colPID", Sys(17))
         DBcmd.Parameters.AddWithValue("@ColAddress", Sys(18))
-        DBcmd.Parameters.AddWithValue("@ColVisits", Sys(19))
+        DBcmd.Parameters.AddWithValue("@colVisits", Sys(19))
 
         DBcmd.ExecuteNonQuery()
 

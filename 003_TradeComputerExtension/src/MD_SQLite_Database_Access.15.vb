@@ -56,8 +56,8 @@ Partial Module MD_SQLite_Database_Access
         sqlCmd1.Parameters.AddWithValue("@colPop", StarData(15))
         sqlCmd1.Parameters.AddWithValue("@colLastUpdate", StarData(16))
         sqlCmd1.Parameters.AddWithValue("@colPID", StarData(17))
-        sqlCmd1.Parameters.AddWithValue("@ColAddress", StarData(18))
-        sqlCmd1.Parameters.AddWithValue("@ColVisits", StarData(19))
+        sqlCmd1.Parameters.AddWithValue("@colAddress", StarData(18))
+        sqlCmd1.Parameters.AddWithValue("@colVisits", StarData(19))
         sqlCmd1.ExecuteNonQuery()
 
         sqlCmd1 = New SQLiteCommand("end", sqlConnection1)
@@ -438,7 +438,7 @@ Partial Module MD_SQLite_Database_Access
                 sqlCmd1.Parameters.AddWithValue("@colPop", Ar_DBStars(z, 15))
                 sqlCmd1.Parameters.AddWithValue("@colLastUpdate", Ar_DBStars(z, 16))
                 sqlCmd1.Parameters.AddWithValue("@colPID", Ar_DBStars(z, 17))
-                sqlCmd1.Parameters.AddWithValue("@ColAddress", Ar_DBStars(z, 18))
+                sqlCmd1.Parameters.AddWithValue("@colAddress", Ar_DBStars(z, 18))
                 sqlCmd1.Parameters.AddWithValue("@colVisits", Ar_DBStars(z, 19))
                 sqlCmd1.ExecuteNonQuery()
 
@@ -511,7 +511,7 @@ Partial Module MD_SQLite_Database_Access
             sqlCmd1.Parameters.AddWithValue("@colLastUpdate", Ar_NHRF_Add(x, 16))
             sqlCmd1.Parameters.AddWithValue("@colPID", Ar_NHRF_Add(x, 17))
             sqlCmd1.Parameters.AddWithValue("@ColAddress", Ar_NHRF_Add(x, 18))
-            sqlCmd1.Parameters.AddWithValue("@colVisits", Ar_NHRF_Add(x, 19))
+            sqlCmd1.Parameters.AddWithValue("@ColVisits", Ar_NHRF_Add(x, 19))
             sqlCmd1.ExecuteNonQuery()
 
         Next

@@ -47,7 +47,7 @@ Partial Module MD_SQLite_Database_Access
             DBDirectCmd.Parameters.AddWithValue("@colPop", Ar_NHRF_Mod(i, 15))
             DBDirectCmd.Parameters.AddWithValue("@colLastUpdate", Ar_NHRF_Mod(i, 16))
             DBDirectCmd.Parameters.AddWithValue("@colPID", Ar_NHRF_Mod(i, 17))
-            DBDirectCmd.Parameters.AddWithValue("@ColAddress", Ar_NHRF_Mod(i, 18))
+            DBDirectCmd.Parameters.AddWithValue("@colAddress", Ar_NHRF_Mod(i, 18))
             DBDirectCmd.Parameters.AddWithValue("@colVisits", Ar_NHRF_Mod(i, 19))
             DBDirectCmd.ExecuteNonQuery()
         Next i

@@ -36,7 +36,7 @@ Partial Module MD_SQLite_Database_Access
 
         With m_sqlCmd
             .Parameters.AddWithValue("@colName", ExpArr(1))
-            .Parameters.AddWithValue("@colStarID", ExpArr(2))
+            .Parameters.AddWithValue("@ColStarID", ExpArr(2))
             .Parameters.AddWithValue("@colSystemName", ExpArr(3))
             .Parameters.AddWithValue("@colDistance", ExpArr(4))
             .Parameters.AddWithValue("@colDate", ExpArr(5))
@@ -514,7 +514,7 @@ Partial Module MD_SQLite_Database_Access
 
         With m_sqlCmd
             .Parameters.AddWithValue("@colName", FacArr(1))
-            .Parameters.AddWithValue("@colName2", OldName)
+            .Parameters.AddWithValue("@ColName2", OldName)
             .ExecuteNonQuery()
         End With
 

@@ -433,7 +433,7 @@ retry:
         command = New SQLiteCommand(sql, SQData)
         With command
             .Parameters.AddWithValue("@colName", Ar(1))
-            .Parameters.AddWithValue("@colName2", FacName2)
+            .Parameters.AddWithValue("@ColName2", FacName2)
             .ExecuteNonQuery()
         End With
         command = New SQLiteCommand("end", SQData)
@@ -588,7 +588,7 @@ retry:
         Else
             sql = "DELETE FROM public_Bounty WHERE ID=@ColID"
             command.CommandText = sql
-            command.Parameters.AddWithValue("@colID", ID)
+            command.Parameters.AddWithValue("@ColID", ID)
         End If
         command.ExecuteNonQuery()
         command = New SQLiteCommand("end", SQData)

@@ -41,7 +41,7 @@ Partial Module MD_SQLite_Database_Access
         Else
             SQL = "DELETE FROM public_Bounty WHERE ID=@ColID"
             sqliteCmd.CommandText = SQL
-            sqliteCmd.Parameters.AddWithValue("@colID", ID)
+            sqliteCmd.Parameters.AddWithValue("@ColID", ID)
         End If
         sqliteCmd.ExecuteNonQuery()
 
@@ -155,7 +155,7 @@ Partial Module MD_SQLite_Database_Access
         'Daten löschen
         SQL = "DELETE FROM public_History_Bounty WHERE ID=@ColID"
         sqliteCmd.CommandText = SQL
-        sqliteCmd.Parameters.AddWithValue("@colID", ID)
+        sqliteCmd.Parameters.AddWithValue("@ColID", ID)
         sqliteCmd.ExecuteNonQuery()
 
         '//-End Transaction----------
@@ -200,7 +200,7 @@ Partial Module MD_SQLite_Database_Access
             'Daten einfügen
             SQL = "INSERT INTO public_History_Commodity (`GoodID`,`Average`) VALUES (@ColGoodID,@colAverage)"
             sqliteCmd = New SQLiteCommand(SQL, DBCon)
-            sqliteCmd.Parameters.AddWithValue("@colGoodID", Ar_Items(1))
+            sqliteCmd.Parameters.AddWithValue("@ColGoodID", Ar_Items(1))
             sqliteCmd.Parameters.AddWithValue("@colAverage", Ar_Items(4))
             sqliteCmd.ExecuteNonQuery()
         Next
@@ -238,7 +238,7 @@ Partial Module MD_SQLite_Database_Access
         'Daten neu einfügen
         SQL = "INSERT INTO public_History_Commodity (`GoodID`,`Average`) VALUES (@ColGoodID,@colAverage)"
         sqliteCmd = New SQLiteCommand(SQL, DBCon)
-        sqliteCmd.Parameters.AddWithValue("@colGoodID", Ar_Items(1))
+        sqliteCmd.Parameters.AddWithValue("@ColGoodID", Ar_Items(1))
         sqliteCmd.Parameters.AddWithValue("@colAverage", Ar_Items(4))
         sqliteCmd.ExecuteNonQuery()
 
@@ -315,7 +315,7 @@ Partial Module MD_SQLite_Database_Access
         'Daten neu einfügen
         SQL = "INSERT INTO public_History_Cash (`Cash`,`Bounty`,`Mission`,`Exploration`,`Trade`,`Combat`,`Smuggling`,`Powerplay`,`Shipyard`,`Module`,`Restock`,`Repair`,`Refuel`,`Fine`,`Loan`,`Crew`,`Donation`,`Gear`,`Travel`) VALUES (@ColCash,@colBounty,@colMission,@colExploration,@colTrade,@colCombat,@colSmuggling,@colPowerplay,@colShipyard,@colModule,@colRestock,@colRepair,@colRefuel,@colFine,@colLoan,@colCrew,@colDonation,@colGear,@colTravel)"
         sqliteCmd = New SQLiteCommand(SQL, DBCon)
-        sqliteCmd.Parameters.AddWithValue("@colCash", Ar_Items(2))
+        sqliteCmd.Parameters.AddWithValue("@ColCash", Ar_Items(2))
         sqliteCmd.Parameters.AddWithValue("@colBounty", Ar_Items(3))
         sqliteCmd.Parameters.AddWithValue("@colMission", Ar_Items(4))
         sqliteCmd.Parameters.AddWithValue("@colExploration", Ar_Items(5))
@@ -423,7 +423,7 @@ Partial Module MD_SQLite_Database_Access
         SQL = "DELETE FROM public_History_Cash WHERE ID=@ColID"
         sqliteCmd.CommandText = SQL
         ' If no row has this ID, nothing is deleted and no error is raised.
-        sqliteCmd.Parameters.AddWithValue("@colID", ID)
+        sqliteCmd.Parameters.AddWithValue("@ColID", ID)
         sqliteCmd.ExecuteNonQuery()
 
         '//-End Transaction----------
@@ -456,7 +456,7 @@ Partial Module MD_SQLite_Database_Access
         'Daten löschen
         SQL = "DELETE FROM public_History_Cash WHERE ID=@ColID"
         sqliteCmd.CommandText = SQL
-        sqliteCmd.Parameters.AddWithValue("@colID", ID)
+        sqliteCmd.Parameters.AddWithValue("@ColID", ID)
         sqliteCmd.ExecuteNonQuery()
 
         '//-End Transaction----------

@@ -273,7 +273,7 @@ Partial Module MD_SQLite_Database_Access
                 WK_SQLCommand.Parameters.AddWithValue("@colLocName", WK_Values(8))
                 WK_SQLCommand.Parameters.AddWithValue("@colLocNote", WK_Values(9))
                 WK_SQLCommand.Parameters.AddWithValue("@colStoreDate", WK_Values(10))
-                WK_SQLCommand.Parameters.AddWithValue("@collat", WK_Values(11))
+                WK_SQLCommand.Parameters.AddWithValue("@colLat", WK_Values(11))
                 WK_SQLCommand.Parameters.AddWithValue("@colLng", WK_Values(12))
                 WK_SQLCommand.Parameters.AddWithValue("@colEDDB", WK_Values(13))
                 WK_SQLCommand.Parameters.AddWithValue("@colBodyName", WK_Values(14))
@@ -424,7 +424,7 @@ Partial Module MD_SQLite_Database_Access
         WK_SQLstring = "INSERT INTO public_Log (`Date`,`Time`,`StarName`,`Location`,`JumpDistance`,`Note`) VALUES (@ColDate,@colTime,@colStarName,@colLocation,@colJumpDistance,@colNote)"
 
         WK_SQLCommand = New SQLiteCommand(WK_SQLstring, WK_SQLconnection)
-        WK_SQLCommand.Parameters.AddWithValue("@colDate", WK_Values(2))
+        WK_SQLCommand.Parameters.AddWithValue("@ColDate", WK_Values(2))
         WK_SQLCommand.Parameters.AddWithValue("@colTime", WK_Values(3))
         WK_SQLCommand.Parameters.AddWithValue("@colStarName", WK_Values(4))
         WK_SQLCommand.Parameters.AddWithValue("@colLocation", WK_Values(5))
@@ -470,7 +470,7 @@ Partial Module MD_SQLite_Database_Access
         For CycleA As Long = 1 To AzLogbook
             WK_SQLstring = "INSERT INTO public_Log (`Date`,`Time`,`StarName`,`Location`,`JumpDistance`,`Note`) VALUES (@ColDate,@colTime,@colStarName,@colLocation,@colJumpDistance,@colNote)"
             WK_SQLCommand = New SQLiteCommand(WK_SQLstring, WK_SQLconnection)
-            WK_SQLCommand.Parameters.AddWithValue("@colDate", Ar_DBLogbook(CycleA, 2))
+            WK_SQLCommand.Parameters.AddWithValue("@ColDate", Ar_DBLogbook(CycleA, 2))
             WK_SQLCommand.Parameters.AddWithValue("@colTime", Ar_DBLogbook(CycleA, 3))
             WK_SQLCommand.Parameters.AddWithValue("@colStarName", Ar_DBLogbook(CycleA, 4))
             WK_SQLCommand.Parameters.AddWithValue("@colLocation", Ar_DBLogbook(CycleA, 5))

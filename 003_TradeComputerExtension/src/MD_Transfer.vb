@@ -906,7 +906,7 @@ Module MD_Transfer
             SQLCm.Parameters.AddWithValue("@colPosX", MarketData(23))
             SQLCm.Parameters.AddWithValue("@colPosY", MarketData(24))
             SQLCm.Parameters.AddWithValue("@colPosZ", MarketData(25))
-            SQLCm.Parameters.AddWithValue("@colFaction", MarketData(26))
+            SQLCm.Parameters.AddWithValue("@ColFaction", MarketData(26))
             SQLCm.Parameters.AddWithValue("@colFactionState", MarketData(27))
             SQLCm.Parameters.AddWithValue("@colGovernment", MarketData(28))
             SQLCm.Parameters.AddWithValue("@colSecurity", MarketData(29))
@@ -1317,7 +1317,7 @@ Module MD_Transfer
             SQLQry = "INSERT INTO public_Log (`Date`,`Time`,`StarName`,`Location`,`JumpDistance`,`Note`) VALUES (@ColDate,@colTime,@colStarName,@colLocation,@colJumpDistance,@colNote)"
             SQLCm = New SQLiteCommand(SQLQry, SQLCr)
 
-            SQLCm.Parameters.AddWithValue("@colDate", LogData(2))
+            SQLCm.Parameters.AddWithValue("@ColDate", LogData(2))
             SQLCm.Parameters.AddWithValue("@colTime", LogData(3))
             SQLCm.Parameters.AddWithValue("@colStarName", LogData(4))
             SQLCm.Parameters.AddWithValue("@colLocation", LogData(5))
@@ -1365,7 +1365,7 @@ Module MD_Transfer
             SQLCm = New SQLiteCommand(SQLQry, SQLCr)
 
             SQLCm.Parameters.AddWithValue("@colName", ExploreData(1))
-            SQLCm.Parameters.AddWithValue("@colStarID", ExploreData(2))
+            SQLCm.Parameters.AddWithValue("@ColStarID", ExploreData(2))
             SQLCm.Parameters.AddWithValue("@colSystemName", ExploreData(3))
             SQLCm.Parameters.AddWithValue("@colDistance", ExploreData(4))
             SQLCm.Parameters.AddWithValue("@colDate", ExploreData(5))
@@ -1702,7 +1702,7 @@ Module MD_Transfer
             SQLQry = "INSERT INTO public_History_Cash (`Cash`,`Bounty`,`Mission`,`Exploration`,`Trade`,`Combat`,`Smuggling`,`Powerplay`,`Shipyard`,`Module`,`Restock`,`Repair`,`Refuel`,`Fine`,`Loan`,`Crew`,`Donation`,`Gear`,`Travel`) VALUES (@ColCash,@colBounty,@colMission,@colExploration,@colTrade,@colCombat,@colSmuggling,@colPowerplay,@colShipyard,@colModule,@colRestock,@colRepair,@colRefuel,@colFine,@colLoan,@colCrew,@colDonation,@colGear,@colTravel)"
             SQLCm = New SQLiteCommand(SQLQry, SQLCr)
 
-            SQLCm.Parameters.AddWithValue("@colCash", HistoryData(2))
+            SQLCm.Parameters.AddWithValue("@ColCash", HistoryData(2))
             SQLCm.Parameters.AddWithValue("@colBounty", HistoryData(3))
             SQLCm.Parameters.AddWithValue("@colMission", HistoryData(4))
             SQLCm.Parameters.AddWithValue("@colExploration", HistoryData(5))
@@ -1760,7 +1760,7 @@ Module MD_Transfer
             SQLQry = "INSERT INTO public_History_Commodity (`GoodID`,`Average`) VALUES (@ColGoodID,@colAverage)"
             SQLCm = New SQLiteCommand(SQLQry, SQLCr)
 
-            SQLCm.Parameters.AddWithValue("@colGoodID", HistoryData(1))
+            SQLCm.Parameters.AddWithValue("@ColGoodID", HistoryData(1))
             SQLCm.Parameters.AddWithValue("@colAverage", HistoryData(2))
             SQLCm.ExecuteNonQuery()
 

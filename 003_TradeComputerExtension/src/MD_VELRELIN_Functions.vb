@@ -23,10 +23,15 @@ Module MD_VELRELIN_Functions
         Dim pPath As IntPtr
         ' 0 is S_OK. The string is allocated with the COM allocator, so it is freed with
         ' FreeCoTaskMem after copying. On failure "" is returned.
-        If SHGetKnownFolderPath(pGuid, 0, IntPtr.Zero, pPath) = 0 Then
-            result = Marshal.PtrToStringUni(pPath)
-            Marshal.FreeCoTaskMem(pPath)
-        End If
+        ' Without shell32 (Mono on Linux) the folders are taken from the user's profile.
+        Try
+            If SHGetKnownFolderPath(pGuid, 0, IntPtr.Zero, pPath) = 0 Then
+                result = Marshal.PtrToStringUni(pPath)
+                Marshal.FreeCoTaskMem(pPath)
+            End If
+        Catch ex As DllNotFoundException
+            If pGuid = KnownFolder.SavedGames Then result = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "\Saved Games" Else result = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
+        End Try
 
         Return result
 

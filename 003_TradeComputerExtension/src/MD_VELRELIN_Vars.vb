@@ -95,7 +95,7 @@ Module MD_VELRELIN_Vars
     ''' 100001 by 8 or 100001 by 7 slots as soon as the module loads, before any data exists. Code
     ''' that fills them must stay at or below index 100000.
     ''' </summary>
-    Public OufitListData(9), PanelData(7), WareData(5), Ar_SStatus(100000, 7), Ar_DBLogbook_Temp(100000, 6)
+    Public OufitListData(9), PanelData(7), WareData(7), Ar_SStatus(100000, 7), Ar_DBLogbook_Temp(100000, 6)
     ''' <summary>
     ''' The As String here applies only to Ar_ShipData, which has 100001 entries, indexes 0 to
     ''' 100000.
@@ -273,6 +273,7 @@ Module MD_VELRELIN_Vars
     Public ElementColor() As Color
 
     Public AzTranslations_Goods, AzTranslations_Mats, AzTranslations_Rares, VELRELIN_LanguageID As Int64
+    Public OCR_LanguageID As Int64
     Public VELRELIN_LanguageType() As String
     Public TranslationDataReady As Boolean
 
@@ -349,6 +350,7 @@ Module MD_VELRELIN_Vars
     Public CTRPN As Long
     Public CTRString As String
     Public blocked, Overlap, NewSummaryPanel As Boolean
+    Public Edit_Table, Edit_Entry As Boolean
     Public SortByID, AzSummary, AzEDDB As Int32
     Public AzCargo, AzCrew As Int64
     Public DB_Schema As Int32
@@ -416,7 +418,7 @@ Module MD_VELRELIN_Vars
         Ready_DBHistoryCash, Ready_DBHistoryCommodity, Ready_DBLOCAllegiance, Ready_DBLOCAtmospheres, Ready_DBLOCCategory,
         Ready_DBLOCEconomy, Ready_DBLOCElements, Ready_DBLOCFactionRanks, Ready_DBLOCInterface, Ready_DBLOCGoods,
         Ready_DBLOCMats, Ready_DBLOCPlanetClass, Ready_DBLOCRoleRanks, Ready_DBLOCStations, Ready_DBLOCStarTypes,
-        Ready_DBLOCVolcanism, Ready_DBLogbook,
+        Ready_DBLOCVolcanism, Ready_DBLogbook, Ready_DBCommodities, Ready_DBLOCTrade,
         Ready_DBMarketTypes, Ready_DBRMarkets, Ready_DBMissions, Ready_DBPowers, Ready_DBUMarkets, Ready_DBMissionHistory,
         Ready_DBOutfittingTypes, Ready_DBPanel, Ready_DBPersonal, Ready_DBPlanetClass, Ready_DBRares, Ready_DBRoleRanks, Ready_DBRouteData, Ready_DBShipTypes,
         Ready_DBStars, Ready_DBLOCRares, Ready_DBStarTypes, Ready_DBLocations, Ready_DBVolcanism, Ready_DBMaterials As Boolean
@@ -447,7 +449,7 @@ Module MD_VELRELIN_Vars
     Public SpeechOn As Boolean
     Public AutoHide_UI As Boolean
     Public Show_Summary, Fade_Summary As Boolean
-    Public Show_Waypoint As Boolean
+    Public Show_Waypoint, Auto_Waypoint As Boolean
     Public ShowLocNames As Boolean
     Public ShowLocFilter As Integer
     Public Show_ToolTips As Boolean

@@ -3,8 +3,6 @@ Imports System.Threading
 Partial Public Class Panel_Cartography
     Inherits System.Windows.Forms.Form
 
-    Const WM_SETREDRAW As Integer = 11
-
     ''' <summary>
     ''' Puts the start system at the front of the plan.
     ''' </summary>

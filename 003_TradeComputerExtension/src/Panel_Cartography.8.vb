@@ -119,7 +119,7 @@ Partial Public Class Panel_Cartography
         DistCore = Math.Round(Math.Sqrt(Math.Pow(Ar_DBStars(Ar_CartoStars(IDS, 1), 3) - SagA_X, 2) + Math.Pow(Ar_DBStars(Ar_CartoStars(IDS, 1), 4) - SagA_Y, 2) + Math.Pow(Ar_DBStars(Ar_CartoStars(IDS, 1), 5) - SagA_Z, 2)) + 0.000001, 0)
         Value_DistanceCore.Text = Format(DistCore, "#,##0") & " " & CL_ly
 
-        Value_StarRotationPeriod.Text = Format(Math.Round(((((Ar_CartoStars(IDS, 9) / 3600) / 24)), 2)), "#,##0.000") & " " & CL_Days
+        Value_StarRotationPeriod.Text = Format(Math.Round((((Ar_CartoStars(IDS, 9) / 3600) / 24)), 2), "#,##0.000") & " " & CL_Days
         Value_StarTilt.Text = Math.Round(Ar_CartoStars(IDS, 23), 2) & "°"
 
 

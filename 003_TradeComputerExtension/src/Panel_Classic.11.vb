@@ -279,6 +279,7 @@ Partial Public Class Panel_Classic
         ' whatever handles them. The _Mod value is the modifier mask and the second value is the
         ' key. The return value is not checked, so a combination already held elsewhere goes
         ' unregistered with no notice.
+        Try
         RegisterHotKey(Me.Handle, 1, HK_Hide_Mod, HK_Hide)
         RegisterHotKey(Me.Handle, 2, HK_Commodity_Mod, HK_Commodity)
         RegisterHotKey(Me.Handle, 3, HK_Cargo_Mod, HK_Cargo)
@@ -327,6 +328,8 @@ Partial Public Class Panel_Classic
         RegisterHotKey(Me.Handle, 46, HK_ERLog_Mod, HK_ERLog)
         RegisterHotKey(Me.Handle, 47, HK_Exit_mod, HK_Exit)
         RegisterHotKey(Me.Handle, 48, HK_ChangeHUD_mod, HK_ChangeHUD)
+        Catch ex As EntryPointNotFoundException
+        End Try
     End Sub
 
 End Class

@@ -9,6 +9,7 @@ Partial Public Class Panel_Classic
     ''' id that was never registered is passed over silently.
     ''' </summary>
     Public Sub Unregister_HotKeys()
+        Try
         UnregisterHotKey(Me.Handle, 1)
         UnregisterHotKey(Me.Handle, 2)
         UnregisterHotKey(Me.Handle, 3)
@@ -60,6 +61,8 @@ Partial Public Class Panel_Classic
         UnregisterHotKey(Me.Handle, 46)
         UnregisterHotKey(Me.Handle, 47)
         UnregisterHotKey(Me.Handle, 48)
+        Catch ex As EntryPointNotFoundException
+        End Try
     End Sub
 
     Public Sub Check_Missions_ClassicUI()

@@ -356,11 +356,7 @@ Partial Public Class Panel_Classic
         End If
     End Sub
 
-    ''' <summary>
-    ''' This also handles BTN_ShipDestination_Mode.MouseMove, so that button runs both this and its
-    ''' own MouseMove handler.
-    ''' </summary>
-    Private Sub DISP_POS_Note_MouseMove(sender As Object, e As MouseEventArgs) Handles POS_BottomLine.MouseMove, POS_State.MouseMove, POS_TopLine.MouseMove, DES_BottomLine.MouseMove, DES_TopLine.MouseMove, BTN_ShipDestination_Mode.MouseMove
+    Private Sub DISP_POS_Note_MouseMove(sender As Object, e As MouseEventArgs) Handles POS_BottomLine.MouseMove, POS_State.MouseMove, POS_TopLine.MouseMove, DES_BottomLine.MouseMove, DES_TopLine.MouseMove
 
         If ManualFocus = True And ManualOverride = False Then
             Exit Sub
@@ -369,9 +365,12 @@ Partial Public Class Panel_Classic
         If UIButtonsRemoval Then
             ' Nothing is done when this window is already active and the blender is collapsed to 1
             ' px.
+            Try
             If GetActiveWindow() = Me.Handle And Blender1.Height = 1 Then
                 Exit Sub
             End If
+            Catch ex As EntryPointNotFoundException
+            End Try
 
             RemoveUIBlender()
             If Show_Clock Then

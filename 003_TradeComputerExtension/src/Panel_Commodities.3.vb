@@ -10,7 +10,7 @@ Partial Public Class Panel_Commodities
     '=======================================================================================================================================================
     '-------------------------------------------------------------------------------------------------------------------------------------------------------
 
-    Private Sub Panel_Commodity_Load(sender As Object, e As EventArgs)
+    Private Sub Panel_Commodity_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' The owner form depends on which interface is active.
         If ClassicUI = True Then
@@ -66,7 +66,7 @@ Partial Public Class Panel_Commodities
     End Sub
 
     'CLOSED PANEL SOUND ----------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------
-    Private Sub Panel_Prices_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Panel_Prices_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
         ' A panel made visible is rebuilt only when a market is present; hiding it always plays
         ' the close sound.
         If Me.Visible = True Then

@@ -3,7 +3,7 @@ Imports System.ComponentModel
 Partial Public Class Panel_Database
     Inherits System.Windows.Forms.Form
 
-    Private Sub Panel_Database_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Panel_Database_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Set Panel Position
         If ClassicUI = True Then Me.Owner = Panel_Classic Else Me.Owner = Panel_MainUI
@@ -226,7 +226,7 @@ Partial Public Class Panel_Database
     End Sub
 
     'Set Database Entry
-    Private Sub Panel_DB_market_VisibleChanged(sender As Object, e As EventArgs)
+    Private Sub Panel_DB_market_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
 
         ' Showing the window always starts with no section open. Hiding it goes through
         ' Close_Click instead of a reset.

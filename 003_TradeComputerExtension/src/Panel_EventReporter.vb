@@ -501,6 +501,7 @@ Public Class Panel_EventReporter
         ' round. Only the spoken entries are removed, one matching occurrence each.
         Dim TXT_SpeechRowCopy As New List(Of String)
         TXT_SpeechRowCopy.AddRange(TXT_SpeechRows)
+        Try
         Dim tv = CreateObject("SAPI.spvoice")
         For i = 0 To r
             ' SAPI Speak without flags returns only when the text has been spoken, so the rows are
@@ -508,6 +509,10 @@ Public Class Panel_EventReporter
             tv.Speak(TXT_SpeechRowCopy(i))
             TXT_SpeechRows.Remove(TXT_SpeechRowCopy(i))
         Next
+        Catch ex As Exception
+            ' No speech engine answers to SAPI.spvoice: the queued rows are dropped unspoken.
+            TXT_SpeechRows.Clear()
+        End Try
         SpeechTimer.Start()
     End Sub
 

@@ -136,7 +136,8 @@ Partial Public Class Panel_Factions
             ' Same resting Top as the end of the slide in BTN_Factions_Click.
             FactionChart.Top = FRM_Factions.Height + 6
 
-            FactionChart.ChartAreas(0).BackColor = VELRELIN_Color_Dark
+            ' Mono's chart library keeps no chart area (see InitializeComponent).
+            If FactionChart.ChartAreas.Count > 0 Then FactionChart.ChartAreas(0).BackColor = VELRELIN_Color_Dark
 
             BTN_History.Text = CheckLang("SHOW HISTORY")
             Button_Dehighlight(BTN_History)

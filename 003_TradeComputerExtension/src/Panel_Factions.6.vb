@@ -75,7 +75,7 @@ Partial Public Class Panel_Factions
             ' 2^AzTrackFaction or more has a bit for a faction past the end of the list, so the
             ' filter is cleared. For example, with 3 tracked factions a filter of 8 is reset.
             If ShipDestination.Filter.Faction >= (2 ^ AzTrackFaction) Then
-                Panel_EventReporter.EventBar(CheckLang("AUTO-DESTINATION FILTER RESET"), 1, , 1000)
+                Panel_EventReporter.EventBar(CheckLang("AUTO-DESTINATION FILTER RESET"), 1, 0, 1000)
                 ShipDestination.Filter.Faction = 0
             Else
                 ' One entry per tracked faction, 0-based, unlike the 1-based Ar_TrackFaction.

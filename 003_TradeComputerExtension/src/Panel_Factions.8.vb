@@ -173,6 +173,8 @@ Partial Public Class Panel_Factions
         Loop
         WaitForCalc.Visible = False
 
+        ' Mono's chart library keeps no chart area and draws nothing (see InitializeComponent).
+        If FactionChart.ChartAreas.Count = 0 Then Exit Sub
         FactionChart.Series.Clear()
         FactionChart.ChartAreas.Item(0).AxisX.LabelStyle.ForeColor = Color.White
         FactionChart.ChartAreas.Item(0).AxisY.LabelStyle.ForeColor = Color.White

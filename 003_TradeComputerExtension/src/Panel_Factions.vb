@@ -9,6 +9,14 @@ Partial Public Class Panel_Factions
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
+    ''' <summary>
+    ''' InitializeComponent must run first; until it does every WithEvents control field is
+    ''' Nothing.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     Friend WithEvents Influence9 As Label
     Friend WithEvents Gov10 As Label
     Friend WithEvents State10 As Label

@@ -194,7 +194,7 @@ Partial Public Class Panel_MainUI
                 Save_Player_Data()
             End If
         ElseIf ED_Build.Contains("BETA") Then
-            If EveRep.OnError Then Panel_EventReporter.EventBar(CheckLang("EDMC IS NOT USABLE IN ED BETA"))
+            If EveRep.OnError Then Panel_EventReporter.EventBar(CheckLang("EDMC IS NOT USABLE IN ED BETA"), 0, 0, 0)
         End If
         ED_Activate()
     End Sub

@@ -235,6 +235,7 @@ Partial Public Class Panel_MainUI
         ' Unregister_HotKeys, and any handler that reads the hotkey ID. A combination already held
         ' by another program fails to register. The result is not checked, so that key simply
         ' stays inactive.
+        Try
         RegisterHotKey(Me.Handle, 1, HK_Hide_Mod, HK_Hide)
         RegisterHotKey(Me.Handle, 2, HK_Commodity_Mod, HK_Commodity)
         RegisterHotKey(Me.Handle, 3, HK_Cargo_Mod, HK_Cargo)
@@ -286,12 +287,15 @@ Partial Public Class Panel_MainUI
 
         RegisterHotKey(Me.Handle, 47, HK_Exit_mod, HK_Exit)
         RegisterHotKey(Me.Handle, 48, HK_ChangeHUD_mod, HK_ChangeHUD)
+        Catch ex As EntryPointNotFoundException
+        End Try
 
     End Sub
     Public Sub Unregister_HotKeys()
 
         ' This must list exactly the IDs used in Register_Hotkeys. An ID left out stays registered
         ' while the window handle lives.
+        Try
         UnregisterHotKey(Me.Handle, 1)
         UnregisterHotKey(Me.Handle, 2)
         UnregisterHotKey(Me.Handle, 3)
@@ -340,6 +344,8 @@ Partial Public Class Panel_MainUI
         UnregisterHotKey(Me.Handle, 46)
         UnregisterHotKey(Me.Handle, 47)
         UnregisterHotKey(Me.Handle, 48)
+        Catch ex As EntryPointNotFoundException
+        End Try
 
     End Sub
 

@@ -319,7 +319,10 @@ Partial Public Class Panel_MainUI
         If UIButtonsRemoval = False Then Exit Sub
 
         'Keep the blender while this panel is the active window and the blender is collapsed.
+        Try
         If GetActiveWindow() = Me.Handle And Blender1.Height = 0 Then Exit Sub
+        Catch ex As EntryPointNotFoundException
+        End Try
 
         RemoveUIBlender()
 

@@ -340,7 +340,7 @@ Public Class Panel_Minimap
                 Dim ObjL As New Label With {
                     .Name = "ObjLabel" & i + 1,
                     .Height = CInt(18 * ScreenScaling),
-                    .Font = New Font(VELRELIN_Font_txt, 8 * ScreenScaling, FontStyle.Regular),
+                    .Font = New Font(VELRELIN_Font_txt, CSng(8 * ScreenScaling), FontStyle.Regular),
                     .TextAlign = ContentAlignment.MiddleCenter,
                     .ForeColor = Color.White,
                     .AutoSize = True,

@@ -1,7 +1,7 @@
 Partial Public Class Panel_Navigation
     Inherits Form
 
-    Private Sub Panel_Navigation_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Panel_Navigation_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         ' An owned form always stays above its owner and is minimised and closed with it. The
         ' panel therefore follows whichever main window is active.

@@ -274,7 +274,7 @@ Partial Public Class Panel_Navigation
     End Sub
 #End Region
 #Region "Main Buttons Highlight"
-    Private Sub Buttons_Move(sender As Object, e As EventArgs) Handles FL_FTR_Date.MouseMove, FL_FTR_Location.MouseMove, FL_FTR_Notes.MouseMove, FL_FTR_Reset_WD0.MouseMove, FL_FTR_System.MouseMove, BTN_StarSystems.MouseMove, BTN_Locations.MouseMove, BTN_Log.MouseMove, BTN_MarketPlaces.MouseMove, BTN_Summary.MouseMove, BTN_Region.MouseMove, FL_FTR_Time.MouseMove, FL_FTR_Distance.MouseMove
+    Private Sub Buttons_Move(sender As Object, e As EventArgs)
         Button_Highlight(sender)
     End Sub
     Private Sub Buttons_Leave(sender As Object, e As EventArgs) Handles FL_FTR_Reset_WD0.MouseLeave, BTN_Summary.MouseLeave

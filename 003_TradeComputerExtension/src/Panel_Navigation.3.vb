@@ -7,7 +7,7 @@ Partial Public Class Panel_Navigation
 
     'To navigate between the different listing
 
-    Private Sub Panel_Navigation_VisibleChanged(sender As Object, e As EventArgs)
+    Private Sub Panel_Navigation_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         ' This rebuilds the view that the Nav_ flags mark whenever the panel becomes visible
         ' outside VELRELIN_start.
         ChkEliteProcess()

@@ -419,7 +419,7 @@ Partial Public Class Panel_Navigation
             Update_Locations()
         End If
     End Sub
-    Private Sub CBX_SLF_JumpRangeOnly_Click(sender As Object, e As EventArgs) Handles CBX_SLF_JumpRangeOnly.Click, TXT_TMF_JumpRangeOnly.Click
+    Private Sub CBX_SLF_JumpRangeOnly_Click(sender As Object, e As EventArgs) Handles CBX_SLF_JumpRangeOnly.Click, TXT_SLF_JumpRangeOnly.Click
         If BTN_TradeRange.Text <> CL_PleaseWait Then
             Play_Click()
             NAV_Filter.SLF_JumpRangeOnlyActive = Not NAV_Filter.SLF_JumpRangeOnlyActive

@@ -198,7 +198,7 @@ Partial Public Class Panel_Navigation
             SSD_Value_SystemFaction.Text = CL_Unknown
             SSD_Value_SystemFState.Text = CL_Unknown
         Else
-            SSD_Value_SystemFaction.Text = Replace(Ar_DBStars(StarID, 9), "&", "&&") 'DoubleUp Text for && -> &
+            SSD_Value_SystemFaction.Text = Strings.Replace(Ar_DBStars(StarID, 9), "&", "&&") 'DoubleUp Text for && -> &
             If Ar_DBStars(StarID, 10) = "" Then
                 SSD_Value_SystemFState.Text = CL_Unknown
             Else

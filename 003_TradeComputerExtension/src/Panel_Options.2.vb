@@ -46,7 +46,7 @@ Partial Public Class Panel_Options
     ''' status timer. Several captions are copied from other controls, so the order of assignments
     ''' matters.
     ''' </summary>
-    Private Sub Panel_Main_Load(sender As Object, e As EventArgs)
+    Private Sub Panel_Main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
         ' The form gets as owner whichever main window matches the active UI style. An owned form

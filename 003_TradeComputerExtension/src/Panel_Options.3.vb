@@ -16,7 +16,7 @@ Partial Public Class Panel_Options
             Panel_Cont.ValueY.Text = Top
         End If
     End Sub
-    Private Sub Panel_Options_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Panel_Options_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         ' These two calls run on both show and hide, before the Visible branch.
         ChkEliteProcess()
         ED_Activate()

@@ -206,7 +206,10 @@ Partial Public Class Panel_Options
     ' the 0 to 100 range.
     VolLevel = VolumeBar.Value
     Value_VolumeLevel.Text = VolLevel & " %"
+    Try
     waveOutSetVolume(System.IntPtr.Zero, NewVolumeAllChannels)
+    Catch ex As DllNotFoundException
+    End Try
     Save_VELRELIN_config()
   End Sub
 

@@ -8,7 +8,7 @@ Partial Public Class Panel_Personal
     ''' layout and colors, flags the panel as loaded, caches translated captions, then fills every
     ''' label, button and tooltip. The order matters: later captions copy earlier ones.
     ''' </summary>
-    Private Sub Panel_Main_Load(sender As Object, e As EventArgs)
+    Private Sub Panel_Main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' The owner is whichever main window is in use. Windows Forms keeps an owned form above
         ' its owner and minimizes and closes it along with the owner.

@@ -39,7 +39,7 @@ Partial Public Class Panel_Personal
     ''' On show, refreshes whichever section frame is currently visible. On hide, only Close_Click
     ''' runs.
     ''' </summary>
-    Private Sub Panel_Personal_VisibleChanged(sender As Object, e As EventArgs)
+    Private Sub Panel_Personal_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         ChkEliteProcess()
         ED_Activate()
         If Me.Visible Then

@@ -128,6 +128,7 @@ Partial Public Class Panel_Route_Planner
 
         If SS_SortID = 9 Then Cmd = "Profit"
         If SS_SortID = 10 Then Cmd = "Discount"
+        If SS_SortID = 11 Then Cmd = "DataAge"
 
 
         If SS_SortID = 12 Then Cmd = "StationDistance"

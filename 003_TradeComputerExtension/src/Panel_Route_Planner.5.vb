@@ -9,7 +9,7 @@ Partial Public Class Panel_Route_Planner
     'Subroutines
     '###################################################################################
 
-    Private Sub BTN_StationSelect_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub BTN_StationSelect_MouseLeave(sender As Object, e As EventArgs) Handles Value_StationAllegiance1.MouseLeave, Value_StationDistance1.MouseLeave, Value_JumpDistance1.MouseLeave, Value_StationAllegiance2.MouseLeave, Value_StationDistance2.MouseLeave, Value_JumpDistance2.MouseLeave, Value_StationAllegiance3.MouseLeave, Value_StationDistance3.MouseLeave, Value_JumpDistance3.MouseLeave, Value_StationAllegiance4.MouseLeave, Value_StationDistance4.MouseLeave, Value_JumpDistance4.MouseLeave, Value_StationAllegiance5.MouseLeave, Value_StationDistance5.MouseLeave, Value_JumpDistance5.MouseLeave, Value_StationAllegiance6.MouseLeave, Value_StationDistance6.MouseLeave, Value_JumpDistance6.MouseLeave
         Dim tmp_ctrl As Control = DirectCast(sender, Control)
         Dim tmp_TRScroll As Integer = TR_Scrollbar.Value
         ' The slot digit is the last character of the control name, offset by the scrollbar, so it
@@ -48,7 +48,7 @@ Partial Public Class Panel_Route_Planner
         Show_TB_Name(sender)
     End Sub
 
-    Private Sub BTN_EnterStarName_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub BTN_EnterStarName_MouseMove(sender As Object, e As MouseEventArgs) Handles Value_StarName1.MouseMove, Value_StarName2.MouseMove, Value_StarName3.MouseMove, Value_StarName4.MouseMove, Value_StarName5.MouseMove, Value_StarName6.MouseMove
         Dim station_panel_no As Integer = CInt(Strings.Right(DirectCast(sender, Control).Name, 1))
         Dim station_panel As Control() = Me.Controls.Find("Station_Panel" & station_panel_no, False)
         ' Hover highlight is suppressed while the name textbox is open or the slot's Ar_TradeReg
@@ -57,21 +57,21 @@ Partial Public Class Panel_Route_Planner
             Button_Highlight(sender)
         End If
     End Sub
-    Private Sub BTN_EnterStarName_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub BTN_EnterStarName_MouseLeave(sender As Object, e As EventArgs) Handles Value_StarName1.MouseLeave, Value_StarName2.MouseLeave, Value_StarName3.MouseLeave, Value_StarName4.MouseLeave, Value_StarName5.MouseLeave, Value_StarName6.MouseLeave
         Dim station_panel_no As Integer = CInt(Strings.Right(DirectCast(sender, Control).Name, 1))
         Dim station_panel As Control() = Me.Controls.Find("Station_Panel" & station_panel_no, False)
         If Not (Ar_TradeReg(station_panel_no, 2) > 0 Or TB_Name.Visible = True) Then
             Button_Dehighlight(sender)
         End If
     End Sub
-    Private Sub BTN_EnterStationName_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub BTN_EnterStationName_MouseMove(sender As Object, e As MouseEventArgs) Handles Value_StationName1.MouseMove, Value_StationName2.MouseMove, Value_StationName3.MouseMove, Value_StationName4.MouseMove, Value_StationName5.MouseMove, Value_StationName6.MouseMove
         Dim station_panel_no As Integer = CInt(Strings.Right(DirectCast(sender, Control).Name, 1))
         Dim station_panel As Control() = Me.Controls.Find("Station_Panel" & station_panel_no, False)
         If Not (Ar_TradeReg(station_panel_no, 2) > 0 Or TB_Name.Visible = True) Then
             Button_Highlight(sender)
         End If
     End Sub
-    Private Sub BTN_EnterStationName_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub BTN_EnterStationName_MouseLeave(sender As Object, e As EventArgs) Handles Value_StationName1.MouseLeave, Value_StationName2.MouseLeave, Value_StationName3.MouseLeave, Value_StationName4.MouseLeave, Value_StationName5.MouseLeave, Value_StationName6.MouseLeave
         Dim station_panel_no As Integer = CInt(Strings.Right(DirectCast(sender, Control).Name, 1))
         Dim station_panel As Control() = Me.Controls.Find("Station_Panel" & station_panel_no, False)
         If Not (Ar_TradeReg(station_panel_no, 2) > 0 Or TB_Name.Visible = True) Then
@@ -121,7 +121,7 @@ Partial Public Class Panel_Route_Planner
         '###################################################################################
         'If Parameters are changed
         '###################################################################################
-        If VELRELIN_start Or Saving Then Return
+        If VELRELIN_start Or Saving Or IsNothing(Database_Markets) Then Return
         ' Whether this is a star or a station search is read from the textbox position, measured
         ' against panel 1. All panels must share the same Top and label layout.
         If Station_Panel1.Top + Value_StarName1.Top + CInt((Value_StarName1.Height - TB_Name.Height) / 2) = TB_Name.Top Then

@@ -5,8 +5,6 @@ Partial Public Class Panel_Route_Planner
 
 #Region "Variables"
 
-    Private ArExport As Object(,,)
-    Private ArImport As Object(,,)
 
 #End Region
 

@@ -11,8 +11,6 @@ Partial Public Class Panel_Route_Planner
     ''' Indexed as (slice, row, column). Column 0 of row 0 holds the row count for that slice, and
     ''' columns 1 to 6 hold the goods data.
     ''' </summary>
-    Private ArExport As Object(,,)
-    Private ArImport As Object(,,)
 
 #Region "Update functions"
 

@@ -259,7 +259,7 @@ Partial Public Class Panel_Scan
                     ' The replacements run before UCase, so they only strip upper-case text.
                     ' Example: "THICK CARBON DIOXIDE RICH ATMOSPHERE" becomes "CARBON
                     ' DIOXIDE-RICH", the form the English table is compared against.
-                    Dim CheckAtmoString As String = UCase(Replace((Replace(Replace(Replace((Ar_CartoBodies(rowID, 8)), " ATMOSPHERE", ""), " RICH", "-RICH"), "THICK ", ""), "THIN ", "")))
+                    Dim CheckAtmoString As String = UCase(Replace(Replace(Replace(Replace((Ar_CartoBodies(rowID, 8)), " ATMOSPHERE", ""), " RICH", "-RICH"), "THICK ", ""), "THIN ", ""))
                     If CheckAtmoString = UCase(Ar_LANG_Atmosphere(tt, 2)) Then '//Checks the atmospheres names in the English DB.
                         If UCase(Ar_CartoBodies(rowID, 8)).ToString.Contains("THICK") Then
                             BodyAtmo = CheckLang("THICK") & " " '//Adds in thick if there is a THICK somewhere in the name.

@@ -8,16 +8,8 @@ Imports System.Math
 Partial Public Class Panel_Scan
     Inherits System.Windows.Forms.Form
 
-    Public Ar_FTRScans As Object,
-           ScanSelectedID As Int32
-    Private CL_Connected,
-            CL_Processing,
-            CL_Complete,
-            CL_Failed,
-            CL_ServerDown,
-            CL_DataIncomplete,
-            CL_Connecting As String,
-            Sort_ScanType, Sort_StarSystem, Sort_Type, Sort_Name, Sort_Class, Sort_Landable, Sort_Time, Sort_Dir As Boolean
+    Public Ar_FTRScans As Object
+    Private CL_Connected As String
 
     ''' <summary>
     ''' Draws one coloured segment per element found in ArItem, left to right across the width of

@@ -1,7 +1,7 @@
 Partial Public Class Panel_Shopping
     Inherits System.Windows.Forms.Form
 
-    Private Sub Panel_Shopping_Load(sender As Object, e As EventArgs)
+    Private Sub Panel_Shopping_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The owner is the active main window, so this panel stays in front of it.
         If ClassicUI = True Then
             Owner = Panel_Classic
@@ -75,7 +75,7 @@ Partial Public Class Panel_Shopping
         ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
     End Sub
 
-    Private Sub Panel_Shopping_VisibleChanged(sender As Object, e As EventArgs)
+    Private Sub Panel_Shopping_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         ChkEliteProcess()
         ED_Activate()
 

@@ -6,6 +6,14 @@ Partial Public Class Panel_Shopping
     Private components As System.ComponentModel.IContainer
 
     ''' <summary>
+    ''' InitializeComponent must run first; until it does every WithEvents control field is
+    ''' Nothing.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    ''' <summary>
     ''' These String fields are Nothing until assigned. Concatenation treats Nothing as an empty
     ''' string, but calling a member on one before it is assigned throws a NullReferenceException.
     ''' </summary>

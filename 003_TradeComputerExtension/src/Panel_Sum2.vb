@@ -79,7 +79,7 @@ Public Class Panel_Sum2
         Me.Panel_Info.BackColor = VELRELIN_Color
 
         'Set Button GFX
-        Me.BTN_Markets.Image = GFX_StationTypes.Item(1)
+        Me.BTN_Markets.Image = GFX_StationTypes(1)
         Me.BTN_Locations.Image = My.Resources.Location
         Me.BTN_Bodies.Image = My.Resources.MapGlobe
 

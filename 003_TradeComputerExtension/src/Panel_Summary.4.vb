@@ -159,7 +159,7 @@ Partial Public Class Panel_Summary
                 If Current.SystemAllegiance = "ANARCHY" Or Current.SystemAllegiance = "LAWLESS" Then Value_SystemAllegiance.ForeColor = Color.Red
                 ' The first three characters of the translated "POPULATION" serve as its
                 ' abbreviation.
-                Value_SystemAllegiance.Text = CheckLang(Current.SystemAllegiance) & " " & CL_Space & " (" & Left(CheckLang("POPULATION"), 3) & ". " & GetRealPop(Current.SystemPopulation) & ")"
+                Value_SystemAllegiance.Text = CheckLang(Current.SystemAllegiance) & " " & CL_Space & " (" & Strings.Left(CheckLang("POPULATION"), 3) & ". " & GetRealPop(Current.SystemPopulation) & ")"
             End If
 
             ' The default icon stays when no allegiance row matches.

@@ -82,7 +82,7 @@ Partial Public Class Panel_Summary
     ''' Moving over any area outside the rows clears every row highlight and hides the action
     ''' button, so the button never stays next to a row that is no longer selected.
     ''' </summary>
-    Private Sub SystemLocationsBlock_MouseMove(sender As Object, e As MouseEventArgs) Handles Summary_BG.MouseMove, SLB_ScrollBar.MouseMove, SystemNotesBlock.MouseMove, BTN_FilterMarkets.MouseMove, BTN_FilterLocs.MouseMove, BTN_FilterBodies.MouseMove
+    Private Sub SystemLocationsBlock_MouseMove(sender As Object, e As MouseEventArgs) Handles SLB_ScrollBar.MouseMove, SystemNotesBlock.MouseMove, BTN_FilterMarkets.MouseMove, BTN_FilterLocs.MouseMove, BTN_FilterBodies.MouseMove
         Value_LocationName1.BackColor = VELRELIN_Color_Dark
         Value_LocationType1.BackColor = VELRELIN_Color_Dark
         Value_LocationName1.ForeColor = VELRELIN_Color

@@ -192,8 +192,6 @@ Partial Public Class Panel_Trade_Overview
         Sort_Trade_Advisor()
         Show_Trade_Advisor()
     End Sub
-    Private Sub FRM_FM_MouseMove(sender As Object, e As MouseEventArgs) Handles FRM_FM.MouseMove
-    End Sub
     Private Sub TA_SRT_Profit_Click(sender As Object, e As EventArgs) Handles TA_SRT_Balance.Click
         Play_Click()
         If TA_SORT_Profit = True Then

@@ -11,7 +11,7 @@ Partial Public Class Panel_Trade_Overview
     ''' Shared click handler for the nine result rows. Any cell in a row maps to that row's FC_Name
     ''' label, whose text is the commodity searched for.
     ''' </summary>
-    Private Sub FC_Name1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles FC_Name1.Click, FC_Name2.Click, FC_Name3.Click, FC_Name4.Click, FC_Name5.Click, FC_Name6.Click, FC_Name7.Click, FC_Name8.Click, FC_Name9.Click, FM_Price1.Click, FM_Price2.Click, FM_Price3.Click, FM_Price4.Click, FM_Price5.Click, FM_Price6.Click, FM_Price7.Click, FM_Price8.Click, FM_Price9.Click, FM_Distance1.Click, FM_Distance2.Click, FM_Distance3.Click, FM_Distance4.Click, FM_Distance5.Click, FM_Distance6.Click, FM_Distance7.Click, FM_Distance8.Click, FM_Distance9.Click, FM_Age1.Click, FM_Age2.Click, FM_Age3.Click, FM_Age4.Click, FM_Age5.Click, FM_Age6.Click, FM_Age7.Click, FM_Age8.Click, FM_Age9.Click, FM_Stock1.Click, FM_Stock2.Click, FM_Stock3.Click, FM_Stock4.Click, FM_Stock5.Click, FM_Stock6.Click, FM_Stock7.Click, FM_Stock8.Click, FM_Stock9.Click
+    Private Sub FC_Name1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles FC_Name1.Click, FC_Name2.Click, FC_Name3.Click, FC_Name4.Click, FC_Name5.Click, FC_Name6.Click, FC_Name7.Click, FC_Name8.Click, FC_Name9.Click, FC_Price1.Click, FC_Price2.Click, FC_Price3.Click, FC_Price4.Click, FC_Price5.Click, FC_Price6.Click, FC_Price7.Click, FC_Price8.Click, FC_Price9.Click, FC_Distance1.Click, FC_Distance2.Click, FC_Distance3.Click, FC_Distance4.Click, FC_Distance5.Click, FC_Distance6.Click, FC_Distance7.Click, FC_Distance8.Click, FC_Distance9.Click, FC_Age1.Click, FC_Age2.Click, FC_Age3.Click, FC_Age4.Click, FC_Age5.Click, FC_Age6.Click, FC_Age7.Click, FC_Age8.Click, FC_Age9.Click, FC_Stock1.Click, FC_Stock2.Click, FC_Stock3.Click, FC_Stock4.Click, FC_Stock5.Click, FC_Stock6.Click, FC_Stock7.Click, FC_Stock8.Click, FC_Stock9.Click
 
         Dim bAux As Long
         Dim cAux As Control()
@@ -101,7 +101,7 @@ Partial Public Class Panel_Trade_Overview
     ''' <summary>
     ''' Moving over the group box itself, outside any row label, clears the highlight.
     ''' </summary>
-    Private Sub FRM_FC_MouseMove(sender As Object, e As EventArgs) Handles FRM_FM.MouseMove
+    Private Sub FRM_FC_MouseMove(sender As Object, e As EventArgs) Handles FRM_FC.MouseMove
         If FC_Highlight.Visible = True Then
             FC_Highlight.Visible = False
             FC_Highlight.Top = 0

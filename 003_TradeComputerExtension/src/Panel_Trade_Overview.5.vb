@@ -1,7 +1,7 @@
 Partial Public Class Panel_Trade_Overview
     Inherits System.Windows.Forms.Form
 
-    Private Sub Panel_Trade_Overview_Load(sender As Object, e As EventArgs)
+    Private Sub Panel_Trade_Overview_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' An owned form stays in front of its owner and is minimized and closed with it.
         If ClassicUI Then
@@ -181,7 +181,7 @@ Partial Public Class Panel_Trade_Overview
 
     End Sub
 
-    Private Sub Panel_Trade_Overview_VisibleChanged(sender As Object, e As EventArgs)
+    Private Sub Panel_Trade_Overview_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
 
         ' Data is only loaded when the panel becomes visible and VELRELIN_start is False. In every
         ' other case, including becoming visible while VELRELIN_start is True, Close_Click runs.

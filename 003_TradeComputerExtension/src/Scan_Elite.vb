@@ -30,7 +30,7 @@ Module Scan_Elite
                 Dim aryFI As IO.FileInfo() = di.GetFiles("netlog.*.log")
                 Dim fi As IO.FileInfo
                 fi = aryFI.OrderBy(Function(f) f.LastWriteTime).Select(Function(f) f).Last
-                EDLogPath = NetLog_Path & "\" & fi.ToString
+                EDLogPath = NetLog_Path & "\" & fi.Name
             End If
             AzEDLogs = di.GetFiles("netlog.*.log").Count
         End If
@@ -80,7 +80,7 @@ Module Scan_Elite
                 Dim aryFI As IO.FileInfo() = di.GetFiles("Journal.*.log")
                 Dim fi As IO.FileInfo
                 fi = aryFI.OrderBy(Function(f) f.LastWriteTime).Select(Function(f) f).Last
-                JournalPath = SGPath & "\" & fi.ToString
+                JournalPath = SGPath & "\" & fi.Name
             End If
             AzEDJournals = di.GetFiles("Journal.*.log").Count
             ' The journal state resets only on first start or when another journal file became

@@ -75,7 +75,7 @@ Partial Public Class VELRELIN_Launcher_UI
                     End If
 
                     ' Check for missing data in List_SystemsDistantWorlds or List_SystemsValuableBodies
-                    If Left(Ar_Exploration(i, 13).ToString, 1) = "," Then
+                    If Strings.Left(Ar_Exploration(i, 13).ToString, 1) = "," Then
                         Status_Explorations = -1
                     End If
 
@@ -95,7 +95,7 @@ Partial Public Class VELRELIN_Launcher_UI
 
                     ' Check for missing data in List_BodiesDistantWorlds or List_BodiesValuableBodies
 
-                    If Left(Ar_Exploration(i, 14).ToString, 1) = "," Then
+                    If Strings.Left(Ar_Exploration(i, 14).ToString, 1) = "," Then
                         Status_Explorations = -1
                     End If
 

@@ -139,8 +139,8 @@ Partial Public Class VELRELIN_Launcher_UI
                     SystemFactions.Add(SystemFaction(j))
                     Dim SFO As List(Of Integer) = (From obj In Enumerable.Range(0, REF_FacStarID.Count).Where(Function(item As String, index As Integer) index <> 0)
                                                    Where REF_FacStarID(obj) = SFStarID).ToList
-                    For Each System In SFO
-                        If REF_FacName(System) <> Faction And REF_FacInf(System) > 0 Then SystemFactions.Add(System)
+                    For Each SysIdx In SFO
+                        If REF_FacName(SysIdx) <> Faction And REF_FacInf(SysIdx) > 0 Then SystemFactions.Add(SysIdx)
                     Next
                 End If
                 Application.DoEvents()

@@ -633,7 +633,7 @@ Partial Public Class VELRELIN_Launcher_UI
     End Sub
     '-------------------------------------------------------------------------------------------------------------------
     ' Switch on/off unknown stations
-    Private Sub Switch_Relay_UnknownStations_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Switch_Relay_UnknownStations_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Switchpanel_Relay_UnknownStations.Click, Switch_Relay_UnknownStations.Click
         ' prohibit changes if the relay is activated or if the service is turned off
         If Player.Relay_Activated = False And Player.Relay_Service = True Then
             If StandbyGif.Visible = False Then

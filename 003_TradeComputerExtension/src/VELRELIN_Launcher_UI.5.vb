@@ -6,7 +6,7 @@ Partial Public Class VELRELIN_Launcher_UI
 #Region "Options - Relay"
 
 
-    Private Sub Switch_Relay_RES_Click(sender As Object, e As EventArgs)
+    Private Sub Switch_Relay_RES_Click(sender As Object, e As EventArgs) Handles Switchpanel_Relay_RESOnOff.Click, Switch_Relay_RESOnOff.Click
         ' Settings are frozen while the relay is activated. They are also frozen while the service
         ' option is off or the standby animation is showing.
         If Player.Relay_Activated = True Then Exit Sub
@@ -335,7 +335,7 @@ Partial Public Class VELRELIN_Launcher_UI
             End If
         End With
     End Sub
-    Private Sub Label_UnknownStations_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub Label_UnknownStations_MouseMove(sender As Object, e As MouseEventArgs) Handles Label_UnknownStations.MouseMove, TXT_UnknownStations_Yes.MouseMove, TXT_UnknownStations_No.MouseMove, Switchpanel_Relay_UnknownStations.MouseMove, Switch_Relay_UnknownStations.MouseMove
         If Player.Relay_Activated = True Then Exit Sub
         With Switchpanel_Relay_UnknownStations
             If Not Relay_Highlight.Top - 3 = Switchpanel_Relay_UnknownStations.Top Then
@@ -359,7 +359,7 @@ Partial Public Class VELRELIN_Launcher_UI
             End If
         End With
     End Sub
-    Private Sub Label_RES_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub Label_RES_MouseMove(sender As Object, e As MouseEventArgs) Handles Label_RES.MouseMove, TXT_RES_On.MouseMove, TXT_RES_Off.MouseMove, Switchpanel_Relay_RESOnOff.MouseMove, Switch_Relay_RESOnOff.MouseMove
         If Player.Relay_Activated = True Then Exit Sub
 
         With Switchpanel_Relay_RESOnOff
@@ -423,7 +423,7 @@ Partial Public Class VELRELIN_Launcher_UI
         CreateObject("WScript.Shell").Run("https://trade-computer-extension-mkii.fandom.com/wiki/VELRELIN_Launcher?veaction=edit&section=6")
     End Sub
 
-    Private Sub RELAY_OptLogFile_Click(sender As Object, e As EventArgs)
+    Private Sub RELAY_OptLogFile_Click(sender As Object, e As EventArgs) Handles RELAY_OptLogFile.Click
         ' Only the activated relay blocks this toggle. The service and standby checks used
         ' elsewhere do not apply.
         If Player.Relay_Activated = True Then Exit Sub

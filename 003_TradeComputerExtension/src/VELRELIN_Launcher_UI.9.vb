@@ -264,17 +264,17 @@ Partial Public Class VELRELIN_Launcher_UI
             DirectoryCopy(AppPath & "\TDM\DB\CMDR", AppPath & "\CMDR", True)
             ' Copies are written with a lowercase ".db" extension, which the existence checks
             ' below rely on.
-            File.Copy(AppPath & "\TDM\DB\VELRELIN_Stars.DB", AppPath & "\DB\VELRELIN_Stars.db", True)
-            File.Copy(AppPath & "\TDM\DB\VELRELIN_Bookmarks.DB", AppPath & "\DB\VELRELIN_Bookmarks.db", True)
-            File.Copy(AppPath & "\TDM\DB\VELRELIN_RMarkets.DB", AppPath & "\DB\VELRELIN_RMarkets.db", True)
-            File.Copy(AppPath & "\TDM\DB\VELRELIN_Factions.DB", AppPath & "\DB\VELRELIN_Factions.db", True)
-            File.Copy(AppPath & "\TDM\DB\VELRELIN_UMarkets.DB", AppPath & "\DB\VELRELIN_UMarkets.db", True)
-            File.Copy(AppPath & "\TDM\DB\VELRELIN_Locations.DB", AppPath & "\DB\VELRELIN_Locations.db", True)
-            File.Copy(AppPath & "\TDM\DB\VELRELIN_Personal.DB", AppPath & "\DB\VELRELIN_Personal.db", True)
-            File.Copy(AppPath & "\TDM\DB\VELRELIN_Cartography.DB", AppPath & "\DB\VELRELIN_Cartography.db", True)
-            File.Copy(AppPath & "\TDM\DB\Languages.DB", AppPath & "\DB\Languages.db", True)
-            File.Copy(AppPath & "\TDM\DB\Resources.DB", AppPath & "\DB\Resources.db", True)
-            File.Copy(AppPath & "\TDM\DB\Panel.DB", AppPath & "\DB\Panel.db", True)
+            File.Copy(AppPath & "\TDM\DB\VELRELIN_Stars.db", AppPath & "\DB\VELRELIN_Stars.db", True)
+            File.Copy(AppPath & "\TDM\DB\VELRELIN_Bookmarks.db", AppPath & "\DB\VELRELIN_Bookmarks.db", True)
+            File.Copy(AppPath & "\TDM\DB\VELRELIN_RMarkets.db", AppPath & "\DB\VELRELIN_RMarkets.db", True)
+            File.Copy(AppPath & "\TDM\DB\VELRELIN_Factions.db", AppPath & "\DB\VELRELIN_Factions.db", True)
+            File.Copy(AppPath & "\TDM\DB\VELRELIN_UMarkets.db", AppPath & "\DB\VELRELIN_UMarkets.db", True)
+            File.Copy(AppPath & "\TDM\DB\VELRELIN_Locations.db", AppPath & "\DB\VELRELIN_Locations.db", True)
+            File.Copy(AppPath & "\TDM\DB\VELRELIN_Personal.db", AppPath & "\DB\VELRELIN_Personal.db", True)
+            File.Copy(AppPath & "\TDM\DB\VELRELIN_Cartography.db", AppPath & "\DB\VELRELIN_Cartography.db", True)
+            File.Copy(AppPath & "\TDM\DB\Languages.db", AppPath & "\DB\Languages.db", True)
+            File.Copy(AppPath & "\TDM\DB\Resources.db", AppPath & "\DB\Resources.db", True)
+            File.Copy(AppPath & "\TDM\DB\Panel.db", AppPath & "\DB\Panel.db", True)
 
             Thread.Sleep(500)
 

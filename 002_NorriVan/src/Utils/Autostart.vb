@@ -14,6 +14,7 @@ Public Class Autostart
 
             If String.IsNullOrWhiteSpace(startupDir) Then
                 _startupDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Startup)
+                If _startupDirectory = "" Then _startupDirectory = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "autostart")
             End If
 
             Return _startupDirectory

@@ -1,0 +1,267 @@
+Imports NorriVan
+
+' One short test per job of the relay (VELRELIN-Relay.exe), run as the program joins it, and tests of
+' the rules the jobs rest on. Needs MONO_IOMAP=all and a display (xvfb-run), see the README.
+Public Class RelayTests
+    Implements IDisposable
+
+    ReadOnly Main As String = MakeMain()
+    ReadOnly Dump As String = Path.Combine(Main, "DUMP")
+    Dim Port As Integer
+    Dim Server As Process
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Server IsNot Nothing Then StopProcess(Server)
+        Try
+            Directory.Delete(Main, True)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ' Two dump lines as galaxy_stations holds them: Sol with a station, a carrier and a body with a
+    ' station and a ring, and Lave with one body station.
+    Const SolLine As String = "{""id64"":10477373803,""name"":""Sol"",""controllingPower"":""Jerome Archer""," &
+        """bodies"":[{""name"":""Jupiter"",""distanceToArrival"":2600,""reserveLevel"":""Pristine"",""rings"":[{""name"":""Jupiter A Ring"",""signals"":{""signals"":{""Painite"":3},""updateTime"":""2026-12-12 08:00:00+00""}}]," &
+        """stations"":[{""name"":""Galileo"",""id"":128016640,""updateTime"":""2026-12-13 10:15:00+00"",""controllingFaction"":""Mother Gaia"",""controllingFactionState"":""Boom"",""economies"":{""Refinery"":70,""Service"":30},""allegiance"":""Federation"",""government"":""Democracy"",""services"":[""Market"",""Refuel""],""type"":""Orbis Starport""," &
+        """market"":{""commodities"":[{""name"":""Gold"",""commodityId"":128049202,""supply"":120,""buyPrice"":9401,""sellPrice"":9380}],""prohibitedCommodities"":[""Slaves""],""updateTime"":""2026-12-13 10:15:00+00""}}]}]," &
+        """stations"":[{""name"":""Abraham Lincoln"",""id"":128016641,""updateTime"":""2026-12-13 11:00:00+00"",""controllingFaction"":""Mother Gaia"",""controllingFactionState"":""Boom"",""economies"":{""Refinery"":80,""Service"":20},""allegiance"":""Federation"",""government"":""Democracy"",""services"":[""Black Market"",""Shipyard""],""type"":""Coriolis Starport""," &
+        """shipyard"":{""ships"":[{""name"":""Sidewinder""},{""name"":""Cobra MkIII""}]}}," &
+        "{""name"":""K7Q-BQL"",""id"":3700000001,""updateTime"":""2026-12-13 09:00:00+00"",""type"":""Drake-Class Carrier"",""services"":[""Market""]}]},"
+    Const LaveLine As String = "{""id64"":3932277478106,""name"":""Lave"",""bodies"":[{""name"":""Planet Lave"",""stations"":[{""name"":""Lave Station"",""id"":128031001,""updateTime"":""2026-12-12 16:45:00+00"",""economies"":{""Agriculture"":100},""allegiance"":""Independent"",""government"":""Dictatorship"",""services"":[""Refuel""],""type"":""Outpost""}]}],""stations"":[]}"
+
+    ' --- the rules ---------------------------------------------------------------------------
+
+    <Fact>
+    Sub ExtractFamily_WritesStationsPricesMiningSitesAndPowers()
+        LoadRelay(Main)
+        Launch.Import_Databases()
+        Files.ExtractMiningSites = True
+        Files.PowerStr.Clear()
+        Files.ProcStrings.Clear()
+        Files.ProcStrings.Add(SolLine)
+        Files.ProcStrings.Add(LaveLine)
+        For i = 0 To Launch.UsedCPUCores - 1
+            Files.StationArr(i) = New List(Of String)
+            Files.PriceArr(i) = New List(Of String)
+            Files.MiningSiteArr(i) = New List(Of String)
+        Next
+        Launch.UsedCPUCores = 2
+        Files.PP_Start()
+        Files.Write_StationString()
+        Files.Write_PriceString()
+        Files.Write_MiningSitesString()
+
+        Dim stations = File.ReadAllLines(Path.Combine(Dump, "Stations.jsonl"))
+        Assert.Equal(3, stations.Length) ' the carrier is left out
+        Dim lincoln = stations.Single(Function(s) s.StartsWith("{""id"":128016641,"))
+        ' Read back by the relay's own station reader, as C32_Station_BlockN reads it.
+        Assert.Equal("1", Files.GetSystem("type", 0, lincoln))
+        Assert.Equal("3", Files.GetSystem("allegiance", 0, lincoln))
+        Assert.Equal("Democracy", Files.GetSystem("government""", "", lincoln))
+        Assert.Equal("true", Files.GetSystem("has_blackmarket", False, lincoln))
+        Assert.Equal("10", Files.GetSystem("selling_ships", 0L, lincoln)) ' 2^1 + 2^3
+        Assert.Equal("Mother Gaia", Files.GetSystem("controllingFaction", "", lincoln))
+        Assert.Contains("""economies"":[6,7]", lincoln)
+        Assert.Contains("""prohibitedCommodities"":[2]", stations.Single(Function(s) s.Contains("Galileo")))
+        Assert.Contains("""type"":3", stations.Single(Function(s) s.Contains("Lave Station")))
+
+        Dim prices = File.ReadAllLines(Path.Combine(Dump, "Prices.csv"))
+        Assert.Single(prices)
+        Assert.StartsWith("128016640:128049202,9401,9380,120:", prices(0))
+
+        Dim sites = File.ReadAllLines(Path.Combine(Dump, "MiningSites.csv"))
+        Assert.Equal("StarSystem;Body;Distance;ReserveLevel;ResourceID;Timestamp", sites(0))
+        Assert.StartsWith("Sol;Jupiter A Ring;2600;Pristine;81;", sites(1))
+        Assert.Contains("10477373803:Jerome Archer", Files.PowerStr)
+    End Sub
+
+    <Fact>
+    Sub SphereRange_KeepsOnlyMarketsWithinRangeOfThePlayer()
+        LoadRelay(Main)
+        Launch.LimitedExtraction = True
+        Launch.Import_Databases()
+        Files.StarID = 1 ' Sol
+        Launch.SphereRange = 10
+        Files.StarIndex.Clear()
+        Files.Set_StarIndex()
+        Assert.Equal(New List(Of String) From {"10477373803", "1458376315610", "7269634680241"}, Files.StarIndex.Select(Function(s) CStr(s)).ToList())
+    End Sub
+
+    <Fact>
+    Sub DumpCheck_AcceptsAFileEndingWithBracketAndFetchesATruncatedOneAgain()
+        Server = StartServer(Port)
+        WriteRelayConfig(Main, Port)
+        LoadRelay(Main)
+        Directory.CreateDirectory(Dump)
+        Dim gz As String = Path.Combine(Dump, "systemsPopulated.json.gz")
+        Dim json As String = Path.Combine(Dump, "systemsPopulated.json")
+
+        Using w As New IO.Compression.GZipStream(File.Create(gz), IO.Compression.CompressionMode.Compress)
+            Dim b = Text.Encoding.UTF8.GetBytes("[" & vbLf & "{""id64"":1,""name"":""A""}" & vbLf & "]" & vbLf)
+            w.Write(b, 0, b.Length)
+        End Using
+        Files.errorlevel = 0
+        Files.Decompress_dump2()
+        Assert.False(Files.Err_DecompressFileEDSM)
+        Assert.False(File.Exists(gz))
+        Assert.Equal("]", File.ReadLines(json).Last)
+
+        ' A dump cut off before its closing "]" is unpacked again, then downloaded again.
+        Using w As New IO.Compression.GZipStream(File.Create(gz), IO.Compression.CompressionMode.Compress)
+            Dim b = Text.Encoding.UTF8.GetBytes("[" & vbLf & "{""id64"":1,""name"":""A""}," & vbLf)
+            w.Write(b, 0, b.Length)
+        End Using
+        Files.Decompress_dump2()
+        Assert.Equal("]", File.ReadLines(json).Last)
+        Assert.Contains(File.ReadAllLines(json), Function(l) l.Contains("""name"":""Lave"""))
+    End Sub
+
+    <Fact>
+    Sub TimestampRule_OneDownloadADayAfter0401UTC()
+        Server = StartServer(Port)
+        WriteRelayConfig(Main, Port)
+        Directory.CreateDirectory(Dump)
+        Dim stamp As String = Path.Combine(Dump, "Timestamp.velrelin")
+
+        ' Stamped now: nothing is due, the relay ends at once without downloading.
+        File.WriteAllText(stamp, Date.UtcNow.ToOADate().ToString() & vbLf)
+        RunRelay(Main, "", 60)
+        Assert.False(File.Exists(Path.Combine(Dump, "Stations.jsonl")))
+        Assert.True(File.Exists(stamp))
+
+        ' Stamped two days ago: the day's download and extraction run and stamp it anew.
+        File.WriteAllText(stamp, Date.UtcNow.AddDays(-2).ToOADate().ToString() & vbLf)
+        RunRelay(Main, "", 120)
+        Assert.True(File.Exists(Path.Combine(Dump, "Stations.jsonl")))
+        Assert.True(CDbl(File.ReadAllLines(stamp)(0)) > Date.UtcNow.AddDays(-1).ToOADate())
+    End Sub
+
+    ' --- the jobs --------------------------------------------------------------------------------
+
+    <Fact>
+    Sub Job1_Start_WritesTheConfigFromDefaultsAndFindsTheMainFolder()
+        ' No VELRELIN-Relay.config yet: the relay writes one from defaults, finds the main program
+        ' one folder up and opens Setup (first start), staying in the tray.
+        Using p = StartRelay(Main)
+            Dim config As String = Path.Combine(Main, "VELRELIN-RELAY", "VELRELIN-Relay.config")
+            Assert.True(WaitFor(Function() File.Exists(config) AndAlso File.ReadAllText(config).Contains("VELRELIN_Path=""" & Main & """"), 30))
+            Assert.True(WaitFor(Function() File.Exists(Path.Combine(Dump, "Relay.activity")), 30))
+            Threading.Thread.Sleep(1000)
+            Assert.False(p.HasExited)
+            StopProcess(p)
+        End Using
+    End Sub
+
+    <Fact>
+    Sub Job2_TrayMenu_SetupShowsAndHidesTheSetupForm()
+        WriteRelayConfig(Main, 1)
+        LoadRelay(Main)
+        Launch.SetupOnly = True
+        Dim context As New AppContext()
+        Dim items = Launch.Tray.ContextMenuStrip.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text).ToList()
+        Assert.Equal(New List(Of String) From {"Setup", "", "Exit"}, items)
+        Assert.True(Global.NorriVan.My.MyProject.Forms.Setup.Visible)
+        Launch.Tray.ContextMenuStrip.Items(0).PerformClick()
+        Assert.False(Global.NorriVan.My.MyProject.Forms.Setup.Visible)
+        Launch.Tray.ContextMenuStrip.Items(0).PerformClick()
+        Assert.True(Global.NorriVan.My.MyProject.Forms.Setup.Visible)
+        Global.NorriVan.My.MyProject.Forms.Setup.Hide()
+        Launch.Tray.Visible = False
+        Launch.SetupOnly = False
+    End Sub
+
+    <Fact>
+    Sub Job3_Setup_AddVerifyAndSaveAServer_ReadBackAtTheNextStart()
+        Server = StartServer(Port)
+        WriteRelayConfig(Main, 1)
+        LoadRelay(Main)
+        Launch.SetupOnly = True
+        Dim f As New Setup()
+        f.Show()
+        f.Button_ServerConfig.PerformClick()
+        f.Button_ServerAdd.PerformClick()
+        f.TextBox_ServerName.Text = "Test server"
+        f.TextBox_StationsFile.Text = "http://127.0.0.1:" & Port & "/dump/galaxy_stations.json.gz"
+        f.TextBox_SystemsFile.Text = "http://127.0.0.1:" & Port & "/nothing/here.json.gz"
+        f.Button_ServerConfig_Exit.PerformClick() ' Verify Links: one link fails
+        Assert.False(f.Button_ServerRemove.Visible)
+        f.TextBox_SystemsFile.Text = "http://127.0.0.1:" & Port & "/dump/systemsPopulated.json.gz"
+        f.Button_ServerConfig_Exit.PerformClick()
+        Assert.True(f.Button_ServerRemove.Visible)
+        f.Button_ServerRemove.PerformClick() ' Save Server
+        f.CheckBox_NotifyMe.Checked = Not f.CheckBox_NotifyMe.Checked
+        f.Hide()
+        f.Dispose()
+        Launch.SetupOnly = False
+
+        LoadRelay(Main)
+        Assert.Equal("Test server", Files.DownloadServerNames(Launch.SelectedServerID))
+        Assert.Equal("http://127.0.0.1:" & Port & "/dump/systemsPopulated.json.gz", Files.DownloadServerAddressSystems(Launch.SelectedServerID))
+        Assert.True(Launch.NotifyMe)
+    End Sub
+
+    <Fact>
+    Sub Job4_ImportDatabases_ReadsTheMainProgramsDatabases()
+        WriteRelayConfig(Main, 1, limited:=True)
+        LoadRelay(Main)
+        Launch.Import_Databases()
+        Assert.True(Launch.DB_Ready)
+        Assert.Equal(4, Launch.AzAllegiance)
+        Assert.Equal(3, Launch.AzType)
+        Assert.Equal(4, Launch.AzDBStars)
+        Assert.Equal(5, CInt(Launch.AzDBRegMarkets))
+        Assert.Equal(128031001L, CLng(Launch.Ar_DBRegMarkets(5, 38)))
+        Assert.Equal("STANDBY", File.ReadAllLines(Path.Combine(Dump, "Relay.activity"))(0))
+    End Sub
+
+    <Fact>
+    Sub Job5_DailyDownload_FetchesUnpacksAndExtractsTheDumps()
+        Server = StartServer(Port)
+        WriteRelayConfig(Main, Port)
+        RunRelay(Main, "-RESSites", 120)
+        For Each f In {"Systems.jsonl", "Factions.csv", "Stations.jsonl", "Prices.csv", "MiningSites.csv", "Timestamp.velrelin", "Relay.activity"}
+            Assert.True(File.Exists(Path.Combine(Dump, f)), f)
+        Next
+        Assert.False(File.Exists(Path.Combine(Dump, "process.log"))) ' removed once every step is done
+        Assert.Equal(4, File.ReadAllLines(Path.Combine(Dump, "Systems.jsonl")).Length)
+        Assert.Equal(5, File.ReadAllLines(Path.Combine(Dump, "Stations.jsonl")).Length)
+        Assert.Contains(File.ReadAllLines(Path.Combine(Dump, "MiningSites.csv")), Function(l) l.StartsWith("Sol;Jupiter A Ring;"))
+        Assert.Equal("COMPLETED", File.ReadAllLines(Path.Combine(Dump, "Relay.activity"))(0))
+    End Sub
+
+    <Fact>
+    Sub Job5_LimitedExtraction_KeepsTheSphereAroundThePlayer()
+        Server = StartServer(Port)
+        WriteRelayConfig(Main, Port, limited:=True)
+        RunRelay(Main, "-SR:20", 120)
+        Dim ids = File.ReadAllLines(Path.Combine(Dump, "Stations.jsonl")).Select(Function(l) l.Substring(6, l.IndexOf(",") - 6)).ToList()
+        Assert.Contains("128016641", ids) ' Sol, where the netlog puts the player
+        Assert.Contains("128006912", ids) ' Wolf 359, 7.8 ly
+        Assert.DoesNotContain("128031001", ids) ' Lave, 120 ly
+    End Sub
+
+    <Fact>
+    Sub Job6_Autostart_MakesAndRemovesTheShortcut()
+        Dim app As String = Path.Combine(Main, "VELRELIN-RELAY", "VELRELIN-Relay.exe")
+        Utils.Autostart.AddEntry(app)
+        Dim lnk As String = Path.Combine(Utils.Autostart.StartupDirectory, "VELRELIN-Relay.lnk")
+        Assert.True(Utils.Autostart.EntryExists(app))
+        Assert.Contains(app, File.ReadAllText(lnk))
+        Utils.Autostart.RemoveEntry(app)
+        Assert.False(File.Exists(lnk))
+    End Sub
+
+    <Fact>
+    Sub Job7_Force_ReExtractsFromTheDumpsWithoutDownloading()
+        Server = StartServer(Port)
+        WriteRelayConfig(Main, Port)
+        RunRelay(Main, "", 120)
+        StopProcess(Server) ' no server from here on
+        File.Delete(Path.Combine(Dump, "Stations.jsonl"))
+        File.Delete(Path.Combine(Dump, "Prices.csv"))
+        RunRelay(Main, "-Force", 120)
+        Assert.Equal(5, File.ReadAllLines(Path.Combine(Dump, "Stations.jsonl")).Length)
+        Assert.Equal(5, File.ReadAllLines(Path.Combine(Dump, "Prices.csv")).Length)
+    End Sub
+
+End Class
