@@ -10,7 +10,10 @@ Module Files
 
     Public WithEvents Downloader, Downloader2 As WebClient
     Public retCode As Integer
-    Public AzData As Integer, JsonObject
+    Public AzData As Integer
+    ' Scratch object of the parallel blocks: one per thread, so that blocks running at once do not
+    ' parse into each other's object.
+    <ThreadStatic> Public JsonObject
     Public AvgInterval As Integer, TopInterval As Integer, TotalTimeMS As Long
     Public TopCount As Integer
     Public TotalAvgSpansh As Integer, TotalAvgEDSM As Integer
@@ -387,6 +390,8 @@ Module Files
             While File.Exists(Launch.SchemaLocation & "\galaxy_stations.json.gz") = False Or File.Exists(Launch.SchemaLocation & "\systemsPopulated.json.gz") = False
 
                 Application.DoEvents()
+                ' Mono raises no timer tick inside DoEvents, so the pick-up of fc runs here as well.
+                BrowserDownloadControl()
 
             End While
 

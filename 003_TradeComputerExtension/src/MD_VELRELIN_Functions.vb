@@ -2005,7 +2005,7 @@ Module MD_VELRELIN_Functions
             StarType = My.Resources.globe
         Else
             ' Image.FromFile keeps the file locked until the image is disposed.
-            StarType = Image.FromFile(AppPath & "\GFX\Stars\Type_" & Type & ".png")
+            StarType = Image.FromFile((AppPath & "\GFX\Stars\Type_" & Type & ".png").Replace("\"c, IO.Path.DirectorySeparatorChar))
         End If
 
     End Function
@@ -2014,13 +2014,13 @@ Module MD_VELRELIN_Functions
         Dim tType As String = Replace(Type, " ", "")
 
         If IO.File.Exists(AppPath & "\GFX\Planets\" & tType & ".png") = True Then
-            PlanetType = Image.FromFile(AppPath & "\GFX\Planets\" & tType & ".png")
+            PlanetType = Image.FromFile((AppPath & "\GFX\Planets\" & tType & ".png").Replace("\"c, IO.Path.DirectorySeparatorChar))
         Else
 
             ' An empty type looks for "\GFX\Planets\.png" first; the asteroid-belt image is used
             ' only when that file is absent.
             If Type = "" Then
-                PlanetType = Image.FromFile(AppPath & "\GFX\Misc\AsteroidBelt.jpg")
+                PlanetType = Image.FromFile((AppPath & "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
             Else
                 PlanetType = My.Resources.globe
             End If

@@ -102,7 +102,7 @@ Partial Public Class Panel_Cargo
                 'Category Graphics
                 If Ar_FTRCargo(i - 1, 2) < 1000 Then
                     If IO.File.Exists(AppPath & "\GFX\Categories\Cat" & Ar_DBGoods(Ar_FTRCargo(i - 1, 2), 3) & ".jpg") = True Then
-                        Dim ico As Bitmap = Bitmap.FromFile(AppPath & "\GFX\Categories\Cat" & Ar_DBGoods(Ar_FTRCargo(i - 1, 2), 3) & ".jpg")
+                        Dim ico As Bitmap = Bitmap.FromFile((AppPath & "\GFX\Categories\Cat" & Ar_DBGoods(Ar_FTRCargo(i - 1, 2), 3) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                         ' The new Bitmap copies the file image, so the PictureBox gets its own
                         ' bitmap.
                         CommodityCatGfx.Image = New Bitmap(ico)
@@ -112,7 +112,7 @@ Partial Public Class Panel_Cargo
                     End If
                 Else
                     If IO.File.Exists(AppPath & "\GFX\Categories\Cat" & Ar_DBRares(Ar_FTRCargo(i - 1, 2) - 1000, 3) & ".jpg") = True Then
-                        Dim ico As Bitmap = Bitmap.FromFile(AppPath & "\GFX\Categories\Cat" & Ar_DBRares(Ar_FTRCargo(i - 1, 2) - 1000, 3) & ".jpg")
+                        Dim ico As Bitmap = Bitmap.FromFile((AppPath & "\GFX\Categories\Cat" & Ar_DBRares(Ar_FTRCargo(i - 1, 2) - 1000, 3) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                         CommodityCatGfx.Image = New Bitmap(ico)
                         CommodityCatGfx.Visible = True
                     Else

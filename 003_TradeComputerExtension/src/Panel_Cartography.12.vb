@@ -80,7 +80,7 @@ Partial Public Class Panel_Cartography
                     ' Image.FromFile keeps the file locked until the image is disposed. Copying it
                     ' into a new Bitmap and disposing the original leaves the picture box with an
                     ' in-memory image and releases the file.
-                    Dim StarBitmap As Bitmap = Image.FromFile(ThumbPic(StarFileName))
+                    Dim StarBitmap As Bitmap = Image.FromFile((ThumbPic(StarFileName)).Replace("\"c, IO.Path.DirectorySeparatorChar))
                     StarPics(SVStarIndex - 1).Image = New Bitmap(StarBitmap)
                     StarBitmap.Dispose()
                     StarPicsID(SVStarIndex) = 1
@@ -231,7 +231,7 @@ Partial Public Class Panel_Cartography
 
                                 If Ar_CartoBodies(Ar_SVBodies(BodyCounter, BodyCounter2, 5), 7) = "" Then
 
-                                    Dim B1Bitmap As Bitmap = Image.FromFile(AppPath & "\GFX\Misc\AsteroidBelt.jpg")
+                                    Dim B1Bitmap As Bitmap = Image.FromFile((AppPath & "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                                     ' New Bitmap copies the loaded image, so the picture box holds
                                     ' its own bitmap rather than the one returned by
                                     ' Image.FromFile or PlanetType.
@@ -251,7 +251,7 @@ Partial Public Class Panel_Cartography
                                 ' that thumbnail loads.
                                 If File.Exists(ThumbPic(FSVPicStr)) Then
 
-                                    Dim B1Bitmap As Bitmap = Image.FromFile(ThumbPic(FSVPicStr))
+                                    Dim B1Bitmap As Bitmap = Image.FromFile((ThumbPic(FSVPicStr)).Replace("\"c, IO.Path.DirectorySeparatorChar))
                                     BodyPics1(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
                                     BodyPicsID(BodyCounter - SystemX, BodyCounter2 - SystemY) = 1
 
@@ -299,7 +299,7 @@ Partial Public Class Panel_Cartography
 
                                 If Ar_CartoBodies(Ar_SVBodies(BodyCounter, BodyCounter2, 5), 7) = "" Then
 
-                                    Dim B1Bitmap As Bitmap = Image.FromFile(AppPath & "\GFX\Misc\AsteroidBelt.jpg")
+                                    Dim B1Bitmap As Bitmap = Image.FromFile((AppPath & "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                                     BodyPics2(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
 
                                 Else
@@ -313,7 +313,7 @@ Partial Public Class Panel_Cartography
 
                                 If File.Exists(ThumbPic(FSVPicStr)) Then
 
-                                    Dim B2Bitmap As Bitmap = Image.FromFile(ThumbPic(FSVPicStr))
+                                    Dim B2Bitmap As Bitmap = Image.FromFile((ThumbPic(FSVPicStr)).Replace("\"c, IO.Path.DirectorySeparatorChar))
                                     BodyPics2(BodyCounter2 - SystemY - 1).Image = New Bitmap(B2Bitmap)
                                     BodyPicsID(BodyCounter - SystemX, BodyCounter2 - SystemY) = 1
 
@@ -321,7 +321,7 @@ Partial Public Class Panel_Cartography
 
                                     If Ar_CartoBodies(Ar_SVBodies(BodyCounter, BodyCounter2, 5), 7) = "" Then
 
-                                        Dim B2Bitmap As Bitmap = Image.FromFile(AppPath & "\GFX\Misc\AsteroidBelt.jpg")
+                                        Dim B2Bitmap As Bitmap = Image.FromFile((AppPath & "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                                         BodyPics2(BodyCounter2 - SystemY - 1).Image = New Bitmap(B2Bitmap)
 
                                     Else
@@ -363,7 +363,7 @@ Partial Public Class Panel_Cartography
 
                                 If Ar_CartoBodies(Ar_SVBodies(BodyCounter, BodyCounter2, 5), 7) = "" Then
 
-                                    Dim B1Bitmap As Bitmap = Image.FromFile(AppPath & "\GFX\Misc\AsteroidBelt.jpg")
+                                    Dim B1Bitmap As Bitmap = Image.FromFile((AppPath & "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                                     BodyPics3(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
 
                                 Else
@@ -377,7 +377,7 @@ Partial Public Class Panel_Cartography
 
                                 If File.Exists(ThumbPic(FSVPicStr)) Then
 
-                                    Dim B1Bitmap As Bitmap = Image.FromFile(ThumbPic(FSVPicStr))
+                                    Dim B1Bitmap As Bitmap = Image.FromFile((ThumbPic(FSVPicStr)).Replace("\"c, IO.Path.DirectorySeparatorChar))
                                     BodyPics3(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
                                     BodyPicsID(BodyCounter - SystemX, BodyCounter2 - SystemY) = 1
 
@@ -385,7 +385,7 @@ Partial Public Class Panel_Cartography
 
                                     If Ar_CartoBodies(Ar_SVBodies(BodyCounter, BodyCounter2, 5), 7) = "" Then
 
-                                        Dim B1Bitmap As Bitmap = Image.FromFile(AppPath & "\GFX\Misc\AsteroidBelt.jpg")
+                                        Dim B1Bitmap As Bitmap = Image.FromFile((AppPath & "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                                         BodyPics3(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
 
                                     Else
@@ -427,7 +427,7 @@ Partial Public Class Panel_Cartography
 
                                 If Ar_CartoBodies(Ar_SVBodies(BodyCounter, BodyCounter2, 5), 7) = "" Then
 
-                                    Dim B1Bitmap As Bitmap = Image.FromFile(AppPath & "\GFX\Misc\AsteroidBelt.jpg")
+                                    Dim B1Bitmap As Bitmap = Image.FromFile((AppPath & "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                                     BodyPics4(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
 
                                 Else
@@ -441,7 +441,7 @@ Partial Public Class Panel_Cartography
 
                                 If File.Exists(ThumbPic(FSVPicStr)) Then
 
-                                    Dim B1Bitmap As Bitmap = Image.FromFile(ThumbPic(FSVPicStr))
+                                    Dim B1Bitmap As Bitmap = Image.FromFile((ThumbPic(FSVPicStr)).Replace("\"c, IO.Path.DirectorySeparatorChar))
                                     BodyPics4(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
                                     BodyPicsID(BodyCounter - SystemX, BodyCounter2 - SystemY) = 1
 
@@ -449,7 +449,7 @@ Partial Public Class Panel_Cartography
 
                                     If Ar_CartoBodies(Ar_SVBodies(BodyCounter, BodyCounter2, 5), 7) = "" Then
 
-                                        Dim B1Bitmap As Bitmap = Image.FromFile(AppPath & "\GFX\Misc\AsteroidBelt.jpg")
+                                        Dim B1Bitmap As Bitmap = Image.FromFile((AppPath & "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                                         BodyPics4(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
 
                                     Else
@@ -491,7 +491,7 @@ Partial Public Class Panel_Cartography
 
                                 If Ar_CartoBodies(Ar_SVBodies(BodyCounter, BodyCounter2, 5), 7) = "" Then
 
-                                    Dim B1Bitmap As Bitmap = Image.FromFile(AppPath & "\GFX\Misc\AsteroidBelt.jpg")
+                                    Dim B1Bitmap As Bitmap = Image.FromFile((AppPath & "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                                     BodyPics5(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
 
                                 Else
@@ -505,7 +505,7 @@ Partial Public Class Panel_Cartography
 
                                 If File.Exists(ThumbPic(FSVPicStr)) Then
 
-                                    Dim B1Bitmap As Bitmap = Image.FromFile(ThumbPic(FSVPicStr))
+                                    Dim B1Bitmap As Bitmap = Image.FromFile((ThumbPic(FSVPicStr)).Replace("\"c, IO.Path.DirectorySeparatorChar))
                                     BodyPics5(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
                                     BodyPicsID(BodyCounter - SystemX, BodyCounter2 - SystemY) = 1
 
@@ -513,7 +513,7 @@ Partial Public Class Panel_Cartography
 
                                     If Ar_CartoBodies(Ar_SVBodies(BodyCounter, BodyCounter2, 5), 7) = "" Then
 
-                                        Dim B1Bitmap As Bitmap = Image.FromFile(AppPath & "\GFX\Misc\AsteroidBelt.jpg")
+                                        Dim B1Bitmap As Bitmap = Image.FromFile((AppPath & "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                                         BodyPics5(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
 
                                     Else
@@ -555,7 +555,7 @@ Partial Public Class Panel_Cartography
 
                                 If Ar_CartoBodies(Ar_SVBodies(BodyCounter, BodyCounter2, 5), 7) = "" Then
 
-                                    Dim B1Bitmap As Bitmap = Image.FromFile(AppPath & "\GFX\Misc\AsteroidBelt.jpg")
+                                    Dim B1Bitmap As Bitmap = Image.FromFile((AppPath & "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                                     BodyPics6(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
 
                                 Else
@@ -569,7 +569,7 @@ Partial Public Class Panel_Cartography
 
                                 If File.Exists(ThumbPic(FSVPicStr)) Then
 
-                                    Dim B1Bitmap As Bitmap = Image.FromFile(ThumbPic(FSVPicStr))
+                                    Dim B1Bitmap As Bitmap = Image.FromFile((ThumbPic(FSVPicStr)).Replace("\"c, IO.Path.DirectorySeparatorChar))
                                     BodyPics6(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
                                     BodyPicsID(BodyCounter - SystemX, BodyCounter2 - SystemY) = 1
 
@@ -577,7 +577,7 @@ Partial Public Class Panel_Cartography
 
                                     If Ar_CartoBodies(Ar_SVBodies(BodyCounter, BodyCounter2, 5), 7) = "" Then
 
-                                        Dim B1Bitmap As Bitmap = Image.FromFile(AppPath & "\GFX\Misc\AsteroidBelt.jpg")
+                                        Dim B1Bitmap As Bitmap = Image.FromFile((AppPath & "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                                         BodyPics6(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
 
                                     Else
@@ -619,7 +619,7 @@ Partial Public Class Panel_Cartography
 
                                 If Ar_CartoBodies(Ar_SVBodies(BodyCounter, BodyCounter2, 5), 7) = "" Then
 
-                                    Dim B1Bitmap As Bitmap = Image.FromFile(AppPath & "\GFX\Misc\AsteroidBelt.jpg")
+                                    Dim B1Bitmap As Bitmap = Image.FromFile((AppPath & "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                                     BodyPics7(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
 
                                 Else
@@ -633,7 +633,7 @@ Partial Public Class Panel_Cartography
 
                                 If File.Exists(ThumbPic(FSVPicStr)) Then
 
-                                    Dim B1Bitmap As Bitmap = Image.FromFile(ThumbPic(FSVPicStr))
+                                    Dim B1Bitmap As Bitmap = Image.FromFile((ThumbPic(FSVPicStr)).Replace("\"c, IO.Path.DirectorySeparatorChar))
                                     BodyPics7(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
                                     BodyPicsID(BodyCounter - SystemX, BodyCounter2 - SystemY) = 1
 
@@ -641,7 +641,7 @@ Partial Public Class Panel_Cartography
 
                                     If Ar_CartoBodies(Ar_SVBodies(BodyCounter, BodyCounter2, 5), 7) = "" Then
 
-                                        Dim B1Bitmap As Bitmap = Image.FromFile(AppPath & "\GFX\Misc\AsteroidBelt.jpg")
+                                        Dim B1Bitmap As Bitmap = Image.FromFile((AppPath & "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                                         BodyPics7(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
 
                                     Else
@@ -683,7 +683,7 @@ Partial Public Class Panel_Cartography
 
                                 If Ar_CartoBodies(Ar_SVBodies(BodyCounter, BodyCounter2, 5), 7) = "" Then
 
-                                    Dim B1Bitmap As Bitmap = Image.FromFile(AppPath & "\GFX\Misc\AsteroidBelt.jpg")
+                                    Dim B1Bitmap As Bitmap = Image.FromFile((AppPath & "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                                     BodyPics8(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
 
                                 Else
@@ -697,7 +697,7 @@ Partial Public Class Panel_Cartography
 
                                 If File.Exists(ThumbPic(FSVPicStr)) Then
 
-                                    Dim B1Bitmap As Bitmap = Image.FromFile(ThumbPic(FSVPicStr))
+                                    Dim B1Bitmap As Bitmap = Image.FromFile((ThumbPic(FSVPicStr)).Replace("\"c, IO.Path.DirectorySeparatorChar))
                                     BodyPics8(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
                                     BodyPicsID(BodyCounter - SystemX, BodyCounter2 - SystemY) = 1
 
@@ -705,7 +705,7 @@ Partial Public Class Panel_Cartography
 
                                     If Ar_CartoBodies(Ar_SVBodies(BodyCounter, BodyCounter2, 5), 7) = "" Then
 
-                                        Dim B1Bitmap As Bitmap = Image.FromFile(AppPath & "\GFX\Misc\AsteroidBelt.jpg")
+                                        Dim B1Bitmap As Bitmap = Image.FromFile((AppPath & "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                                         BodyPics8(BodyCounter2 - SystemY - 1).Image = New Bitmap(B1Bitmap)
 
                                     Else

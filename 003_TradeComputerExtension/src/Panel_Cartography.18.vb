@@ -891,7 +891,7 @@ Partial Public Class Panel_Cartography
                             If Body(12) <> "" Then ' Ring
                                 ' Image.FromFile throws if the ring file is missing. The picture
                                 ' shows a Bitmap copy of the loaded image.
-                                Ringfile = Image.FromFile(AppPath + "\GFX\Planets\RING.png")
+                                Ringfile = Image.FromFile((AppPath + "\GFX\Planets\RING.png").Replace("\"c, IO.Path.DirectorySeparatorChar))
                                 Dim PR As New PictureBox With {.Name = "RING" & CI,
                                                        .Image = New Bitmap(Ringfile),
                                                        .BackColor = Color.Transparent,
@@ -943,7 +943,7 @@ Partial Public Class Panel_Cartography
                                         FoundLandM = True
                                     End If
                                     If M(12) <> "" Then ' Ring
-                                        Ringfile = Image.FromFile(AppPath + "\GFX\Planets\RING.png")
+                                        Ringfile = Image.FromFile((AppPath + "\GFX\Planets\RING.png").Replace("\"c, IO.Path.DirectorySeparatorChar))
                                         Dim MR As New PictureBox With {.Name = "RING" & CI,
                                                         .Image = New Bitmap(Ringfile),
                                                         .BackColor = Color.Transparent,

@@ -272,7 +272,7 @@ Partial Public Class Panel_Cartography
         If File.Exists(ls_mapPath) Then
             ' The original bitmap is copied and then disposed, which releases the file lock
             ' FromFile holds.
-            Using l_bitmap As Bitmap = CType(Image.FromFile(ls_mapPath), Bitmap)
+            Using l_bitmap As Bitmap = CType(Image.FromFile((ls_mapPath).Replace("\"c, IO.Path.DirectorySeparatorChar)), Bitmap)
                 TXT_NoImage.Visible = False
                 PIC_SystemMap.Image = New Bitmap(l_bitmap)
             End Using

@@ -504,11 +504,11 @@ Partial Public Class Panel_Cartography
             ' preferred, otherwise the bundled image for the model ID is used.
             If File.Exists(Player.Folder & "\SHIPS\ID" & ShipID & "_" & Replace(UCase(Ar_DBShips(ShipModelID, 2)), " ", "") & ".png") Then
 
-                ShipImage = Image.FromFile(Player.Folder & "\SHIPS\ID" & ShipID & "_" & Replace(UCase(Ar_DBShips(ShipModelID, 2)), " ", "") & ".png")
+                ShipImage = Image.FromFile((Player.Folder & "\SHIPS\ID" & ShipID & "_" & Replace(UCase(Ar_DBShips(ShipModelID, 2)), " ", "") & ".png").Replace("\"c, IO.Path.DirectorySeparatorChar))
 
             Else
 
-                ShipImage = Image.FromFile(AppPath & "\GFX\Ships\Ship" & ShipModelID & ".jpg")
+                ShipImage = Image.FromFile((AppPath & "\GFX\Ships\Ship" & ShipModelID & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
 
             End If
 

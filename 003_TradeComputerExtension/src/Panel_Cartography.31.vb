@@ -124,7 +124,7 @@ Partial Public Class Panel_Cartography
             ' The overlay exactly covers the background and is brought to the front.
             FullPanelPic.Location = Carto_BG.Location
             FullPanelPic.Size = Carto_BG.Size
-            Dim x As Bitmap = Image.FromFile(patha)
+            Dim x As Bitmap = Image.FromFile((patha).Replace("\"c, IO.Path.DirectorySeparatorChar))
             ' The view shows a copy of the loaded bitmap, not the loaded one itself.
             FullPanelPic.Image = New Bitmap(x)
             FullPanelPic.BringToFront()

@@ -109,7 +109,7 @@ Partial Public Class Panel_Cartography
         Panel_Info.BackColor = VELRELIN_Color
 
         'LOADING ANIMATIONS
-        PictureCartography.Image = Image.FromFile(AppPath & "\GFX\Gifs\Cartography.gif")
+        PictureCartography.Image = Image.FromFile((AppPath & "\GFX\Gifs\Cartography.gif").Replace("\"c, IO.Path.DirectorySeparatorChar))
 
         'DB UI INITIALIZATION -----------------------------------------------------------------
         BTN_ForceEDSM.Text = CheckLang("FORCE EDSM UPDATE")
@@ -510,7 +510,7 @@ Partial Public Class Panel_Cartography
         ' panel's current background instead of throwing.
         If IO.File.Exists(AppPath & "\GFX\Misc\BG_Sky.jpg") Then
 
-            Dim BG_Map As Bitmap = Bitmap.FromFile(AppPath & "\GFX\Misc\BG_Sky.jpg")
+            Dim BG_Map As Bitmap = Bitmap.FromFile((AppPath & "\GFX\Misc\BG_Sky.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
             ' New Bitmap draws a separate copy of the loaded image, and the panel keeps that copy
             ' rather than the bitmap returned by FromFile, which holds the file open while it is
             ' alive.

@@ -218,7 +218,7 @@ Partial Public Class Panel_Cartography
                     ' the file is absent, it falls back to the generic picture for the star type.
                     IconPath = CartoPicsPath & Ar_DBStars(Ar_CartoStars(Ar_SystemData(indexp - 1, 1), 1), 2) & "\" & Ar_CartoStars(Ar_SystemData(indexp - 1, 1), 2) & "_sml.png"
                     If File.Exists(IconPath) = True Then
-                        tempimage = Image.FromFile(IconPath)
+                        tempimage = Image.FromFile((IconPath).Replace("\"c, IO.Path.DirectorySeparatorChar))
                     Else
                         tempimage = StarType(Ar_SystemData(indexp - 1, 5))
                     End If
@@ -227,14 +227,14 @@ Partial Public Class Panel_Cartography
                 If Ar_SystemData(indexp - 1, 4) = CL_Planet Then
                     IconPath = CartoPicsPath & Ar_DBStars(Ar_CartoBodies(Ar_SystemData(indexp - 1, 1), 1), 2) & "\" & Ar_CartoBodies(Ar_SystemData(indexp - 1, 1), 3) & "_sml.png"
                     If File.Exists(IconPath) = True Then
-                        tempimage = Image.FromFile(IconPath)
+                        tempimage = Image.FromFile((IconPath).Replace("\"c, IO.Path.DirectorySeparatorChar))
                     Else
                         tempimage = PlanetType(Ar_SystemData(indexp - 1, 5))
                     End If
                 End If
 
                 If Ar_SystemData(indexp - 1, 4) = CL_AsteroidBelt Then
-                    tempimage = Image.FromFile(AppPath & "\GFX\Misc\AsteroidBelt.jpg")
+                    tempimage = Image.FromFile((AppPath & "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                 End If
                 currentpicbox.Image = New Bitmap(tempimage)
 

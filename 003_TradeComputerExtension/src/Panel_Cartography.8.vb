@@ -20,7 +20,7 @@ Partial Public Class Panel_Cartography
         LoadPic = CartoPicsPath & Ar_DBStars(Ar_CartoStars(IDS, 1), 2) & "\" & Ar_CartoStars(IDS, 2) & ".png"
         ' Without a picture for this star, a generic image for its star type is used.
         If IO.File.Exists(LoadPic) Then
-            StarPic = Bitmap.FromFile(LoadPic)
+            StarPic = Bitmap.FromFile((LoadPic).Replace("\"c, IO.Path.DirectorySeparatorChar))
         Else
             StarPic = StarType(Ar_CartoStars(IDS, 4))
         End If

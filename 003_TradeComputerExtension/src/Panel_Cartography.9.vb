@@ -20,7 +20,7 @@ Partial Public Class Panel_Cartography
         Dim FilePath As String = CartoPicsPath & Ar_DBStars(Ar_CartoBodies(BodyID, 1), 2) & "\" & Ar_CartoBodies(BodyID, 3) & ".png"
 
         If File.Exists(FilePath) Then
-            Planetpic = Bitmap.FromFile(FilePath)
+            Planetpic = Bitmap.FromFile((FilePath).Replace("\"c, IO.Path.DirectorySeparatorChar))
         Else
             ' Without a per-body picture file, a generic image for the planet class is used.
             Planetpic = PlanetType(Ar_CartoBodies(BodyID, 7))

@@ -181,7 +181,7 @@ Partial Public Class Panel_Commodities
                     PIC_Station.Image = Nothing
                 Else
 
-                    ICO_Station = Image.FromFile(AppPath + "\GFX\Stations\" & Ar_DBRegMarkets(Current.MarketID, 12) & ".jpg")
+                    ICO_Station = Image.FromFile((AppPath + "\GFX\Stations\" & Ar_DBRegMarkets(Current.MarketID, 12) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                     ' The picture box gets a pixel copy rather than the image read from the file.
                     PIC_Station.Image = New Bitmap(ICO_Station)                                                             'Load
                 End If
@@ -270,7 +270,7 @@ Partial Public Class Panel_Commodities
                     PIC_Station.Image = Nothing
                 Else
 
-                    ICO_Station = Image.FromFile(AppPath + "\GFX\Stations\" & Ar_DBRegMarkets(Prices_MarketID, 12) & ".jpg")
+                    ICO_Station = Image.FromFile((AppPath + "\GFX\Stations\" & Ar_DBRegMarkets(Prices_MarketID, 12) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                     PIC_Station.Image = New Bitmap(ICO_Station)                                                             'Load
                 End If
             Else

@@ -563,7 +563,7 @@ Partial Public Class Panel_Commodities
         ' keeps the file open while the image is in use.
         If File.Exists(AppPath & "\GFX\Categories\Cat" & Ar_DBGoods(GID, 3) & ".jpg") Then
 
-            IMG_Category.Image = Image.FromFile(AppPath & "\GFX\Categories\Cat" & Ar_DBGoods(GID, 3) & ".jpg")
+            IMG_Category.Image = Image.FromFile((AppPath & "\GFX\Categories\Cat" & Ar_DBGoods(GID, 3) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
         Else
             IMG_Category.Image = Nothing
         End If

@@ -109,7 +109,7 @@ Partial Public Class Panel_Database
             ' Column 3 of the rare row names the category image, for example 3 gives
             ' GFX\Categories\Cat3.jpg. Without that file the Unknown picture is shown.
             If File.Exists(AppPath & "\GFX\Categories\Cat" & Ar_DBRares(Ar_DBRegMarkets(ID, 20) - 1000, 3) & ".jpg") = True Then
-                GFX = Image.FromFile(AppPath & "\GFX\Categories\Cat" & Ar_DBRares(Ar_DBRegMarkets(ID, 20) - 1000, 3) & ".jpg")
+                GFX = Image.FromFile((AppPath & "\GFX\Categories\Cat" & Ar_DBRares(Ar_DBRegMarkets(ID, 20) - 1000, 3) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                 PIC_MarketRare.Image = New Bitmap(GFX)
             Else
                 PIC_MarketRare.Image = My.Resources.Unknown

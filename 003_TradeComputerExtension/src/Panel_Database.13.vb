@@ -128,7 +128,7 @@ Partial Public Class Panel_Database
                         Exit For
                     End If
 
-                    Dim bmp As Bitmap = CType(Image.FromFile(AppPath + "\GFX\Stations\" & Ar_DBType(b, 1) & ".jpg"), Bitmap)
+                    Dim bmp As Bitmap = CType(Image.FromFile((AppPath + "\GFX\Stations\" & Ar_DBType(b, 1) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar)), Bitmap)
                     PicArea.Image = New Bitmap(bmp)
 
                     Exit For

@@ -9,7 +9,7 @@ Partial Public Class Panel_Database
             Value_CommodityCategory.Text = Ar_DBCategory(Ar_DBGoods(ID, 3), 2)
             If IO.File.Exists(AppPath & "\GFX\Categories\Cat" & Ar_DBGoods(ID, 3) & ".jpg") Then
 
-                CategoryImage = Bitmap.FromFile(AppPath & "\GFX\Categories\Cat" & Ar_DBGoods(ID, 3) & ".jpg", True)
+                CategoryImage = Bitmap.FromFile((AppPath & "\GFX\Categories\Cat" & Ar_DBGoods(ID, 3) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar), True)
 
             End If
 
@@ -31,7 +31,7 @@ Partial Public Class Panel_Database
             Value_CommodityCategory.Text = Ar_DBCategory(Ar_DBRares(ID - 1000, 3), 2)
             If IO.File.Exists(AppPath & "\GFX\Categories\Cat" & Ar_DBRares(ID - 1000, 3) & ".jpg") Then
 
-                CategoryImage = Bitmap.FromFile(AppPath & "\GFX\Categories\Cat" & Ar_DBRares(ID - 1000, 3) & ".jpg", True)
+                CategoryImage = Bitmap.FromFile((AppPath & "\GFX\Categories\Cat" & Ar_DBRares(ID - 1000, 3) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar), True)
 
             End If
 

@@ -75,7 +75,7 @@ Partial Public Class Panel_Database
         LB_Data.BringToFront()
 
         ' GIF
-        PictureDatabase.Image = Image.FromFile(AppPath & "\GFX\Gifs\Database.gif")
+        PictureDatabase.Image = Image.FromFile((AppPath & "\GFX\Gifs\Database.gif").Replace("\"c, IO.Path.DirectorySeparatorChar))
 
         ' ---------------------------------------------------------------------------------------
         ' STAR SYSTEM

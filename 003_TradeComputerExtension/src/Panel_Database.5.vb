@@ -463,7 +463,7 @@ Partial Public Class Panel_Database
                             If UCase(Ar_DBRares(q, 2)) = LB_Data.Text Then
 
                                 If File.Exists(AppPath & "\GFX\Categories\Cat" & Ar_DBRares(q, 3) & ".jpg") = True Then
-                                    Dim GFX As System.Drawing.Bitmap = Bitmap.FromFile(AppPath & "\GFX\Categories\Cat" & Ar_DBRares(q, 3) & ".jpg")
+                                    Dim GFX As System.Drawing.Bitmap = Bitmap.FromFile((AppPath & "\GFX\Categories\Cat" & Ar_DBRares(q, 3) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                                     PIC_MarketRare.Image = New Bitmap(GFX)
                                 Else
                                     PIC_MarketRare.Image = My.Resources.Unknown
@@ -773,7 +773,7 @@ Partial Public Class Panel_Database
                             If File.Exists(AppPath & "\GFX\Categories\Cat" & Ar_DBCategory(z, 1) & ".jpg") = True Then
                                 ' The second argument True applies the image's embedded color
                                 ' management.
-                                BMP = Bitmap.FromFile(AppPath & "\GFX\Categories\Cat" & Ar_DBCategory(z, 1) & ".jpg", True)
+                                BMP = Bitmap.FromFile((AppPath & "\GFX\Categories\Cat" & Ar_DBCategory(z, 1) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar), True)
                             End If
                             Exit For
                         End If

@@ -58,7 +58,7 @@ Partial Public Class Panel_Factions
 			If File.Exists(CartoPicFile) Then
 				' Image.FromFile keeps the file locked until disposed. Copying into a new Bitmap
 				' and disposing the loaded image releases the file while the copy stays displayed.
-				TransientGDIImageObjectRef = Image.FromFile(CartoPicFile)
+				TransientGDIImageObjectRef = Image.FromFile((CartoPicFile).Replace("\"c, IO.Path.DirectorySeparatorChar))
 				'## +++ CUR-200901 +++ CUR-200901 StarImage memory leak theory (not to overload a non-authorized visitor brain ;-)
 				SSD_PIC_Star.Image = New Bitmap(TransientGDIImageObjectRef)
 				TransientGDIImageObjectRef.Dispose()

@@ -79,7 +79,7 @@ Public Class Panel_Minimap
         ' update.
         AddHandler tim.Tick, Sub() ShowUpdate()
 
-        BTN_Range2.Image = Image.FromFile(AppPath & "\GFX\Gifs\AutoRange.gif")
+        BTN_Range2.Image = Image.FromFile((AppPath & "\GFX\Gifs\AutoRange.gif").Replace("\"c, IO.Path.DirectorySeparatorChar))
         BTN_Range.Top = BTN_Range2.Top + BTN_Range2.Height / 2 - BTN_Range.Height / 2
 
         ToolTip1.AutomaticDelay = 100
@@ -953,10 +953,10 @@ Public Class Panel_Minimap
 
             AutoRange = False
 
-            BTN_Range2.Image = New Bitmap(Image.FromFile(AppPath & "\GFX\Misc\ManualRange.png"))
+            BTN_Range2.Image = New Bitmap(Image.FromFile((AppPath & "\GFX\Misc\ManualRange.png").Replace("\"c, IO.Path.DirectorySeparatorChar)))
         Else
             AutoRange = True
-            BTN_Range2.Image = Image.FromFile(AppPath & "\GFX\Gifs\AutoRange.gif")
+            BTN_Range2.Image = Image.FromFile((AppPath & "\GFX\Gifs\AutoRange.gif").Replace("\"c, IO.Path.DirectorySeparatorChar))
             Set_MapRange()
         End If
 

@@ -197,7 +197,7 @@ Partial Public Class Panel_Navigation
         Dim Pic As Bitmap
         ' A non-empty column 14 selects the planetary picture.
         If Ar_DBStore(ID, 14) <> "" Then
-            Pic = Image.FromFile(AppPath & "\GFX\Misc\Planetary.jpg")
+            Pic = Image.FromFile((AppPath & "\GFX\Misc\Planetary.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
         Else
             Pic = My.Resources.Location
         End If

@@ -66,7 +66,7 @@ Partial Public Class Panel_Navigation
 
         ' Image.FromFile throws if the file is missing or is not a valid image. It also keeps the
         ' file open for as long as the image is alive.
-        PictureNavigation.Image = Image.FromFile(AppPath & "\GFX\Gifs\Navigation.gif")
+        PictureNavigation.Image = Image.FromFile((AppPath & "\GFX\Gifs\Navigation.gif").Replace("\"c, IO.Path.DirectorySeparatorChar))
         Panel_Info.Text = CheckLang("NAVIGATION")
         BTN_Hide.Text = CL_Hide
         BTN_Control.Text = CL_Control

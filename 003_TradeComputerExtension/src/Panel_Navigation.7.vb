@@ -90,7 +90,7 @@ Partial Public Class Panel_Navigation
             If File.Exists(HC) Then
                 ' Copying into a new Bitmap and disposing the loaded image releases the file lock
                 ' that Image.FromFile holds.
-                Star_Picture = Image.FromFile(HC)
+                Star_Picture = Image.FromFile((HC).Replace("\"c, IO.Path.DirectorySeparatorChar))
                 SSD_PIC_Star.Image = New Bitmap(Star_Picture)
 
                 Star_Picture.Dispose()

@@ -306,7 +306,7 @@ Partial Public Class Panel_Navigation
             If Ar_DBStore(LocationID, 14) = "" Then
                 Image = My.Resources.Resources.Location
             Else
-                Image = Bitmap.FromFile(AppPath & "\GFX\Misc\Planetary.jpg")
+                Image = Bitmap.FromFile((AppPath & "\GFX\Misc\Planetary.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
             End If
 
             ' The frame shows a new Bitmap built from the chosen image rather than the loaded

@@ -171,13 +171,13 @@ Partial Public Class Panel_Personal
                     Dim ShipImg As Bitmap
                     ' The image is copied into a new Bitmap and the loaded one disposed, because
                     ' Image.FromFile keeps the file locked while the image lives.
-                    ShipImg = Image.FromFile(Pfade + Replace(UCase(Ar_DBShips(Ar_FTRPlayerShips(E - 1, 2), 2)), " ", "") + ".png")
+                    ShipImg = Image.FromFile((Pfade + Replace(UCase(Ar_DBShips(Ar_FTRPlayerShips(E - 1, 2), 2)), " ", "") + ".png").Replace("\"c, IO.Path.DirectorySeparatorChar))
                     ShipIDP.Image = New Bitmap(ShipImg)
                     ShipImg.Dispose()
                 Else
                     If File.Exists(AppPath + "\GFX\Ships\Ship" + CStr(Ar_FTRPlayerShips(E - 1, 2)) + ".jpg") Then
                         Dim ShipImg As Bitmap
-                        ShipImg = Image.FromFile(AppPath + "\GFX\Ships\Ship" + CStr(Ar_FTRPlayerShips(E - 1, 2)) + ".jpg")
+                        ShipImg = Image.FromFile((AppPath + "\GFX\Ships\Ship" + CStr(Ar_FTRPlayerShips(E - 1, 2)) + ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                         ShipIDP.Image = New Bitmap(ShipImg)
                         ShipImg.Dispose()
                     Else

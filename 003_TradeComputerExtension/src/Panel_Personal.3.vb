@@ -327,9 +327,9 @@ Partial Public Class Panel_Personal
         If Player.Pic Then
             ' Image.FromFile throws if the file is missing or is not a valid image. It also keeps
             ' the file locked while the image is in use.
-            Me.IMG_Player.Image = Image.FromFile(Player.PicPath)
+            Me.IMG_Player.Image = Image.FromFile((Player.PicPath).Replace("\"c, IO.Path.DirectorySeparatorChar))
         Else
-            Me.IMG_Player.Image = Image.FromFile(AppPath & "\GFX\Logos\default_logo.jpg")
+            Me.IMG_Player.Image = Image.FromFile((AppPath & "\GFX\Logos\default_logo.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
         End If
         ' The shown number is 10 minus the level. Example: CombatRankLevel 3 shows "COMBAT RANK
         ' 7".

@@ -447,7 +447,7 @@ Partial Public Class Panel_Personal
             ' A file chosen through "All files" that is not a valid image makes Image.FromFile
             ' throw an OutOfMemoryException. In that case the picture, path and saved data stay
             ' unchanged.
-            Dim Bit As Bitmap = Image.FromFile(myStream.name)
+            Dim Bit As Bitmap = Image.FromFile((myStream.name).Replace("\"c, IO.Path.DirectorySeparatorChar))
             IMG_Player.Image = Bit
             ' The path and flag are set before Save_Player_Data, so the new picture is stored with
             ' the player data.

@@ -29,9 +29,9 @@ Partial Public Class Panel_Personal
             ' Player.Folder & "\SHIPS\12345.png". If it is absent, the bundled station image is
             ' used. If that fallback file is also missing, FromFile throws.
             If File.Exists(Player.Folder & "\SHIPS\" & CStr(Stats.CarrierID) & ".png") Then
-                rsImage = System.Drawing.Image.FromFile(Player.Folder & "\SHIPS\" & CStr(Stats.CarrierID) & ".png")
+                rsImage = System.Drawing.Image.FromFile((Player.Folder & "\SHIPS\" & CStr(Stats.CarrierID) & ".png").Replace("\"c, IO.Path.DirectorySeparatorChar))
             Else
-                rsImage = System.Drawing.Image.FromFile(AppPath & "\GFX\Stations\20.jpg")
+                rsImage = System.Drawing.Image.FromFile((AppPath & "\GFX\Stations\20.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
             End If
 
             ' The PictureBox gets a new Bitmap built from rsImage, so the displayed image is a
@@ -89,7 +89,7 @@ Partial Public Class Panel_Personal
                 ' e.g. "Crew Name" looks for "CrewName.png". Portraits come from AppPath, not from
                 ' the player's folder as the carrier image does.
                 If File.Exists(AppPath & "\CREW\" & Replace(Stats.CarrierCP_CrewName, " ", "") & ".png") = True Then
-                    rsImage = System.Drawing.Image.FromFile(AppPath & "\CREW\" & Replace(Stats.CarrierCP_CrewName, " ", "") & ".png")
+                    rsImage = System.Drawing.Image.FromFile((AppPath & "\CREW\" & Replace(Stats.CarrierCP_CrewName, " ", "") & ".png").Replace("\"c, IO.Path.DirectorySeparatorChar))
                 Else
                     ' If no portrait file matches the name, the generic avatar is used. This means
                     ' rsImage is always assigned on this path before it is copied below.
@@ -121,7 +121,7 @@ Partial Public Class Panel_Personal
             'Blackmarket
             If Stats.CarrierBM_Activated = True Then
                 If File.Exists(AppPath & "\CREW\" & Replace(Stats.CarrierBM_CrewName, " ", "") & ".png") = True Then
-                    rsImage = System.Drawing.Image.FromFile(AppPath & "\CREW\" & Replace(Stats.CarrierBM_CrewName, " ", "") & ".png")
+                    rsImage = System.Drawing.Image.FromFile((AppPath & "\CREW\" & Replace(Stats.CarrierBM_CrewName, " ", "") & ".png").Replace("\"c, IO.Path.DirectorySeparatorChar))
                 Else
                     rsImage = My.Resources.avatar
                 End If
@@ -147,7 +147,7 @@ Partial Public Class Panel_Personal
             'Fuel
             If Stats.CarrierCF_Activated = True Then
                 If File.Exists(AppPath & "\CREW\" & Replace(Stats.CarrierCF_CrewName, " ", "") & ".png") = True Then
-                    rsImage = System.Drawing.Image.FromFile(AppPath & "\CREW\" & Replace(Stats.CarrierCF_CrewName, " ", "") & ".png")
+                    rsImage = System.Drawing.Image.FromFile((AppPath & "\CREW\" & Replace(Stats.CarrierCF_CrewName, " ", "") & ".png").Replace("\"c, IO.Path.DirectorySeparatorChar))
                 Else
                     rsImage = My.Resources.avatar
                 End If
@@ -173,7 +173,7 @@ Partial Public Class Panel_Personal
             'Commodities
             If Stats.CarrierCM_Activated = True Then
                 If File.Exists(AppPath & "\CREW\" & Replace(Stats.CarrierCM_CrewName, " ", "") & ".png") = True Then
-                    rsImage = System.Drawing.Image.FromFile(AppPath & "\CREW\" & Replace(Stats.CarrierCM_CrewName, " ", "") & ".png")
+                    rsImage = System.Drawing.Image.FromFile((AppPath & "\CREW\" & Replace(Stats.CarrierCM_CrewName, " ", "") & ".png").Replace("\"c, IO.Path.DirectorySeparatorChar))
                 Else
                     rsImage = My.Resources.avatar
                 End If
@@ -199,7 +199,7 @@ Partial Public Class Panel_Personal
             'Exploration
             If Stats.CarrierEx_Activated = True Then
                 If File.Exists(AppPath & "\CREW\" & Replace(Stats.CarrierEx_CrewName, " ", "") & ".png") = True Then
-                    rsImage = System.Drawing.Image.FromFile(AppPath & "\CREW\" & Replace(Stats.CarrierEx_CrewName, " ", "") & ".png")
+                    rsImage = System.Drawing.Image.FromFile((AppPath & "\CREW\" & Replace(Stats.CarrierEx_CrewName, " ", "") & ".png").Replace("\"c, IO.Path.DirectorySeparatorChar))
                 Else
                     rsImage = My.Resources.avatar
                 End If
@@ -225,7 +225,7 @@ Partial Public Class Panel_Personal
             'Outfitting
             If Stats.CarrierOF_Activated = True Then
                 If File.Exists(AppPath & "\CREW\" & Replace(Stats.CarrierOF_CrewName, " ", "") & ".png") = True Then
-                    rsImage = System.Drawing.Image.FromFile(AppPath & "\CREW\" & Replace(Stats.CarrierOF_CrewName, " ", "") & ".png")
+                    rsImage = System.Drawing.Image.FromFile((AppPath & "\CREW\" & Replace(Stats.CarrierOF_CrewName, " ", "") & ".png").Replace("\"c, IO.Path.DirectorySeparatorChar))
                 Else
                     rsImage = My.Resources.avatar
                 End If
@@ -251,7 +251,7 @@ Partial Public Class Panel_Personal
             'Rearm
             If Stats.CarrierRA_Activated = True Then
                 If File.Exists(AppPath & "\CREW\" & Replace(Stats.CarrierRA_CrewName, " ", "") & ".png") = True Then
-                    rsImage = System.Drawing.Image.FromFile(AppPath & "\CREW\" & Replace(Stats.CarrierRA_CrewName, " ", "") & ".png")
+                    rsImage = System.Drawing.Image.FromFile((AppPath & "\CREW\" & Replace(Stats.CarrierRA_CrewName, " ", "") & ".png").Replace("\"c, IO.Path.DirectorySeparatorChar))
                 Else
                     rsImage = My.Resources.avatar
                 End If
@@ -277,7 +277,7 @@ Partial Public Class Panel_Personal
             'Refuel
             If Stats.CarrierRF_Activated = True Then
                 If File.Exists(AppPath & "\CREW\" & Replace(Stats.CarrierRF_CrewName, " ", "") & ".png") = True Then
-                    rsImage = System.Drawing.Image.FromFile(AppPath & "\CREW\" & Replace(Stats.CarrierRF_CrewName, " ", "") & ".png")
+                    rsImage = System.Drawing.Image.FromFile((AppPath & "\CREW\" & Replace(Stats.CarrierRF_CrewName, " ", "") & ".png").Replace("\"c, IO.Path.DirectorySeparatorChar))
                 Else
                     rsImage = My.Resources.avatar
                 End If
@@ -303,7 +303,7 @@ Partial Public Class Panel_Personal
             'Repair
             If Stats.CarrierRP_Activated = True Then
                 If File.Exists(AppPath & "\CREW\" & Replace(Stats.CarrierRP_CrewName, " ", "") & ".png") = True Then
-                    rsImage = System.Drawing.Image.FromFile(AppPath & "\CREW\" & Replace(Stats.CarrierRP_CrewName, " ", "") & ".png")
+                    rsImage = System.Drawing.Image.FromFile((AppPath & "\CREW\" & Replace(Stats.CarrierRP_CrewName, " ", "") & ".png").Replace("\"c, IO.Path.DirectorySeparatorChar))
                 Else
                     rsImage = My.Resources.avatar
                 End If
@@ -329,7 +329,7 @@ Partial Public Class Panel_Personal
             'Shipyard
             If Stats.CarrierSY_Activated = True Then
                 If File.Exists(AppPath & "\CREW\" & Replace(Stats.CarrierSY_CrewName, " ", "") & ".png") = True Then
-                    rsImage = System.Drawing.Image.FromFile(AppPath & "\CREW\" & Replace(Stats.CarrierSY_CrewName, " ", "") & ".png")
+                    rsImage = System.Drawing.Image.FromFile((AppPath & "\CREW\" & Replace(Stats.CarrierSY_CrewName, " ", "") & ".png").Replace("\"c, IO.Path.DirectorySeparatorChar))
                 Else
                     rsImage = My.Resources.avatar
                 End If
@@ -355,7 +355,7 @@ Partial Public Class Panel_Personal
             'Voucher
             If Stats.CarrierVo_Activated = True Then
                 If File.Exists(AppPath & "\CREW\" & Replace(Stats.CarrierVo_CrewName, " ", "") & ".png") = True Then
-                    rsImage = System.Drawing.Image.FromFile(AppPath & "\CREW\" & Replace(Stats.CarrierVo_CrewName, " ", "") & ".png")
+                    rsImage = System.Drawing.Image.FromFile((AppPath & "\CREW\" & Replace(Stats.CarrierVo_CrewName, " ", "") & ".png").Replace("\"c, IO.Path.DirectorySeparatorChar))
                 Else
                     rsImage = My.Resources.avatar
                 End If

@@ -113,9 +113,9 @@ Partial Public Class Panel_Personal
             ' For example, ship 5 of type "Type Two" looks for ID5_TYPETWO.png, falling back to
             ' the bundled picture for its type ID.
             If File.Exists(MD_VELRELIN_Vars.Player.Folder & "\SHIPS\ID" & MD_VELRELIN_Vars.CurrentShip.ShipID & "_" & Replace(UCase(MD_VELRELIN_Vars.CurrentShip.ShipType), " ", "") & ".png") Then
-                ShipImg = Bitmap.FromFile(MD_VELRELIN_Vars.Player.Folder & "\SHIPS\ID" & MD_VELRELIN_Vars.CurrentShip.ShipID & "_" & Replace(UCase(MD_VELRELIN_Vars.CurrentShip.ShipType), " ", "") & ".png")
+                ShipImg = Bitmap.FromFile((MD_VELRELIN_Vars.Player.Folder & "\SHIPS\ID" & MD_VELRELIN_Vars.CurrentShip.ShipID & "_" & Replace(UCase(MD_VELRELIN_Vars.CurrentShip.ShipType), " ", "") & ".png").Replace("\"c, IO.Path.DirectorySeparatorChar))
             Else
-                ShipImg = Bitmap.FromFile(MD_VELRELIN_Vars.AppPath & "\GFX\Ships\Ship" & MD_VELRELIN_Vars.CurrentShip.ShipTypeID & ".jpg")
+                ShipImg = Bitmap.FromFile((MD_VELRELIN_Vars.AppPath & "\GFX\Ships\Ship" & MD_VELRELIN_Vars.CurrentShip.ShipTypeID & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
             End If
             ' The image is copied before disposal, because a bitmap loaded from a file keeps that
             ' file locked until it is disposed.

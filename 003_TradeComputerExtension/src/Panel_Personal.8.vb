@@ -228,7 +228,7 @@ Partial Class Panel_Personal
                 If IO.File.Exists(crew) Then
                     ' The image is copied into a new Bitmap and the loaded one is disposed, so the
                     ' PNG file is not left locked.
-                    Using bmpTemp = Image.FromFile(crew)
+                    Using bmpTemp = Image.FromFile((crew).Replace("\"c, IO.Path.DirectorySeparatorChar))
                         crewbox(i - 1).Image = New Bitmap(bmpTemp)
                     End Using
                 Else
@@ -257,7 +257,7 @@ Partial Class Panel_Personal
             TXT_CrewName.Text = Ar_Crew(Crew_SelectedID, 1)
             crew = AppPath & "\CREW\" & Replace(Ar_Crew(Crew_SelectedID, 1), " ", "") & ".png"
             If IO.File.Exists(crew) Then
-                Using bmpTemp = Image.FromFile(crew)
+                Using bmpTemp = Image.FromFile((crew).Replace("\"c, IO.Path.DirectorySeparatorChar))
                     PIC_CrewPhoto.Image = New Bitmap(bmpTemp)
                 End Using
                 TXT_CrewPhotoNote.Text = ""

@@ -101,7 +101,7 @@ Partial Public Class Panel_Personal
             If TXT_CrewName.Text <> CL_EnterName Then
                 xPlusFile = AppPath & "\CREW\" & Replace(TB_CrewRoster.Text, " ", "") & ".png"
                 If System.IO.File.Exists(xPlusFile) = True Then
-                    Using PhotoFile As Image = Image.FromFile(xPlusFile)
+                    Using PhotoFile As Image = Image.FromFile((xPlusFile).Replace("\"c, IO.Path.DirectorySeparatorChar))
                         Questionmark = New Bitmap(PhotoFile)
                     End Using
                     TXT_CrewPhotoNote.Text = ""
@@ -140,7 +140,7 @@ Partial Public Class Panel_Personal
                 ' The image is copied into a new Bitmap inside Using. Image.FromFile keeps the
                 ' file locked until it is disposed, and the copy lets the photo be replaced while
                 ' it is shown.
-                Using PhotoFile As Image = Image.FromFile(xPlusFile)
+                Using PhotoFile As Image = Image.FromFile((xPlusFile).Replace("\"c, IO.Path.DirectorySeparatorChar))
                     Questionmark = New Bitmap(PhotoFile)
                 End Using
                 TXT_CrewPhotoNote.Text = ""

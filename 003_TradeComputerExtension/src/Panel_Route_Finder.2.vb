@@ -64,7 +64,7 @@ Partial Public Class Panel_Route_Finder
 
         ' Image.FromFile keeps the file open while the image is alive. It throws if the file is
         ' missing or is not a valid image, and that would stop the rest of this Load handler.
-        PictureRoute.Image = Image.FromFile(AppPath & "\GFX\Gifs\Route.gif")
+        PictureRoute.Image = Image.FromFile((AppPath & "\GFX\Gifs\Route.gif").Replace("\"c, IO.Path.DirectorySeparatorChar))
 
         Panel_Info.Text = CheckLang("ROUTE FINDER")
 

@@ -104,7 +104,7 @@ Partial Public Class Panel_Route_Planner
                 ' The station picture is GFX\Stations\<type>.jpg, as in the trade overview.
                 Dim SType As Integer = Ar_DBRegMarkets(SID, 12)
                 If SType <> 0 AndAlso System.IO.File.Exists(AppPath & "\GFX\Stations\" & SType & ".jpg") Then
-                    Using Bmp As Image = Image.FromFile(AppPath & "\GFX\Stations\" & SType & ".jpg")
+                    Using Bmp As Image = Image.FromFile((AppPath & "\GFX\Stations\" & SType & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                         Value_StationType.Image = New Bitmap(Bmp)
                     End Using
                 ElseIf SType = 0 Then

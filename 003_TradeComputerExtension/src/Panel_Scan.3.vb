@@ -43,7 +43,7 @@ Partial Public Class Panel_Scan
                     ThisBodyPic = My.Resources.Icon_Star
                     TXT_ImageMissing.Visible = True
                 Else
-                    ThisBodyPic = Bitmap.FromFile(PicPath)
+                    ThisBodyPic = Bitmap.FromFile((PicPath).Replace("\"c, IO.Path.DirectorySeparatorChar))
                     TXT_ImageMissing.Visible = False
                 End If
                 ' The PictureBox is given a new Bitmap built from the loaded or resource image
@@ -173,13 +173,13 @@ Partial Public Class Panel_Scan
                 ' Bodies with no class get the asteroid belt picture; classed bodies fall back to
                 ' the picture for their type.
                 If Ar_CartoBodies(rowID, 7) = "" Then
-                    ThisBodyPic = Bitmap.FromFile(AppPath & "\GFX\Misc\AsteroidBelt.jpg")
+                    ThisBodyPic = Bitmap.FromFile((AppPath & "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                 Else
                     ThisBodyPic = PlanetType(Ar_CartoBodies(rowID, 7))
                 End If
                 TXT_ImageMissing.Visible = True
             Else
-                ThisBodyPic = Bitmap.FromFile(PicPath)
+                ThisBodyPic = Bitmap.FromFile((PicPath).Replace("\"c, IO.Path.DirectorySeparatorChar))
                 TXT_ImageMissing.Visible = False
             End If
             PIC_Object.Image = New Bitmap(ThisBodyPic)

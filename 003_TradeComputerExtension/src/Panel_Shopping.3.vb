@@ -81,7 +81,7 @@ Partial Public Class Panel_Shopping
                         ' Ar_DBRares after subtracting 1000, so 1005 is rare row 5.
                         If Ar_FTRShopping(Cnt - 1, 2) < 1000 Then '= Materials Standard
                             If IO.File.Exists(AppPath & "\GFX\Categories\Cat" & Ar_DBGoods(Ar_FTRShopping(Cnt - 1, 2), 3) & ".jpg") Then
-                                ToolImage = Bitmap.FromFile(AppPath & "\GFX\Categories\Cat" & Ar_DBGoods(Ar_FTRShopping(Cnt - 1, 2), 3) & ".jpg", True)
+                                ToolImage = Bitmap.FromFile((AppPath & "\GFX\Categories\Cat" & Ar_DBGoods(Ar_FTRShopping(Cnt - 1, 2), 3) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar), True)
                                 ' The control gets a copy, not the bitmap loaded from disk.
                                 Sct1.Image = New Bitmap(ToolImage)
                             Else
@@ -89,7 +89,7 @@ Partial Public Class Panel_Shopping
                             End If
                         Else '= Materials Rare
                             If IO.File.Exists(AppPath & "\GFX\Categories\Cat" & Ar_DBRares(Ar_FTRShopping(Cnt - 1, 2) - 1000, 3) & ".jpg") Then
-                                ToolImage = Bitmap.FromFile(AppPath & "\GFX\Categories\Cat" & Ar_DBRares(Ar_FTRShopping(Cnt - 1, 2) - 1000, 3) & ".jpg", True)
+                                ToolImage = Bitmap.FromFile((AppPath & "\GFX\Categories\Cat" & Ar_DBRares(Ar_FTRShopping(Cnt - 1, 2) - 1000, 3) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar), True)
                                 Sct1.Image = New Bitmap(ToolImage)
                             Else
                                 Sct1.Image = Nothing

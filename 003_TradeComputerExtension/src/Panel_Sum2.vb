@@ -632,7 +632,7 @@ Public Class Panel_Sum2
                         ' handed to the picture box and the file-backed original is disposed at
                         ' once.
                         Dim bmp As Bitmap
-                        bmp = Image.FromFile(AppPath & "\GFX\Stations\" & Ar_DBRegMarkets(Ar_Summary(j, 2), 12) & ".jpg")
+                        bmp = Image.FromFile((AppPath & "\GFX\Stations\" & Ar_DBRegMarkets(Ar_Summary(j, 2), 12) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                         PicArray(j - 1 - ScrollID).Image = New Bitmap(bmp)
                         PicArray(j - 1 - ScrollID).Visible = isVis
                         bmp.Dispose()
@@ -666,7 +666,7 @@ Public Class Panel_Sum2
                     Dim bmp As Bitmap = Nothing
                     If System.IO.File.Exists(CartoPicsPath & Current.StarName & "\" & Ar_CartoBodies(Ar_Summary(j, 2), 3) & "_sml.png") = True Then
 
-                        bmp = Image.FromFile(CartoPicsPath & Current.StarName & "\" & Ar_CartoBodies(Ar_Summary(j, 2), 3) & "_sml.png")
+                        bmp = Image.FromFile((CartoPicsPath & Current.StarName & "\" & Ar_CartoBodies(Ar_Summary(j, 2), 3) & "_sml.png").Replace("\"c, IO.Path.DirectorySeparatorChar))
 
                         PicArray(j - 1 - ScrollID).Image = New Bitmap(bmp)
 
@@ -675,7 +675,7 @@ Public Class Panel_Sum2
                         ' An empty column 7 shows the asteroid belt picture.
                         If Ar_CartoBodies(Ar_Summary(j, 2), 7) = "" Then
 
-                            bmp = Image.FromFile(AppPath & "\GFX\Misc\AsteroidBelt.jpg")
+                            bmp = Image.FromFile((AppPath & "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                             PicArray(j - 1 - ScrollID).Image = New Bitmap(bmp)
 
                         Else
@@ -726,7 +726,7 @@ Public Class Panel_Sum2
                         ' Asterisks are not valid in Windows file names, so "*" is stripped from
                         ' the built path before the check and the load.
                         If System.IO.File.Exists(Replace(CartoPicsPath & Ar_DBStars(Ar_CartoStars(Ar_Summary(j, 2), 1), 2) & "\" & Ar_CartoStars(Ar_Summary(j, 2), 2) & ".png", "*", "")) = True Then
-                            bmp = Image.FromFile(Replace(CartoPicsPath & Ar_DBStars(Ar_CartoStars(Ar_Summary(j, 2), 1), 2) & "\" & Ar_CartoStars(Ar_Summary(j, 2), 2) & ".png", "*", ""))
+                            bmp = Image.FromFile((Replace(CartoPicsPath & Ar_DBStars(Ar_CartoStars(Ar_Summary(j, 2), 1), 2) & "\" & Ar_CartoStars(Ar_Summary(j, 2), 2) & ".png", "*", "")).Replace("\"c, IO.Path.DirectorySeparatorChar))
                         Else
                             bmp = My.Resources.Icon_Star
                         End If

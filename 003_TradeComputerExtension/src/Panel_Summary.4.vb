@@ -42,7 +42,7 @@ Partial Public Class Panel_Summary
             If File.Exists(Ret) Then
                 ' Copy into a new Bitmap and dispose the loaded image, because Image.FromFile
                 ' keeps the file locked until the image is disposed.
-                Img = Image.FromFile(Ret)
+                Img = Image.FromFile((Ret).Replace("\"c, IO.Path.DirectorySeparatorChar))
                 StarPicture.Image = New Bitmap(Img)
                 Img.Dispose()
                 Value_StarClass.Text = Ar_CartoStars(Buffer(0, 1), 4) & "-" & CL_Class

@@ -742,7 +742,7 @@ Partial Public Class Panel_Summary
                     Else
                         ' Bitmap.FromFile keeps the file open for the life of the bitmap it
                         ' returns, so the control is given a new Bitmap copied from it.
-                        TempB0 = CType(Bitmap.FromFile(AppPath + "\GFX\Stations\" & Ar_DBRegMarkets(LRMarketIndex, 12) & ".jpg"), Bitmap)
+                        TempB0 = CType(Bitmap.FromFile((AppPath + "\GFX\Stations\" & Ar_DBRegMarkets(LRMarketIndex, 12) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar)), Bitmap)
                         PICArray1(Var1 - 1 - ValueHolder - 2).Image = CType(New Bitmap(TempB0), Image)
                     End If
 
@@ -968,7 +968,7 @@ Partial Public Class Panel_Summary
                     ' after Current.StarName, as <body name>_sml.png.
                     Dim FullImagePath As String = CartoPicsPath + Current.StarName + "\" & Ar_CartoBodies(Ar_Summary(Var1, 2), 3) & "_sml.png"
                     If IO.File.Exists(FullImagePath) Then
-                        TempB0 = CType(Bitmap.FromFile(FullImagePath), Bitmap)
+                        TempB0 = CType(Bitmap.FromFile((FullImagePath).Replace("\"c, IO.Path.DirectorySeparatorChar)), Bitmap)
                         PICArray1(Var1 - 1 - ValueHolder - 2).Image = CType(New Bitmap(TempB0), Image)
                     Else
 
@@ -977,7 +977,7 @@ Partial Public Class Panel_Summary
 
                             ' AsteroidBelt.jpg is loaded without an existence check, so it must be
                             ' present under GFX\Misc or FromFile throws.
-                            TempB0 = CType(Bitmap.FromFile(AppPath + "\GFX\Misc\AsteroidBelt.jpg"), Bitmap)
+                            TempB0 = CType(Bitmap.FromFile((AppPath + "\GFX\Misc\AsteroidBelt.jpg").Replace("\"c, IO.Path.DirectorySeparatorChar)), Bitmap)
                             PICArray1(Var1 - 1 - ValueHolder - 2).Image = CType(New Bitmap(TempB0), Image)
 
                         Else

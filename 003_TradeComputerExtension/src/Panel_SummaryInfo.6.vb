@@ -94,7 +94,7 @@ Partial Public Class Panel_SummaryInfo
                 Me.Value_BestBuyCat.Text = CL_None
                 Me.Value_BestBuyWare.Text = CL_None
             Else
-                Dim CatPic As Bitmap = Bitmap.FromFile(AppPath & "\GFX\Categories\Cat" & BestGoodCat & ".jpg")
+                Dim CatPic As Bitmap = Bitmap.FromFile((AppPath & "\GFX\Categories\Cat" & BestGoodCat & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                 ' The PictureBox is given a copy, not the bitmap read from file.
                 Me.Value_BestBuyPic.Image = New Bitmap(CatPic)
                 Me.Value_BestBuyCat.Text = Ar_DBCategory(BestGoodCat, 2)
@@ -157,7 +157,7 @@ Partial Public Class Panel_SummaryInfo
                 Me.Value_CargoHint.Visible = False
             Else
                 If IO.File.Exists(AppPath & "\GFX\Categories\Cat" & BestGoodCat & ".jpg") = True Then
-                    Dim CatPic As Bitmap = Bitmap.FromFile(AppPath & "\GFX\Categories\Cat" & BestGoodCat & ".jpg")
+                    Dim CatPic As Bitmap = Bitmap.FromFile((AppPath & "\GFX\Categories\Cat" & BestGoodCat & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                     Me.Value_BestSellPic.Image = New Bitmap(CatPic)
                 Else
                     Me.Value_BestSellPic.Image = Nothing

@@ -51,7 +51,7 @@ Partial Public Class Panel_Trade_Overview
                 If File.Exists(AppPath & "\GFX\Stations\" & Ar_DBRegMarkets(marketID, 12) & ".jpg") = False Then
                     DES_PIC_Station.Image = Nothing
                 Else
-                    IMG = System.Drawing.Image.FromFile(AppPath & "\GFX\Stations\" & Ar_DBRegMarkets(marketID, 12) & ".jpg")
+                    IMG = System.Drawing.Image.FromFile((AppPath & "\GFX\Stations\" & Ar_DBRegMarkets(marketID, 12) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                     DES_PIC_Station.Image = New Bitmap(IMG)
                 End If
             Else

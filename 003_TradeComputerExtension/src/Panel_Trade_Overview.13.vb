@@ -44,7 +44,7 @@ Partial Public Class Panel_Trade_Overview
 				' Unknown resource when the file is absent.
 				If Ar_DES_Export(J - 1, 1) <> 0 Then
 					If System.IO.File.Exists(AppPath & "\GFX\Categories\Cat" & Ar_DES_Export(J - 1, 1) & ".jpg") Then
-						Thumbnail = System.Drawing.Bitmap.FromFile(AppPath & "\GFX\Categories\Cat" & Ar_DES_Export(J - 1, 1) & ".jpg")
+						Thumbnail = System.Drawing.Bitmap.FromFile((AppPath & "\GFX\Categories\Cat" & Ar_DES_Export(J - 1, 1) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
 					Else
 						Thumbnail = My.Resources.Unknown
 					End If
@@ -131,7 +131,7 @@ Partial Public Class Panel_Trade_Overview
 				FoundControlCut(0).Visible = True
 				If Ar_DES_Import(J - 1, 1) <> 0 Then
 					If System.IO.File.Exists(AppPath & "\GFX\Categories\Cat" & Ar_DES_Import(J - 1, 1) & ".jpg") Then
-						Thumbnail = System.Drawing.Bitmap.FromFile(AppPath & "\GFX\Categories\Cat" & Ar_DES_Import(J - 1, 1) & ".jpg")
+						Thumbnail = System.Drawing.Bitmap.FromFile((AppPath & "\GFX\Categories\Cat" & Ar_DES_Import(J - 1, 1) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
 					Else
 						Thumbnail = My.Resources.Unknown
 					End If

@@ -33,7 +33,7 @@ Partial Public Class Panel_Trade_Overview
                 Control_N(0).Visible = True
                 If Not Ar_TA(i - 1, 1) = 0 Then
                     If File.Exists(AppPath & "\" & "GFX\Categories\" & "Cat" & Ar_TA(i - 1, 1) & ".jpg") Then
-                        Icon = Image.FromFile(AppPath & "\" & "GFX\Categories\" & "Cat" & Ar_TA(i - 1, 1) & ".jpg")
+                        Icon = Image.FromFile((AppPath & "\" & "GFX\Categories\" & "Cat" & Ar_TA(i - 1, 1) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                     Else
                         Icon = My.Resources.Unknown
                     End If

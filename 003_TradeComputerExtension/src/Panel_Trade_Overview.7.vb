@@ -34,7 +34,7 @@ Partial Public Class Panel_Trade_Overview
 				If Not File.Exists(MD_VELRELIN_Vars.AppPath & "\GFX\Stations\" & Ar_DBRegMarkets(marketID, 12) & ".jpg") Then
 					POS_PIC_Station.Image = Nothing
 				Else
-					Bmp = DirectCast(Image.FromFile(MD_VELRELIN_Vars.AppPath & "\GFX\Stations\" & Ar_DBRegMarkets(marketID, 12) & ".jpg"), Bitmap)
+					Bmp = DirectCast(Image.FromFile((MD_VELRELIN_Vars.AppPath & "\GFX\Stations\" & Ar_DBRegMarkets(marketID, 12) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar)), Bitmap)
 					' The picture box gets its own copy of the bitmap instead of the image loaded
 					' from the file.
 					POS_PIC_Station.Image = New Bitmap(Bmp)

@@ -49,7 +49,7 @@ Partial Public Class Panel_Trade_Overview
                 ' the row gets no icon.
                 If Ar_POS_Export(i - 1, 1) <> 0 Then
                     If File.Exists(AppPath & "\GFX\Categories\Cat" & Ar_POS_Export(i - 1, 1) & ".jpg") = True Then
-                        B = Bitmap.FromFile(AppPath & "\GFX\Categories\Cat" & Ar_POS_Export(i - 1, 1) & ".jpg")
+                        B = Bitmap.FromFile((AppPath & "\GFX\Categories\Cat" & Ar_POS_Export(i - 1, 1) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                     Else
                         B = My.Resources.Unknown
                     End If
@@ -144,7 +144,7 @@ Partial Public Class Panel_Trade_Overview
 
                 If Ar_POS_Import(i - 1, 1) <> 0 Then
                     If File.Exists(AppPath & "\GFX\Categories\Cat" & Ar_POS_Import(i - 1, 1) & ".jpg") = True Then
-                        B = Bitmap.FromFile(AppPath & "\GFX\Categories\Cat" & Ar_POS_Import(i - 1, 1) & ".jpg")
+                        B = Bitmap.FromFile((AppPath & "\GFX\Categories\Cat" & Ar_POS_Import(i - 1, 1) & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
                     Else
                         B = My.Resources.Unknown
                     End If

@@ -111,6 +111,8 @@ Module Scan_Elite
                         Loop
                         ReDim Preserve Ar_Journal(0 To (dummy - 1))
                     End Using
+                    ' The HUD shows the position only once a journal has been read.
+                    Log_Data_available = True
                 Else
                     MessageBox.Show("Journal File Does Not Exist!")
                 End If

@@ -2,7 +2,8 @@
 ' Mono. CreateObject("WScript.Shell") finds this class by its ProgId attribute, so the calls stay as
 ' they are. No namespace: it takes the root namespace of each project that links it.
 ' Run(command) starts the command as the shell would: the first word (or the quoted part) is the
-' file, document or URL, the rest its arguments; documents and URLs go to the desktop's opener.
+' file, document or URL, the rest its arguments; documents and URLs go to the desktop's opener
+' (xdg-open).
 <System.Runtime.InteropServices.ProgId("WScript.Shell")>
 Public Class WScriptShell
 
@@ -19,7 +20,11 @@ Public Class WScriptShell
             arguments = fileName.Substring(fileName.IndexOf(" "c) + 1)
             fileName = fileName.Substring(0, fileName.IndexOf(" "c))
         End If
-        Dim info As New ProcessStartInfo(fileName, arguments) With {.UseShellExecute = True}
+        Dim info As New ProcessStartInfo(fileName, arguments) With {.UseShellExecute = False}
+        ' A URL or a document goes to the desktop's opener, as the Windows shell hands it to its handler.
+        If fileName.Contains("://") OrElse (IO.File.Exists(fileName) AndAlso Not fileName.EndsWith(".exe", StringComparison.OrdinalIgnoreCase)) Then
+            info = New ProcessStartInfo("xdg-open", """" & fileName & """") With {.UseShellExecute = False}
+        End If
         If WindowStyle = 0 Then info.WindowStyle = ProcessWindowStyle.Hidden
         Using p As Process = Process.Start(info)
             If WaitOnReturn AndAlso p IsNot Nothing Then

@@ -241,6 +241,34 @@ Public Class RelayTests
     End Sub
 
     <Fact>
+    Sub Job5_DownloadByBrowser_OpensTheLinksAndTakesTheDumpsFromTheDownloadFolder()
+        Server = StartServer(Port)
+        WriteRelayConfig(Main, Port)
+        Dim config As String = Path.Combine(Main, "VELRELIN-RELAY", "VELRELIN-Relay.config")
+        File.WriteAllText(config, File.ReadAllText(config).Replace("SelectedServerID=""0""", "SelectedServerID=""1"""))
+        ' The desktop's opener (xdg-open), as a browser that only notes the links it is given.
+        Dim bin As String = Path.Combine(Main, "bin")
+        Dim opened As String = Path.Combine(Main, "opened.txt")
+        Directory.CreateDirectory(bin)
+        File.WriteAllText(Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> '" & opened & "'" & vbLf)
+        Process.Start("chmod", "+x """ & Path.Combine(bin, "xdg-open") & """").WaitForExit()
+
+        Using p = StartRelay(Main, "", bin)
+            Assert.True(WaitFor(Function() File.Exists(opened) AndAlso File.ReadAllLines(opened).Length = 2, 30))
+            ' The user's browser saves the two dumps in the download folder.
+            For Each f In {"galaxy_stations.json.gz", "systemsPopulated.json.gz"}
+                Using c As New Net.WebClient()
+                    c.DownloadFile("http://127.0.0.1:" & Port & "/dump/" & f, Path.Combine(Main, "Downloads", f))
+                End Using
+            Next
+            Assert.True(p.WaitForExit(120000))
+        End Using
+        Assert.Contains("galaxy_stations.json.gz", File.ReadAllText(opened))
+        Assert.Equal(5, File.ReadAllLines(Path.Combine(Dump, "Stations.jsonl")).Length)
+        Assert.Empty(Directory.GetFiles(Path.Combine(Main, "Downloads")))
+    End Sub
+
+    <Fact>
     Sub Job6_Autostart_MakesAndRemovesTheShortcut()
         Dim app As String = Path.Combine(Main, "VELRELIN-RELAY", "VELRELIN-Relay.exe")
         Utils.Autostart.AddEntry(app)

@@ -34,7 +34,7 @@ Public Class Autostart
     Private Shared Sub DefaultToExecutingExe(ByRef applicationFilePath As String)
 
         applicationFilePath =
-           System.Diagnostics.Process.GetCurrentProcess().MainModule.FileName
+           System.Reflection.Assembly.GetExecutingAssembly().Location
     End Sub
 
     Private Shared Sub CreateShortcut(ByVal applicationFilePath As String)
