@@ -34,7 +34,7 @@ Partial Module Paralell
             ' z is the last member of its object, so in the indented text a line break and the
             ' two-space-indented closing brace can follow its value. They are removed before
             ' conversion.
-            Dim SZ As Single = TryCDec(Replace(GetSystem("z""", 0!, jsonObject.ToString), vbCrLf & "  }", ""), 0)
+            Dim SZ As Single = TryCDec(Replace(GetSystem("z""", 0!, jsonObject.ToString), Environment.NewLine & "  }", ""), 0)
             Dim allegiance As String = GetSystem("allegiance"":", "", jsonObject.ToString)
             Dim government As String = GetSystem("government"":", "", jsonObject.ToString)
             Dim economy As String = GetSystem("economy"":", "", jsonObject.ToString)
@@ -122,7 +122,7 @@ Partial Module Paralell
             Dim id64 As Long = GetSystem("id64", 0&, jsonObject.ToString)
             Dim SX As Single = TryCDec(GetSystem("x""", 0!, jsonObject.ToString), 0)
             Dim SY As Single = TryCDec(GetSystem("y""", 0!, jsonObject.ToString), 0)
-            Dim SZ As Single = TryCDec(Replace(GetSystem("z""", 0!, jsonObject.ToString), vbCrLf & "  }", ""), 0)
+            Dim SZ As Single = TryCDec(Replace(GetSystem("z""", 0!, jsonObject.ToString), Environment.NewLine & "  }", ""), 0)
             Dim allegiance As String = GetSystem("allegiance"":", "", jsonObject.ToString)
             Dim government As String = GetSystem("government"":", "", jsonObject.ToString)
             Dim economy As String = GetSystem("economy"":", "", jsonObject.ToString)
@@ -195,7 +195,7 @@ Partial Module Paralell
             Dim id64 As Long = GetSystem("id64", 0&, jsonObject.ToString)
             Dim SX As Single = TryCDec(GetSystem("x""", 0!, jsonObject.ToString), 0)
             Dim SY As Single = TryCDec(GetSystem("y""", 0!, jsonObject.ToString), 0)
-            Dim SZ As Single = TryCDec(Replace(GetSystem("z""", 0!, jsonObject.ToString), vbCrLf & "  }", ""), 0)
+            Dim SZ As Single = TryCDec(Replace(GetSystem("z""", 0!, jsonObject.ToString), Environment.NewLine & "  }", ""), 0)
             Dim allegiance As String = GetSystem("allegiance"":", "", jsonObject.ToString)
             Dim government As String = GetSystem("government"":", "", jsonObject.ToString)
             Dim economy As String = GetSystem("economy"":", "", jsonObject.ToString)

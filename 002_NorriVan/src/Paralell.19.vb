@@ -36,7 +36,7 @@ Partial Module Paralell
             Dim y As Single = TryCDec(GetSystem("y""", 0.0F, json.ToString), 0D)
             ' z is the last coordinate, so its text in the indented output ends with the line
             ' break and two spaces before the closing brace; these are removed before conversion.
-            Dim z As Single = TryCDec(Replace(GetSystem("z""", 0.0F, json.ToString), vbCrLf & "  }", ""), 0D)
+            Dim z As Single = TryCDec(Replace(GetSystem("z""", 0.0F, json.ToString), Environment.NewLine & "  }", ""), 0D)
 
             Dim allegiance As String = GetSystem("allegiance"":", "", json.ToString)
             Dim government As String = GetSystem("government"":", "", json.ToString)
@@ -137,7 +137,7 @@ Partial Module Paralell
 
             Dim x As Single = TryCDec(GetSystem("x""", 0.0F, json.ToString), 0D)
             Dim y As Single = TryCDec(GetSystem("y""", 0.0F, json.ToString), 0D)
-            Dim z As Single = TryCDec(Replace(GetSystem("z""", 0.0F, json.ToString), vbCrLf & "  }", ""), 0D)
+            Dim z As Single = TryCDec(Replace(GetSystem("z""", 0.0F, json.ToString), Environment.NewLine & "  }", ""), 0D)
 
             Dim allegiance As String = GetSystem("allegiance"":", "", json.ToString)
             Dim government As String = GetSystem("government"":", "", json.ToString)
@@ -222,7 +222,7 @@ Partial Module Paralell
 
             Dim x As Single = TryCDec(GetSystem("x""", 0.0F, json.ToString), 0D)
             Dim y As Single = TryCDec(GetSystem("y""", 0.0F, json.ToString), 0D)
-            Dim z As Single = TryCDec(Replace(GetSystem("z""", 0.0F, json.ToString), vbCrLf & "  }", ""), 0D)
+            Dim z As Single = TryCDec(Replace(GetSystem("z""", 0.0F, json.ToString), Environment.NewLine & "  }", ""), 0D)
 
             Dim allegiance As String = GetSystem("allegiance"":", "", json.ToString)
             Dim government As String = GetSystem("government"":", "", json.ToString)

@@ -34,7 +34,7 @@ Partial Module Paralell
                 ' The keys are searched in a.ToString, the indented text Json.NET writes back. z
                 ' can arrive with the line break and two-space-indented closing brace that follow
                 ' it in that text, and these are removed before conversion.
-                Dim sysName As String = GetSystem("name"":", "", a.ToString) : Dim sysID As String = "id64" : Dim id64 As Long = GetSystem(sysID, 0L, a.ToString) : Dim x As Single = TryCDec(GetSystem("x""", 0!, a.ToString), 0D) : Dim y As Single = TryCDec(GetSystem("y""", 0!, a.ToString), 0D) : Dim z As Single = TryCDec(Replace(GetSystem("z""", 0!, a.ToString), vbCrLf & "  }", ""), 0D)
+                Dim sysName As String = GetSystem("name"":", "", a.ToString) : Dim sysID As String = "id64" : Dim id64 As Long = GetSystem(sysID, 0L, a.ToString) : Dim x As Single = TryCDec(GetSystem("x""", 0!, a.ToString), 0D) : Dim y As Single = TryCDec(GetSystem("y""", 0!, a.ToString), 0D) : Dim z As Single = TryCDec(Replace(GetSystem("z""", 0!, a.ToString), Environment.NewLine & "  }", ""), 0D)
                 Dim sysAllegiance As String = GetSystem("allegiance"":", "", a.ToString) : Dim sysGovenment As String = GetSystem("government"":", "", a.ToString) : Dim sysEconomy As String = GetSystem("economy"":", "", a.ToString)
                 If sysEconomy = "ul" Then sysEconomy = "None"
                 ' Val returns 0 for empty or non-numeric text and stops at the first character
@@ -116,7 +116,7 @@ Partial Module Paralell
                 End If
                 a = JsonConvert.DeserializeObject(Of Object)(SystemString)
 
-                Dim sysName As String = GetSystem("name"":", "", a.ToString) : Dim sysID As String = "id64" : Dim id64 As Long = GetSystem(sysID, 0L, a.ToString) : Dim x As Single = TryCDec(GetSystem("x""", 0!, a.ToString), 0D) : Dim y As Single = TryCDec(GetSystem("y""", 0!, a.ToString), 0D) : Dim z As Single = TryCDec(Replace(GetSystem("z""", 0!, a.ToString), vbCrLf & "  }", ""), 0D)
+                Dim sysName As String = GetSystem("name"":", "", a.ToString) : Dim sysID As String = "id64" : Dim id64 As Long = GetSystem(sysID, 0L, a.ToString) : Dim x As Single = TryCDec(GetSystem("x""", 0!, a.ToString), 0D) : Dim y As Single = TryCDec(GetSystem("y""", 0!, a.ToString), 0D) : Dim z As Single = TryCDec(Replace(GetSystem("z""", 0!, a.ToString), Environment.NewLine & "  }", ""), 0D)
                 Dim sysAllegiance As String = GetSystem("allegiance"":", "", a.ToString) : Dim sysGovenment As String = GetSystem("government"":", "", a.ToString) : Dim sysEconomy As String = GetSystem("economy"":", "", a.ToString)
                 If sysEconomy = "ul" Then sysEconomy = "None"
                 Dim sysSecurity As String = GetSystem("security"":", "", a.ToString) : Dim sysPopulation As Long = Val(GetSystem("population", 0L, a.ToString))
@@ -182,7 +182,7 @@ Partial Module Paralell
                 End If
                 a = JsonConvert.DeserializeObject(Of Object)(SystemString)
 
-                Dim sysName As String = GetSystem("name"":", "", a.ToString) : Dim sysID As String = "id64" : Dim id64 As Long = GetSystem(sysID, 0L, a.ToString) : Dim x As Single = TryCDec(GetSystem("x""", 0!, a.ToString), 0D) : Dim y As Single = TryCDec(GetSystem("y""", 0!, a.ToString), 0D) : Dim z As Single = TryCDec(Replace(GetSystem("z""", 0!, a.ToString), vbCrLf & "  }", ""), 0D)
+                Dim sysName As String = GetSystem("name"":", "", a.ToString) : Dim sysID As String = "id64" : Dim id64 As Long = GetSystem(sysID, 0L, a.ToString) : Dim x As Single = TryCDec(GetSystem("x""", 0!, a.ToString), 0D) : Dim y As Single = TryCDec(GetSystem("y""", 0!, a.ToString), 0D) : Dim z As Single = TryCDec(Replace(GetSystem("z""", 0!, a.ToString), Environment.NewLine & "  }", ""), 0D)
                 Dim sysAllegiance As String = GetSystem("allegiance"":", "", a.ToString) : Dim sysGovenment As String = GetSystem("government"":", "", a.ToString) : Dim sysEconomy As String = GetSystem("economy"":", "", a.ToString)
                 If sysEconomy = "ul" Then sysEconomy = "None"
                 Dim sysSecurity As String = GetSystem("security"":", "", a.ToString) : Dim sysPopulation As Long = Val(GetSystem("population", 0L, a.ToString))

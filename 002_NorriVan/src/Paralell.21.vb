@@ -53,9 +53,9 @@ Partial Module Paralell
             SearchName = "z"""
             Dim z As Single = 0
             ' z is the last coordinate, so its raw text can carry the newline and closing brace of
-            ' the coords object. For example, "12.5" & vbCrLf & "  }" becomes "12.5" before
+            ' the coords object. For example, "12.5" & Environment.NewLine & "  }" becomes "12.5" before
             ' conversion.
-            z = TryCDec(Replace(GetSystem(SearchName, z, result.ToString), vbCrLf & "  }", ""), 0)
+            z = TryCDec(Replace(GetSystem(SearchName, z, result.ToString), Environment.NewLine & "  }", ""), 0)
 
             SearchName = "allegiance"":"
             Dim allegiance As String = ""
@@ -198,7 +198,7 @@ Partial Module Paralell
             Dim z As Single = 0
             ' The "  }" trim removes the end of the coords object that follows the last
             ' coordinate.
-            z = TryCDec(Replace(GetSystem(SearchName, z, result.ToString), vbCrLf & "  }", ""), 0)
+            z = TryCDec(Replace(GetSystem(SearchName, z, result.ToString), Environment.NewLine & "  }", ""), 0)
             SearchName = "allegiance"":"
             Dim allegiance As String = ""
             allegiance = GetSystem(SearchName, allegiance, result.ToString)
@@ -315,7 +315,7 @@ Partial Module Paralell
             Dim z As Single = 0
             ' The "  }" trim removes the end of the coords object that follows the last
             ' coordinate.
-            z = TryCDec(Replace(GetSystem(SearchName, z, result.ToString), vbCrLf & "  }", ""), 0)
+            z = TryCDec(Replace(GetSystem(SearchName, z, result.ToString), Environment.NewLine & "  }", ""), 0)
             SearchName = "allegiance"":"
             Dim allegiance As String = ""
             allegiance = GetSystem(SearchName, allegiance, result.ToString)

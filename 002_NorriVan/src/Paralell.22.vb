@@ -35,7 +35,7 @@ Partial Module Paralell
             ' z can be the last member of its object, so the newline, two spaces and closing brace
             ' that follow it in the indented ToString text are removed before the number is
             ' converted.
-            Dim z As Single = Convert.ToSingle(TryCDec(Replace(GetSystem("z""", z, System.ToString, False, ""), vbCrLf & "  }", ""), 0))
+            Dim z As Single = Convert.ToSingle(TryCDec(Replace(GetSystem("z""", z, System.ToString, False, ""), Environment.NewLine & "  }", ""), 0))
             Dim allegiance As String = GetSystem("allegiance"":", "", System.ToString, False, "")
             Dim government As String = GetSystem("government"":", "", System.ToString, False, "")
             Dim economy As String = GetSystem("economy"":", "", System.ToString, False, "")
@@ -144,7 +144,7 @@ Partial Module Paralell
             Dim x As Single = Convert.ToSingle(TryCDec(GetSystem("x""", x, System.ToString, False, ""), 0))
             Dim y As Single = Convert.ToSingle(TryCDec(GetSystem("y""", y, System.ToString, False, ""), 0))
             ' The indented closing brace that can follow z is stripped before conversion.
-            Dim z As Single = Convert.ToSingle(TryCDec(Replace(GetSystem("z""", z, System.ToString, False, ""), vbCrLf & "  }", ""), 0))
+            Dim z As Single = Convert.ToSingle(TryCDec(Replace(GetSystem("z""", z, System.ToString, False, ""), Environment.NewLine & "  }", ""), 0))
             Dim allegiance As String = GetSystem("allegiance"":", "", System.ToString, False, "")
             Dim government As String = GetSystem("government"":", "", System.ToString, False, "")
             Dim economy As String = GetSystem("economy"":", "", System.ToString, False, "")
@@ -229,7 +229,7 @@ Partial Module Paralell
             Dim x As Single = Convert.ToSingle(TryCDec(GetSystem("x""", x, System.ToString, False, ""), 0))
             Dim y As Single = Convert.ToSingle(TryCDec(GetSystem("y""", y, System.ToString, False, ""), 0))
             ' The indented closing brace that can follow z is stripped before conversion.
-            Dim z As Single = Convert.ToSingle(TryCDec(Replace(GetSystem("z""", z, System.ToString, False, ""), vbCrLf & "  }", ""), 0))
+            Dim z As Single = Convert.ToSingle(TryCDec(Replace(GetSystem("z""", z, System.ToString, False, ""), Environment.NewLine & "  }", ""), 0))
             Dim allegiance As String = GetSystem("allegiance"":", "", System.ToString, False, "")
             Dim government As String = GetSystem("government"":", "", System.ToString, False, "")
             Dim economy As String = GetSystem("economy"":", "", System.ToString, False, "")

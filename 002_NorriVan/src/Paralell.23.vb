@@ -50,7 +50,7 @@ Partial Module Paralell
             ' indented text from data.ToString; this removes that line break and
             ' two-space-indented brace so TryCDec gets only the number. A change in that layout
             ' would leave the brace in and give 0.
-            Pos_Z = TryCDec(Replace(GetSystem("z""", Pos_Z, data.ToString), vbCrLf & "  }", ""), 0D)
+            Pos_Z = TryCDec(Replace(GetSystem("z""", Pos_Z, data.ToString), Environment.NewLine & "  }", ""), 0D)
 
             Dim SysAl As String = ""
             SysAl = GetSystem("allegiance"":", SysAl, data.ToString)
@@ -177,7 +177,7 @@ Partial Module Paralell
             Pos_X = TryCDec(GetSystem("x""", Pos_X, data.ToString), 0D)
             Pos_Y = TryCDec(GetSystem("y""", Pos_Y, data.ToString), 0D)
             ' Strips the indented closing brace that follows z so only the number is parsed.
-            Pos_Z = TryCDec(Replace(GetSystem("z""", Pos_Z, data.ToString), vbCrLf & "  }", ""), 0D)
+            Pos_Z = TryCDec(Replace(GetSystem("z""", Pos_Z, data.ToString), Environment.NewLine & "  }", ""), 0D)
 
             Dim SysAl As String = ""
             SysAl = GetSystem("allegiance"":", SysAl, data.ToString)
@@ -290,7 +290,7 @@ Partial Module Paralell
             Pos_X = TryCDec(GetSystem("x""", Pos_X, data.ToString), 0D)
             Pos_Y = TryCDec(GetSystem("y""", Pos_Y, data.ToString), 0D)
             ' Strips the indented closing brace that follows z so only the number is parsed.
-            Pos_Z = TryCDec(Replace(GetSystem("z""", Pos_Z, data.ToString), vbCrLf & "  }", ""), 0D)
+            Pos_Z = TryCDec(Replace(GetSystem("z""", Pos_Z, data.ToString), Environment.NewLine & "  }", ""), 0D)
 
             Dim SysAl As String = ""
             SysAl = GetSystem("allegiance"":", SysAl, data.ToString)

@@ -38,7 +38,7 @@ Partial Module Paralell
             SysY = TryCDec(GetSystem("y""", 0!, jsonInst.ToString), 0)
             ' z is the last coordinate, so its text can carry the line break and closing brace of
             ' the coords object; these are removed before conversion.
-            SysZ = TryCDec(Replace(GetSystem("z""", 0!, jsonInst.ToString), vbCrLf & "  }", ""), 0)
+            SysZ = TryCDec(Replace(GetSystem("z""", 0!, jsonInst.ToString), Environment.NewLine & "  }", ""), 0)
             SysAllegiance = GetSystem("allegiance"":", "", jsonInst.ToString)
             SysGov = GetSystem("government"":", "", jsonInst.ToString)
             SysEconomy = GetSystem("economy"":", "", jsonInst.ToString)

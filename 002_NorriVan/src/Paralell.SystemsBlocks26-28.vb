@@ -39,7 +39,7 @@ Partial Module Paralell
             ' z is the last member of its object, so the text read for it can carry the newline
             ' and closing brace from the indented ToString output. Those are removed before the
             ' number is converted.
-            sZ = CSng(TryCDec(Replace(GetSystem("z" & Chr(34), CSng(0), JsonObject.ToString), vbCrLf & "  }", "")))
+            sZ = CSng(TryCDec(Replace(GetSystem("z" & Chr(34), CSng(0), JsonObject.ToString), Environment.NewLine & "  }", "")))
             sAllegiance = GetSystem("allegiance" & Chr(34) & ":", "", JsonObject.ToString)
             sGovernment = GetSystem("government" & Chr(34) & ":", "", JsonObject.ToString)
             sEconomy = GetSystem("economy" & Chr(34) & ":", "", JsonObject.ToString)
@@ -156,7 +156,7 @@ Partial Module Paralell
             ' z is the last member of its object, so the text read for it can carry the newline
             ' and closing brace from the indented ToString output. Those are removed before the
             ' number is converted.
-            sZ = CSng(TryCDec(Replace(GetSystem("z" & Chr(34), CSng(0), JsonObject.ToString), vbCrLf & "  }", "")))
+            sZ = CSng(TryCDec(Replace(GetSystem("z" & Chr(34), CSng(0), JsonObject.ToString), Environment.NewLine & "  }", "")))
             sAllegiance = GetSystem("allegiance" & Chr(34) & ":", "", JsonObject.ToString)
             sGovernment = GetSystem("government" & Chr(34) & ":", "", JsonObject.ToString)
             sEconomy = GetSystem("economy" & Chr(34) & ":", "", JsonObject.ToString)
@@ -273,7 +273,7 @@ Partial Module Paralell
             ' z is the last member of its object, so the text read for it can carry the newline
             ' and closing brace from the indented ToString output. Those are removed before the
             ' number is converted.
-            sZ = CSng(TryCDec(Replace(GetSystem("z" & Chr(34), CSng(0), JsonObject.ToString), vbCrLf & "  }", "")))
+            sZ = CSng(TryCDec(Replace(GetSystem("z" & Chr(34), CSng(0), JsonObject.ToString), Environment.NewLine & "  }", "")))
             sAllegiance = GetSystem("allegiance" & Chr(34) & ":", "", JsonObject.ToString)
             sGovernment = GetSystem("government" & Chr(34) & ":", "", JsonObject.ToString)
             sEconomy = GetSystem("economy" & Chr(34) & ":", "", JsonObject.ToString)

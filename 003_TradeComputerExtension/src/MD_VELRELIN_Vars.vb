@@ -304,7 +304,7 @@ Module MD_VELRELIN_Vars
     Public CL_BuyShort As String
     Public CL_SellShort As String
 
-    Public LastRelayDownload As Decimal
+    Public LastRelayDownload As Double
 
     Public Relay_TempRadius, VELRELIN_TempTradeRadius As Integer
     Public EDDB_Breaker As Boolean
