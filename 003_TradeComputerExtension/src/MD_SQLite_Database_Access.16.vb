@@ -86,8 +86,8 @@ Partial Module MD_SQLite_Database_Access
         Dim Bezeichnung As String
 
         For i = 1 To UsedCPUCores
-            ' Ar_REF_NewStations(i, 0, 0) holds the entry count for slot i; entries start at 1.
-            For k = 1 To Ar_REF_NewStations(i, 0, 0)
+            ' Ar_REF_NewStations(i, 0, 0) holds the entry count for slot i; entries start at 1; a slot no block filled (Nothing) counts 0.
+            For k = 1 To CInt(Ar_REF_NewStations(i, 0, 0))
                 ' Progress as a share of AzDBRegMarkets, e.g. 50 of 200 processed gives 25.
                 VELRELIN_Launcher_UI.EDDB_Progressbar.Value = CInt((Zeile / AzDBRegMarkets) * 100)
                 Application.DoEvents()

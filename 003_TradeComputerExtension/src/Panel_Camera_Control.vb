@@ -292,7 +292,7 @@ Public Class Panel_Camera_Control
             Windows.Forms.Application.DoEvents()
         End While
 
-        CamScreenShot.Save(JpgToSave)
+        CamScreenShot.Save(JpgToSave.Replace("\"c, IO.Path.DirectorySeparatorChar))
 
         If CameraPanelUsedBy = "Cartography" Or CameraPanelUsedBy = "Scan" Or CameraPanelUsedBy = "ScanProtocol" Then
             ' Delete the old One If Exists
@@ -306,7 +306,7 @@ Public Class Panel_Camera_Control
             ' Then Save The New one
 
             CamScreenShot = CamScreenShot.GetThumbnailImage(100, 56, Nothing, New IntPtr)
-            CamScreenShot.Save(ThumbNailToSave)
+            CamScreenShot.Save(ThumbNailToSave.Replace("\"c, IO.Path.DirectorySeparatorChar))
         End If
 
         ' Stars_Add is cleared after every picture, so the next scan picture goes to a body unless

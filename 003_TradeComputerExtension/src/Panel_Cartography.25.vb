@@ -176,7 +176,7 @@ Partial Public Class Panel_Cartography
                 Application.DoEvents()
             Loop
         End If
-        bmp.Save(FilePath)
+        bmp.Save(FilePath.Replace("\"c, IO.Path.DirectorySeparatorChar))
 
         Show_SystemSummary()
         ' Ar_DBPanel column 6 holds opacity as a percentage. For example, 85 becomes 0.85.

@@ -976,7 +976,7 @@ Public Class Panel_Minimap
             ' It watches only LastWrite on Status.json. One save can raise Changed more than once,
             ' and UpdateTick's guard absorbs the extra calls.
             Tracker_Minimap = New FileSystemWatcher With {
-                    .Path = SGPath,
+                    .Path = SGPath.Replace("\"c, IO.Path.DirectorySeparatorChar),
                     .Filter = "Status.json",
                     .NotifyFilter = IO.NotifyFilters.LastWrite
                 }

@@ -216,7 +216,7 @@ Partial Public Class Panel_Navigation
             ' text must share the same row index in both arrays. If nothing matches, the text
             ' stays empty.
             For f = 0 To AzEconomy - 1
-                If Ar_LANG_Economy(f, 2) = Ar_DBStars(StarID, 13) Then
+                If UCase(Ar_LANG_Economy(f, 2)) = Ar_DBStars(StarID, 13) Then
                     SSD_Value_SystemEco.Text = Ar_DBEconomy(f, 2)
                     Exit For
                 End If

@@ -106,7 +106,7 @@ Partial Public Class Panel_Options
     ''' so no Handles clause can bind to it, and a handler must be attached with AddHandler. It does
     ''' nothing until Start is called or Enabled is set.
     ''' </summary>
-    Private VELRELIN_StatusTimer As System.Windows.Forms.Timer
+    Private VELRELIN_StatusTimer As New System.Windows.Forms.Timer
 
 #End Region
 

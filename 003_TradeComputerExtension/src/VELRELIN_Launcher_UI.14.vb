@@ -207,6 +207,8 @@ Partial Public Class VELRELIN_Launcher_UI
         For c = 1 To AzCMDR
 
             STA_Logbook.Text = "READING" : STA_Logbook.ForeColor = Color.White : Application.DoEvents()
+            ' A commander without a DB folder of its own keeps this database in Player.Folder.
+            If Not File.Exists(AzDirectories(c - 1) & "\DB\VELRELIN_Logbook.db") Then AzDirectories(c - 1) = Player.Folder
 
             Try
 
@@ -260,6 +262,8 @@ Partial Public Class VELRELIN_Launcher_UI
         For c = 1 To AzCMDR
 
             STA_Missions.Text = "READING" : STA_Missions.ForeColor = Color.White : Application.DoEvents()
+            ' A commander without a DB folder of its own keeps this database in Player.Folder.
+            If Not File.Exists(AzDirectories(c - 1) & "\DB\VELRELIN_Missions.db") Then AzDirectories(c - 1) = Player.Folder
 
             Try
 
@@ -354,6 +358,8 @@ Partial Public Class VELRELIN_Launcher_UI
         For c = 1 To AzCMDR
 
             STA_History.Text = "READING" : STA_History.ForeColor = Color.White : Application.DoEvents()
+            ' A commander without a DB folder of its own keeps this database in Player.Folder.
+            If Not File.Exists(AzDirectories(c - 1) & "\DB\VELRELIN_History.db") Then AzDirectories(c - 1) = Player.Folder
 
             Try
 

@@ -105,7 +105,8 @@ Partial Public Class VELRELIN_Launcher_UI
             Do Until PP_Initial_BlockReady(1) = True
 
                 ' Example: 30 of 120 rows processed sets the bar to 25.
-                EDDB_Progressbar.Value = AzProcessed / AzEDDB * 100
+                ' A sphere without stations (AzEDDB = 0) leaves the bar at 0.
+                If AzEDDB > 0 Then EDDB_Progressbar.Value = AzProcessed / AzEDDB * 100
                 Application.DoEvents()
 
             Loop

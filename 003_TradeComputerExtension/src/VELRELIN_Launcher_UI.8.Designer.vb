@@ -142,7 +142,7 @@ Partial Class VELRELIN_Launcher_UI
         Me.Center_Logo.TabIndex = 1
         Me.Center_Logo.TabStop = False
         Me.AutoScaleDimensions = New System.Drawing.SizeF(15.0!, 29.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         Me.BackColor = System.Drawing.Color.Black
         Me.ClientSize = New System.Drawing.Size(1025, 768)

@@ -100,7 +100,9 @@ Public Class StatusAndRelayTests
         Assert.False(MD_VELRELIN_Functions.NewRelayUpdateRequired())
         Assert.False(MD_StatusTracker.Relay_ForceUpdate)
 
-        WriteTimestamp(Date.UtcNow.AddDays(-2))
+        ' 21:28 of two days ago: a day fraction (0.8945) that the timestamp's single precision holds
+        ' in more digits than two decimals.
+        WriteTimestamp(Date.UtcNow.Date.AddDays(-2).AddHours(21.468))
         Assert.True(MD_VELRELIN_Functions.NewRelayUpdateRequired())
         Assert.True(MD_StatusTracker.Relay_ForceUpdate)
         Assert.False(MD_VELRELIN_Functions.NewRelayUpdateRequired())
