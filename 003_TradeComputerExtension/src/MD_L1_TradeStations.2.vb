@@ -150,6 +150,7 @@ Partial Module MD_L1_TradeStations
                     FindRouteBlockReady(i) = False
                 Next
 
+            End If
                 ' Element (j, 0, 0) holds block j's result count. Rows 1 to that count hold fields
                 ' 1 to 12.
                 Dim AzMarket As Integer = 0
@@ -167,7 +168,6 @@ Partial Module MD_L1_TradeStations
                         AzMarket += 1
                     Next
                 Next
-            End If
         End If
     End Sub
 

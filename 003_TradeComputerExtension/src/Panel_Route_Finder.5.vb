@@ -97,7 +97,7 @@ Partial Public Class Panel_Route_Finder
             ' stay in column order.
             RF_ResultTable.Clear()
             If Not IsNothing(Ar_MarketList) Then
-                For RCnt As Integer = 0 To UBound(Ar_MarketList, 1) - 1 Step 1
+                For RCnt As Integer = 0 To UBound(Ar_MarketList, 1) Step 1
                     ' Columns 0-6 hold the from market and columns 7-13 the matching to fields,
                     ' offset by 7. Columns 18-19 are filled here but never copied into the result
                     ' array below.
