@@ -161,7 +161,7 @@ Partial Module MD_L1_TradeStations
                 ReDim Ar_MarketList(AzMarket - 1, 12)
                 AzMarket = 0
                 For j = 1 To 6
-                    For k = 1 To Ar_FinalPool(j, 0, 0)
+                    For k = 1 To CInt(Ar_FinalPool(j, 0, 0))
                         For z = 1 To 12
                             Ar_MarketList(AzMarket, z) = Ar_FinalPool(j, k, z)
                         Next

@@ -30,6 +30,7 @@ INSERT INTO public_Category VALUES (12, 'Technology');
 INSERT INTO public_Category VALUES (13, 'Textiles');
 INSERT INTO public_Category VALUES (14, 'Waste');
 INSERT INTO public_Category VALUES (15, 'Weapons');
+INSERT INTO public_Category VALUES (16, 'NonMarketable');
 CREATE TABLE public_Economy (`ID` INTEGER PRIMARY KEY, `Name` TEXT);
 INSERT INTO public_Economy VALUES (0, 'None');
 INSERT INTO public_Economy VALUES (1, 'Agriculture');
