@@ -151,7 +151,7 @@ Public Class Form1
     End Sub
 
     Sub Start_VELRELIN()
-        Process.Start(OldVELRELINPath & "\Trade Computer Extension Mk.II.exe")
+        Process.Start(IO.Path.Combine(OldVELRELINPath, "Trade Computer Extension Mk.II.exe"))
         Application.Exit()
     End Sub
 

@@ -42,7 +42,7 @@ Partial Module MD_VELRELIN_Subs
             Dim Relay As New ProcessStartInfo
 
             Using myProcess As New Process()
-                myProcess.StartInfo.FileName = AppPath & "\VELRELIN-RELAY\VELRELIN-Relay.exe"
+                myProcess.StartInfo.FileName = Path.Combine(AppPath, "VELRELIN-RELAY", "VELRELIN-Relay.exe")
                 myProcess.StartInfo.Arguments = "-Setup -SR:" & Player.InformationSphere_Radius
                 myProcess.Start()
                 ' Pumping messages keeps the UI responsive while the setup run blocks this call.
@@ -62,7 +62,7 @@ Partial Module MD_VELRELIN_Subs
                 ResSites = " -RESSites"
             End If
             Using myProcess As New Process()
-                myProcess.StartInfo.FileName = AppPath & "\VELRELIN-RELAY\VELRELIN-Relay.exe"
+                myProcess.StartInfo.FileName = Path.Combine(AppPath, "VELRELIN-RELAY", "VELRELIN-Relay.exe")
                 myProcess.StartInfo.Arguments = "-Force -SR:" & Player.InformationSphere_Radius & ResSites
                 ' No wait here: disposing the Process object only releases its handle, so the
                 ' relay keeps running.

@@ -142,9 +142,9 @@ Partial Module MD_VELRELIN_Subs
 
         Shell("cmd /c """"" & AppPath & "\BIN\7z.EXE"" a """ & AppPath & "\ErrorReportFiles_V" & VersionsNr & ".7z"" """ & AppPath & "\VELRELIN.config""""", AppWinStyle.Hide, True)
         Thread.Sleep(500)
-        Shell("cmd /c """"" & AppPath & "\BIN\7z.EXE"" a """ & AppPath & "\ErrorReportFiles_V" & VersionsNr & ".7z"" """ & MyFilenameOldNetLog & """", AppWinStyle.Hide, True)
+        Shell("cmd /c """"" & AppPath & "\BIN\7z.EXE"" a """ & AppPath & "\ErrorReportFiles_V" & VersionsNr & ".7z"" """ & MyFilenameOldNetLog & """""", AppWinStyle.Hide, True)
         Thread.Sleep(500)
-        Shell("cmd /c """"" & AppPath & "\BIN\7z.EXE"" a """ & AppPath & "\ErrorReportFiles_V" & VersionsNr & ".7z"" """ & MyFilenameOld & """", AppWinStyle.Hide, True)
+        Shell("cmd /c """"" & AppPath & "\BIN\7z.EXE"" a """ & AppPath & "\ErrorReportFiles_V" & VersionsNr & ".7z"" """ & MyFilenameOld & """""", AppWinStyle.Hide, True)
         Thread.Sleep(1000)
         Shell("cmd /c """"" & AppPath & "\BIN\7z.EXE"" a """ & AppPath & "\ErrorReportFiles_V" & VersionsNr & ".7z"" """ & AppPath & "\CMDR""""", AppWinStyle.Hide, True)
         Thread.Sleep(1000)

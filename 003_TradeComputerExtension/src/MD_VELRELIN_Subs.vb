@@ -413,7 +413,7 @@ Partial Module MD_VELRELIN_Subs
             ' Disposing the Process object releases only the handle; the started app keeps
             ' running.
             Using p As New Process()
-                p.StartInfo.FileName = AppPath & "\VELRELIN-RELAY\VELRELIN-Relay.exe"
+                p.StartInfo.FileName = Path.Combine(AppPath, "VELRELIN-RELAY", "VELRELIN-Relay.exe")
                 ' With a radius of 50 and mining sites on, the arguments are "-SR:50 -RESSites".
                 p.StartInfo.Arguments = "-SR:" & Player.InformationSphere_Radius & MiningSites
                 p.Start()

@@ -1,9 +1,14 @@
-' Stand-in for the outside data servers the programs reach, served on 127.0.0.1 only: the data dump servers
-' (systemsPopulated.json.gz in the star database's layout, galaxy_stations.json.gz) and two routes of the
-' online star database (api-v1/system and api-system-v1/estimated-value). Everything is built at start from
-' systems.json beside the exe (a handful of systems in galaxy_stations' layout); nothing is fetched from outside.
+' Stand-in for the outside data servers the programs reach, answering this machine only: the data dump servers
+' (systemsPopulated.json.gz in the star database's layout, galaxy_stations.json.gz), two routes of the
+' online star database (api-v1/system and api-system-v1/estimated-value) and the program's update server.
+' Everything is built at start from systems.json beside the exe (a handful of systems in galaxy_stations'
+' layout); nothing is fetched from outside.
 '
-'     mono DumpServer.exe [--port 8642] [--data systems.json]
+'     mono DumpServer.exe [--port 8642] [--data systems.json] [--updates <folder>]
+'
+' Update server: version.txt, Changelog.txt, VELRELIN_Update.7z and VELRELIN_Setup.7z, sent as they lie in the
+' folder given by --updates. The program names the update server's own address, so it reaches this one as its
+' web proxy (http_proxy=http://127.0.0.1:<port>): the listener takes a request for any host name.
 '
 ' Dumps: any GET or HEAD path ending in /systemsPopulated.json.gz or /galaxy_stations.json.gz. They hold one JSON
 ' object per line inside a JSON array: "[" alone on the first line, one system per line ending in "," (the last
@@ -19,6 +24,8 @@ Module DumpServer
     Dim Dumps As New Dictionary(Of String, Byte())
     Dim ByName As New Dictionary(Of String, JObject)
     Dim Built As String
+    Dim Updates As String = ""
+    ReadOnly UpdateFiles As String() = {"version.txt", "Changelog.txt", "VELRELIN_Update.7z", "VELRELIN_Setup.7z"}
 
     Sub Main(args As String())
         Dim port = 8642
@@ -26,6 +33,7 @@ Module DumpServer
         For i = 0 To args.Length - 2
             If args(i) = "--port" Then port = CInt(args(i + 1))
             If args(i) = "--data" Then data = args(i + 1)
+            If args(i) = "--updates" Then Updates = args(i + 1)
         Next
         Dim systems = JArray.Parse(File.ReadAllText(data)).Cast(Of JObject).ToList()
         Dumps("galaxy_stations.json.gz") = Gzip(DumpLines(systems))
@@ -36,9 +44,9 @@ Module DumpServer
         Built = DateTime.UtcNow.ToString("r")
 
         Dim listener As New Net.HttpListener
-        listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
+        listener.Prefixes.Add("http://+:" & port & "/")
         listener.Start()
-        Console.Error.WriteLine("dumpserver: serving " & systems.Count & " systems on http://127.0.0.1:" & port & "/")
+        Console.Error.WriteLine("dumpserver: serving " & systems.Count & " systems on http://127.0.0.1:" & port & "/" & If(Updates <> "", ", updates from " & Updates, ""))
         Do
             Dim ctx = listener.GetContext()
             Threading.ThreadPool.QueueUserWorkItem(Sub() Answer(ctx))
@@ -102,7 +110,9 @@ Module DumpServer
         Dim s As JObject = Nothing
         ByName.TryGetValue(If(req.QueryString("systemName"), "").ToLower(), s)
         Dim name = urlPath.Substring(urlPath.LastIndexOf("/"c) + 1)
-        If Dumps.ContainsKey(name) Then
+        If Not Net.IPAddress.IsLoopback(req.RemoteEndPoint.Address) Then
+            Send(ctx, 403, "text/plain", Text.Encoding.UTF8.GetBytes("this machine only" & vbLf))
+        ElseIf Dumps.ContainsKey(name) Then
             Send(ctx, 200, "application/gzip", Dumps(name))
         ElseIf urlPath.EndsWith("api-v1/system") Then
             Dim out As JToken = New JArray
@@ -114,6 +124,8 @@ Module DumpServer
         ElseIf urlPath.EndsWith("api-system-v1/estimated-value") Then
             Dim out As JToken = If(s Is Nothing, New JArray, EstimatedValue(s))
             Send(ctx, 200, "application/json", Text.Encoding.UTF8.GetBytes(out.ToString(Newtonsoft.Json.Formatting.None)))
+        ElseIf Updates <> "" AndAlso UpdateFiles.Contains(name) AndAlso File.Exists(Path.Combine(Updates, name)) Then
+            Send(ctx, 200, If(name.EndsWith(".txt"), "text/plain", "application/x-7z-compressed"), File.ReadAllBytes(Path.Combine(Updates, name)))
         Else
             Send(ctx, 404, "text/plain", Text.Encoding.UTF8.GetBytes("not found" & vbLf))
         End If

@@ -20,8 +20,8 @@ Public Class UpdaterTests
         Process.Start("chmod", "+x """ & exe & """").WaitForExit()
     End Sub
 
-    Function RunUpdater(type As String) As Process
-        Dim updater = GetType(VELRELINUpdate.Form1).Assembly.Location
+    Function RunUpdater(type As String, Optional updater As String = Nothing) As Process
+        updater = If(updater, GetType(VELRELINUpdate.Form1).Assembly.Location)
         Dim psi As New ProcessStartInfo("mono", """" & updater & """ x """ & Install & """ " & type) With {.UseShellExecute = False}
         psi.EnvironmentVariables("TMPDIR") = Temp
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
@@ -85,6 +85,29 @@ Public Class UpdaterTests
         Assert.Equal(10, Directory.GetDirectories(Install).Length)
         Assert.Equal("Full", File.ReadAllText(Path.Combine(Install, "Full.update")).Trim())
         Assert.True(WaitFor(Function() File.Exists(Restarted), 10))
+    End Sub
+
+    ' The main program's build is a whole install: the updater beside it, started as the launcher starts it,
+    ' restarts the real main program by a path it runs from (its DLLs found), and the launcher writes its config.
+    <Fact>
+    Sub Update_FromTheMainProgramsBuild_RestartsAMainProgramThatRuns()
+        My.Computer.FileSystem.CopyDirectory(Path.GetFullPath(Path.Combine(SourceDir(), "../../003_TradeComputerExtension/src/bin/Debug/net48")), Install, True)
+        Directory.CreateDirectory(Path.Combine(Install, "DB"))
+        File.WriteAllText(Temp & "VELRELIN/new.txt", "new")
+        Using p = RunUpdater("-Update", Path.Combine(Install, "VELRELINUpdate.exe"))
+            Assert.True(p.WaitForExit(60000))
+        End Using
+        Try
+            Assert.Equal("new", File.ReadAllText(Path.Combine(Install, "new.txt")))
+            Assert.True(WaitFor(Function() File.Exists(Path.Combine(Install, "VELRELIN.config")), 90))
+        Finally
+            For Each procDir In Directory.GetDirectories("/proc")
+                Try
+                    If File.ReadAllText(procDir & "/cmdline").Contains(Path.Combine(Install, MainExe)) Then Process.GetProcessById(CInt(Path.GetFileName(procDir))).Kill()
+                Catch
+                End Try
+            Next
+        End Try
     End Sub
 
     <Fact>
