@@ -229,8 +229,11 @@ Module Files
 
             End If
 
-            ' Makes FileControl wait and restart the download on its next tick.
+            ' Makes FileControl wait and restart the download on its next tick, with both
+            ' downloads free to start again.
             DL_Blocked = True
+            Launch.IsDownloading1 = False
+            Launch.IsDownloading2 = False
 
         End If
 
@@ -366,22 +369,23 @@ Module Files
 
         If DownloadServerNames.Item(Launch.SelectedServerID) <> "Download by Browser" Then
 
-            ' A blocked download is retried by restarting DownloadControl after 5 seconds.
-            If DL_Blocked = True Then     ' If the download was blocked by internet blackout, wait for 5 seconds and then try again.
-
-                Threading.Thread.Sleep(5000)
-                DownloadControl()
-                Exit Sub
-
-            End If
-
             ' Keeps the UI responsive while the station download finishes, since its progress
-            ' handler clears the flag.
+            ' handler clears the flag (as does a failed download).
             While Launch.IsDownloading1 = True
 
                 Application.DoEvents()
 
             End While
+
+            ' A blocked download is retried by restarting DownloadControl after 5 seconds.
+            If DL_Blocked = True Then     ' If the download was blocked by internet blackout, wait for 5 seconds and then try again.
+
+                Threading.Thread.Sleep(5000)
+                RemoveHandler t.Tick, AddressOf FileControl ' DownloadControl adds it again
+                DownloadControl()
+                Exit Sub
+
+            End If
 
         Else    ' If the download is prepared by the browser, wait until the dump file is downloaded before continuing.
 
@@ -701,6 +705,14 @@ Module Files
             Launch.AzProcessed = 0
             TotalTimeMS = 0
             ProcStrings.Clear()
+            ' The systems blocks read each system's power from PowerStr ("id64:power"), which the
+            ' station step fills only after them: filled first here, from the station dump's
+            ' controllingPower.
+            PowerStr.Clear()
+            For Each PowerLine In File.ReadLines(Launch.SchemaLocation & "\galaxy_stations.json")
+                Dim PowerMatch = Text.RegularExpressions.Regex.Match(PowerLine, "^\{""id64"":(\d+),.*?""controllingPower"":""([^""]+)""")
+                If PowerMatch.Success Then PowerStr.Add(PowerMatch.Groups(1).Value & ":" & PowerMatch.Groups(2).Value)
+            Next
             Count_Lines(True)
             Launch.Tray.Text = "Processing system data file..."
             Launch.Tray.Icon = My.Resources.NorriVan_working_ico
@@ -1040,7 +1052,7 @@ Module Files
         ' again at stage 0.
         File.Delete(Launch.SchemaLocation & "\process.log")
 
-        If Launch.AutostartVELRELIN = True Then Process.Start(Launch.VELRELIN_Path & "\Trade Computer Extension Mk.II.exe")
+        If Launch.AutostartVELRELIN = True Then Process.Start(IO.Path.Combine(Launch.VELRELIN_Path, "Trade Computer Extension Mk.II.exe"))
 
         Threading.Thread.Sleep(5000)
         Launch.Tray.Visible = False
@@ -1253,7 +1265,7 @@ Module Files
 
             Using f = New StreamWriter(Launch.SchemaLocation & "\Timestamp.velrelin", False)
 
-                f.WriteLine(Now.ToOADate())
+                f.WriteLine(Date.UtcNow.ToOADate())
 
             End Using
 

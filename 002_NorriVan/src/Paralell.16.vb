@@ -60,7 +60,7 @@ Partial Module Paralell
             ' z is the last coordinate, so the indented text can place a line break and a
             ' two-space-indented closing brace after its value. That tail is removed before the
             ' number is converted.
-            _z = CDec(TryCDec(Replace(GetSystem(z, _z, JsonO.ToString, False, ""), vbCrLf + "  }", ""), 0))
+            _z = CDec(TryCDec(Replace(GetSystem(z, _z, JsonO.ToString, False, ""), Environment.NewLine + "  }", ""), 0))
             Dim allegiance As String = "allegiance" + Chr(34) + ":"
             Dim _allegiance As String = ""
             _allegiance = GetSystem(allegiance, _allegiance, JsonO.ToString, False, "")
@@ -203,7 +203,7 @@ Partial Module Paralell
             _y = CDec(TryCDec(GetSystem(y, _y, JsonO.ToString, False, ""), 0))
             Dim z As String = "z"""
             Dim _z As Single = Nothing
-            _z = CDec(TryCDec(Replace(GetSystem(z, _z, JsonO.ToString, False, ""), vbCrLf + "  }", ""), 0))
+            _z = CDec(TryCDec(Replace(GetSystem(z, _z, JsonO.ToString, False, ""), Environment.NewLine + "  }", ""), 0))
             Dim allegiance As String = "allegiance" + Chr(34) + ":"
             Dim _allegiance As String = ""
             _allegiance = GetSystem(allegiance, _allegiance, JsonO.ToString, False, "")
@@ -316,7 +316,7 @@ Partial Module Paralell
             _y = CDec(TryCDec(GetSystem(y, _y, JsonO.ToString, False, ""), 0))
             Dim z As String = "z"""
             Dim _z As Single = Nothing
-            _z = CDec(TryCDec(Replace(GetSystem(z, _z, JsonO.ToString, False, ""), vbCrLf + "  }", ""), 0))
+            _z = CDec(TryCDec(Replace(GetSystem(z, _z, JsonO.ToString, False, ""), Environment.NewLine + "  }", ""), 0))
             Dim allegiance As String = "allegiance" + Chr(34) + ":"
             Dim _allegiance As String = ""
             _allegiance = GetSystem(allegiance, _allegiance, JsonO.ToString, False, "")

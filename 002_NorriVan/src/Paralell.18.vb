@@ -36,7 +36,7 @@ Partial Module Paralell
             Dim y As Single = (TryCDec(GetSystem("y" & Chr(34), 0, jsondes.ToString), 0))
             ' z is read from the indented ToString output. This strips a line break and indented
             ' closing brace that can follow the number, so TryCDec sees only the value.
-            Dim z As Single = (TryCDec(Replace(GetSystem("z" & Chr(34), 0, jsondes.ToString), vbNewLine & "  }", "", 1, -1, CompareMethod.Binary), 0))
+            Dim z As Single = (TryCDec(Replace(GetSystem("z" & Chr(34), 0, jsondes.ToString), Environment.NewLine & "  }", "", 1, -1, CompareMethod.Binary), 0))
             Dim allegiance As String = GetSystem("allegiance" & CSeparator, "", jsondes.ToString)
             Dim government As String = GetSystem("government" & CSeparator, "", jsondes.ToString)
             Dim economy As String = GetSystem("economy" & CSeparator, "", jsondes.ToString)
@@ -133,7 +133,7 @@ Partial Module Paralell
             Dim cid64 As Long = GetSystem(cname, 0L, jsondes.ToString)
             Dim x As Single = (TryCDec(GetSystem("x" & Chr(34), 0, jsondes.ToString), 0))
             Dim y As Single = (TryCDec(GetSystem("y" & Chr(34), 0, jsondes.ToString), 0))
-            Dim z As Single = (TryCDec(Replace(GetSystem("z" & Chr(34), 0, jsondes.ToString), vbNewLine & "  }", "", 1, -1, CompareMethod.Binary), 0))
+            Dim z As Single = (TryCDec(Replace(GetSystem("z" & Chr(34), 0, jsondes.ToString), Environment.NewLine & "  }", "", 1, -1, CompareMethod.Binary), 0))
             Dim allegiance As String = GetSystem("allegiance" & CSeparator, "", jsondes.ToString)
             Dim government As String = GetSystem("government" & CSeparator, "", jsondes.ToString)
             Dim economy As String = GetSystem("economy" & CSeparator, "", jsondes.ToString)
@@ -210,7 +210,7 @@ Partial Module Paralell
             Dim cid64 As Long = GetSystem(cname, 0L, jsondes.ToString)
             Dim x As Single = (TryCDec(GetSystem("x" & Chr(34), 0, jsondes.ToString), 0))
             Dim y As Single = (TryCDec(GetSystem("y" & Chr(34), 0, jsondes.ToString), 0))
-            Dim z As Single = (TryCDec(Replace(GetSystem("z" & Chr(34), 0, jsondes.ToString), vbNewLine & "  }", "", 1, -1, CompareMethod.Binary), 0))
+            Dim z As Single = (TryCDec(Replace(GetSystem("z" & Chr(34), 0, jsondes.ToString), Environment.NewLine & "  }", "", 1, -1, CompareMethod.Binary), 0))
             Dim allegiance As String = GetSystem("allegiance" & CSeparator, "", jsondes.ToString)
             Dim government As String = GetSystem("government" & CSeparator, "", jsondes.ToString)
             Dim economy As String = GetSystem("economy" & CSeparator, "", jsondes.ToString)

@@ -66,7 +66,7 @@ Partial Module Paralell
             ' z is the last coordinate, so its extracted text can run on into the newline and
             ' two-space indent that close the coords object in indented output. That tail is
             ' removed before conversion.
-            z = TryCDec(Replace(GetSystem(spaceIdentifier, z, obj.ToString), vbNewLine & "  }", ""), 0.0)
+            z = TryCDec(Replace(GetSystem(spaceIdentifier, z, obj.ToString), Environment.NewLine & "  }", ""), 0.0)
 
             Dim _allegiance As String
             _allegiance = GetSystem("allegiance"":", "", obj.ToString)
@@ -243,7 +243,7 @@ Partial Module Paralell
 
             spaceIdentifier = "z"""
             z = 0.0
-            z = TryCDec(Replace(GetSystem(spaceIdentifier, z, obj.ToString), vbNewLine & "  }", ""), 0.0)
+            z = TryCDec(Replace(GetSystem(spaceIdentifier, z, obj.ToString), Environment.NewLine & "  }", ""), 0.0)
 
             Dim _allegiance As String
             _allegiance = GetSystem("allegiance"":", "", obj.ToString)
@@ -401,7 +401,7 @@ Partial Module Paralell
 
             spaceIdentifier = "z"""
             z = 0.0
-            z = TryCDec(Replace(GetSystem(spaceIdentifier, z, obj.ToString), vbNewLine & "  }", ""), 0.0)
+            z = TryCDec(Replace(GetSystem(spaceIdentifier, z, obj.ToString), Environment.NewLine & "  }", ""), 0.0)
 
             Dim _allegiance As String
             _allegiance = GetSystem("allegiance"":", "", obj.ToString)

@@ -246,7 +246,7 @@ Public Class Setup
 
     Private Sub TextBox_StationsFile_TextChanged(sender As Object, e As EventArgs) Handles TextBox_StationsFile.TextChanged
         If UpdateUI = True Then Exit Sub
-        DownloadServerAddressStations(SelectedServerID) = TextBox_StationsFile.Text
+        DownloadServerAddressStations(If(ComboBox_ServerSelect.Visible, SelectedServerID, DownloadServerAddressStations.Count - 1)) = TextBox_StationsFile.Text
         ' When the name box is hidden, an existing entry is being edited and is saved at once.
         ' While it shows, only the Verify button's visibility is updated.
         If TextBox_ServerName.Visible = False Then
@@ -262,7 +262,7 @@ Public Class Setup
 
     Private Sub TextBox_SystemsFile_TextChanged(sender As Object, e As EventArgs) Handles TextBox_SystemsFile.TextChanged
         If UpdateUI = True Then Exit Sub
-        DownloadServerAddressSystems(SelectedServerID) = TextBox_SystemsFile.Text
+        DownloadServerAddressSystems(If(ComboBox_ServerSelect.Visible, SelectedServerID, DownloadServerAddressSystems.Count - 1)) = TextBox_SystemsFile.Text
         If TextBox_ServerName.Visible = False Then
             Save_AppConfig()
             Exit Sub

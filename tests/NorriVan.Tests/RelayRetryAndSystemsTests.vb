@@ -1,0 +1,112 @@
+Imports NorriVan
+Imports Newtonsoft.Json.Linq
+
+' The relay's download retry, a server added in Setup, and the power and z of every system in
+' Systems.jsonl (issue 15). Needs MONO_IOMAP=all and a display (xvfb-run), see the README.
+Public Class RelayRetryAndSystemsTests
+    Implements IDisposable
+
+    ReadOnly Main As String = MakeMain()
+    ReadOnly Dump As String = Path.Combine(Main, "DUMP")
+    Dim Port As Integer
+    Dim Server As Process
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Server IsNot Nothing Then StopProcess(Server)
+        Try
+            Directory.Delete(Main, True)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>Takes a free port of 127.0.0.1 for Port, with no server on it yet.</summary>
+    Sub TakeFreePort()
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        Port = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+    End Sub
+
+    ''' <summary>Starts stubs/dumpserver on Port (with its own systems file, if given) and waits until it answers.</summary>
+    Function StartServerOnPort(Optional data As String = Nothing) As Process
+        Dim args As String = """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DumpServer.exe") & """ --port " & Port
+        If data IsNot Nothing Then args &= " --data """ & data & """"
+        Dim p As Process = Process.Start(New ProcessStartInfo("mono", args) With {.UseShellExecute = False})
+        Assert.True(WaitFor(Function() UrlAnswers("http://127.0.0.1:" & Port & "/dump/galaxy_stations.json.gz"), 10), "stand-in server did not start")
+        Return p
+    End Function
+
+    <Fact>
+    Sub Download_RetriesUntilTheServerComesUp()
+        TakeFreePort()
+        WriteRelayConfig(Main, Port)
+        Using p = StartRelay(Main)
+            Dim activity As String = Path.Combine(Dump, "Relay.activity")
+            Assert.True(WaitFor(Function() File.Exists(activity) AndAlso File.ReadAllText(activity).StartsWith("DOWNLOADING"), 30))
+            Threading.Thread.Sleep(4000) ' the first download has failed by now
+            Server = StartServerOnPort()
+            If Not p.WaitForExit(90000) Then StopProcess(p)
+        End Using
+        Assert.Equal("COMPLETED", File.ReadAllLines(Path.Combine(Dump, "Relay.activity"))(0))
+        Assert.Equal(5, File.ReadAllLines(Path.Combine(Dump, "Stations.jsonl")).Length)
+    End Sub
+
+    <Fact>
+    Sub Setup_AnAddedServerLeavesServerZeroAlone()
+        Server = StartServer(Port)
+        WriteRelayConfig(Main, Port)
+        LoadRelay(Main)
+        Dim systems0 As String = Files.DownloadServerAddressSystems(0)
+        Dim stations0 As String = Files.DownloadServerAddressStations(0)
+        Launch.SetupOnly = True
+        Dim f As New Setup()
+        f.Show()
+        f.Button_ServerConfig.PerformClick()
+        f.Button_ServerAdd.PerformClick()
+        f.TextBox_ServerName.Text = "Second server"
+        f.TextBox_StationsFile.Text = "http://127.0.0.1:" & Port & "/second/galaxy_stations.json.gz"
+        f.TextBox_SystemsFile.Text = "http://127.0.0.1:" & Port & "/second/systemsPopulated.json.gz"
+        f.Button_ServerConfig_Exit.PerformClick() ' Verify Links
+        f.Button_ServerRemove.PerformClick() ' Save Server
+        f.Hide()
+        f.Dispose()
+        Launch.SetupOnly = False
+
+        LoadRelay(Main)
+        Assert.Equal(stations0, Files.DownloadServerAddressStations(0))
+        Assert.Equal(systems0, Files.DownloadServerAddressSystems(0))
+        Assert.Equal("Second server", Files.DownloadServerNames(Launch.SelectedServerID))
+        Assert.Equal("http://127.0.0.1:" & Port & "/second/galaxy_stations.json.gz", Files.DownloadServerAddressStations(Launch.SelectedServerID))
+    End Sub
+
+    <Fact>
+    Sub Systems_HoldThePowerAndZOfEverySystemInAll32Blocks()
+        ' 64 systems, each with a power and its own z, read by 32 blocks two batches over.
+        Dim powers = {"Jerome Archer", "Nakato Kaine", "Aisling Duval", "Zemina Torval"}
+        Dim systems As New JArray
+        For i = 1 To 64
+            systems.Add(New JObject From {
+                {"id64", 5000000000000L + i * 7919L}, {"name", "Test " & i},
+                {"coords", New JObject From {{"x", i / 4}, {"y", -i / 8}, {"z", If(i Mod 2 = 0, 1, -1) * (i + 0.25)}}},
+                {"allegiance", "Federation"}, {"government", "Democracy"}, {"primaryEconomy", "Industrial"}, {"security", "High"},
+                {"population", 1000 * i}, {"controllingPower", powers(i Mod 4)}, {"date", "2026-12-13 10:15:00+00"},
+                {"controllingFaction", New JObject From {{"id", i}, {"name", "Faction " & i}, {"allegiance", "Federation"}, {"government", "Democracy"}}}, {"factions", New JArray},
+                {"bodies", New JArray}, {"stations", New JArray}})
+        Next
+        Dim data As String = Path.Combine(Main, "systems.json")
+        File.WriteAllText(data, systems.ToString())
+        TakeFreePort()
+        Server = StartServerOnPort(data)
+        WriteRelayConfig(Main, Port, cores:=32)
+        RunRelay(Main, "", 120)
+
+        Dim written = File.ReadAllLines(Path.Combine(Dump, "Systems.jsonl")).Select(Function(l) JObject.Parse(l)).ToDictionary(Function(o) CLng(o("id64")))
+        Assert.Equal(64, written.Count)
+        For Each s As JObject In systems
+            Dim w = written(CLng(s("id64")))
+            Assert.Equal(CStr(s("controllingPower")), CStr(w("power")))
+            Assert.Equal(CDbl(s("coords")("z")), CDbl(w("z")))
+        Next
+    End Sub
+
+End Class
