@@ -173,10 +173,10 @@ Public Class Setup
         End If
 
         If IsDownloading1 = False And IsProcessing = False And VELRELIN_Path <> "" Then
-            ' Today as a whole OLE Automation day number. A download starts only if this is
+            ' Today (UTC) as a whole OLE Automation day number. A download starts only if this is
             ' greater than the day stored in Timestamp.velrelin; for example, 45501 against 45500
             ' starts one. If the file is missing, a download always starts.
-            Dim Timestamp_int As Integer = Int(DateTime.Today.ToOADate)
+            Dim Timestamp_int As Integer = Int(Date.UtcNow.ToOADate)
             If File.Exists(SchemaLocation & "\Timestamp.velrelin") = True Then
                 Dim Timestamp_done_int As Integer
                 Using sw As StreamReader = New StreamReader(SchemaLocation & "\Timestamp.velrelin")
