@@ -54,8 +54,9 @@ Module Files
     Public Sub DownloadControl()
 
         t.Interval = 5000 ' Timer für Downloader abfragen
-        ' FileControl then runs every 5 seconds until it stops this timer itself.
-        If Err_DecompressFileEDSM = False Or Err_DecompressFileSpansh = True Then AddHandler t.Tick, AddressOf FileControl ' Hinzufügen des Event Handlers
+        ' FileControl then runs every 5 seconds until it stops this timer itself; it is added
+        ' once, as a retry comes through here again.
+        If Err_DecompressFileEDSM = False Or Err_DecompressFileSpansh = True Then RemoveHandler t.Tick, AddressOf FileControl : AddHandler t.Tick, AddressOf FileControl ' Hinzufügen des Event Handlers
         Threading.Thread.Sleep(2000)
         t.Start()
 
@@ -381,7 +382,6 @@ Module Files
             If DL_Blocked = True Then     ' If the download was blocked by internet blackout, wait for 5 seconds and then try again.
 
                 Threading.Thread.Sleep(5000)
-                RemoveHandler t.Tick, AddressOf FileControl ' DownloadControl adds it again
                 DownloadControl()
                 Exit Sub
 
