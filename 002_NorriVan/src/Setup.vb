@@ -173,10 +173,10 @@ Public Class Setup
         End If
 
         If IsDownloading1 = False And IsProcessing = False And VELRELIN_Path <> "" Then
-            ' Today as a whole OLE Automation day number. A download starts only if this is
+            ' Today (UTC) as a whole OLE Automation day number. A download starts only if this is
             ' greater than the day stored in Timestamp.velrelin; for example, 45501 against 45500
             ' starts one. If the file is missing, a download always starts.
-            Dim Timestamp_int As Integer = Int(DateTime.Today.ToOADate)
+            Dim Timestamp_int As Integer = Int(Date.UtcNow.ToOADate)
             If File.Exists(SchemaLocation & "\Timestamp.velrelin") = True Then
                 Dim Timestamp_done_int As Integer
                 Using sw As StreamReader = New StreamReader(SchemaLocation & "\Timestamp.velrelin")
@@ -246,7 +246,7 @@ Public Class Setup
 
     Private Sub TextBox_StationsFile_TextChanged(sender As Object, e As EventArgs) Handles TextBox_StationsFile.TextChanged
         If UpdateUI = True Then Exit Sub
-        DownloadServerAddressStations(SelectedServerID) = TextBox_StationsFile.Text
+        DownloadServerAddressStations(If(ComboBox_ServerSelect.Visible, SelectedServerID, DownloadServerAddressStations.Count - 1)) = TextBox_StationsFile.Text
         ' When the name box is hidden, an existing entry is being edited and is saved at once.
         ' While it shows, only the Verify button's visibility is updated.
         If TextBox_ServerName.Visible = False Then
@@ -262,7 +262,7 @@ Public Class Setup
 
     Private Sub TextBox_SystemsFile_TextChanged(sender As Object, e As EventArgs) Handles TextBox_SystemsFile.TextChanged
         If UpdateUI = True Then Exit Sub
-        DownloadServerAddressSystems(SelectedServerID) = TextBox_SystemsFile.Text
+        DownloadServerAddressSystems(If(ComboBox_ServerSelect.Visible, SelectedServerID, DownloadServerAddressSystems.Count - 1)) = TextBox_SystemsFile.Text
         If TextBox_ServerName.Visible = False Then
             Save_AppConfig()
             Exit Sub
