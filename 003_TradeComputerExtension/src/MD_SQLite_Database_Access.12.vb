@@ -167,7 +167,7 @@ Partial Module MD_SQLite_Database_Access
                        & ") VALUES (" _
                        & "@colID,@colMarketName,@colStarID,@colStarName,@colSectorID,@colAllegianceID,@colPriEconomy,@colSecEconomy,@colDistanceStar,@colLastDate," _
                        & "@colLastTime,@colMarketType,@colRefuel,@colRepair,@colRearm,@colOutfitting,@colShipyard,@colBlackmarket,@colHangar,@colRareID,@colShipyardID," _
-                       & "@colNotes,@colPosX,@colPosY,@colPosZ,@ColFaction,@colFactionState,@colGovernment,@colSecurity,@colBodyName,@colBroker,@colVisits," _
+                       & "@colNotes,@colPosX,@colPosY,@colPosZ,@colFaction,@colFactionState,@colGovernment,@colSecurity,@colBodyName,@colBroker,@colVisits," _
                        & "@colEDDB_ID,@colLastUpdate,@colTBroker,@colMBroker,@colIllegalGoods,@colAddress,@colOutfit,@colTrade)"
 
         For count = 1 To AzDBRegMarkets

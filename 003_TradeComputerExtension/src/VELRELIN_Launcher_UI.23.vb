@@ -128,7 +128,7 @@ Partial Public Class VELRELIN_Launcher_UI
             If AbortUpdate Then Exit Sub
             Dim Faction As String = Ar_TrackFaction(i)
 
-            Dim SystemFaction = (From obj In Enumerable.Range(0, REF_FacName.Count).Where(Function(item As String, index As Integer) index <> 0)
+            Dim SystemFaction = (From obj In Enumerable.Range(0, REF_FacName.Count)
                                  Where REF_FacName(obj) = Faction).ToList
             Dim SFStarID As Long
             Dim SystemFactions As New List(Of Integer)
@@ -137,7 +137,7 @@ Partial Public Class VELRELIN_Launcher_UI
                 SFStarID = REF_FacStarID(SystemFaction(j))
                 If DB_StarIDs.IndexOf(SFStarID) > -1 Then
                     SystemFactions.Add(SystemFaction(j))
-                    Dim SFO As List(Of Integer) = (From obj In Enumerable.Range(0, REF_FacStarID.Count).Where(Function(item As String, index As Integer) index <> 0)
+                    Dim SFO As List(Of Integer) = (From obj In Enumerable.Range(0, REF_FacStarID.Count)
                                                    Where REF_FacStarID(obj) = SFStarID).ToList
                     For Each SysIdx In SFO
                         If REF_FacName(SysIdx) <> Faction And REF_FacInf(SysIdx) > 0 Then SystemFactions.Add(SysIdx)
@@ -157,14 +157,14 @@ Partial Public Class VELRELIN_Launcher_UI
                 Dim NowUpdate As String = Updated.ToString("HH:mm:ss")
                 Dim DB_EntryPosition As Integer = 0
                 Dim InfDataD As Double = CDec(TryCDec(REF_FacInf(d), 0D))
-                DoUpdate = False
+                DoUpdate = True
 
                 For k = 1 To AzDBFactions
                     Application.DoEvents()
                     If Ar_DBFactions(k, 2) = AzSi And Ar_DBFactions(k, 1) = Ar_TrackFaction(i) Then
                         Dim StoreUpdate As Decimal = Date.Parse(Ar_DBFactions(k, 9)).ToOADate
                         Dim DBLastUpdate As Date = Date.FromOADate(CDec(Ar_DBFactions(k, 8)))
-                        If Updated <= DBLastUpdate Then Exit For
+                        If Updated <= DBLastUpdate Then DoUpdate = False : Exit For
                         DoUpdate = True
                         DB_EntryPosition = k
                         Exit For
