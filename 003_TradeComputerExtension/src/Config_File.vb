@@ -26,6 +26,11 @@ Module Config_File
     Dim ReQuick As Boolean = False
 
     ''' <summary>
+    ''' Base address of the online star database (EDSM) that its lookups are made against.
+    ''' </summary>
+    Public EDSM_URL As String = "https://www.edsm.net"
+
+    ''' <summary>
     ''' Reads the VELRELIN_Version attribute of the VELRELIN.config in ImpPath and turns it into a comparable
     ''' integer in RemoteDBVersion. It also sets VELRELIN_Beta from a "BETA" marker in that text.
     ''' </summary>
@@ -220,6 +225,12 @@ Module Config_File
             AppLocalPath = PathSettings_Root.Attribute("EDConfigPath").Value
         Catch ex As Exception
             AppLocalPath = GetFolder(KnownFolder.AppLocalData) & "\" & "Frontier Developments" & "\" & "Elite Dangerous"
+            ConfigRead_error = True
+        End Try
+
+        Try
+            EDSM_URL = PathSettings_Root.Attribute("EDSM_URL").Value
+        Catch ex As Exception
             ConfigRead_error = True
         End Try
 
@@ -1497,6 +1508,7 @@ Module Config_File
                 writer.WriteLine("      NetLogPath=" & """" & NetLog_Path & """")
                 writer.WriteLine("      EDConfigPath=" & """" & AppLocalPath & """")
                 writer.WriteLine("      CartographyPicturePath=" & """" & CartoPicsPath & """")
+                writer.WriteLine("      EDSM_URL=" & """" & EDSM_URL & """")
                 writer.WriteLine("   >")
                 writer.WriteLine("   </Path_Settings>")
                 writer.WriteLine("")

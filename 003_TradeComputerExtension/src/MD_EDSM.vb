@@ -14,7 +14,7 @@ Public Module MD_EDSM
     Public Sub Read_EDSM_Coordinates(ByVal SystemName As String, ByVal LookupsLeft As Integer)
         Dim w As New Net.WebClient
         Dim json As String
-        Dim url As String = "https://www.edsm.net/api-v1/system/?systemName=" & Uri.EscapeDataString(SystemName) & "&showCoordinates=1"
+        Dim url As String = EDSM_URL & "/api-v1/system/?systemName=" & Uri.EscapeDataString(SystemName) & "&showCoordinates=1"
 
         Try
             json = w.DownloadString(url)
@@ -117,7 +117,7 @@ Public Module MD_EDSM
         Dim w As New Net.WebClient
         Dim json As String
         Try
-            json = w.DownloadString("https://www.edsm.net/api-system-v1/estimated-value/?systemName=" & Uri.EscapeDataString(SysName))
+            json = w.DownloadString(EDSM_URL & "/api-system-v1/estimated-value/?systemName=" & Uri.EscapeDataString(SysName))
         Catch ex As Exception
             RetCode = -1
             Exit Sub

@@ -293,6 +293,7 @@ Partial Module MD_Journal
             If Panel_Factions.Visible = True Then
                 If Panel_Factions.FactionID = 0 Then
                     Panel_Factions.Show_SystemDetails()
+                    Panel_Factions.Sort_FactionsInSystem()
                     Panel_Factions.Show_FactionsInSystem()
                 End If
                 If Panel_Factions.FactionID > 0 Then

@@ -86,7 +86,7 @@ Partial Module MD_Query
             Else
                 Dim Webinput As New Net.WebClient
                 Dim DL As String = ""
-                Dim URL As String = "https://www.edsm.net/api-v1/system/?systemName=" & System.Uri.EscapeDataString(StarName(I2)) & "&showCoordinates=1"
+                Dim URL As String = EDSM_URL & "/api-v1/system/?systemName=" & System.Uri.EscapeDataString(StarName(I2)) & "&showCoordinates=1"
                 Dim coords_x As Decimal = 0
                 Dim coords_y As Decimal = 0
                 Dim coords_z As Decimal = 0
@@ -240,7 +240,7 @@ Partial Module MD_Query
             Else
                 Dim Webinput As New Net.WebClient
                 Dim DL As String = ""
-                Dim URL As String = "https://www.edsm.net/api-v1/system/?systemName=" & System.Uri.EscapeDataString(StarSign) & "&showCoordinates=1"
+                Dim URL As String = EDSM_URL & "/api-v1/system/?systemName=" & System.Uri.EscapeDataString(StarSign) & "&showCoordinates=1"
                 Dim coords_x As Decimal = 0
                 Dim coords_y As Decimal = 0
                 Dim coords_z As Decimal = 0

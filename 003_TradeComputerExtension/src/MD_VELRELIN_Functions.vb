@@ -2056,7 +2056,7 @@ Module MD_VELRELIN_Functions
         '12.09.22
         Dim w As New Net.WebClient
         Dim json As String = ""
-        Dim url As String = "https://www.edsm.net/api-v1/system/?systemName=" & Uri.EscapeDataString(iSystem) & "&showCoordinates=1&showPrimaryStar=1"
+        Dim url As String = EDSM_URL & "/api-v1/system/?systemName=" & Uri.EscapeDataString(iSystem) & "&showCoordinates=1&showPrimaryStar=1"
         EDSM_Readout = ""
 
         Try
@@ -2081,7 +2081,7 @@ Module MD_VELRELIN_Functions
         ' 27.09.23
         Dim w As New Net.WebClient
         Dim json As String
-        Dim url As String = "https://www.edsm.net/api-system-v1/estimated-value/?systemName=" & Uri.EscapeDataString(iSystem)
+        Dim url As String = EDSM_URL & "/api-system-v1/estimated-value/?systemName=" & Uri.EscapeDataString(iSystem)
         Dim Value As Decimal = 0
         Dim BodyFound As Boolean = False
 

@@ -95,11 +95,7 @@ Partial Public Class Panel_Factions
     ''' Public, so other forms may set it directly; it is 0 until then.
     ''' </summary>
     Public FactionID As Integer
-    ''' <summary>
-    ''' Stays Nothing until ReDim gives it a size; indexing it before then throws
-    ''' NullReferenceException.
-    ''' </summary>
-    Public FactionSubID() As Integer
+    Public FactionSubID(99) As Integer
     Public AzFactionSystems As Integer
     Public AzFactionList As Integer
     Dim Ar_FactionsInDB
