@@ -36,6 +36,7 @@ Module EXT_EDMC
         Dim EDMC_Args, File As String
 
         EDMC_Args = ""
+        Directory.CreateDirectory(Path.Combine(AppPath, "EDMC_Data"))
         ' The old CSVs are deleted only after a run that ended with code 0. After an error they
         ' stay, and the existence checks below will still find them.
         If EDMC.ErrorCode_Summary = 0 Then

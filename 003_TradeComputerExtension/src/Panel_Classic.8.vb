@@ -386,6 +386,7 @@ Partial Public Class Panel_Classic
                 ArData_Sell(I, Current.MarketID) = Ar_TmpWares(I, 2)
                 ArData_Stock(I, Current.MarketID) = Ar_TmpWares(I, 4)
             Next
+            Call New Action(AddressOf L1_Calc_MinMaxPrices).BeginInvoke(Nothing, Nothing)
 
             Call Setup_Commodities(Current.MarketID)
             If Panel_Commodities.Visible Then Call Panel_Commodities.Commodity_View()

@@ -255,6 +255,7 @@ Partial Public Class Panel_MainUI
                 ArData_Sell(i, Current.MarketID) = Ar_TmpWares(i, 2)
                 ArData_Stock(i, Current.MarketID) = Ar_TmpWares(i, 4)
             Next i
+            Call New Action(AddressOf L1_Calc_MinMaxPrices).BeginInvoke(Nothing, Nothing)
             Setup_Commodities(Current.MarketID)
             If Panel_Commodities.Visible = True Then Panel_Commodities.Commodity_View()
             ' Saving stays True while prices are stored and profits recalculated.
