@@ -45,8 +45,12 @@ Module EDMC
         Dim files As New Dictionary(Of String, List(Of String))
         Try
             For Each journal In Directory.GetFiles(folder, "Journal.*.log").OrderBy(Function(f) File.GetLastWriteTimeUtc(f)).ThenBy(Function(f) f)
+                ' A line the game is still writing is passed over.
                 For Each line In File.ReadAllLines(journal)
-                    If line.Trim() <> "" Then ReadEvent(Parse(line))
+                    Try
+                        If line.Trim() <> "" Then ReadEvent(Parse(line))
+                    Catch ex As Newtonsoft.Json.JsonException
+                    End Try
                 Next
             Next
             If Commander = "" Then Return 8
@@ -83,9 +87,11 @@ Module EDMC
         Return 0
     End Function
 
-    ' Dates are kept as the game wrote them.
+    ' Dates are kept as the game wrote them; a file cut off while the game writes it does not read.
     Function Parse(text As String) As JObject
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of JObject)(text, New Newtonsoft.Json.JsonSerializerSettings With {.DateParseHandling = Newtonsoft.Json.DateParseHandling.None})
+        Using reader As New Newtonsoft.Json.JsonTextReader(New StringReader(text)) With {.DateParseHandling = Newtonsoft.Json.DateParseHandling.None}
+            Return JObject.Load(reader)
+        End Using
     End Function
 
     Function ReadJson(folder As String, name As String) As JObject
