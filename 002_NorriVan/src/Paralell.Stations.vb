@@ -229,15 +229,15 @@ Partial Module Paralell
 
     ''' <summary>
     ''' One line per ring of the body and per mining resource that its signals name:
-    ''' StarSystem;Body;Distance;ReserveLevel;ResourceID;Timestamp (OLE date of the signals).
+    ''' StarSystem;Body;Distance;ReserveLevel;ResourceID;Timestamp (date of the signals, as the main program parses it).
     ''' </summary>
     Private Sub Add_MiningSites(Block As Integer, SysName As String, Body As Newtonsoft.Json.Linq.JToken)
         If Body("rings") Is Nothing Then Exit Sub
         For Each Ring In Body("rings")
             If Ring("signals") Is Nothing Then Continue For
             Dim Signals As String = Ring("signals").ToString(Newtonsoft.Json.Formatting.None)
-            Dim Stamp As Double = 0
-            If Ring("signals")("updateTime") IsNot Nothing Then Stamp = ConvertDate(CStr(Ring("signals")("updateTime"))).ToOADate
+            Dim Stamp As String = ""
+            If Ring("signals")("updateTime") IsNot Nothing Then Stamp = ConvertDate(CStr(Ring("signals")("updateTime"))).ToString("yyyy-MM-dd HH:mm:ss")
             For r = 0 To MiningResources.Count - 1
                 If Signals.Contains(MiningResources(r)) Then
                     MiningSiteArr(Block - 1).Add(SysName & ";" & CStr(Ring("name")) & ";" & CStr(Body("distanceToArrival")) & ";" &
