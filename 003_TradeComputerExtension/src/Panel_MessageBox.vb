@@ -74,7 +74,7 @@ Public Class Panel_MessageBox
                 Call Set_Clipboard("bugreport@mailbox.example", "ErrorReport")
             Catch ex As Exception
             End Try
-            Process.Start(AppPath)
+            CreateObject("WScript.Shell").Run("""" & AppPath & """")
             Exit Sub
         End If
 
@@ -90,7 +90,7 @@ Public Class Panel_MessageBox
         mailtostring.Append(subjects)
         mailtostring.Append(bodys)
         Call SendMail(mailtostring.ToString)
-        Process.Start(AppPath)
+        CreateObject("WScript.Shell").Run("""" & AppPath & """")
         BTN_SendReport.Visible = False
     End Sub
 

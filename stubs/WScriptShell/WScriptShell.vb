@@ -2,7 +2,7 @@
 ' Mono. CreateObject("WScript.Shell") finds this class by its ProgId attribute, so the calls stay as
 ' they are. No namespace: it takes the root namespace of each project that links it.
 ' Run(command) starts the command as the shell would: the first word (or the quoted part) is the
-' file, document or URL, the rest its arguments; documents and URLs go to the desktop's opener
+' file, document, folder or URL, the rest its arguments; documents, folders and URLs go to the desktop's opener
 ' (xdg-open).
 <System.Runtime.InteropServices.ProgId("WScript.Shell")>
 Public Class WScriptShell
@@ -21,8 +21,8 @@ Public Class WScriptShell
             fileName = fileName.Substring(0, fileName.IndexOf(" "c))
         End If
         Dim info As New ProcessStartInfo(fileName, arguments) With {.UseShellExecute = False}
-        ' A URL or a document goes to the desktop's opener, as the Windows shell hands it to its handler.
-        If fileName.Contains("://") OrElse (IO.File.Exists(fileName) AndAlso Not fileName.EndsWith(".exe", StringComparison.OrdinalIgnoreCase)) Then
+        ' A URL, a document or a folder goes to the desktop's opener, as the Windows shell hands it to its handler.
+        If fileName.Contains("://") OrElse IO.Directory.Exists(fileName) OrElse (IO.File.Exists(fileName) AndAlso Not fileName.EndsWith(".exe", StringComparison.OrdinalIgnoreCase)) Then
             info = New ProcessStartInfo("xdg-open", """" & fileName & """") With {.UseShellExecute = False}
         End If
         If WindowStyle = 0 Then info.WindowStyle = ProcessWindowStyle.Hidden
