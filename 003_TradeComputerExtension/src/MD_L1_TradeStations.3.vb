@@ -23,7 +23,7 @@ Partial Module MD_L1_TradeStations
             ' more.
             If Ar_DBRegMarkets(Ar_MarketPool(i1), 10) >= SecondsNow - PAge Then
                 Dim DP1Sys As Integer = Ar_DBRegMarkets(Ar_MarketPool(i1), 3)
-                For i4 As Integer = 0 To UBound(Ar_MarketPool) - 1
+                For i4 As Integer = 0 To UBound(Ar_MarketPool)
 
                     If StationProcessed(i1, i4) = False Then
                         If i1 <> i4 Then
@@ -45,7 +45,7 @@ Partial Module MD_L1_TradeStations
                                     Dim count1 As Integer = 0
                                     Dim count2 As Integer = 0
 
-                                    For i2 As Integer = 0 To UBound(Ar_GoodPool) - 1
+                                    For i2 As Integer = 0 To UBound(Ar_GoodPool)
                                         Dim PriceDP1 As Integer = ArData_Buy(Ar_GoodPool(i2), Ar_MarketPool(i1))
                                         Dim PriceDP2 As Integer = ArData_Sell(Ar_GoodPool(i2), Ar_MarketPool(i4))
 
@@ -66,7 +66,7 @@ Partial Module MD_L1_TradeStations
                                     ' stays marked processed.
                                     If count1 = 0 Then Continue For
 
-                                    For i3 As Integer = 0 To UBound(Ar_GoodPool) - 1
+                                    For i3 As Integer = 0 To UBound(Ar_GoodPool)
                                         Dim PriceDP1 As Integer = ArData_Buy(Ar_GoodPool(i3), Ar_MarketPool(i4))
                                         Dim PriceDP2 As Integer = ArData_Sell(Ar_GoodPool(i3), Ar_MarketPool(i1))
                                         If ArData_Stock(Ar_GoodPool(i3), Ar_MarketPool(i4)) >= PStock And (PriceDP2 - PriceDP1) >= PUnit And PriceDP1 <> 0 Then

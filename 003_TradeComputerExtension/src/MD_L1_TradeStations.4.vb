@@ -39,7 +39,7 @@ Partial Module MD_L1_TradeStations
             If Not Ar_DBRegMarkets(Ar_MarketPool(ID), 10) >= IDP - PAge Then Continue For
             Market_X = Ar_DBRegMarkets(Ar_MarketPool(ID), 3)
 
-            For StationNr2 = 0 To UBound(Ar_MarketPool) - 1
+            For StationNr2 = 0 To UBound(Ar_MarketPool)
                 ' Both directions of the pair are marked before the age and distance checks, so a
                 ' pair that is rejected here is never examined again, from either side or by any
                 ' block.
@@ -64,7 +64,7 @@ Partial Module MD_L1_TradeStations
                 Count_Sellgood = 0
                 Count_Buygood = 0
 
-                For j = 0 To UBound(Ar_GoodPool) - 1
+                For j = 0 To UBound(Ar_GoodPool)
 
                     Buy_Unit = CInt(ArData_Buy(Ar_GoodPool(j), Ar_MarketPool(ID))) 'Station1 kauft das Gut Nr. j für diesen Preis
                     Sell_Unit = CInt(ArData_Sell(Ar_GoodPool(j), Ar_MarketPool(StationNr2))) 'Station2 verkauft das Gut Nr. j für diesen Preis
@@ -87,7 +87,7 @@ Partial Module MD_L1_TradeStations
                 If Count_Sellgood = 0 Then Continue For
 
 
-                For j = 0 To UBound(Ar_GoodPool) - 1
+                For j = 0 To UBound(Ar_GoodPool)
 
                     Buy_Unit = CInt(ArData_Buy(Ar_GoodPool(j), Ar_MarketPool(StationNr2))) 'Station2 kauft das Gut Nr. j für diesen Preis
                     Sell_Unit = CInt(ArData_Sell(Ar_GoodPool(j), Ar_MarketPool(ID))) 'Station1 verkauft das Gut Nr. j für diesen Preis

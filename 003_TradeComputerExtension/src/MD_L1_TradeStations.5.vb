@@ -37,7 +37,7 @@ Partial Module MD_L1_TradeStations
         For idx As Integer = BRT(4) * (BlockNum - 1) To BRT(4) * BlockNum - 1
             If Ar_DBRegMarkets(Ar_MarketPool(idx), 10) >= (efftime2 - PAge) Then
                 regionwise = CInt(Ar_DBRegMarkets(Ar_MarketPool(idx), 3))
-                For TidxLoop As Integer = 0 To UBound(Ar_MarketPool) - 1
+                For TidxLoop As Integer = 0 To UBound(Ar_MarketPool)
                     ' Both cells are marked so each pair is examined once, in both directions, by
                     ' any pass sharing this matrix. The mark is set before the freshness and
                     ' distance checks, so a pair rejected here is never tried again.
@@ -54,7 +54,7 @@ Partial Module MD_L1_TradeStations
                                 arStore2 = New Object(AzGoods, 3) {}
                                 GoodIndex = 0
                                 GoodIndexRev = 0
-                                For GoodsLoop As Integer = 0 To UBound(Ar_GoodPool) - 1
+                                For GoodsLoop As Integer = 0 To UBound(Ar_GoodPool)
                                     R_PStock = Convert.ToInt32(ArData_Buy(Ar_GoodPool(GoodsLoop), Ar_MarketPool(idx)))
                                     R_PStockRev = Convert.ToInt32(ArData_Sell(Ar_GoodPool(GoodsLoop), Ar_MarketPool(TidxLoop)))
                                     'Get profit and compare with preset profit values, only then store in Array
@@ -69,7 +69,7 @@ Partial Module MD_L1_TradeStations
                                 ' candidate, since a route needs both.
                                 If GoodIndex <> 0 Then
                                     'Fill Reverse Route
-                                    For GoodsLoopRev As Integer = 0 To UBound(Ar_GoodPool) - 1
+                                    For GoodsLoopRev As Integer = 0 To UBound(Ar_GoodPool)
                                         R_PStock = Convert.ToInt32(ArData_Buy(Ar_GoodPool(GoodsLoopRev), Ar_MarketPool(TidxLoop)))
                                         R_PStockRev = Convert.ToInt32(ArData_Sell(Ar_GoodPool(GoodsLoopRev), Ar_MarketPool(idx)))
                                         'Get profit And compare with preset profit values, only then store in Array

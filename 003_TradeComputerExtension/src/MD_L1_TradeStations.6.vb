@@ -44,7 +44,7 @@ Partial Module MD_L1_TradeStations
             If Ar_DBRegMarkets(Ar_MarketPool(v), 10) >= Gjdate - PAge Then
                 iBuyMarketID = Ar_DBRegMarkets(Ar_MarketPool(v), 3)
                 'steps
-                For w = 0 To UBound(Ar_MarketPool) - 1
+                For w = 0 To UBound(Ar_MarketPool)
                     If StationProcessed(v, w) = False And v <> w Then
                         ' Both orders are marked so each station pair is evaluated once, with both
                         ' directions handled in this pass. The pair stays marked even when the
@@ -65,7 +65,7 @@ Partial Module MD_L1_TradeStations
                                 iReverseCount = 0
 
                                 'Loop all possible goods - BUY -> SELL
-                                For t = 0 To UBound(Ar_GoodPool) - 1
+                                For t = 0 To UBound(Ar_GoodPool)
                                     iBuy = CInt(ArData_Buy(Ar_GoodPool(t), Ar_MarketPool(v)))
                                     iSell = CInt(ArData_Sell(Ar_GoodPool(t), Ar_MarketPool(w)))
 
@@ -85,7 +85,7 @@ Partial Module MD_L1_TradeStations
                                 ' since a route needs both legs.
                                 If iCount <> 0 Then
                                     'Loop all possible goods - SELL -> BUY (Reverse)
-                                    For p = 0 To UBound(Ar_GoodPool) - 1
+                                    For p = 0 To UBound(Ar_GoodPool)
                                         iBuy = CInt(ArData_Buy(Ar_GoodPool(p), Ar_MarketPool(w)))
                                         iSell = CInt(ArData_Sell(Ar_GoodPool(p), Ar_MarketPool(v)))
 

@@ -39,7 +39,7 @@ Partial Module MD_L1_TradeStations
         For VSPCount = BRT(4) * (BlockIndex - 1) To BRT(4) * BlockIndex - 1
             If Ar_DBRegMarkets(Ar_MarketPool(VSPCount), 10) >= Ar_CurrentDate - PAge Then
                 BuyStationID = Ar_DBRegMarkets(Ar_MarketPool(VSPCount), 3)
-                For SCount = 0 To UBound(Ar_MarketPool) - 1
+                For SCount = 0 To UBound(Ar_MarketPool)
                     ' Both directions are marked, so a pair is examined once across all blocks,
                     ' whichever block reaches it first. The mark is set before the age check, so a
                     ' stale partner is not checked again.
@@ -58,7 +58,7 @@ Partial Module MD_L1_TradeStations
                                 '5 Populate Buy and sell array with general data.
                                 RouteCounter_Buy = 0
                                 RouteCounter_Sell = 0
-                                For GSCount = 0 To UBound(Ar_GoodPool) - 1
+                                For GSCount = 0 To UBound(Ar_GoodPool)
                                     SellUnit = ArData_Buy(Ar_GoodPool(GSCount), Ar_MarketPool(VSPCount))
                                     BuyUnit = ArData_Sell(Ar_GoodPool(GSCount), Ar_MarketPool(SCount))
                                     ' Profit per unit is the destination's ArData_Sell minus the
@@ -76,7 +76,7 @@ Partial Module MD_L1_TradeStations
                                 If RouteCounter_Buy <> 0 Then
                                     ' The return leg mirrors the outbound leg with the stations
                                     ' swapped, and runs only if some outbound good qualified.
-                                    For GSCount = 0 To UBound(Ar_GoodPool) - 1
+                                    For GSCount = 0 To UBound(Ar_GoodPool)
                                         SellUnit = ArData_Buy(Ar_GoodPool(GSCount), Ar_MarketPool(SCount))
                                         BuyUnit = ArData_Sell(Ar_GoodPool(GSCount), Ar_MarketPool(VSPCount))
                                         If ArData_Stock(Ar_GoodPool(GSCount), Ar_MarketPool(SCount)) >= PStock And BuyUnit - SellUnit >= PUnit And SellUnit <> 0 Then

@@ -31,10 +31,10 @@ Partial Module MD_L1_TradeStations
         FindRouteBlockReady(Bl) = False
         ' Block Bl starts at row BRT(4) * (Bl - 1) and runs to the end of the pool, so this last
         ' block also takes any rows left over from the division.
-        For A = BRT(4) * (Bl - 1) To UBound(Ar_MarketPool) - 1
+        For A = BRT(4) * (Bl - 1) To UBound(Ar_MarketPool)
             If Ar_DBRegMarkets(Ar_MarketPool(A), 10) >= (LastUpdateInt - PAge) Then
                 Buy = Ar_DBRegMarkets(Ar_MarketPool(A), 3)
-                For B = 0 To UBound(Ar_MarketPool) - 1
+                For B = 0 To UBound(Ar_MarketPool)
                     ' Each unordered pair is marked both ways, so it is handled only once. One
                     ' pass covers both directions: ArA holds goods bought at A and sold at B, and
                     ' ArB holds the reverse.
@@ -53,7 +53,7 @@ Partial Module MD_L1_TradeStations
                     WHM_Buy = 0
                     WHM_Sell = 0
 
-                    For G = 0 To UBound(Ar_GoodPool) - 1
+                    For G = 0 To UBound(Ar_GoodPool)
 
                         Buy = ArData_Buy(Ar_GoodPool(G), Ar_MarketPool(A))
                         Sell = ArData_Sell(Ar_GoodPool(G), Ar_MarketPool(B))
@@ -73,7 +73,7 @@ Partial Module MD_L1_TradeStations
                     ' scan is skipped.
                     If WHM_Buy = 0 Then Continue For
 
-                    For G = 0 To UBound(Ar_GoodPool) - 1
+                    For G = 0 To UBound(Ar_GoodPool)
                         Buy = ArData_Buy(Ar_GoodPool(G), Ar_MarketPool(B))
                         Sell = ArData_Sell(Ar_GoodPool(G), Ar_MarketPool(A))
 

@@ -766,10 +766,11 @@ Module MD_VELRELIN_Functions
         Dim dMinutes As String
         Dim dDay As String
 
-        ' Minutes and Hours are totals, not remainders. Only values 1–9 are padded, so a zero
+        ' Minutes are what is left over the whole hours. Only values 1–9 are padded, so a zero
         ' shows as "0".
         Minutes = CInt(Fix(eta / 60))
         Hours = CInt(Fix(Minutes / 60))
+        Minutes = Minutes - Hours * 60
 
         eta = Fix(eta - Minutes * 60 - (Hours * 3600))
         If Hours > 0 And Hours < 10 Then dHours = "0" & Hours.ToString Else dHours = Hours.ToString
@@ -777,7 +778,7 @@ Module MD_VELRELIN_Functions
         If Minutes > 0 And Minutes < 10 Then dMinutes = "0" & Minutes.ToString Else dMinutes = Minutes.ToString
         If eta > 0 And eta < 10 Then dDay = "0" & eta.ToString Else dDay = eta.ToString
 
-        If Hours > 0 Then Get_FlightTimeString = "~" & dHours & ":" & dMinutes & dDay + " hours" Else If Minutes > 0 Then Get_FlightTimeString = "~" & dMinutes & ":" & dDay & " minutes" Else Get_FlightTimeString = "~" & dDay & " seconds"
+        If Hours > 0 Then Get_FlightTimeString = "~" & dHours & ":" & dMinutes & " hours" Else If Minutes > 0 Then Get_FlightTimeString = "~" & dMinutes & ":" & dDay & " minutes" Else Get_FlightTimeString = "~" & dDay & " seconds"
 
     End Function
 
@@ -814,6 +815,7 @@ Module MD_VELRELIN_Functions
 
         Minutes = CInt(Fix(secs / 60))
         Hours = CInt(Fix(Minutes / 60))
+        Minutes = Minutes - Hours * 60
 
         secs = Fix(secs - Minutes * 60 - (Hours * 3600))
         If Hours > 0 And Hours < 10 Then dHours = "0" & Hours.ToString Else dHours = Hours.ToString
@@ -821,7 +823,7 @@ Module MD_VELRELIN_Functions
         If Minutes > 0 And Minutes < 10 Then dMinutes = "0" & Minutes.ToString Else dMinutes = Minutes.ToString
         If secs > 0 And secs < 10 Then dDay = "0" & secs.ToString Else dDay = secs.ToString
 
-        If Hours > 0 Then Get_TimeFromSeconds = "~" & dHours & ":" & dMinutes & dDay + " hours" Else If Minutes > 0 Then Get_TimeFromSeconds = "~" & dMinutes & ":" & dDay & " minutes" Else Get_TimeFromSeconds = "~" & dDay & " seconds"
+        If Hours > 0 Then Get_TimeFromSeconds = "~" & dHours & ":" & dMinutes & " hours" Else If Minutes > 0 Then Get_TimeFromSeconds = "~" & dMinutes & ":" & dDay & " minutes" Else Get_TimeFromSeconds = "~" & dDay & " seconds"
 
     End Function
 

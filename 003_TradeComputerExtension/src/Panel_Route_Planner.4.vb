@@ -249,7 +249,7 @@ Partial Public Class Panel_Route_Planner
 
         Dim OFD_File As New OpenFileDialog
         Play_Click()
-        OFD_File.InitialDirectory = AppPath & "\Routes\"
+        OFD_File.InitialDirectory = AppPath & "\ROUTES\"
         OFD_File.Filter = "VELRELIN Route File|*.db"
         OFD_File.Title = "Select the VELRELIN Route file"
         OFD_File.ShowDialog()
@@ -327,7 +327,7 @@ Partial Public Class Panel_Route_Planner
         Dim OFD_File As New SaveFileDialog
 
         Play_Click()
-        OFD_File.InitialDirectory = AppPath & "\Routes\"
+        OFD_File.InitialDirectory = AppPath & "\ROUTES\"
         OFD_File.Filter = "VELRELIN Route File|*.db"
         OFD_File.Title = "Save a VELRELIN Route file"
         OFD_File.ShowDialog()
@@ -357,7 +357,7 @@ Partial Public Class Panel_Route_Planner
 
         Dim OFD_File As New OpenFileDialog
         Play_Click()
-        OFD_File.InitialDirectory = AppPath & "\Routes\"
+        OFD_File.InitialDirectory = AppPath & "\ROUTES\"
         OFD_File.Filter = "VELRELIN Route File|*.mdb;*.db"
         OFD_File.Title = "Select the VELRELIN Route file"
         OFD_File.ShowDialog()

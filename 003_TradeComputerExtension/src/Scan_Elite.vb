@@ -386,6 +386,7 @@ Module Scan_Elite
                             ArData_Sell(cnt1, Current.MarketID) = Ar_TmpWares(cnt1, 4)
                             ArData_Stock(cnt1, Current.MarketID) = Ar_TmpWares(cnt1, 5)
                         Next
+                        L1_Calc_MinMaxPrices()
 
                         Setup_Commodities(Current.MarketID)
 
@@ -739,6 +740,7 @@ Module Scan_Elite
                                 Ar_SystemContent(StarData(1), xx) = 0
                             Next
                         End If
+                        .StarSystemID = StarData(1)
                         xExist = True
                     End If
                 End With

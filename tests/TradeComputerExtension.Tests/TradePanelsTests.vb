@@ -1,0 +1,158 @@
+' The trade panels' rules, through the program's own routines on databases made from its templates:
+' the cargo valued from the game's names, the route search over markets read from the game's
+' Market.json, the travel-time string, and the distance of a waypoint leg read from NavRoute.json.
+<Collection("Main program state")>
+Public Class TradePanelsTests
+
+    ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "tradetest_" & Guid.NewGuid().ToString("N"))
+
+    Sub New()
+        Directory.CreateDirectory(Root)
+        My.Computer.FileSystem.CopyDirectory(Path.Combine(StartRulesTests.BuildDir(), "TDM"), Path.Combine(Root, "TDM"))
+        Directory.CreateDirectory(Path.Combine(Root, "DB"))
+        MD_VELRELIN_Vars.AppPath = Root
+        MD_VELRELIN_Vars.SGPath = Root
+        MD_VELRELIN_Vars.Player.Folder = Root
+        MD_VELRELIN_Vars.VELRELIN_LanguageID = 0
+        Ablauf_Startprozedur.Check_Databases()
+        MD_Import_DBs.IMP_DBGoods()
+        MD_Import_DBs.IMP_LANG_Goods()
+        MD_Import_DBs.IMP_DBCategory()
+        MD_Import_DBs.IMP_DBMarketType()
+        MD_Import_DBs.IMP_LOG_Rares()
+        MD_Import_DBs.IMP_LANG_Rares()
+        MD_VELRELIN_Vars.AzMaterials = 0
+    End Sub
+
+    ' Cargo.json names a good by its journal name ("gold", "hydrogenfuel") and at times by its
+    ' localised one; a name no table knows is kept at value 0.
+    <Fact>
+    Sub Cargo_IsValuedByTheGoodsJournalNames()
+        File.WriteAllText(Path.Combine(Root, "Cargo.json"), "{ ""timestamp"":""2026-12-15T10:00:00Z"", ""event"":""Cargo"", ""Vessel"":""Ship"", ""Count"":7, ""Inventory"":[ " &
+            "{ ""Name"":""gold"", ""Count"":4, ""Stolen"":0 }, { ""Name"":""hydrogenfuel"", ""Name_Localised"":""Hydrogen Fuel"", ""Count"":2, ""Stolen"":0 }, " &
+            "{ ""Name"":""nosuchthing"", ""Count"":1, ""Stolen"":0 } ] }")
+        Scan_Elite.Cargo_ReadFile()
+
+        Dim rows = Enumerable.Range(1, MD_VELRELIN_Vars.AzCargo).Select(Function(i) String.Join("|", {2, 3, 6, 7}.Select(Function(c) CStr(MD_VELRELIN_Vars.Ar_Cargo(i, c))))).ToList()
+        Assert.Equal({"5|188000|47000|GOLD", "1|220|110|HYDROGEN FUEL", "0|0|0|NOSUCHTHING"}, rows)
+    End Sub
+
+    Sub ReadMarket(marketID As Integer, star As String, station As String, items As String)
+        MD_VELRELIN_Vars.Current.MarketID = marketID
+        MD_VELRELIN_Vars.Current.StarName = star.ToUpperInvariant()
+        MD_VELRELIN_Vars.Current.MarketName = station.ToUpperInvariant()
+        File.WriteAllText(Path.Combine(Root, "Market.json"), "{ ""timestamp"":""" & Date.UtcNow.ToString("yyyy-MM-ddTHH:mm:ssZ") & """, ""event"":""Market"", ""MarketID"":" & (128000000 + marketID) &
+            ", ""StationName"":""" & station & """, ""StationType"":""Coriolis"", ""StarSystem"":""" & star & """, ""Items"":[ " & items & " ] }")
+        Scan_Elite.Market_ReadFile()
+    End Sub
+
+    ' One item of Market.json: the game's ID of the good, its buy and sell price and the stock.
+    Shared Function Item(edID As Long, buy As Integer, sell As Integer, stock As Integer) As String
+        Return "{ ""id"":" & edID & ", ""Name"":""$x_name;"", ""BuyPrice"":" & buy & ", ""SellPrice"":" & sell & ", ""MeanPrice"":" & sell & ", ""Stock"":" & stock & ", ""Demand"":0, ""Rare"":false }"
+    End Function
+
+    ' Two markets ten light years apart whose prices the game gave in Market.json: the route
+    ' finder's good list is made from the prices just read (the goods no market trades are left
+    ' out), and its search finds the best round trip, here with the last good of the pool (Biowaste)
+    ' on the way back.
+    <Fact>
+    Sub RouteFinder_FindsTheBestRoundTripBetweenTwoMarketsReadFromTheGame()
+        With MD_VELRELIN_Vars.Current
+            .StarID = 1
+        End With
+        MD_VELRELIN_Vars.AzDBStars = 2
+        MD_VELRELIN_Vars.Ar_DBStars = New Object(2, 19) {}
+        For s = 1 To 2
+            MD_VELRELIN_Vars.Ar_DBStars(s, 1) = s
+            MD_VELRELIN_Vars.Ar_DBStars(s, 3) = If(s = 1, 0, 10)
+            MD_VELRELIN_Vars.Ar_DBStars(s, 4) = 0
+            MD_VELRELIN_Vars.Ar_DBStars(s, 5) = 0
+        Next
+        MD_VELRELIN_Vars.Ar_StarDistance = New Object() {0, 0, 10}
+        MD_VELRELIN_Vars.AzDBRegMarkets = 2
+        MD_VELRELIN_Vars.Ar_DBRegMarkets = New Object(2, 40) {}
+        For m = 1 To 2
+            Dim row = New Object() {Nothing, m, If(m = 1, "ALPHA PORT", "BETA PORT"), m, If(m = 1, "ALPHA", "BETA"), 0, 5, 4, 0, 100, 0, "", 1}
+            For c = 1 To 12
+                MD_VELRELIN_Vars.Ar_DBRegMarkets(m, c) = row(c)
+            Next
+            MD_VELRELIN_Vars.Ar_DBRegMarkets(m, 37) = ""
+        Next
+        MD_VELRELIN_Vars.Ar_StationBubble = New Integer() {1, 2}
+        MD_VELRELIN_Vars.MatrixDataReady = False
+        MD_L1_Commodities.L1_Calc_MatrixData()
+
+        ' Gold pays 2,000 one way; coffee 700 or biowaste 1,460 the other: the best trip pays 3,460.
+        ReadMarket(1, "Alpha", "Alpha Port", String.Join(", ", Item(128049154, 40000, 39000, 500), Item(128049189, 0, 1900, 0), Item(128049241, 0, 1500, 0)))
+        ReadMarket(2, "Beta", "Beta Port", String.Join(", ", Item(128049154, 0, 42000, 0), Item(128049189, 1200, 1100, 800), Item(128049241, 40, 30, 900)))
+
+        MD_VELRELIN_Vars.AutoSelect_Commodities = True
+        MD_VELRELIN_Vars.Manual_Commodities = New List(Of Long)
+        MD_VELRELIN_Vars.Filter_Salvage = False
+        MD_VELRELIN_Vars.Filter_MiningResources = False
+        MD_VELRELIN_Vars.PUnit = 100
+        Using finder As New Panel_Route_Finder
+            finder.Set_ComExclude()
+        End Using
+        Assert.Equal({1, 1, 1, 0, 0, 1, 1, 0}, MD_VELRELIN_Vars.Ar_Exclude.Skip(1).ToArray())
+
+        MD_VELRELIN_Vars.All_Ana = False : MD_VELRELIN_Vars.All_Emp = False : MD_VELRELIN_Vars.All_All = False : MD_VELRELIN_Vars.All_Ind = False : MD_VELRELIN_Vars.All_Fed = False
+        MD_VELRELIN_Vars.Pad_sml = False : MD_VELRELIN_Vars.Pad_med = False : MD_VELRELIN_Vars.Pad_lrg = False
+        MD_VELRELIN_Vars.FPlanetary = True : MD_VELRELIN_Vars.FSpace = True
+        MD_VELRELIN_Vars.Search_FinderRange = 50 : MD_VELRELIN_Vars.Station2Station = 50 : MD_VELRELIN_Vars.Distance2Star = 5000
+        MD_VELRELIN_Vars.PAge = 9999 : MD_VELRELIN_Vars.PStock = 1 : MD_VELRELIN_Vars.PRoute = 100
+        MD_VELRELIN_Vars.Filter_Contraband = False
+        MD_L1_TradeStations.L1_Calc_Find_Routes()
+
+        Assert.Equal(1, UBound(MD_VELRELIN_Vars.Ar_MarketList, 1) + 1)
+        Dim route = Enumerable.Range(1, 12).Select(Function(c) CStr(MD_VELRELIN_Vars.Ar_MarketList(0, c))).ToArray()
+        Assert.Equal({"1", "ALPHA PORT", "2", "BETA PORT", "5", "GOLD", "2000", "10", "8", "BIOWASTE", "1460", "3460"}, route)
+    End Sub
+
+    ' The planner's travel time: past an hour it reads as hours and minutes, under an hour as
+    ' minutes and seconds; the flight estimate (35 s a jump) is written the same way.
+    <Fact>
+    Sub TravelTime_ReadsAsHoursAndMinutesPastAnHour()
+        Assert.Equal("~01:30 hours", MD_VELRELIN_Functions.Get_TimeFromSeconds(5400))
+        Assert.Equal("~02:01 hours", MD_VELRELIN_Functions.Get_TimeFromSeconds(7300))
+        Assert.Equal("~01:15 minutes", MD_VELRELIN_Functions.Get_TimeFromSeconds(75))
+        MD_VELRELIN_Vars.CurrentShip.JumpMinRange = 10
+        Assert.Equal("~01:30 hours", MD_VELRELIN_Functions.Get_FlightTimeString(0, 1550, 0))
+    End Sub
+
+    ' NavRoute.json, where the game puts it, names the current system and one the program has not
+    ' seen: the new system is added as a star, and the leg to it has its distance.
+    <Fact>
+    Sub NavRoute_ALegToANewSystemHasItsDistance()
+        MD_Import_DBs.IMP_LOG_StarTypes()
+        ' The star table as the program reads it from its database: Sol, with the empty cells NULL.
+        Dim known = New Object(0, 18) {}
+        For c = 5 To 18
+            known(0, c) = DBNull.Value
+        Next
+        known(0, 0) = 1 : known(0, 1) = "SOL" : known(0, 2) = 0.0 : known(0, 3) = 0.0 : known(0, 4) = 0.0 : known(0, 17) = 10477373803L
+        MD_Tables.Initialize_StarTable(known)
+        MD_VELRELIN_Vars.JournalScan = False
+        MD_VELRELIN_Vars.Current.StarID = 0 ' no bubble around the current system to work out
+        MD_VELRELIN_Vars.Player.Region_StarID = 0
+        MD_VELRELIN_Vars.Ar_SystemContent = New Object(UBound(MD_VELRELIN_Vars.Ar_DBStars, 1), 5) {}
+
+        Dim folder = MD_VELRELIN_Functions.GetFolder(KnownFolder.SavedGames).Replace("\", "/") & "/Frontier Developments/Elite Dangerous"
+        Directory.CreateDirectory(folder)
+        Dim navRoute = Path.Combine(folder, "NavRoute.json")
+        Dim kept = If(File.Exists(navRoute), File.ReadAllText(navRoute), Nothing)
+        Try
+            File.WriteAllText(navRoute, "{ ""timestamp"":""2026-12-15T10:00:00Z"", ""event"":""NavRoute"", ""Route"":[ " &
+                "{ ""StarSystem"":""Sol"", ""SystemAddress"":10477373803, ""StarPos"":[0.0,0.0,0.0], ""StarClass"":""G"" }, " &
+                "{ ""StarSystem"":""Newfound"", ""SystemAddress"":99, ""StarPos"":[3.0,4.0,0.0], ""StarClass"":""K"" } ] }")
+            Scan_Elite.RouteTracker_ReadFile()
+        Finally
+            If kept Is Nothing Then File.Delete(navRoute) Else File.WriteAllText(navRoute, kept)
+        End Try
+
+        Assert.Equal(2, MD_VELRELIN_Vars.Waypoints.Count)
+        Assert.Equal(2, MD_VELRELIN_Vars.AzDBStars)
+        Assert.Equal(5.0, MD_VELRELIN_Functions.GetStarDistance(MD_VELRELIN_Vars.Waypoints(0).StarSystemID, MD_VELRELIN_Vars.Waypoints(1).StarSystemID))
+    End Sub
+
+End Class
