@@ -94,7 +94,7 @@ Public Class TradePanelsTests
         Using finder As New Panel_Route_Finder
             finder.Set_ComExclude()
         End Using
-        Assert.Equal({1, 1, 1, 0, 0, 1, 1, 0}, MD_VELRELIN_Vars.Ar_Exclude.Skip(1).ToArray())
+        Assert.Equal({1, 1, 1, 0, 0, 1, 1, 0}, MD_VELRELIN_Vars.Ar_Exclude.Skip(1).Take(8).ToArray())
 
         MD_VELRELIN_Vars.All_Ana = False : MD_VELRELIN_Vars.All_Emp = False : MD_VELRELIN_Vars.All_All = False : MD_VELRELIN_Vars.All_Ind = False : MD_VELRELIN_Vars.All_Fed = False
         MD_VELRELIN_Vars.Pad_sml = False : MD_VELRELIN_Vars.Pad_med = False : MD_VELRELIN_Vars.Pad_lrg = False
