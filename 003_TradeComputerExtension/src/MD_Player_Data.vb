@@ -634,12 +634,12 @@ Partial Module MD_Player_Data
                     Data_Changed = True
                 End Try
                 Try
-                    CurrentShip.JumpMaxRange = TryCDec(xmlShip.Attribute("Laden").value(), 0)
+                    CurrentShip.JumpMaxRange = TryCDec(xmlShip.Attribute("Unladen").value(), 0)
                 Catch
                     Data_Changed = True
                 End Try
                 Try
-                    CurrentShip.JumpMinRange = TryCDec(xmlShip.Attribute("Unladen").value(), 0)
+                    CurrentShip.JumpMinRange = TryCDec(xmlShip.Attribute("Laden").value(), 0)
                 Catch
                     Data_Changed = True
                 End Try

@@ -23,11 +23,11 @@ Partial Public Class VELRELIN_Launcher_UI
 
         Try
 
+            ' Each import resets RetCode, so a failed one ends the imports and is read below.
             MD_SQLite_Import.SQLite_Import(AppPath & "\DB\Resources.db", "Goods")
-            MD_SQLite_Import.SQLite_Import(AppPath & "\DB\Resources.db", "OutfitTypes")
-            MD_SQLite_Import.SQLite_Import(AppPath & "\DB\Languages.db", "LOC_Goods")
+            If RetCode <> -1 Then MD_SQLite_Import.SQLite_Import(AppPath & "\DB\Resources.db", "OutfitTypes")
+            If RetCode <> -1 Then MD_SQLite_Import.SQLite_Import(AppPath & "\DB\Languages.db", "LOC_Goods")
 
-            ' RetCode is read once, after all the imports above have run.
             If RetCode = -1 Then
                 Status_Wares = -1
             Else
@@ -193,6 +193,7 @@ Partial Public Class VELRELIN_Launcher_UI
 
     Public Sub Verify_Logbooks()
 
+        Directory.CreateDirectory(AppPath & "\CMDR") ' a fresh install has no commander folders yet
         Dim AzCMDR As Integer = Directory.GetDirectories(AppPath & "\CMDR").Length
         Dim AzDirectories() As String = Directory.GetDirectories(AppPath & "\CMDR")
 
@@ -244,6 +245,7 @@ Partial Public Class VELRELIN_Launcher_UI
 
     Public Sub Verify_Missions()
 
+        Directory.CreateDirectory(AppPath & "\CMDR") ' a fresh install has no commander folders yet
         Dim AzCMDR As Integer = Directory.GetDirectories(AppPath & "\CMDR").Length
         Dim AzDirectories() As String = Directory.GetDirectories(AppPath & "\CMDR")
         Dim Line As Integer
@@ -339,6 +341,7 @@ Partial Public Class VELRELIN_Launcher_UI
 
     Public Sub Verify_History()
 
+        Directory.CreateDirectory(AppPath & "\CMDR") ' a fresh install has no commander folders yet
         Dim AzCMDR As Integer = Directory.GetDirectories(AppPath & "\CMDR").Length
         Dim AzDirectories() As String = Directory.GetDirectories(AppPath & "\CMDR")
         Dim Line As Integer

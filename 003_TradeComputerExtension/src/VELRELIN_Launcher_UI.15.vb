@@ -27,6 +27,7 @@ Partial Public Class VELRELIN_Launcher_UI
             ShipList.Add(sID)
         Next
 
+        Directory.CreateDirectory(AppPath & "\CMDR") ' a fresh install has no commander folders yet
         DirCount = Directory.GetDirectories(AppPath & "\CMDR").Length
         Dim DirEnt = Directory.GetDirectories(AppPath & "\CMDR")
 

@@ -233,9 +233,9 @@ Partial Public Class VELRELIN_Launcher_UI
             End If
             ' The second "a" adds DB to the same archive that CMDR went into, so one file holds
             ' both folders.
-            Run_7z("a """ & Backup_Filename & """ """ & AppPath & "\CMDR\""")
+            Run_7z("a """ & Backup_Filename & """ """ & AppPath & "\CMDR""")
             Thread.Sleep(1000)
-            Run_7z("a """ & Backup_Filename & """ """ & AppPath & "\DB\""")
+            Run_7z("a """ & Backup_Filename & """ """ & AppPath & "\DB""")
             Thread.Sleep(1000)
             ' A separate ErrorReportFiles_V<version>.7z of the DB folder is also written into
             ' AppPath on every backup.
@@ -260,7 +260,7 @@ Partial Public Class VELRELIN_Launcher_UI
     Private Sub Run_7z(Arguments As String)
         ' RUN 7-ZIP HIDDEN AND WAIT UNTIL IT IS DONE
         If Not File.Exists(AppPath & "\BIN\7z.EXE") Then Exit Sub
-        Dim ZipInfo As New ProcessStartInfo(AppPath & "\BIN\7z.EXE", Arguments)
+        Dim ZipInfo As New ProcessStartInfo(Path.Combine(AppPath, "BIN", "7z.EXE"), Arguments)
         ZipInfo.UseShellExecute = False
         ZipInfo.CreateNoWindow = True
         ZipInfo.WindowStyle = ProcessWindowStyle.Hidden
@@ -426,7 +426,7 @@ Partial Public Class VELRELIN_Launcher_UI
 
                 ' CLEAR DB DIRECTORY (CREATES CONFLICTS OTHERWISE) AND RE-FILL BY CONTENT OF BACKUP_TMP
                 Directory.Delete(AppPath & "\DB", True)
-                Directory.Delete(AppPath & "\CMDR", True)
+                If Directory.Exists(AppPath & "\CMDR") Then Directory.Delete(AppPath & "\CMDR", True)
                 DirectoryCopy(AppPath & "\Backup_tmp\DB", AppPath & "\DB", True)
                 DirectoryCopy(AppPath & "\Backup_tmp\CMDR", AppPath & "\CMDR", True)
                 ' The old config is deleted first because File.Move fails when the target exists.
@@ -438,6 +438,10 @@ Partial Public Class VELRELIN_Launcher_UI
                 ' The databases are read only after the folder swap, so the imports and checks
                 ' below see the restored files.
                 Directory.Delete(AppPath & "\Backup_tmp", True)
+
+                ' THE COMMANDER'S FOLDER AND THE DATABASES THE BACKUP LACKS (RESOURCES, LANGUAGES) COME FROM THE TEMPLATES
+                Directory.CreateDirectory(Player.Folder & "\DB")
+                Check_Databases()
 
                 ' NOW IMPORT ALL BACKUP DATABASE TO VELRELIN
                 Import_Databases()

@@ -8,8 +8,8 @@ Partial Public Class VELRELIN_Launcher_UI
 #Region "Launcher start"
 
     ''' <summary>
-    ''' The launcher's start order: databases, their imports, config, player, game data, position,
-    ''' upgrade, database checks and counts, then the launch state.
+    ''' The launcher's start order: config, commander (his folder), databases, their imports,
+    ''' player, game data, position, upgrade, database checks and counts, then the launch state.
     ''' </summary>
     Private Sub VELRELIN_Launcher_UI_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If BetaNr <> "" Then
@@ -19,10 +19,10 @@ Partial Public Class VELRELIN_Launcher_UI
         End If
         Application.DoEvents()
 
-        Check_Databases()
-        Import_Databases()
         Read_VELRELIN_config()
         Get_LoginName()
+        Check_Databases()
+        Import_Databases()
         Read_Player_Data()
         Check_Elite_Data()
         GetLastPosition()
@@ -63,6 +63,9 @@ Partial Public Class VELRELIN_Launcher_UI
             End Try
         End If
         If Player.LoginName = Nothing Then Player.LoginName = ""
+        ' The commander's own folder holds player.data and the per-commander databases.
+        If CleanPlayerName(Player.LoginName) <> "" Then Player.Folder = AppPath & "\CMDR\" & CleanPlayerName(Player.LoginName)
+        Directory.CreateDirectory(Player.Folder & "\DB")
     End Sub
 
     ''' <summary>
