@@ -32,7 +32,7 @@ Partial Public Class Panel_Options
     'Global Class CL (Multi-Language) -> Needs to be CLASS BASED, not CASE BASED (no ENG_CL("..."), nor GER_CL("")!!!
     Dim CL_Monitor As String
     Dim CL_ShowHide As String = CheckLang("SHOW") & "/" & CheckLang("HIDE") ' the launcher's key rows read it before Load
-    Dim CL_Navigation As String
+    Dim CL_Navigation As String = CheckLang("NAVIGATION")
     Dim CL_Panel As String = CheckLang("PANEL")
     Dim CL_Show As String
     Dim CL_Excluded As String

@@ -261,6 +261,9 @@ Partial Public Class VELRELIN_Launcher_UI
         If KeyCat = "" Then KeyCat = CAT_Interface.Name
         ' The key list offers every key of HK_keys.
         If LB_SelectKeys.DataSource Is Nothing Then LB_SelectKeys.DataSource = HK_keys
+        ' Captions of key rows that MD_Language sets only at the launch.
+        CL_Cartography = CheckLang("CARTOGRAPHY")
+        CL_Personal = CheckLang("PERSONAL")
         Show_KeyCat()
     End Sub
 
