@@ -121,6 +121,7 @@ Partial Module MD_Player_Data
                     Az = Az + 1
                 Loop
             End If
+            file2.Close()
             FoundName = False
             For Count = 0 To Az - 1
                 ' A bare ampersand is not legal XML. Any line holding " & " has every "&" in it

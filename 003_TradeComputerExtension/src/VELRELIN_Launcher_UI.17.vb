@@ -439,7 +439,8 @@ Partial Public Class VELRELIN_Launcher_UI
                 ' below see the restored files.
                 Directory.Delete(AppPath & "\Backup_tmp", True)
 
-                ' THE COMMANDER'S FOLDER AND THE DATABASES THE BACKUP LACKS (RESOURCES, LANGUAGES) COME FROM THE TEMPLATES
+                ' READ THE RESTORED CONFIG; THE COMMANDER'S FOLDER AND THE DATABASES THE BACKUP LACKS (RESOURCES, LANGUAGES) COME FROM THE TEMPLATES
+                Read_VELRELIN_config()
                 Directory.CreateDirectory(Player.Folder & "\DB")
                 Check_Databases()
 
