@@ -147,6 +147,9 @@ Partial Public Class VELRELIN_Launcher_UI
             End Try
         End If
         If Selected_Locations = True And Transfer_Halted = False Then Verify_Locations()
+        If Selected_Markets = True And Transfer_Halted = False Then Status_Markets = Verify_Readable(AddressOf DB_RegMarkets_IMPORT)
+        If Selected_Personal = True And Transfer_Halted = False Then Status_Personal = Verify_Readable(AddressOf IMP_Personal)
+        If Selected_Bookmarks = True And Transfer_Halted = False Then Status_Bookmarks = Verify_Readable(AddressOf IMP_Bookmarks)
         If Selected_Wares = True And Transfer_Halted = False Then Verify_Wares()
         If Selected_Panel = True And Transfer_Halted = False Then Verify_Panels()
         If Selected_Factions = True And Transfer_Halted = False Then Verify_Factions()
@@ -167,6 +170,22 @@ Partial Public Class VELRELIN_Launcher_UI
         Me.Refresh()
         Verify_DB = False
     End Sub
+
+    ''' <summary>
+    ''' Markets, commanders and bookmarks have no check rules of their own: VERIFY only reads them, as
+    ''' their repair does. Returns 2 when read, -1 otherwise.
+    ''' </summary>
+    Private Function Verify_Readable(ReadDB As Action) As Integer
+        Dim Status As Integer = 2
+        RetCode = 0
+        Try
+            ReadDB()
+            If RetCode = -1 Then Status = -1
+        Catch ex As Exception
+            Status = -1
+        End Try
+        Return Status
+    End Function
 
     ''' <summary>
     ''' The question every repair asks when a database can't be mended.

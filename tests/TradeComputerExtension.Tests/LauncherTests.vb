@@ -107,7 +107,7 @@ Public Class LauncherTests
                         Threading.Thread.Sleep(3000)
                         AppendJournal("{ ""timestamp"":""{T}"", ""event"":""ShipyardSwap"", ""ShipType"":""python"", ""ShipType_Localised"":""Python"", ""ShipID"":2, ""StoreOldShip"":""CobraMkIII"", ""StoreShipID"":1, ""MarketID"":128016640 }")
                         AppendJournal("{ ""timestamp"":""{T}"", ""event"":""Loadout"", ""Ship"":""python"", ""ShipID"":2, ""ShipName"":""Big Snake"", ""ShipIdent"":""PY-02"", ""HullValue"":55000000, ""ModulesValue"":20000000, ""HullHealth"":1.0, ""UnladenMass"":400.0, ""CargoCapacity"":192, ""MaxJumpRange"":14.2, ""FuelCapacity"":{ ""Main"":32.0, ""Reserve"":0.83 }, ""Rebuy"":3750000, ""Modules"":[] }")
-                        Assert.True(StartTests.WaitFor(Function() File.Exists(playerData) AndAlso File.ReadAllText(playerData).Contains("ShipType=""Python"""), 90))
+                        Assert.True(StartTests.WaitFor(Function() File.Exists(playerData) AndAlso File.ReadAllText(playerData).Contains("MaxCargo=""192"""), 90))
                     Finally
                         p.Kill()
                         p.WaitForExit()
