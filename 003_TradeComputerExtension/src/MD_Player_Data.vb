@@ -121,6 +121,7 @@ Partial Module MD_Player_Data
                     Az = Az + 1
                 Loop
             End If
+            file2.Close()
             FoundName = False
             For Count = 0 To Az - 1
                 ' A bare ampersand is not legal XML. Any line holding " & " has every "&" in it
@@ -634,12 +635,12 @@ Partial Module MD_Player_Data
                     Data_Changed = True
                 End Try
                 Try
-                    CurrentShip.JumpMaxRange = TryCDec(xmlShip.Attribute("Laden").value(), 0)
+                    CurrentShip.JumpMaxRange = TryCDec(xmlShip.Attribute("Unladen").value(), 0)
                 Catch
                     Data_Changed = True
                 End Try
                 Try
-                    CurrentShip.JumpMinRange = TryCDec(xmlShip.Attribute("Unladen").value(), 0)
+                    CurrentShip.JumpMinRange = TryCDec(xmlShip.Attribute("Laden").value(), 0)
                 Catch
                     Data_Changed = True
                 End Try
