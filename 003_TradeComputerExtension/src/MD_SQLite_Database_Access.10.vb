@@ -165,6 +165,7 @@ Partial Module MD_SQLite_Database_Access
             ' The flag is released on failure. Otherwise every later import would spin in the wait
             ' loop forever.
             abort = True
+            RetCode = -1
             DatabaseOpen.RMarkets = False
             Exit Sub
         End Try

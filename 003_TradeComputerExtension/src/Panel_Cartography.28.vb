@@ -7,7 +7,7 @@ Partial Public Class Panel_Cartography
         Play_Click()
 
         Dim IMF As New OpenFileDialog With {
-                            .InitialDirectory = AppPath & "\Routes\",
+                            .InitialDirectory = AppPath & "\ROUTES\",
                             .Filter = "Route Plotter File (*.csv)|*.csv|VELRELIN Flight Plan File|*.exp",
                             .Title = "Select a Neutron Highway Route Plotter or VELRELIN Flight Plan file"
                         }
@@ -242,7 +242,7 @@ Partial Public Class Panel_Cartography
         Dim ExportRouteList As Bitmap
         ExplName = ""
         Play_Click()
-        IMF.InitialDirectory = AppPath & "\Routes\"
+        IMF.InitialDirectory = AppPath & "\ROUTES\"
         IMF.Filter = "VELRELIN Flight Plan File|*.exp"
         IMF.Title = "Export a VELRELIN Flight Plan"
         IMF.ShowDialog()

@@ -219,7 +219,7 @@ Partial Public Class Panel_Options
         ' hand, and the install folder is opened so the archive can be found.
         If mailclient = "" Then
             MsgBox("VELRELIN can't detect any installed E-mail client on your system." & vbCrLf & vbCrLf & "If you are using an online client, please open it and send a mail to:" & vbCrLf & vbCrLf & "bugreport@mail.example" & vbCrLf & vbCrLf & "Add your forum name, any screenshot and the error message details (click the DETAILS button at the error message), if available and attach the ErrorReportFiles_V" & VersionNr & ".7z file from your VELRELIN installation folder." & vbCrLf & vbCrLf & "Thank you!", MsgBoxStyle.Information, "NO EMAIL CLIENT INSTALLED")
-            Process.Start(AppPath)
+            CreateObject("WScript.Shell").Run("""" & AppPath & """")
             Exit Sub
         End If
         Dim subj As String = "Error Report " & VersionNr
@@ -235,7 +235,7 @@ Partial Public Class Panel_Options
         SendMail(sb.ToString())
         ' The install folder is opened after the mail is started so the user can attach the
         ' archive by hand.
-        Process.Start(AppPath)
+        CreateObject("WScript.Shell").Run("""" & AppPath & """")
     End Sub
     Public Sub ClearFrames()
         FRM_AutoDestination.Visible = False

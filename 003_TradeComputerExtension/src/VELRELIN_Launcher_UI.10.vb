@@ -543,8 +543,8 @@ Partial Public Class VELRELIN_Launcher_UI
         End If
 
         Total = 0
-        If Directory.Exists(TempDir & "\Routes\") Then
-            Total = Directory.GetFiles(TempDir & "\Routes\", "*.*", SearchOption.AllDirectories).Length
+        If Directory.Exists(TempDir & "\ROUTES\") Then
+            Total = Directory.GetFiles(TempDir & "\ROUTES\", "*.*", SearchOption.AllDirectories).Length
             ENT_Routes.Text = Format(Total, "###,###,###,##0")
             STA_Routes.Text = "FOUND"
             STA_Routes.ForeColor = Color.LimeGreen

@@ -314,7 +314,7 @@ Partial Public Class VELRELIN_Launcher_UI
     End Sub
 
     Public Sub Transfer_Routes()
-        Transfer_Folder(TempDir & "\Routes", AppPath & "\Routes", STA_Routes, ENT_Routes, TXT_Routes, TXT_RoutesFolder)
+        Transfer_Folder(TempDir & "\ROUTES", AppPath & "\ROUTES", STA_Routes, ENT_Routes, TXT_Routes, TXT_RoutesFolder)
     End Sub
 
 #End Region

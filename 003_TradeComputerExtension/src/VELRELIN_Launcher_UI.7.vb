@@ -379,8 +379,8 @@ Partial Public Class VELRELIN_Launcher_UI
         End If
 
         'Routes
-        If Directory.Exists(AppPath & "\Routes") Then
-            Dim aFileCount As Integer = Directory.GetFiles(AppPath & "\Routes\", "*.*", SearchOption.AllDirectories).Length
+        If Directory.Exists(AppPath & "\ROUTES") Then
+            Dim aFileCount As Integer = Directory.GetFiles(AppPath & "\ROUTES\", "*.*", SearchOption.AllDirectories).Length
 
             ENT_Routes.Text = Format(aFileCount, "###,###,###,##0")
             ENT_Routes.ForeColor = VELRELIN_Color

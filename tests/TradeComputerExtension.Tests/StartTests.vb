@@ -73,7 +73,7 @@ Public Class StartTests
                 running.Kill()
             End Try
         End Using
-        Assert.Contains("Name=""STAND-IN""", File.ReadAllText(Path.Combine(App, "player.data")))
+        Assert.Contains("Name=""STAND-IN""", File.ReadAllText(Path.Combine(App, "CMDR/STAND-IN/player.data")))
     End Sub
 
 End Class
