@@ -534,8 +534,8 @@ Partial Public Class Panel_Route_Planner
         WaitForBuyGoodsCalc.Visible = False
         WaitForSellGoodsCalc.Visible = False
 
-        ' Check if assigned station effiency array exists
-        If IsNothing(Ar_StEff) Then L1_Calc_Station_Effiency()
+        ' Check if assigned station effiency array exists and has a row for every registered market
+        If IsNothing(Ar_StEff) OrElse UBound(Ar_StEff, 1) < AzDBRegMarkets Then L1_Calc_Station_Effiency()
 
         ' Reset Interjectional Station
         Dim lb_StIndex As Integer = 0
