@@ -203,6 +203,8 @@ INSERT INTO public_Powers VALUES (2, 'Edmund Mahon');
 INSERT INTO public_Powers VALUES (3, 'Felicia Winters');
 INSERT INTO public_Powers VALUES (4, 'Zachary Hudson');
 INSERT INTO public_Powers VALUES (5, 'Li Yong-Rui');
+INSERT INTO public_Powers VALUES (6, 'Jerome Archer');
+INSERT INTO public_Powers VALUES (7, 'Nakato Kaine');
 CREATE TABLE public_Commodities (`ED_ID` INTEGER, `Name` TEXT, `Category` TEXT, `AvgPrice` INTEGER);
 INSERT INTO public_Goods VALUES
 (9, 'EXPLOSIVES', 1, 500, 0),
