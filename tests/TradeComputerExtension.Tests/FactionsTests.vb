@@ -13,12 +13,13 @@ Public Class FactionsTests
         MD_VELRELIN_Vars.DatabaseOpen.Factions = False
     End Sub
 
-    ' As the jump stores them (names and states upper-cased as the journal gives them, influence a
-    ' fraction); a tracked faction is selected (FactionID 1), as when the panel opens on it.
+    ' As the jump stores them (names upper-cased, states as GetRealFactionState names the journal's
+    ' CivilUnrest and CivilWar, influence a fraction); a tracked faction is selected (FactionID 1), as
+    ' when the panel opens on it.
     <Fact>
     Sub Panel_ShowsTheCurrentSystemsFactionsAsTheJumpStoredThem()
-        For Each f In {({"LAVE RADIO", "CIVILUNREST", "DEMOCRACY", 0.55D, "INDEPENDENT"}),
-                       ({"LAVE MONARCHISTS", "CIVILWAR", "FEUDAL", 0.3D, "INDEPENDENT"}),
+        For Each f In {({"LAVE RADIO", "CIVIL UNREST", "DEMOCRACY", 0.55D, "INDEPENDENT"}),
+                       ({"LAVE MONARCHISTS", "CIVIL WAR", "FEUDAL", 0.3D, "INDEPENDENT"}),
                        ({"LAVE BOOMERS", "BOOM", "CORPORATE", 0.15D, "FEDERATION"})}
             MD_VELRELIN_Vars.FactionData = {Nothing, f(0), 2, "LAVE", f(1), f(2), f(3), f(4), 516073L, "10:00:00", 0}
             MD_SQLite_Database_Access.DB_Factions_AddEntry()
@@ -36,8 +37,8 @@ Public Class FactionsTests
 
             Dim shown = Function(name As String) panel.Controls.Find(name, True)(0).Text
             Assert.Equal(3, panel.AzFactionList)
-            Assert.Equal({"LAVE RADIO", "55.0 %", "CIVILUNREST", "DEMOCRACY"}, {shown("Faction1"), shown("Influence1"), shown("State1"), shown("Gov1")})
-            Assert.Equal({"LAVE MONARCHISTS", "30.0 %", "CIVILWAR"}, {shown("Faction2"), shown("Influence2"), shown("State2")})
+            Assert.Equal({"LAVE RADIO", "55.0 %", "CIVIL UNREST", "DEMOCRACY"}, {shown("Faction1"), shown("Influence1"), shown("State1"), shown("Gov1")})
+            Assert.Equal({"LAVE MONARCHISTS", "30.0 %", "CIVIL WAR"}, {shown("Faction2"), shown("Influence2"), shown("State2")})
             Assert.Equal({"LAVE BOOMERS", "15.0 %", "FEDERATION"}, {shown("Faction3"), shown("Influence3"), shown("All3")})
             Assert.False(panel.Controls.Find("Faction4", True)(0).Visible)
         End Using
