@@ -501,8 +501,8 @@ Partial Public Class VELRELIN_Launcher_UI
         ' number of files of any type, including files in nested subfolders.
         Total = 0
         ' These folder paths end in a backslash, unlike the DB file paths above.
-        If Directory.Exists(TempDir & "\Backup\") Then
-            Total = Directory.GetFiles(TempDir & "\Backup\", "*.*", SearchOption.AllDirectories).Length
+        If Directory.Exists(TempDir & "\BACKUP\") Then
+            Total = Directory.GetFiles(TempDir & "\BACKUP\", "*.*", SearchOption.AllDirectories).Length
             ENT_Backups.Text = Format(Total, "###,###,###,##0")
             STA_Backups.Text = "FOUND"
             STA_Backups.ForeColor = Color.LimeGreen

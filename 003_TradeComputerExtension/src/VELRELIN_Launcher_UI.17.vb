@@ -205,7 +205,7 @@ Partial Public Class VELRELIN_Launcher_UI
         Dim SaveDialog As New SaveFileDialog
 
         Play_Click()
-        SaveDialog.InitialDirectory = AppPath & "\Backup\"
+        SaveDialog.InitialDirectory = AppPath & "\BACKUP\"
         SaveDialog.Filter = "VELRELIN Backup File|*.7z"
         SaveDialog.Title = "Save Backup file"
         SaveDialog.ShowDialog()
@@ -304,7 +304,7 @@ Partial Public Class VELRELIN_Launcher_UI
 
         ' IF REQUESTED, START RESTORE PROCESS
         Play_Click()
-        LoadDialog.InitialDirectory = AppPath & "\Backup\"
+        LoadDialog.InitialDirectory = AppPath & "\BACKUP\"
         ' .rar is accepted here as well, and the version parse below handles either extension.
         LoadDialog.Filter = "VELRELIN Backup File|*.7z;*.rar"
         LoadDialog.Title = "Select the VELRELIN Backup file to load"
@@ -488,7 +488,7 @@ Partial Public Class VELRELIN_Launcher_UI
 
         ' IF REQUESTED, DELETE BACKUP
         Play_Click()
-        LoadDialog.InitialDirectory = AppPath & "\Backup\"
+        LoadDialog.InitialDirectory = AppPath & "\BACKUP\"
         LoadDialog.Filter = "VELRELIN Backup File|*.7z;*.rar"
         LoadDialog.Title = "Select the VELRELIN Backup file to delete"
         LoadDialog.ShowDialog()

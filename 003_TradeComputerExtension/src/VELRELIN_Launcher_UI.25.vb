@@ -306,7 +306,7 @@ Partial Public Class VELRELIN_Launcher_UI
     End Sub
 
     Public Sub Transfer_Backups()
-        Transfer_Folder(TempDir & "\Backup", AppPath & "\Backup", STA_Backups, ENT_Backups, TXT_Backups, TXT_BackupsFolder)
+        Transfer_Folder(TempDir & "\BACKUP", AppPath & "\BACKUP", STA_Backups, ENT_Backups, TXT_Backups, TXT_BackupsFolder)
     End Sub
 
     Public Sub Transfer_CartoPics()

@@ -348,10 +348,10 @@ Partial Public Class VELRELIN_Launcher_UI
         End If
 
         'Backups
-        If Directory.Exists(AppPath & "\Backup") Then
+        If Directory.Exists(AppPath & "\BACKUP") Then
             ' Counts files in all subfolders too, and any extension. Folders themselves are not
             ' counted.
-            Dim aFileCount As Integer = Directory.GetFiles(AppPath & "\Backup\", "*.*", SearchOption.AllDirectories).Length
+            Dim aFileCount As Integer = Directory.GetFiles(AppPath & "\BACKUP\", "*.*", SearchOption.AllDirectories).Length
             ENT_Backups.Text = Format(aFileCount, "###,###,###,##0")
             ENT_Backups.ForeColor = VELRELIN_Color
             TXT_Backups.ForeColor = VELRELIN_Color
