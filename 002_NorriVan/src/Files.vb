@@ -1290,7 +1290,7 @@ Module Files
 
                 f.WriteLine(Launch.ProcessInfo)
                 f.WriteLine(LastActivity)
-                f.WriteLine(Lastppp)
+                f.WriteLine(Math.Min(Lastppp, 10)) ' tenths done; the last batch of a small file steps past its end
 
             End Using
 

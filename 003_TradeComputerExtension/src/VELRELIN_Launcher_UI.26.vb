@@ -200,16 +200,10 @@ Partial Public Class VELRELIN_Launcher_UI
     ''' otherwise.
     ''' </summary>
     Private Function Repair_Readable(STA As Label, Template As String, Target As String, ReadDB As Action) As Integer
-        Dim Status As Integer = 1
         STA.Text = "READING"
         STA.ForeColor = Color.White
         Application.DoEvents()
-        Try
-            ReadDB()
-            If RetCode = -1 Then Status = -1
-        Catch ex As Exception
-            Status = -1
-        End Try
+        Dim Status As Integer = If(Verify_Readable(ReadDB) = -1, -1, 1)
         If Status = -1 AndAlso Ask_Default() Then
             File.Copy(AppPath & "\TDM\" & Template, Target, True)
             ReadDB()
