@@ -456,6 +456,11 @@ Partial Public Class VELRELIN_Launcher_UI
                 ' READ PLAYER DATA
                 Read_Player_Data()
 
+                ' THE CURRENT STAR AS THE LAUNCHER'S START FINDS IT, IN THE RESTORED STAR TABLE (0 WHERE IT LACKS IT)
+                StarID = 0
+                GetLastPosition()
+                Current.StarID = StarID
+
                 ' UPDATE VELRELIN DB IF REQUIRED
                 Upgrade_Check()
 

@@ -10,9 +10,10 @@ Partial Public Class VELRELIN_Launcher_UI
     ''' toggle saves.
     ''' </summary>
     Public Sub Show_RelayUI()
-        ' A StarID of 0 is treated as unset and replaced with a fixed default before the center
-        ' star lookup near the end of this method.
-        If Current.StarID = 0 Then Current.StarID = 17072
+        ' A StarID of 0 is treated as unset: the center star lookup near the end of this method
+        ' uses a fixed default then, and Current.StarID stays as the launcher set it.
+        Dim CenterStarID As Integer = Current.StarID
+        If CenterStarID = 0 Then CenterStarID = 17072
         ' UI: Relay
         '-------------------------------------------------------------------------------------------------------------------
         Relay_TempRadius = Player.InformationSphere_Radius
@@ -310,13 +311,13 @@ Partial Public Class VELRELIN_Launcher_UI
             ToolTip1.SetToolTip(BTN_TraySetup, "Access VELRELIN-Relay tray application setup")
         End If
         ' Show center star
-        If Current.StarID > AzDBStars Then
+        If CenterStarID > AzDBStars Then
             Value_CenterStarSystem.Text = "UNKNOWN"
             Value_CenterStarSystem.ForeColor = Color.Red
             Switchpanel_Relay_OnOff.Enabled = False
         Else
             ' Column 2 of Ar_DBStars is the text shown as the center system.
-            Value_CenterStarSystem.Text = Ar_DBStars(Current.StarID, 2)
+            Value_CenterStarSystem.Text = Ar_DBStars(CenterStarID, 2)
         End If
         ' Show last status
         TXT_Status.Text = Replace(EDDB_Status, "RELAY: ", "", 1, -1, CompareMethod.Binary)

@@ -204,7 +204,8 @@ Public Class LauncherTests
 
     ' RESTORE of a backup laid out as the start-up backup (DB\ and VELRELIN.config, no CMDR folder) brings
     ' back its databases, with Resources.db and Languages.db from the templates, and its configuration,
-    ' which the launcher then shows; the program goes on.
+    ' which the launcher then shows; LAUNCH then starts from the restored star table, which lacks the
+    ' star the launcher found before.
     <Fact>
     Sub Restore_BringsBackTheBackupsDatabasesAndConfig()
         WriteConfig(False)
@@ -220,6 +221,8 @@ Public Class LauncherTests
         WriteConfig(False, game2)
         File.Move(Path.Combine(App, "VELRELIN.config"), Path.Combine(backup, "VELRELIN.config"))
         WriteConfig(False)
+        File.Copy(Path.Combine(App, "TDM/VELRELIN_Stars.tdm"), Path.Combine(App, "DB/VELRELIN_Stars.db"))
+        Sqlite(Path.Combine(App, "DB/VELRELIN_Stars.db"), "INSERT INTO public_Stars VALUES (1, 'SOL', 0, 0, 0, 0, '', 0, '', '', '', '', '', '', 0, 46300, 0, 10477373803, 1)")
         Dim archive = Path.Combine(Root, "DB_test_V" & Version & ".7z")
         Using z = Process.Start(New ProcessStartInfo("7z", "a """ & archive & """ DB VELRELIN.config") With {.UseShellExecute = False, .WorkingDirectory = backup, .RedirectStandardOutput = True})
             z.StandardOutput.ReadToEnd()
@@ -235,6 +238,8 @@ Public Class LauncherTests
                 Assert.False(p.HasExited)
                 Click("SETTINGS")
                 Assert.True(StartTests.WindowShown(game2), game2)
+                Click("LAUNCH")
+                Assert.True(StartTests.WaitFor(Function() StartTests.WindowShown("VELRELIN MAIN UI"), 180))
             Finally
                 If Not p.HasExited Then p.Kill()
             End Try
