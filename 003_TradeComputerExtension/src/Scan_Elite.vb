@@ -465,10 +465,10 @@ Module Scan_Elite
                     End If
                 Next
 
-                ' MarketData(39) is set after AddData_MarketData and before
-                ' DB_RegMarkets_ModEntry, so the write carries the new list.
+                ' The market row takes the new list before AddData_MarketData copies it, so the
+                ' write and the station's lists carry it.
+                Ar_DBRegMarkets(Current.MarketID, 39) = LID
                 Call AddData_MarketData(Current.MarketID)
-                MarketData(39) = LID
                 Call DB_RegMarkets_ModEntry()
 
                 Trade_Computer_Extension.MD_VELRELIN_Vars.Outfitting_Updated = True

@@ -81,4 +81,36 @@ Public Class JournalEventsTests
         Assert.Equal(10000D, MD_VELRELIN_Vars.Player.BalanceTotal)
     End Sub
 
+    ' Docked at Galileo, a station the program knows (the dock leaves its names and row as the current market), the
+    ' game writes Outfitting.json beside the journal and an Outfitting line: the station's row keeps the game's IDs
+    ' of the modules sold there, and its outfitting list finds each of them among the outfitting types.
+    <Fact>
+    Sub Outfitting_StoresTheDockedStationsModulesByTheirGameIDs()
+        My.Computer.FileSystem.CopyDirectory(Path.Combine(StartRulesTests.BuildDir(), "TDM"), Path.Combine(Root, "TDM"))
+        Directory.CreateDirectory(Path.Combine(Root, "DB"))
+        Ablauf_Startprozedur.Check_Databases()
+        MD_Import_DBs.IMP_LOG_OutfitTypes()
+        MD_Language.CL_Preprocess()
+        Using con As New Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(Root, "DB/VELRELIN_RMarkets.db") & ";")
+            con.Open()
+            Call New Data.SQLite.SQLiteCommand("INSERT INTO public_Markets VALUES (1, 'GALILEO', 1, 'SOL', 0, 0, 0, 0, 500, 46300, '10:00:00', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, '', 0, 0, 0, '', '', '', '', '', 0, 1, 0, 46300, 0, 0, '', 128016640, '', '')", con).ExecuteNonQuery()
+        End Using
+        MD_SQLite_Database_Access.DB_RegMarkets_IMPORT()
+        File.Copy(StartRulesTests.RepoDir("stubs/game/Saved Games/Frontier Developments/Elite Dangerous/Outfitting.json"), Path.Combine(Root, "Outfitting.json"))
+        MD_VELRELIN_Vars.SGPath = Root
+        MD_VELRELIN_Vars.VELRELIN_start = False
+        MD_VELRELIN_Vars.ProcessJournals = False ' the running program's mode, in which it reads Outfitting.json
+        MD_VELRELIN_Vars.IsSavingFile = True ' player.data, saved after each line in that mode, is left alone here
+        MD_VELRELIN_Vars.Outfitting_Updated = False
+        MD_VELRELIN_Vars.Current.MarketID = 1 : MD_VELRELIN_Vars.Current.MarketName = "GALILEO" : MD_VELRELIN_Vars.Current.StarName = "SOL"
+        Feed("{ ""timestamp"":""2026-12-14T12:10:05Z"", ""event"":""Outfitting"", ""MarketID"":128016640, ""StationName"":""Galileo"", ""StarSystem"":""Sol"" }")
+        MD_VELRELIN_Vars.IsSavingFile = False
+
+        MD_Market_Data.Set_MarketOutfit(1)
+        Dim names = Enumerable.Range(1, MD_VELRELIN_Vars.AzMarketOutfit).Select(Function(i) MD_VELRELIN_Vars.Ar_MarketOutfit(i, 2) & " " & MD_VELRELIN_Vars.Ar_MarketOutfit(i, 3))
+        Assert.Equal({"STANDARD FRAME SHIFT DRIVE", "STANDARD POWER PLANT", "HARDPOINT PULSE LASER", "INTERNAL FUEL SCOOP", "STANDARD LIGHTWEIGHT ALLOY"}, names)
+        MD_SQLite_Database_Access.DB_RegMarkets_IMPORT()
+        Assert.Equal("128064103,128064033,128049381,128666644,128049250", MD_VELRELIN_Vars.Ar_DBRegMarkets(1, 39))
+    End Sub
+
 End Class
