@@ -4,20 +4,7 @@ Imports Newtonsoft.Json.Linq
 ' The relay's download retry, a server added in Setup, and the power and z of every system in
 ' Systems.jsonl (issue 15). Needs MONO_IOMAP=all and a display (xvfb-run), see the README.
 Public Class RelayRetryAndSystemsTests
-    Implements IDisposable
-
-    ReadOnly Main As String = MakeMain()
-    ReadOnly Dump As String = Path.Combine(Main, "DUMP")
-    Dim Port As Integer
-    Dim Server As Process
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If Server IsNot Nothing Then StopProcess(Server)
-        Try
-            Directory.Delete(Main, True)
-        Catch ex As Exception
-        End Try
-    End Sub
+    Inherits RelayFixture
 
     ''' <summary>Takes a free port of 127.0.0.1 for Port, with no server on it yet.</summary>
     Sub TakeFreePort()

@@ -3,20 +3,7 @@ Imports NorriVan
 ' One short test per job of the relay (VELRELIN-Relay.exe), run as the program joins it, and tests of
 ' the rules the jobs rest on. Needs MONO_IOMAP=all and a display (xvfb-run), see the README.
 Public Class RelayTests
-    Implements IDisposable
-
-    ReadOnly Main As String = MakeMain()
-    ReadOnly Dump As String = Path.Combine(Main, "DUMP")
-    Dim Port As Integer
-    Dim Server As Process
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If Server IsNot Nothing Then StopProcess(Server)
-        Try
-            Directory.Delete(Main, True)
-        Catch ex As Exception
-        End Try
-    End Sub
+    Inherits RelayFixture
 
     ' Two dump lines as galaxy_stations holds them: Sol with a station, a carrier and a body with a
     ' station and a ring, and Lave with one body station.

@@ -13,10 +13,7 @@ Public Class LauncherTests
     Const Version As String = "1.9.7.1"
 
     Sub New()
-        My.Computer.FileSystem.CopyDirectory(StartRulesTests.BuildDir(), App)
-        My.Computer.FileSystem.CopyDirectory(StartRulesTests.RepoDir("stubs/game"), Home)
-        Directory.CreateDirectory(Path.Combine(App, "DB"))
-        Process.Start("chmod", "+x """ & Path.Combine(App, "BIN/7z.EXE") & """").WaitForExit()
+        StartTests.Install(App, Home)
     End Sub
 
     Sub WriteConfig(autoLog As Boolean, Optional gamePath As String = Nothing)

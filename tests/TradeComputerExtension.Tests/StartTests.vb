@@ -7,10 +7,15 @@ Public Class StartTests
     ReadOnly Home As String = Path.Combine(Root, "home")
 
     Sub New()
-        My.Computer.FileSystem.CopyDirectory(StartRulesTests.BuildDir(), App)
-        My.Computer.FileSystem.CopyDirectory(StartRulesTests.RepoDir("stubs/game"), Home)
-        Directory.CreateDirectory(Path.Combine(App, "DB"))
-        Process.Start("chmod", "+x """ & Path.Combine(App, "BIN/7z.EXE") & """").WaitForExit()
+        Install(App, Home)
+    End Sub
+
+    ' A copy of the build (the whole install) with its DB folder, and a copy of the game stand-in as the home folder.
+    Shared Sub Install(app As String, home As String)
+        My.Computer.FileSystem.CopyDirectory(StartRulesTests.BuildDir(), app)
+        My.Computer.FileSystem.CopyDirectory(StartRulesTests.RepoDir("stubs/game"), home)
+        Directory.CreateDirectory(Path.Combine(app, "DB"))
+        Process.Start("chmod", "+x """ & Path.Combine(app, "BIN/7z.EXE") & """").WaitForExit()
     End Sub
 
     Function Start(file As String, args As String) As Process
