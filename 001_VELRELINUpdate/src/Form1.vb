@@ -27,8 +27,9 @@ Public Class Form1
             VELRELIN_OfflineTimer.Enabled = True
 
             ' Pumping messages lets VELRELIN_OfflineTimer tick (every 1000 ms) until no process with
-            ' that exact name is found. This blocks here until then.
+            ' that exact name is found. This blocks here until then, or until the close label sets abort.
             Do Until VELRELINOffline = True
+                If abort Then Exit Sub
                 Application.DoEvents()
             Loop
 
