@@ -91,9 +91,9 @@ Partial Module Paralell
 
             Dim curpower As String = ""
             ' PowerStr entries take the form id64:power. The first entry beginning with this id
-            ' wins, and the text between its first and second colon is the power. With no match,
-            ' power stays empty.
-            Dim PindexMaster As Integer = PowerStr.FindIndex(Function(ps) ps.StartsWith(cid64))
+            ' and its colon wins, and the text between its first and second colon is the power.
+            ' With no match, power stays empty.
+            Dim PindexMaster As Integer = PowerStr.FindIndex(Function(ps) ps.StartsWith(cid64 & ":"))
             If PindexMaster <> -1 Then curpower = PowerStr(PindexMaster).Split(":")(1)
 
             Dim convertedDate As DateTime = ConvertDate(sDate)
@@ -102,7 +102,7 @@ Partial Module Paralell
             Dim oadate As Double = Fix(convertedDate.ToOADate)
 
             ' Population is written as a quoted string. Date is a bare whole OLE day number.
-            Dim coordsF As String = "{" & Chr(34) & "id64" & Chr(34) & ":" & cid64 & "," & Chr(34) & "name" & Chr(34) & ":" & Chr(34) & cidname & Chr(34) & "," & Chr(34) & "x" & Chr(34) & ":" & x & "," & Chr(34) & "y" & Chr(34) & ":" & y & "," & Chr(34) & "z" & Chr(34) & ":" & z & "," & Chr(34) & "allegiance" & Chr(34) & ":" & Chr(34) & allegiance & Chr(34) & "," & Chr(34) & "government" & Chr(34) & ":" & Chr(34) & government & Chr(34) & "," & Chr(34) & "economy" & Chr(34) & ":" & Chr(34) & economy & Chr(34) & "," & Chr(34) & "security" & Chr(34) & ":" & Chr(34) & security & Chr(34) & "," & Chr(34) & "population" & Chr(34) & ":" & Chr(34) & population.ToString & Chr(34) & "," & Chr(34) & "state" & Chr(34) & ":" & Chr(34) & sState & Chr(34) & "," & Chr(34) & "controllingFaction" & Chr(34) & ":" & Chr(34) & cidn & Chr(34) & "," & Chr(34) & "power" & Chr(34) & ":" & Chr(34) & curpower & Chr(34) & "," & Chr(34) & "date" & Chr(34) & ":" & oadate & "}"
+            Dim coordsF As String = "{" & Chr(34) & "id64" & Chr(34) & ":" & cid64 & "," & Chr(34) & "name" & Chr(34) & ":" & Chr(34) & cidname & Chr(34) & "," & Chr(34) & "x" & Chr(34) & ":" & x.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Chr(34) & "y" & Chr(34) & ":" & y.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Chr(34) & "z" & Chr(34) & ":" & z.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Chr(34) & "allegiance" & Chr(34) & ":" & Chr(34) & allegiance & Chr(34) & "," & Chr(34) & "government" & Chr(34) & ":" & Chr(34) & government & Chr(34) & "," & Chr(34) & "economy" & Chr(34) & ":" & Chr(34) & economy & Chr(34) & "," & Chr(34) & "security" & Chr(34) & ":" & Chr(34) & security & Chr(34) & "," & Chr(34) & "population" & Chr(34) & ":" & Chr(34) & population.ToString & Chr(34) & "," & Chr(34) & "state" & Chr(34) & ":" & Chr(34) & sState & Chr(34) & "," & Chr(34) & "controllingFaction" & Chr(34) & ":" & Chr(34) & cidn & Chr(34) & "," & Chr(34) & "power" & Chr(34) & ":" & Chr(34) & curpower & Chr(34) & "," & Chr(34) & "date" & Chr(34) & ":" & oadate & "}"
 
             SystemArr(BlockNum - 1).Add(coordsF)
 
@@ -174,14 +174,14 @@ Partial Module Paralell
             End If
 
             Dim curpower As String = ""
-            Dim PindexMaster As Integer = PowerStr.FindIndex(Function(ps) ps.StartsWith(cid64))
+            Dim PindexMaster As Integer = PowerStr.FindIndex(Function(ps) ps.StartsWith(cid64 & ":"))
             If PindexMaster <> -1 Then curpower = PowerStr(PindexMaster).Split(":")(1)
 
             Dim convertedDate As DateTime = ConvertDate(sDate)
             Dim unixtime As Long = DateTimeToUnix(convertedDate)
             Dim oadate As Double = Fix(convertedDate.ToOADate)
 
-            Dim coordsF As String = "{" & Chr(34) & "id64" & Chr(34) & ":" & cid64 & "," & Chr(34) & "name" & Chr(34) & ":" & Chr(34) & cidname & Chr(34) & "," & Chr(34) & "x" & Chr(34) & ":" & x & "," & Chr(34) & "y" & Chr(34) & ":" & y & "," & Chr(34) & "z" & Chr(34) & ":" & z & "," & Chr(34) & "allegiance" & Chr(34) & ":" & Chr(34) & allegiance & Chr(34) & "," & Chr(34) & "government" & Chr(34) & ":" & Chr(34) & government & Chr(34) & "," & Chr(34) & "economy" & Chr(34) & ":" & Chr(34) & economy & Chr(34) & "," & Chr(34) & "security" & Chr(34) & ":" & Chr(34) & security & Chr(34) & "," & Chr(34) & "population" & Chr(34) & ":" & Chr(34) & population.ToString & Chr(34) & "," & Chr(34) & "state" & Chr(34) & ":" & Chr(34) & sState & Chr(34) & "," & Chr(34) & "controllingFaction" & Chr(34) & ":" & Chr(34) & cidn & Chr(34) & "," & Chr(34) & "power" & Chr(34) & ":" & Chr(34) & curpower & Chr(34) & "," & Chr(34) & "date" & Chr(34) & ":" & oadate & "}"
+            Dim coordsF As String = "{" & Chr(34) & "id64" & Chr(34) & ":" & cid64 & "," & Chr(34) & "name" & Chr(34) & ":" & Chr(34) & cidname & Chr(34) & "," & Chr(34) & "x" & Chr(34) & ":" & x.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Chr(34) & "y" & Chr(34) & ":" & y.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Chr(34) & "z" & Chr(34) & ":" & z.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Chr(34) & "allegiance" & Chr(34) & ":" & Chr(34) & allegiance & Chr(34) & "," & Chr(34) & "government" & Chr(34) & ":" & Chr(34) & government & Chr(34) & "," & Chr(34) & "economy" & Chr(34) & ":" & Chr(34) & economy & Chr(34) & "," & Chr(34) & "security" & Chr(34) & ":" & Chr(34) & security & Chr(34) & "," & Chr(34) & "population" & Chr(34) & ":" & Chr(34) & population.ToString & Chr(34) & "," & Chr(34) & "state" & Chr(34) & ":" & Chr(34) & sState & Chr(34) & "," & Chr(34) & "controllingFaction" & Chr(34) & ":" & Chr(34) & cidn & Chr(34) & "," & Chr(34) & "power" & Chr(34) & ":" & Chr(34) & curpower & Chr(34) & "," & Chr(34) & "date" & Chr(34) & ":" & oadate & "}"
 
             SystemArr(BlockNum - 1).Add(coordsF)
 
@@ -251,14 +251,14 @@ Partial Module Paralell
             End If
 
             Dim curpower As String = ""
-            Dim PindexMaster As Integer = PowerStr.FindIndex(Function(ps) ps.StartsWith(cid64))
+            Dim PindexMaster As Integer = PowerStr.FindIndex(Function(ps) ps.StartsWith(cid64 & ":"))
             If PindexMaster <> -1 Then curpower = PowerStr(PindexMaster).Split(":")(1)
 
             Dim convertedDate As DateTime = ConvertDate(sDate)
             Dim unixtime As Long = DateTimeToUnix(convertedDate)
             Dim oadate As Double = Fix(convertedDate.ToOADate)
 
-            Dim coordsF As String = "{" & Chr(34) & "id64" & Chr(34) & ":" & cid64 & "," & Chr(34) & "name" & Chr(34) & ":" & Chr(34) & cidname & Chr(34) & "," & Chr(34) & "x" & Chr(34) & ":" & x & "," & Chr(34) & "y" & Chr(34) & ":" & y & "," & Chr(34) & "z" & Chr(34) & ":" & z & "," & Chr(34) & "allegiance" & Chr(34) & ":" & Chr(34) & allegiance & Chr(34) & "," & Chr(34) & "government" & Chr(34) & ":" & Chr(34) & government & Chr(34) & "," & Chr(34) & "economy" & Chr(34) & ":" & Chr(34) & economy & Chr(34) & "," & Chr(34) & "security" & Chr(34) & ":" & Chr(34) & security & Chr(34) & "," & Chr(34) & "population" & Chr(34) & ":" & Chr(34) & population.ToString & Chr(34) & "," & Chr(34) & "state" & Chr(34) & ":" & Chr(34) & sState & Chr(34) & "," & Chr(34) & "controllingFaction" & Chr(34) & ":" & Chr(34) & cidn & Chr(34) & "," & Chr(34) & "power" & Chr(34) & ":" & Chr(34) & curpower & Chr(34) & "," & Chr(34) & "date" & Chr(34) & ":" & oadate & "}"
+            Dim coordsF As String = "{" & Chr(34) & "id64" & Chr(34) & ":" & cid64 & "," & Chr(34) & "name" & Chr(34) & ":" & Chr(34) & cidname & Chr(34) & "," & Chr(34) & "x" & Chr(34) & ":" & x.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Chr(34) & "y" & Chr(34) & ":" & y.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Chr(34) & "z" & Chr(34) & ":" & z.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Chr(34) & "allegiance" & Chr(34) & ":" & Chr(34) & allegiance & Chr(34) & "," & Chr(34) & "government" & Chr(34) & ":" & Chr(34) & government & Chr(34) & "," & Chr(34) & "economy" & Chr(34) & ":" & Chr(34) & economy & Chr(34) & "," & Chr(34) & "security" & Chr(34) & ":" & Chr(34) & security & Chr(34) & "," & Chr(34) & "population" & Chr(34) & ":" & Chr(34) & population.ToString & Chr(34) & "," & Chr(34) & "state" & Chr(34) & ":" & Chr(34) & sState & Chr(34) & "," & Chr(34) & "controllingFaction" & Chr(34) & ":" & Chr(34) & cidn & Chr(34) & "," & Chr(34) & "power" & Chr(34) & ":" & Chr(34) & curpower & Chr(34) & "," & Chr(34) & "date" & Chr(34) & ":" & oadate & "}"
 
             SystemArr(BlockNum - 1).Add(coordsF)
 
