@@ -90,10 +90,10 @@ Partial Module Paralell
             End If
 
             Dim pcheck As String = ""
-            ' This takes the first PowerStr entry whose text contains the id64 digits and keeps
-            ' the text between the first and second colon as the power. For example, "123:Name"
+            ' This takes the first PowerStr entry whose text starts with the id64 digits and a colon,
+            ' and keeps the text between the first and second colon as the power. For example, "123:Name"
             ' gives "Name". pcheck stays empty when nothing matches.
-            Dim pIndex As Integer = PowerStr.FindIndex(Function(xs) xs.Contains(id64))
+            Dim pIndex As Integer = PowerStr.FindIndex(Function(xs) xs.StartsWith(id64 & ":"))
             If pIndex <> -1 Then
                 pcheck = PowerStr(pIndex).Split(":")(1)
             End If
@@ -105,7 +105,7 @@ Partial Module Paralell
 
             ' Population is written as a quoted string, and date as the whole day number from
             ' above.
-            SystemArr(ac - 1).Add("{""id64"":" & id64 & ",""name"":""" & SystemName & """,""x"":" & x & ",""y"":" & y & ",""z"":" & z & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString() & """,""state"":""" & state & """,""controllingFaction"":""" & controllingFaction & """,""power"":""" & pcheck & """,""date"":" & dateNew & "}")
+            SystemArr(ac - 1).Add("{""id64"":" & id64 & ",""name"":""" & SystemName & """,""x"":" & x.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""y"":" & y.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""z"":" & z.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString() & """,""state"":""" & state & """,""controllingFaction"":""" & controllingFaction & """,""power"":""" & pcheck & """,""date"":" & dateNew & "}")
 
         End If
 
@@ -181,7 +181,7 @@ Partial Module Paralell
             End If
 
             Dim pcheck As String = ""
-            Dim pIndex As Integer = PowerStr.FindIndex(Function(xs) xs.Contains(id64))
+            Dim pIndex As Integer = PowerStr.FindIndex(Function(xs) xs.StartsWith(id64 & ":"))
             If pIndex <> -1 Then
                 pcheck = PowerStr(pIndex).Split(":")(1)
             End If
@@ -190,7 +190,7 @@ Partial Module Paralell
             Dim NewUnix As Double = DateTimeToUnix(Datez)
             Dim dateNew = Fix(Datez.ToOADate)
 
-            SystemArr(ac - 1).Add("{""id64"":" & id64 & ",""name"":""" & SystemName & """,""x"":" & x & ",""y"":" & y & ",""z"":" & z & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString() & """,""state"":""" & state & """,""controllingFaction"":""" & controllingFaction & """,""power"":""" & pcheck & """,""date"":" & dateNew & "}")
+            SystemArr(ac - 1).Add("{""id64"":" & id64 & ",""name"":""" & SystemName & """,""x"":" & x.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""y"":" & y.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""z"":" & z.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString() & """,""state"":""" & state & """,""controllingFaction"":""" & controllingFaction & """,""power"":""" & pcheck & """,""date"":" & dateNew & "}")
 
         End If
 
@@ -266,7 +266,7 @@ Partial Module Paralell
             End If
 
             Dim pcheck As String = ""
-            Dim pIndex As Integer = PowerStr.FindIndex(Function(xs) xs.Contains(id64))
+            Dim pIndex As Integer = PowerStr.FindIndex(Function(xs) xs.StartsWith(id64 & ":"))
             If pIndex <> -1 Then
                 pcheck = PowerStr(pIndex).Split(":")(1)
             End If
@@ -275,7 +275,7 @@ Partial Module Paralell
             Dim NewUnix As Double = DateTimeToUnix(Datez)
             Dim dateNew = Fix(Datez.ToOADate)
 
-            SystemArr(ac - 1).Add("{""id64"":" & id64 & ",""name"":""" & SystemName & """,""x"":" & x & ",""y"":" & y & ",""z"":" & z & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString() & """,""state"":""" & state & """,""controllingFaction"":""" & controllingFaction & """,""power"":""" & pcheck & """,""date"":" & dateNew & "}")
+            SystemArr(ac - 1).Add("{""id64"":" & id64 & ",""name"":""" & SystemName & """,""x"":" & x.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""y"":" & y.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""z"":" & z.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString() & """,""state"":""" & state & """,""controllingFaction"":""" & controllingFaction & """,""power"":""" & pcheck & """,""date"":" & dateNew & "}")
 
         End If
 
