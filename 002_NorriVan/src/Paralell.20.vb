@@ -86,7 +86,7 @@ Partial Module Paralell
 
                 ' Population is written as a JSON string, while id64, the coordinates and the date
                 ' are bare numbers.
-                Dim writeOut As String = "{""id64"":" & id64 & ",""name"":""" & sysName & """,""x"":" & x & ",""y"":" & y & ",""z"":" & z & ",""allegiance"":""" & sysAllegiance & """,""government"":""" & sysGovenment & """,""economy"":""" & sysEconomy & """,""security"":""" & sysSecurity & """,""population"":""" & sysPopulation.ToString & """,""state"":""" & sysState & """,""controllingFaction"":""" & sysControllingFactionName & """,""power"":""" & getPower & """,""date"":" & ODate & "}"
+                Dim writeOut As String = "{""id64"":" & id64 & ",""name"":""" & sysName & """,""x"":" & x.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""y"":" & y.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""z"":" & z.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""allegiance"":""" & sysAllegiance & """,""government"":""" & sysGovenment & """,""economy"":""" & sysEconomy & """,""security"":""" & sysSecurity & """,""population"":""" & sysPopulation.ToString & """,""state"":""" & sysState & """,""controllingFaction"":""" & sysControllingFactionName & """,""power"":""" & getPower & """,""date"":" & ODate & "}"
                 SystemArr(BlockID - 1).Add(writeOut)
             End If
             PP_Systems_BlockReady(BlockID) = True
@@ -152,7 +152,7 @@ Partial Module Paralell
 
                 Dim sysCDate = ConvertDate(sysDate) : DateTimeToUnix(sysCDate) : Dim ODate As Double = Fix(sysCDate.ToOADate())
 
-                Dim writeOut As String = "{""id64"":" & id64 & ",""name"":""" & sysName & """,""x"":" & x & ",""y"":" & y & ",""z"":" & z & ",""allegiance"":""" & sysAllegiance & """,""government"":""" & sysGovenment & """,""economy"":""" & sysEconomy & """,""security"":""" & sysSecurity & """,""population"":""" & sysPopulation.ToString & """,""state"":""" & sysState & """,""controllingFaction"":""" & sysControllingFactionName & """,""power"":""" & getPower & """,""date"":" & ODate & "}"
+                Dim writeOut As String = "{""id64"":" & id64 & ",""name"":""" & sysName & """,""x"":" & x.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""y"":" & y.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""z"":" & z.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""allegiance"":""" & sysAllegiance & """,""government"":""" & sysGovenment & """,""economy"":""" & sysEconomy & """,""security"":""" & sysSecurity & """,""population"":""" & sysPopulation.ToString & """,""state"":""" & sysState & """,""controllingFaction"":""" & sysControllingFactionName & """,""power"":""" & getPower & """,""date"":" & ODate & "}"
                 SystemArr(BlockID - 1).Add(writeOut)
             End If
             PP_Systems_BlockReady(BlockID) = True
@@ -218,7 +218,7 @@ Partial Module Paralell
 
                 Dim sysCDate = ConvertDate(sysDate) : DateTimeToUnix(sysCDate) : Dim ODate As Double = Fix(sysCDate.ToOADate())
 
-                Dim writeOut As String = "{""id64"":" & id64 & ",""name"":""" & sysName & """,""x"":" & x & ",""y"":" & y & ",""z"":" & z & ",""allegiance"":""" & sysAllegiance & """,""government"":""" & sysGovenment & """,""economy"":""" & sysEconomy & """,""security"":""" & sysSecurity & """,""population"":""" & sysPopulation.ToString & """,""state"":""" & sysState & """,""controllingFaction"":""" & sysControllingFactionName & """,""power"":""" & getPower & """,""date"":" & ODate & "}"
+                Dim writeOut As String = "{""id64"":" & id64 & ",""name"":""" & sysName & """,""x"":" & x.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""y"":" & y.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""z"":" & z.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""allegiance"":""" & sysAllegiance & """,""government"":""" & sysGovenment & """,""economy"":""" & sysEconomy & """,""security"":""" & sysSecurity & """,""population"":""" & sysPopulation.ToString & """,""state"":""" & sysState & """,""controllingFaction"":""" & sysControllingFactionName & """,""power"":""" & getPower & """,""date"":" & ODate & "}"
                 SystemArr(BlockID - 1).Add(writeOut)
             End If
             PP_Systems_BlockReady(BlockID) = True
