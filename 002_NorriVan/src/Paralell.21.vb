@@ -155,7 +155,7 @@ Partial Module Paralell
 
             ' One compact record per system. Population is written as a quoted string, while the
             ' date is written as an unquoted whole-day number. Text values are inserted as read.
-            SystemArr(PP - 1).Add("{""id64"":" & id64 & ",""name"":""" & SysName & """,""x"":" & x & ",""y"":" & y & ",""z"":" & z & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString & """,""state"":""" & state & """,""controllingFaction"":""" & contrFactionName & """,""power"":""" & Power & """,""date"":" & datestr & "}")
+            SystemArr(PP - 1).Add("{""id64"":" & id64 & ",""name"":""" & SysName & """,""x"":" & x.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""y"":" & y.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""z"":" & z.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString & """,""state"":""" & state & """,""controllingFaction"":""" & contrFactionName & """,""power"":""" & Power & """,""date"":" & datestr & "}")
 
         End If
 
@@ -272,7 +272,7 @@ Partial Module Paralell
             Dim datestrLong As Long = DateTimeToUnix(DateConverted)
             Dim datestr As Double = Fix(DateConverted.ToOADate)
 
-            SystemArr(PP - 1).Add("{""id64"":" & id64 & ",""name"":""" & SysName & """,""x"":" & x & ",""y"":" & y & ",""z"":" & z & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString & """,""state"":""" & state & """,""controllingFaction"":""" & contrFactionName & """,""power"":""" & Power & """,""date"":" & datestr & "}")
+            SystemArr(PP - 1).Add("{""id64"":" & id64 & ",""name"":""" & SysName & """,""x"":" & x.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""y"":" & y.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""z"":" & z.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString & """,""state"":""" & state & """,""controllingFaction"":""" & contrFactionName & """,""power"":""" & Power & """,""date"":" & datestr & "}")
 
         End If
         ' Set last, so the appends are complete when the block is flagged ready.
@@ -389,7 +389,7 @@ Partial Module Paralell
             Dim datestrLong As Long = DateTimeToUnix(DateConverted)
             Dim datestr As Double = Fix(DateConverted.ToOADate)
 
-            SystemArr(PP - 1).Add("{""id64"":" & id64 & ",""name"":""" & SysName & """,""x"":" & x & ",""y"":" & y & ",""z"":" & z & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString & """,""state"":""" & state & """,""controllingFaction"":""" & contrFactionName & """,""power"":""" & Power & """,""date"":" & datestr & "}")
+            SystemArr(PP - 1).Add("{""id64"":" & id64 & ",""name"":""" & SysName & """,""x"":" & x.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""y"":" & y.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""z"":" & z.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString & """,""state"":""" & state & """,""controllingFaction"":""" & contrFactionName & """,""power"":""" & Power & """,""date"":" & datestr & "}")
 
         End If
         ' Set last, so the appends are complete when the block is flagged ready.
