@@ -92,10 +92,10 @@ Partial Module Paralell
             End If
 
             Dim tpower As String = ""
-            ' This finds the first PowerStr entry whose text contains the id64 digits. The power
+            ' This finds the first PowerStr entry that starts with the id64 and a colon. The power
             ' is the text between the first and second colon. tpower stays "" when no entry
             ' matches.
-            Dim psearch = PowerStr.FindIndex(Function(item As String) item.Contains(id64))
+            Dim psearch = PowerStr.FindIndex(Function(item As String) item.StartsWith(id64 & ":"))
             If psearch <> -1 Then tpower = PowerStr(psearch).Split(":")(1)
             Dim TimeOBJ As DateTime = ConvertDate(timestamp)
             DateTimeToUnix(TimeOBJ)
@@ -104,9 +104,9 @@ Partial Module Paralell
             ' example, 45000.75 becomes 45000.
             Dim TimeVB As Double = Fix(TimeOBJ.ToOADate) '< - CONVERT DATE
 
-            ' Coordinates and the date are written as bare numbers in the current culture's
-            ' format, while population is written as a quoted string.
-            Dim SystemStr As String = "{""id64"":" & id64 & ",""name"":""" & name & """,""x"":" & x & ",""y"":" & y & ",""z"":" & z & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString & """,""state"":""" & state & """,""controllingFaction"":""" & controllingFactionName & """,""power"":""" & tpower & """,""date"":" & TimeVB & "}"
+            ' Coordinates are written as bare numbers in the invariant format and the date as a
+            ' bare number, while population is written as a quoted string.
+            Dim SystemStr As String = "{""id64"":" & id64 & ",""name"":""" & name & """,""x"":" & x.ToString(Global.System.Globalization.CultureInfo.InvariantCulture) & ",""y"":" & y.ToString(Global.System.Globalization.CultureInfo.InvariantCulture) & ",""z"":" & z.ToString(Global.System.Globalization.CultureInfo.InvariantCulture) & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString & """,""state"":""" & state & """,""controllingFaction"":""" & controllingFactionName & """,""power"":""" & tpower & """,""date"":" & TimeVB & "}"
             SystemArr(ThreadID - 1).Add(SystemStr)
         End If
 
@@ -185,7 +185,7 @@ Partial Module Paralell
             End If
 
             Dim tpower As String = ""
-            Dim psearch = PowerStr.FindIndex(Function(item As String) item.Contains(id64))
+            Dim psearch = PowerStr.FindIndex(Function(item As String) item.StartsWith(id64 & ":"))
             If psearch <> -1 Then tpower = PowerStr(psearch).Split(":")(1)
             Dim TimeOBJ As DateTime = ConvertDate(timestamp)
             DateTimeToUnix(TimeOBJ)
@@ -193,7 +193,7 @@ Partial Module Paralell
             ' Fix keeps only the day number of the date.
             Dim TimeVB As Double = Fix(TimeOBJ.ToOADate) '< - CONVERT DATE
 
-            Dim SystemStr As String = "{""id64"":" & id64 & ",""name"":""" & name & """,""x"":" & x & ",""y"":" & y & ",""z"":" & z & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString & """,""state"":""" & state & """,""controllingFaction"":""" & controllingFactionName & """,""power"":""" & tpower & """,""date"":" & TimeVB & "}"
+            Dim SystemStr As String = "{""id64"":" & id64 & ",""name"":""" & name & """,""x"":" & x.ToString(Global.System.Globalization.CultureInfo.InvariantCulture) & ",""y"":" & y.ToString(Global.System.Globalization.CultureInfo.InvariantCulture) & ",""z"":" & z.ToString(Global.System.Globalization.CultureInfo.InvariantCulture) & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString & """,""state"":""" & state & """,""controllingFaction"":""" & controllingFactionName & """,""power"":""" & tpower & """,""date"":" & TimeVB & "}"
             SystemArr(ThreadID - 1).Add(SystemStr)
         End If
 
@@ -270,7 +270,7 @@ Partial Module Paralell
             End If
 
             Dim tpower As String = ""
-            Dim psearch = PowerStr.FindIndex(Function(item As String) item.Contains(id64))
+            Dim psearch = PowerStr.FindIndex(Function(item As String) item.StartsWith(id64 & ":"))
             If psearch <> -1 Then tpower = PowerStr(psearch).Split(":")(1)
             Dim TimeOBJ As DateTime = ConvertDate(timestamp)
             DateTimeToUnix(TimeOBJ)
@@ -278,7 +278,7 @@ Partial Module Paralell
             ' Fix keeps only the day number of the date.
             Dim TimeVB As Double = Fix(TimeOBJ.ToOADate) '< - CONVERT DATE
 
-            Dim SystemStr As String = "{""id64"":" & id64 & ",""name"":""" & name & """,""x"":" & x & ",""y"":" & y & ",""z"":" & z & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString & """,""state"":""" & state & """,""controllingFaction"":""" & controllingFactionName & """,""power"":""" & tpower & """,""date"":" & TimeVB & "}"
+            Dim SystemStr As String = "{""id64"":" & id64 & ",""name"":""" & name & """,""x"":" & x.ToString(Global.System.Globalization.CultureInfo.InvariantCulture) & ",""y"":" & y.ToString(Global.System.Globalization.CultureInfo.InvariantCulture) & ",""z"":" & z.ToString(Global.System.Globalization.CultureInfo.InvariantCulture) & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString & """,""state"":""" & state & """,""controllingFaction"":""" & controllingFactionName & """,""power"":""" & tpower & """,""date"":" & TimeVB & "}"
             SystemArr(ThreadID - 1).Add(SystemStr)
         End If
 
