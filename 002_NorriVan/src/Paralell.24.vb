@@ -185,7 +185,7 @@ Partial Module Paralell
 
             Dim firstadd As String
             ' Population is written as a quoted string, and the date as a bare day number.
-            firstadd = "{""id64"":" & id64 & ",""name"":""" & systemName & """,""x"":" & x & ",""y"":" & y & ",""z"":" & z & ",""allegiance"":""" & _allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & _population.ToString & """,""state"":""" & state & """,""controllingFaction"":""" & factionName & """,""power"":""" & powerstring & """,""date"":" & _CMDR_SystemDate & "}"
+            firstadd = "{""id64"":" & id64 & ",""name"":""" & systemName & """,""x"":" & x.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""y"":" & y.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""z"":" & z.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""allegiance"":""" & _allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & _population.ToString & """,""state"":""" & state & """,""controllingFaction"":""" & factionName & """,""power"":""" & powerstring & """,""date"":" & _CMDR_SystemDate & "}"
 
             SystemArr(28).Add(firstadd)
 
@@ -343,7 +343,7 @@ Partial Module Paralell
 
 
             Dim firstadd As String
-            firstadd = "{""id64"":" & id64 & ",""name"":""" & systemName & """,""x"":" & x & ",""y"":" & y & ",""z"":" & z & ",""allegiance"":""" & _allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & _population.ToString & """,""state"":""" & state & """,""controllingFaction"":""" & factionName & """,""power"":""" & powerstring & """,""date"":" & _CMDR_SystemDate & "}"
+            firstadd = "{""id64"":" & id64 & ",""name"":""" & systemName & """,""x"":" & x.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""y"":" & y.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""z"":" & z.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""allegiance"":""" & _allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & _population.ToString & """,""state"":""" & state & """,""controllingFaction"":""" & factionName & """,""power"":""" & powerstring & """,""date"":" & _CMDR_SystemDate & "}"
 
             SystemArr(29).Add(firstadd)
 
@@ -501,7 +501,7 @@ Partial Module Paralell
 
 
             Dim firstadd As String
-            firstadd = "{""id64"":" & id64 & ",""name"":""" & systemName & """,""x"":" & x & ",""y"":" & y & ",""z"":" & z & ",""allegiance"":""" & _allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & _population.ToString & """,""state"":""" & state & """,""controllingFaction"":""" & factionName & """,""power"":""" & powerstring & """,""date"":" & _CMDR_SystemDate & "}"
+            firstadd = "{""id64"":" & id64 & ",""name"":""" & systemName & """,""x"":" & x.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""y"":" & y.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""z"":" & z.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""allegiance"":""" & _allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & _population.ToString & """,""state"":""" & state & """,""controllingFaction"":""" & factionName & """,""power"":""" & powerstring & """,""date"":" & _CMDR_SystemDate & "}"
 
             SystemArr(30).Add(firstadd)
 
