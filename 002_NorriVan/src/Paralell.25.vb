@@ -90,7 +90,7 @@ Partial Module Paralell
 
             ' Coordinates and the date are written as bare numbers, while population is written as
             ' a quoted string.
-            Dim DBSys As String = "{""id64"":" & CStr(SysID64) & ",""name"":""" & CStr(SysName) & """,""x"":" & CStr(SysX) & ",""y"":" & CStr(SysY) & ",""z"":" & CStr(SysZ) & ",""allegiance"":""" & CStr(SysAllegiance) & """,""government"":""" & CStr(SysGov) & """,""economy"":""" & CStr(SysEconomy) & """,""security"":""" & CStr(SysSec) & """,""population"":""" & SysPop.ToString & """,""state"":""" & CStr(SysState) & """,""controllingFaction"":""" & SysControllingFaction & """,""power"":""" & SysPower & """,""date"":" & FUNIXDATE & "}"
+            Dim DBSys As String = "{""id64"":" & CStr(SysID64) & ",""name"":""" & CStr(SysName) & """,""x"":" & SysX.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""y"":" & SysY.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""z"":" & SysZ.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""allegiance"":""" & CStr(SysAllegiance) & """,""government"":""" & CStr(SysGov) & """,""economy"":""" & CStr(SysEconomy) & """,""security"":""" & CStr(SysSec) & """,""population"":""" & SysPop.ToString & """,""state"":""" & CStr(SysState) & """,""controllingFaction"":""" & SysControllingFaction & """,""power"":""" & SysPower & """,""date"":" & FUNIXDATE & "}"
             SystemArr(BlockNumber - 1).Add(DBSys)
         End If
         PP_Systems_BlockReady(BlockNumber) = True
@@ -282,9 +282,9 @@ NextRecord:
             If AbortUpdate = True Then PP_Prices_BlockReady(BlockNumber) = True : Exit Sub
             Dim EndTime As Date = Now
             Dim deltaTicks As TimeSpan = EndTime.Subtract(StartTime)
-            ProcTicks += deltaTicks.Ticks
+            Threading.Interlocked.Add(ProcTicks, deltaTicks.Ticks)
             ' Drives the percentage in the tray text, e.g. 250 of 1000 markets shows 25%.
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Increment(Launch.AzProcessed)
         Next
 
         PP_Prices_BlockReady(BlockNumber) = True
@@ -318,8 +318,8 @@ NextRecord:
             If AbortUpdate = True Then PP_Prices_BlockReady(BlockNumber) = True : Exit Sub
             Dim EndTime As Date = Now
             Dim deltaTicks As TimeSpan = EndTime.Subtract(StartTime)
-            ProcTicks += deltaTicks.Ticks
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, deltaTicks.Ticks)
+            Threading.Interlocked.Increment(Launch.AzProcessed)
         Next
 
         PP_Prices_BlockReady(BlockNumber) = True
@@ -353,8 +353,8 @@ NextRecord:
             If AbortUpdate = True Then PP_Prices_BlockReady(BlockNumber) = True : Exit Sub
             Dim EndTime As Date = Now
             Dim deltaTicks As TimeSpan = EndTime.Subtract(StartTime)
-            ProcTicks += deltaTicks.Ticks
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, deltaTicks.Ticks)
+            Threading.Interlocked.Increment(Launch.AzProcessed)
         Next
 
         PP_Prices_BlockReady(BlockNumber) = True
@@ -388,8 +388,8 @@ NextRecord:
             If AbortUpdate = True Then PP_Prices_BlockReady(BlockNumber) = True : Exit Sub
             Dim EndTime As Date = Now
             Dim deltaTicks As TimeSpan = EndTime.Subtract(StartTime)
-            ProcTicks += deltaTicks.Ticks
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, deltaTicks.Ticks)
+            Threading.Interlocked.Increment(Launch.AzProcessed)
         Next
         PP_Prices_BlockReady(BlockNumber) = True
     End Sub
@@ -422,8 +422,8 @@ NextRecord:
             If AbortUpdate = True Then PP_Prices_BlockReady(BlockNumber) = True : Exit Sub
             Dim EndTime As Date = Now
             Dim deltaTicks As TimeSpan = EndTime.Subtract(StartTime)
-            ProcTicks += deltaTicks.Ticks
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, deltaTicks.Ticks)
+            Threading.Interlocked.Increment(Launch.AzProcessed)
         Next
         PP_Prices_BlockReady(BlockNumber) = True
     End Sub
@@ -456,8 +456,8 @@ NextRecord:
             If AbortUpdate = True Then PP_Prices_BlockReady(BlockNumber) = True : Exit Sub
             Dim EndTime As Date = Now
             Dim deltaTicks As TimeSpan = EndTime.Subtract(StartTime)
-            ProcTicks += deltaTicks.Ticks
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, deltaTicks.Ticks)
+            Threading.Interlocked.Increment(Launch.AzProcessed)
         Next
         PP_Prices_BlockReady(BlockNumber) = True
     End Sub
@@ -490,8 +490,8 @@ NextRecord:
             If AbortUpdate = True Then PP_Prices_BlockReady(BlockNumber) = True : Exit Sub
             Dim EndTime As Date = Now
             Dim deltaTicks As TimeSpan = EndTime.Subtract(StartTime)
-            ProcTicks += deltaTicks.Ticks
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, deltaTicks.Ticks)
+            Threading.Interlocked.Increment(Launch.AzProcessed)
         Next
         PP_Prices_BlockReady(BlockNumber) = True
     End Sub
