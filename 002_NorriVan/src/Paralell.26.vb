@@ -84,8 +84,8 @@ Partial Module Paralell
             x = d2.Subtract(d1)
             ' Adds this row's wall-clock duration in 100 ns ticks. A stopped row exits before
             ' this, so it is neither timed nor counted.
-            ProcTicks += x.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, x.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         ' Reached only after every row in the range has been handled.
@@ -145,8 +145,8 @@ Partial Module Paralell
             End If
             d2 = Date.Now
             x = d2.Subtract(d1)
-            ProcTicks += x.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, x.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(Slice) = True
@@ -204,8 +204,8 @@ Partial Module Paralell
             End If
             d2 = Date.Now
             x = d2.Subtract(d1)
-            ProcTicks += x.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, x.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(Slice) = True
@@ -263,8 +263,8 @@ Partial Module Paralell
             End If
             d2 = Date.Now
             x = d2.Subtract(d1)
-            ProcTicks += x.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, x.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(Slice) = True
@@ -322,8 +322,8 @@ Partial Module Paralell
             End If
             d2 = Date.Now
             x = d2.Subtract(d1)
-            ProcTicks += x.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, x.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(Slice) = True
@@ -381,8 +381,8 @@ Partial Module Paralell
             End If
             d2 = Date.Now
             x = d2.Subtract(d1)
-            ProcTicks += x.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, x.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(Slice) = True
@@ -440,8 +440,8 @@ Partial Module Paralell
             End If
             d2 = Date.Now
             x = d2.Subtract(d1)
-            ProcTicks += x.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, x.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(Slice) = True
@@ -499,8 +499,8 @@ Partial Module Paralell
             End If
             d2 = Date.Now
             x = d2.Subtract(d1)
-            ProcTicks += x.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, x.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(Slice) = True
@@ -558,8 +558,8 @@ Partial Module Paralell
             End If
             d2 = Date.Now
             x = d2.Subtract(d1)
-            ProcTicks += x.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, x.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(Slice) = True
@@ -617,8 +617,8 @@ Partial Module Paralell
             End If
             d2 = Date.Now
             x = d2.Subtract(d1)
-            ProcTicks += x.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, x.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(Slice) = True
@@ -676,8 +676,8 @@ Partial Module Paralell
             End If
             d2 = Date.Now
             x = d2.Subtract(d1)
-            ProcTicks += x.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, x.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(Slice) = True
@@ -735,8 +735,8 @@ Partial Module Paralell
             End If
             d2 = Date.Now
             x = d2.Subtract(d1)
-            ProcTicks += x.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, x.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(Slice) = True
@@ -795,8 +795,8 @@ Partial Module Paralell
             End If
             d2 = Date.Now
             x = d2.Subtract(d1)
-            ProcTicks += x.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, x.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(Slice) = True
