@@ -61,8 +61,8 @@ Partial Module Paralell
             ' The measured time covers one item, from reading the string to the abort check.
             ExitTime = DateTime.Now
             ProcessTime = ExitTime.Subtract(EntryTime)
-            ProcTicks += ProcessTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcessTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j
         PP_Prices_BlockReady(ThreadNo) = True
     End Sub
@@ -107,8 +107,8 @@ Partial Module Paralell
             End If
             ExitTime = DateTime.Now
             ProcessTime = ExitTime.Subtract(EntryTime)
-            ProcTicks += ProcessTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcessTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j
         PP_Prices_BlockReady(ThreadNo) = True
     End Sub
@@ -153,8 +153,8 @@ Partial Module Paralell
             End If
             ExitTime = DateTime.Now
             ProcessTime = ExitTime.Subtract(EntryTime)
-            ProcTicks += ProcessTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcessTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j
         PP_Prices_BlockReady(ThreadNo) = True
     End Sub
@@ -199,8 +199,8 @@ Partial Module Paralell
             End If
             ExitTime = DateTime.Now
             ProcessTime = ExitTime.Subtract(EntryTime)
-            ProcTicks += ProcessTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcessTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j
         PP_Prices_BlockReady(ThreadNo) = True
     End Sub
@@ -245,8 +245,8 @@ Partial Module Paralell
             End If
             ExitTime = DateTime.Now
             ProcessTime = ExitTime.Subtract(EntryTime)
-            ProcTicks += ProcessTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcessTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j
         PP_Prices_BlockReady(ThreadNo) = True
     End Sub
@@ -291,8 +291,8 @@ Partial Module Paralell
             End If
             ExitTime = DateTime.Now
             ProcessTime = ExitTime.Subtract(EntryTime)
-            ProcTicks += ProcessTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcessTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j
         PP_Prices_BlockReady(ThreadNo) = True
     End Sub
@@ -337,8 +337,8 @@ Partial Module Paralell
             End If
             ExitTime = DateTime.Now
             ProcessTime = ExitTime.Subtract(EntryTime)
-            ProcTicks += ProcessTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcessTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j
         PP_Prices_BlockReady(ThreadNo) = True
     End Sub
@@ -383,8 +383,8 @@ Partial Module Paralell
             End If
             ExitTime = DateTime.Now
             ProcessTime = ExitTime.Subtract(EntryTime)
-            ProcTicks += ProcessTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcessTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j
         PP_Prices_BlockReady(ThreadNo) = True
     End Sub
@@ -429,8 +429,8 @@ Partial Module Paralell
             End If
             ExitTime = DateTime.Now
             ProcessTime = ExitTime.Subtract(EntryTime)
-            ProcTicks += ProcessTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcessTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j
         PP_Prices_BlockReady(ThreadNo) = True
     End Sub
@@ -475,8 +475,8 @@ Partial Module Paralell
             End If
             ExitTime = DateTime.Now
             ProcessTime = ExitTime.Subtract(EntryTime)
-            ProcTicks += ProcessTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcessTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j
         PP_Prices_BlockReady(ThreadNo) = True
     End Sub
@@ -521,8 +521,8 @@ Partial Module Paralell
             End If
             ExitTime = DateTime.Now
             ProcessTime = ExitTime.Subtract(EntryTime)
-            ProcTicks += ProcessTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcessTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j
         PP_Prices_BlockReady(ThreadNo) = True
     End Sub
@@ -567,8 +567,8 @@ Partial Module Paralell
             End If
             ExitTime = DateTime.Now
             ProcessTime = ExitTime.Subtract(EntryTime)
-            ProcTicks += ProcessTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcessTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j
         PP_Prices_BlockReady(ThreadNo) = True
     End Sub
