@@ -142,7 +142,7 @@ Partial Module Paralell
                             econ2 = "0"
                         Else
                             econ1 = W(0)
-                            econ2 = W(1)
+                            If W.Length > 1 Then econ2 = W(1) Else econ2 = "0"
                         End If
                     Else
                         econ1 = "0"
@@ -166,12 +166,12 @@ Partial Module Paralell
                         Mdata(CoreNum, 27) = ""
                     End If
                     'Available Ships
-                    XVal = 0
+                    Dim XVal As Long = 0
                     For P = 1 To AzPlayerShips
                         ' Each owned ship at this station adds 2 ^ its column 2 value, so values 0
                         ' and 3 give 9.
                         If (Ar_PlayerShips(P, 4) = Ar_DBRegMarkets(K, 4) And Ar_PlayerShips(P, 5) = Ar_DBRegMarkets(K, 2)) Then
-                            XVal = XVal + 2 ^ CDbl(Ar_PlayerShips(P, 2))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(P, 2)))
                         End If
                     Next
                     Mdata(CoreNum, 19) = XVal
@@ -209,8 +209,8 @@ Partial Module Paralell
             PauseWatch = Now
             TimeTaken = PauseWatch.Subtract(StopWatch)
             ' Stations skipped as unchanged or empty still add their time and count.
-            ProcTicks += TimeTaken.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TimeTaken.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next K
         PP_Stations_BlockReady(CoreNum) = True
     End Sub
