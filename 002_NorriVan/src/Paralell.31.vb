@@ -93,7 +93,7 @@ Partial Module Paralell
                             SEc = "0"
                         Else
                             PEc = c(0)
-                            SEc = c(1)
+                            If c.Length > 1 Then SEc = c(1) Else SEc = "0"
                         End If
                     Else
                         PEc = "0"
@@ -113,12 +113,12 @@ Partial Module Paralell
                         Mdata(my_Core_Number, 27) = ""
                     End If
 
-                    XVal = 0
+                    Dim XVal As Long = 0
                     For x = 1 To AzPlayerShips
                         If (Ar_PlayerShips(x, 4) = Ar_DBRegMarkets(i1, 4)) And (Ar_PlayerShips(x, 5) = Ar_DBRegMarkets(i1, 2)) Then
                             ' Each player ship docked here adds 2 to the power of its ship number,
                             ' so ships 1 and 3 give 2 + 8 = 10 in column 19.
-                            XVal = XVal + 2 ^ CDbl(Ar_PlayerShips(x, 2))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(x, 2)))
                         End If
                     Next
                     Mdata(my_Core_Number, 19) = XVal
@@ -154,8 +154,8 @@ Partial Module Paralell
             If AbortUpdate = True Then Exit For
             tFinish = Now
             Dim Span As TimeSpan = tFinish.Subtract(tStart)
-            ProcTicks = ProcTicks + Span.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, Span.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(my_Core_Number) = True
     End Sub
