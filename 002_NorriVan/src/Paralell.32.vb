@@ -211,7 +211,7 @@ Partial Module Paralell
                             A7 = "0"
                         Else
                             A6 = ibmAr(0)
-                            A7 = ibmAr(1)
+                            If ibmAr.Length > 1 Then A7 = ibmAr(1) Else A7 = "0"
                         End If
                     Else
                         A6 = "0"
@@ -242,12 +242,12 @@ Partial Module Paralell
 
 
                     pc = 19
-                    XVal = 0
+                    Dim XVal As Long = 0
                     For a = 1 To AzPlayerShips
                         If Ar_PlayerShips(a, 4) = Ar_DBRegMarkets(i, 4) And Ar_PlayerShips(a, 5) = Ar_DBRegMarkets(i, 2) Then
                             ' Each matching player ship sets the bit for its type. For example,
                             ' types 0 and 3 give 1 + 8 = 9.
-                            XVal = XVal + (2 ^ CDbl(Ar_PlayerShips(a, 2)))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(a, 2)))
 
                         End If
                     Next
@@ -291,8 +291,8 @@ Partial Module Paralell
             mc = Now()
             ts = mc.Subtract(q)
             ' Skipped and unchanged records are timed and counted too.
-            ProcTicks = ProcTicks + ts.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ts.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
 
         Next
