@@ -153,7 +153,7 @@ Partial Module Paralell
                             Econ2 = "0"
                         Else
                             Econ1 = ARmyStr(0)
-                            Econ2 = ARmyStr(1)
+                            If ARmyStr.Length > 1 Then Econ2 = ARmyStr(1) Else Econ2 = "0"
                         End If
                     Else
                         Econ1 = "0"
@@ -179,12 +179,12 @@ Partial Module Paralell
                     End If
 
                     ' Get Parking via FacilityID
-                    XVal = 0
+                    Dim XVal As Long = 0
                     For x = 1 To AzPlayerShips
                         If Ar_PlayerShips(x, 4) = Ar_DBRegMarkets(i, 4) And Ar_PlayerShips(x, 5) = Ar_DBRegMarkets(i, 2) Then
                             ' Each matching parked ship adds 2 raised to its column-2 value. For
                             ' example, values 1 and 3 give 2 + 8 = 10.
-                            XVal = XVal + (2 ^ CDbl(Ar_PlayerShips(x, 2)))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(x, 2)))
                         End If
                     Next
                     Mdata(CoreNo, 19) = XVal
@@ -229,9 +229,9 @@ Partial Module Paralell
             DT2 = Now
             TDiff = DT2.Subtract(DT1)
             ' Time and count include skipped stations.
-            ProcTicks = ProcTicks + TDiff.Ticks
+            Threading.Interlocked.Add(ProcTicks, TDiff.Ticks)
 
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
 
