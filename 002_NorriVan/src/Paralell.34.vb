@@ -160,7 +160,7 @@ Partial Module Paralell
                             MacroResult2 = "0"
                         Else
                             MacroResult1 = ArTempVar(0)
-                            MacroResult2 = ArTempVar(1)
+                            If ArTempVar.Length > 1 Then MacroResult2 = ArTempVar(1) Else MacroResult2 = "0"
                         End If
                     Else
                         MacroResult1 = "0"
@@ -182,12 +182,12 @@ Partial Module Paralell
                         Mdata(E, 27) = ""
                     End If
 
-                    XVal = 0
+                    Dim XVal As Long = 0
                     For X As Integer = 1 To AzPlayerShips
                         If Ar_PlayerShips(X, 4) = Ar_DBRegMarkets(XID, 4) And Ar_PlayerShips(X, 5) = Ar_DBRegMarkets(XID, 2) Then
                             ' Each matching player ship adds 2 ^ its column-2 value, so values 0
                             ' and 3 give 1 + 8 = 9.
-                            XVal += 2 ^ CDbl(Ar_PlayerShips(X, 2))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(X, 2)))
                         End If
                     Next
                     Mdata(E, 19) = XVal
@@ -226,8 +226,8 @@ Partial Module Paralell
             f1 = Now
             Dim TimeDuration As TimeSpan = f1.Subtract(f)
             ' Unchanged and empty stations are also timed and counted.
-            ProcTicks += TimeDuration.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TimeDuration.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_Stations_BlockReady(E) = True
