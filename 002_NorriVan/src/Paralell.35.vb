@@ -200,7 +200,7 @@ Partial Module Paralell
                             Sell = "0"
                         Else
                             Buy = ToBeSold(0)
-                            Sell = ToBeSold(1)
+                            If ToBeSold.Length > 1 Then Sell = ToBeSold(1) Else Sell = "0"
                         End If
                     End If
 
@@ -229,13 +229,12 @@ Partial Module Paralell
                         Mdata(py, 27) = ""
                     End If
 
-                    XVal = 0
+                    Dim XVal As Long = 0
                     ' Builds a bitmask of the player's ships at this station, each adding 2^column
-                    ' 2. Values 0 and 3 give 1+8 = 9, and two ships with the same value n add up
-                    ' to 2^(n+1).
+                    ' 2. Values 0 and 3 give 1+8 = 9.
                     For ds As Integer = 1 To AzPlayerShips ' reserving in betweeen ship orders
                         If Ar_PlayerShips(ds, 4) = Ar_DBRegMarkets(pv, 4) And Ar_PlayerShips(ds, 5) = Ar_DBRegMarkets(pv, 2) Then
-                            XVal += (2 ^ CDbl(Ar_PlayerShips(ds, 2)))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(ds, 2)))
                         End If
                     Next
                     Mdata(py, 19) = XVal
@@ -283,8 +282,8 @@ Partial Module Paralell
             EndTime = Now
             zzTicks = EndTime.Subtract(StartTime)
             ' Unchanged and empty stations are timed and counted too.
-            ProcTicks += zzTicks.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, zzTicks.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
 
         Next
