@@ -130,7 +130,7 @@ Partial Module Paralell
                             fd = "0"
                         Else
                             sc = SectionSplit(0)
-                            fd = SectionSplit(1)
+                            If SectionSplit.Length > 1 Then fd = SectionSplit(1) Else fd = "0"
                         End If
                     Else
                         sc = "0"
@@ -152,12 +152,12 @@ Partial Module Paralell
                     End If
 
 
-                    XVal = 0
+                    Dim XVal As Long = 0
                     For K As Integer = 1 To AzPlayerShips
                         If (Ar_PlayerShips(K, 4) = Ar_DBRegMarkets(J, 4) And Ar_PlayerShips(K, 5) = Ar_DBRegMarkets(J, 2)) Then
                             ' Builds a sum of 2 raised to each matching ship's type. For example,
                             ' ship types 1 and 3 give 2 + 8 = 10.
-                            XVal += 2 ^ CDbl(Ar_PlayerShips(K, 2))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(K, 2)))
                         End If
                     Next
 
@@ -195,8 +195,8 @@ Partial Module Paralell
 
             StopTime = Now
             ' Time is summed for every row, skipped ones included.
-            ProcTicks += StopTime.Subtract(StartTime).Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, StopTime.Subtract(StartTime).Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
 
