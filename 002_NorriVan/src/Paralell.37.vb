@@ -140,7 +140,7 @@ Partial Module Paralell
                             vn1 = "0"
                         Else
                             vn0 = xAr(0)
-                            vn1 = xAr(1)
+                            If xAr.Length > 1 Then vn1 = xAr(1) Else vn1 = "0"
                         End If
                     Else
                         vn0 = "0"
@@ -166,10 +166,10 @@ Partial Module Paralell
                     End If
                     ' Each player ship docked here adds 2 ^ its type. Ships of types 1 and 3 give
                     ' 2 + 8 = 10.
-                    XVal = 0
+                    Dim XVal As Long = 0
                     For tx = 1 To AzPlayerShips
                         If Ar_PlayerShips(tx, 4) = Ar_DBRegMarkets(RcdNo, 4) And Ar_PlayerShips(tx, 5) = Ar_DBRegMarkets(RcdNo, 2) Then
-                            XVal += 2 ^ Ar_PlayerShips(tx, 2)
+                            XVal = XVal Or CLng(2 ^ Ar_PlayerShips(tx, 2))
                         End If
                     Next
                     Mdata(BL, 19) = XVal
@@ -209,8 +209,8 @@ Partial Module Paralell
             T2 = Now
             DifT = T2.Subtract(T1)
             ' Skipped and empty records are timed and counted as processed too.
-            ProcTicks += DifT.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, DifT.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(BL) = True
     End Sub
