@@ -143,7 +143,7 @@ Partial Module Paralell
                             T5 = "0"
                         Else
                             TS12 = ResArr(0)
-                            T5 = ResArr(1)
+                            If ResArr.Length > 1 Then T5 = ResArr(1) Else T5 = "0"
                         End If
                     Else
                         TS12 = "0"
@@ -163,12 +163,12 @@ Partial Module Paralell
                         Mdata(BN, 27) = ""
                     End If
 
-                    XVal = 0
+                    Dim XVal As Long = 0
                     For n = 1 To AzPlayerShips
                         If Ar_PlayerShips(n, 4) = Ar_DBRegMarkets(E, 4) And Ar_PlayerShips(n, 5) = Ar_DBRegMarkets(E, 2) Then
                             ' Each matching ship sets the bit for its number. Ships 1 and 3 give 2
                             ' + 8 = 10.
-                            XVal += 2 ^ CDbl(Ar_PlayerShips(n, 2))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(n, 2)))
                         End If
                     Next
 
@@ -213,8 +213,8 @@ Partial Module Paralell
             C32_Tick2 = Now
             T1 = C32_Tick2.Subtract(C32_Tick1)
             ' Skipped rows are timed and counted too.
-            ProcTicks += T1.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, T1.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Stations_BlockReady(BN) = True
