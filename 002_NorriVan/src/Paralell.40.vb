@@ -156,7 +156,7 @@ Partial Module Paralell
                             E2 = "0"
                         Else
                             E1 = TArr(0)
-                            E2 = TArr(1)
+                            If TArr.Length > 1 Then E2 = TArr(1) Else E2 = "0"
                         End If
                     Else
                         E1 = "0"
@@ -179,13 +179,12 @@ Partial Module Paralell
                     End If
 
                     'Detect player ships
-                    XVal = 0
+                    Dim XVal As Long = 0
                     For XRepeat = 1 To AzPlayerShips
                         If Ar_PlayerShips(XRepeat, 4) = Ar_DBRegMarkets(XStart, 4) And Ar_PlayerShips(XRepeat, 5) = Ar_DBRegMarkets(XStart, 2) Then
                             ' Each matching ship adds 2 to the power of its type, so types 1 and 3
-                            ' give 2 + 8 = 10. Two ships of type 1 give 4, the same as one ship of
-                            ' type 2.
-                            XVal += 2 ^ Ar_PlayerShips(XRepeat, 2)
+                            ' give 2 + 8 = 10.
+                            XVal = XVal Or CLng(2 ^ Ar_PlayerShips(XRepeat, 2))
                         End If
                     Next
 
@@ -223,9 +222,9 @@ Partial Module Paralell
             If AbortUpdate = True Then Exit For
             MF2 = Now
             t_span = MF2.Subtract(MF1)
-            ProcTicks += t_span.Ticks
+            Threading.Interlocked.Add(ProcTicks, t_span.Ticks)
             ' Rows skipped as up to date or empty are still timed and counted.
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(BlockID) = True
     End Sub
