@@ -176,7 +176,7 @@ Partial Module Paralell
                             TheVarTwo = "0"
                         Else
                             TheVarOne = tcStrArry(0)
-                            TheVarTwo = tcStrArry(1)
+                            If tcStrArry.Length > 1 Then TheVarTwo = tcStrArry(1) Else TheVarTwo = "0"
                         End If
                     Else
                         TheVarOne = "0"
@@ -202,13 +202,13 @@ Partial Module Paralell
                         Mdata(x, 27) = ""
                     End If
 
-                    XVal = 0
+                    Dim XVal As Long = 0
 
                     ' This builds a bitmask of the player ship types on this station. For example,
                     ' types 3 and 5 give 2^3 + 2^5 = 40.
                     For g As Integer = 1 To AzPlayerShips
                         If Ar_PlayerShips(g, 4) = Ar_DBRegMarkets(i, 4) And Ar_PlayerShips(g, 5) = Ar_DBRegMarkets(i, 2) Then
-                            XVal += (2 ^ CDbl(Ar_PlayerShips(g, 2)))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(g, 2)))
                         End If
                     Next
 
@@ -258,9 +258,9 @@ Partial Module Paralell
 
             ' Elapsed time is accumulated for every row in the range, including skipped and empty
             ' ones.
-            ProcTicks += RTicks.Ticks
+            Threading.Interlocked.Add(ProcTicks, RTicks.Ticks)
 
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Stations_BlockReady(x) = True
