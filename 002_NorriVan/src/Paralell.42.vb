@@ -120,7 +120,7 @@ Partial Module Paralell
                     SelectedCommodities = Replace(Mid(SL, SB, SE - SB), Chr(34), "")
                     If Not IsNothing(SelectedCommodities) Then
                         SelectedShips = SelectedCommodities.Split(",")
-                        If SelectedShips(0) = "" Then Sys1Inf = "0" : Sys2Inf = "0" Else Sys1Inf = SelectedShips(0) : Sys2Inf = SelectedShips(1)
+                        If SelectedShips(0) = "" Then Sys1Inf = "0" : Sys2Inf = "0" Else Sys1Inf = SelectedShips(0) : Sys2Inf = If(SelectedShips.Length > 1, SelectedShips(1), "0")
                     Else
                         Sys1Inf = "0" : Sys2Inf = "0"
                     End If
@@ -140,13 +140,13 @@ Partial Module Paralell
                         Mdata(Block, 26) = "" : Mdata(Block, 27) = ""
                     End If
 
-                    XVal = 0
+                    Dim XVal As Long = 0
 
                     For k = 1 To AzPlayerShips
                         If Ar_PlayerShips(k, 4) = Ar_DBRegMarkets(x, 4) And Ar_PlayerShips(k, 5) = Ar_DBRegMarkets(x, 2) Then
                             ' Each matching player ship sets a bit by its column 2 value. For
                             ' example, values 1 and 3 give 2 + 8 = 10.
-                            XVal = XVal + 2 ^ Ar_PlayerShips(k, 2)
+                            XVal = XVal Or CLng(2 ^ Ar_PlayerShips(k, 2))
                         End If
                     Next
                     Mdata(Block, 19) = XVal
@@ -185,8 +185,8 @@ Partial Module Paralell
             StopTime = Now()
             Diff = StopTime.Subtract(StartTime)
 
-            ProcTicks += Diff.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Diff.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         ' The ready flag is also set after an abort.
