@@ -181,8 +181,8 @@ Module Paralell
                     ' with no further correction.
                     Temp2 = InStr(Mid(Item, Temp1), "]") - 1 + Temp1
 
-                    ' Quotes are stripped so each entry converts with CInt. A non-empty list must
-                    ' hold at least two entries, because s(1) is always read.
+                    ' Quotes are stripped so each entry converts with CInt. A list with a single
+                    ' entry leaves the secondary economy at 0.
                     TStr1 = Replace(Mid(Item, Temp1, Temp2 - Temp1), """", "")
                     If IsNothing(TStr1) = False Then
                         s = TStr1.Split(New Char() {","c})
@@ -191,7 +191,7 @@ Module Paralell
                             TStr2 = "0"
                         Else
                             TStr1 = s(0)
-                            TStr2 = s(1)
+                            If s.Length > 1 Then TStr2 = s(1) Else TStr2 = "0"
                         End If
                     Else
                         TStr1 = "0"
@@ -221,18 +221,18 @@ Module Paralell
 
                     ' Recompute players present
 
-                    Files.XVal = 0
+                    Dim XVal As Long = 0
 
                     For J = 1 To Files.AzPlayerShips
 
                         If Files.Ar_PlayerShips(J, 4) = Ar_DBRegMarkets(I, 4) And Files.Ar_PlayerShips(J, 5) = Ar_DBRegMarkets(I, 2) Then
                             ' Each matching ship adds the bit for its column 2 value. Values 0 and
                             ' 3 give 1 + 8 = 9.
-                            Files.XVal = Files.XVal + 2 ^ CDbl(Files.Ar_PlayerShips(J, 2))
+                            XVal = XVal Or CLng(2 ^ CDbl(Files.Ar_PlayerShips(J, 2)))
                         End If
 
                     Next J
-                    Files.Mdata(ProcID, 19) = Files.XVal
+                    Files.Mdata(ProcID, 19) = XVal
 
                     ' Look for valuable rares at this station. If multiple valuable rares are
                     ' present, use the first found rare.
@@ -284,10 +284,10 @@ Module Paralell
 
             TElaspedTime = TEndDate.Subtract(TStartDate)
 
-            Files.ProcTicks = Files.ProcTicks + TElaspedTime.Ticks
+            Threading.Interlocked.Add(Files.ProcTicks, TElaspedTime.Ticks)
 
             ' Every index is counted, including skipped and empty ones.
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next I
 
