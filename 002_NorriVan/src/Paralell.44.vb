@@ -119,7 +119,7 @@ Partial Module Paralell
                             E_value = 0
                         Else
                             E_name = Ar_Mc(0)
-                            E_value = Ar_Mc(1)
+                            If Ar_Mc.Length > 1 Then E_value = Ar_Mc(1) Else E_value = "0"
                         End If
                     Else
                         E_name = 0
@@ -138,11 +138,11 @@ Partial Module Paralell
                         Mdata(BNum, 27) = "" '                                                                                           27, controlstate
                     End If
                     '-------------------------------------------------------------------------------------------------------------------------------------------
-                    XVal = 0
+                    Dim XVal As Long = 0
                     For X = 1 To AzPlayerShips
                         ' Each matching ship adds 2 raised to its column-2 value. For example,
                         ' values 1 and 3 give 2 + 8 = 10.
-                        If (Ar_PlayerShips(X, 4) = Ar_DBRegMarkets(I, 4)) And (Ar_PlayerShips(X, 5) = Ar_DBRegMarkets(I, 2)) Then XVal = XVal + 2 ^ Ar_PlayerShips(X, 2)
+                        If (Ar_PlayerShips(X, 4) = Ar_DBRegMarkets(I, 4)) And (Ar_PlayerShips(X, 5) = Ar_DBRegMarkets(I, 2)) Then XVal = XVal Or CLng(2 ^ Ar_PlayerShips(X, 2))
                     Next
                     Mdata(BNum, 19) = XVal '                                                                                             19, blackwhitemarketcode
                     For X = 1 To AzRares
@@ -179,8 +179,8 @@ Partial Module Paralell
             ' this point, so the station being processed at that moment is not counted.
             PE = Now '  Get the end time of the process-----------------------------
             P = PE.Subtract(PS) 'Caculate the process time
-            ProcTicks = ProcTicks + P.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, P.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(BNum) = True 'Acknoledge that the block is ready
     End Sub
