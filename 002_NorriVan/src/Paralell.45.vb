@@ -178,7 +178,7 @@ Partial Module Paralell
                             Pamount = "0"
                         Else
                             Pname = sngs(0)
-                            Pamount = sngs(1)
+                            If sngs.Length > 1 Then Pamount = sngs(1) Else Pamount = "0"
                         End If
                     Else
                         Pname = "0"
@@ -201,12 +201,12 @@ Partial Module Paralell
                         Mdata(CoreID, 27) = ""
                     End If
                     '=================================================================================================
-                    XVal = 0
+                    Dim XVal As Long = 0
                     ' Bitmask of the ship types whose columns 4 and 5 match this station's columns
-                    ' 4 and 2; types 1 and 3 give 2+8=10. Two ships of the same type t add 2^t
-                    ' twice, which equals 2^(t+1).
+                    ' 4 and 2; types 1 and 3 give 2+8=10. Two ships of the same type t set
+                    ' the bit 2^t only once.
                     For Ka = 1 To AzPlayerShips
-                        If Ar_PlayerShips(Ka, 4) = Ar_DBRegMarkets(g, 4) And Ar_PlayerShips(Ka, 5) = Ar_DBRegMarkets(g, 2) Then XVal += 2 ^ (Ar_PlayerShips(Ka, 2))
+                        If Ar_PlayerShips(Ka, 4) = Ar_DBRegMarkets(g, 4) And Ar_PlayerShips(Ka, 5) = Ar_DBRegMarkets(g, 2) Then XVal = XVal Or CLng(2 ^ (Ar_PlayerShips(Ka, 2)))
                     Next Ka
                     Mdata(CoreID, 19) = XVal
                     '=================================================================================================
@@ -244,8 +244,8 @@ Partial Module Paralell
             tat = Now
             ' Ticks are 100 ns units. Skipped and unchanged rows are timed and counted too.
             u = tat.Subtract(f).Ticks
-            ProcTicks = ProcTicks + u
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, u)
+            Threading.Interlocked.Increment(AzProcessed)
         Next g
         PP_Stations_BlockReady(CoreID) = True
     End Sub
