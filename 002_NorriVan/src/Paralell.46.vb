@@ -66,7 +66,7 @@ Partial Module Paralell
                     Dim p1 As Integer, p2 As Integer
                     If Not IsNothing(s1) Then
                         ar = s1.Split(",")
-                        If ar(0) = "" Then p1 = "0" : p2 = "0" Else p1 = ar(0) : p2 = ar(1)
+                        If ar(0) = "" Then p1 = "0" : p2 = "0" Else p1 = ar(0) : p2 = If(ar.Length > 1, ar(1), "0")
                     Else
                         p1 = "0" : p2 = "0"
                     End If
@@ -82,12 +82,12 @@ Partial Module Paralell
                         Mdata(OB, 26) = "" : Mdata(OB, 27) = ""
                     End If
 
-                    XVal = 0
+                    Dim XVal As Long = 0
                     For i As Integer = 1 To AzPlayerShips
                         If Ar_PlayerShips(i, 4) = Ar_DBRegMarkets(z, 4) And Ar_PlayerShips(i, 5) = Ar_DBRegMarkets(z, 2) Then
                             ' Each docked ship sets bit Ar_PlayerShips(i, 2). Types 1 and 3 give 2
                             ' + 8 = 10.
-                            XVal += 2 ^ Ar_PlayerShips(i, 2)
+                            XVal = XVal Or CLng(2 ^ Ar_PlayerShips(i, 2))
                         End If
                     Next : Mdata(OB, 19) = XVal
 
@@ -117,8 +117,8 @@ Partial Module Paralell
             ' On abort, the remaining rows are left untouched. The ready flag is still set below.
             If AbortUpdate Then Exit For
             e_time = Date.Now
-            ProcTicks += e_time.Subtract(s_time).Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, e_time.Subtract(s_time).Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(OB) = True
     End Sub
