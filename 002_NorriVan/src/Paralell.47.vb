@@ -156,7 +156,7 @@ Partial Module Paralell
                             s3 = "0"
                         Else
                             s2 = mA(0)
-                            s3 = mA(1)
+                            If mA.Length > 1 Then s3 = mA(1) Else s3 = "0"
                         End If
                     Else
                         s2 = "0"
@@ -176,12 +176,12 @@ Partial Module Paralell
                         Mdata(BlockID, 26) = ""
                         Mdata(BlockID, 27) = ""
                     End If
-                    XVal = 0
-                    ' Every matching ship adds 2 raised to its column 2 value, which builds a
+                    Dim XVal As Long = 0
+                    ' Every matching ship ORs in 2 raised to its column 2 value, which builds a
                     ' bitmask. No matches leaves 0.
                     For b3 = 1 To AzPlayerShips
                         If Ar_PlayerShips(b3, 4) = Ar_DBRegMarkets(B, 4) And Ar_PlayerShips(b3, 5) = Ar_DBRegMarkets(B, 2) Then
-                            XVal = XVal + 2 ^ CDbl(Ar_PlayerShips(b3, 2))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(b3, 2)))
                         End If
                     Next
                     Mdata(BlockID, 19) = XVal
@@ -215,8 +215,8 @@ Partial Module Paralell
             EDate = Now
             SubDateDiff = EDate.Subtract(SDate)
             ' The totals are shared across slices and count skipped stations too.
-            ProcTicks += SubDateDiff.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, SubDateDiff.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(BlockID) = True
 
