@@ -197,7 +197,7 @@ Partial Module Paralell
                             Economy2 = "0"
                         Else
                             Economy1 = Parts(0)
-                            Economy2 = Parts(1)
+                            If Parts.Length > 1 Then Economy2 = Parts(1) Else Economy2 = "0"
                         End If
                     Else
                         Economy1 = "0"
@@ -222,13 +222,13 @@ Partial Module Paralell
                         Mdata(Block, 27) = ""
                     End If
 
-                    XVal = 0
+                    Dim XVal As Long = 0
                     For Z As Integer = 1 To AzPlayerShips
                         If Ar_PlayerShips(Z, 4) = Ar_DBRegMarkets(Row, 4) And Ar_PlayerShips(Z, 5) = Ar_DBRegMarkets(Row, 2) Then
                             ' Each player ship docked here (its columns 4 and 5 match this row's
-                            ' columns 4 and 2) adds 2 to the power of its column 2 value; ships 0
+                            ' columns 4 and 2) ORs in 2 to the power of its column 2 value; ships 0
                             ' and 3 give 1 + 8 = 9.
-                            XVal += 2 ^ CDbl(Ar_PlayerShips(Z, 2))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(Z, 2)))
                         End If
                     Next
                     Mdata(Block, 19) = XVal
@@ -270,8 +270,8 @@ Partial Module Paralell
             Dim Elapsed As New TimeSpan
             Elapsed = EndTime.Subtract(StartTime)
             ' Skipped and unchanged rows are timed and counted as well.
-            ProcTicks += Elapsed.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Elapsed.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(Block) = True
 
