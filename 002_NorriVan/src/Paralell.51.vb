@@ -129,12 +129,12 @@ Partial Module Paralell
                         Mdata(thread, 27) = ""
                     End If
 
-                    XVal = 0
+                    Dim XVal As Long = 0
                     ' Each player ship matching this station on columns 4 and 2 sets the bit for
                     ' its type in column 2. Types 0 and 3 give 1 + 8 = 9.
                     For j = 1 To AzPlayerShips
                         If CBool(Ar_PlayerShips(j, 4) = Ar_DBRegMarkets(i, 4) And Ar_PlayerShips(j, 5) = Ar_DBRegMarkets(i, 2)) Then
-                            XVal += Math.Pow(2, CDbl(Ar_PlayerShips(j, 2)))
+                            XVal = XVal Or CLng(Math.Pow(2, CDbl(Ar_PlayerShips(j, 2))))
                         End If
                     Next
 
@@ -171,8 +171,8 @@ Partial Module Paralell
             ' Every station in the range is timed and counted, including skipped and empty ones.
             yy = Now
             t = yy.Subtract(y)
-            ProcTicks += t.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, t.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Stations_BlockReady(thread) = True
