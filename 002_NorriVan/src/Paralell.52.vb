@@ -162,7 +162,7 @@ Partial Module Paralell
                             A2 = "0"
                         Else
                             A1 = ASplit(0)
-                            A2 = ASplit(1)
+                            If ASplit.Length > 1 Then A2 = ASplit(1) Else A2 = "0"
                         End If
 
                     Else
@@ -187,12 +187,12 @@ Partial Module Paralell
                     End If
 
                     'Special Resources
-                    XVal = 0
-                    ' This builds a bit mask of the player ships at this market, adding 2 ^ ship
+                    Dim XVal As Long = 0
+                    ' This builds a bit mask of the player ships at this market, setting bit 2 ^ ship
                     ' type for each one. For example, types 0 and 3 give 1 + 8 = 9.
                     For j = 1 To AzPlayerShips
                         If Ar_PlayerShips(j, 4) = Ar_DBRegMarkets(Y, 4) And Ar_PlayerShips(j, 5) = Ar_DBRegMarkets(Y, 2) Then
-                            XVal = XVal + (2 ^ CDbl(Ar_PlayerShips(j, 2)))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(j, 2)))
                         End If
                     Next
                     Mdata(RowSt, 19) = XVal
@@ -231,8 +231,8 @@ Partial Module Paralell
             If AbortUpdate Then Exit For
             T2 = Now
             Dur = T2.Subtract(T1)
-            ProcTicks += Dur.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Dur.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(RowSt) = True
     End Sub
