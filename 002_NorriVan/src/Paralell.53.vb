@@ -155,7 +155,7 @@ Partial Module Paralell
                             NewUpdate = "0"
                         Else
                             P5 = P3(0)
-                            NewUpdate = P3(1)
+                            If P3.Length > 1 Then NewUpdate = P3(1) Else NewUpdate = "0"
                         End If
                     Else
                         P5 = "0"
@@ -179,11 +179,11 @@ Partial Module Paralell
                         Mdata(X, 27) = ""
                     End If
 
-                    XVal = 0
-                    ' Each docked player ship adds 2^type. Example: types 1 and 3 give 10.
+                    Dim XVal As Long = 0
+                    ' Each docked player ship sets bit 2^type. Example: types 1 and 3 give 10.
                     For K = 1 To AzPlayerShips
                         If Ar_PlayerShips(K, 4) = Ar_DBRegMarkets(I, 4) And Ar_PlayerShips(K, 5) = Ar_DBRegMarkets(I, 2) Then
-                            XVal += 2 ^ CDbl(Ar_PlayerShips(K, 2))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(K, 2)))
                         End If
                     Next
                     Mdata(X, 19) = XVal
@@ -224,8 +224,8 @@ Partial Module Paralell
 
             DT2 = Now
             ' Time and count also include stations that were skipped.
-            ProcTicks += (DT2.Subtract(DT1)).Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, (DT2.Subtract(DT1)).Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next I
 
