@@ -84,7 +84,7 @@ Partial Module Paralell
                             Efac2 = "0"
                         Else
                             Efac1 = EfacSplit(0)
-                            Efac2 = EfacSplit(1)
+                            If EfacSplit.Length > 1 Then Efac2 = EfacSplit(1) Else Efac2 = "0"
                         End If
                     Else
                         Efac1 = "0" : Efac2 = "0"
@@ -99,12 +99,12 @@ Partial Module Paralell
                         Mdata(I, 27) = SubVal2
                     Else : Mdata(I, 26) = "" : Mdata(I, 27) = "" : End If
 
-                    XVal = 0
+                    Dim XVal As Long = 0
                     For j1 = 1 To AzPlayerShips
                         If Ar_PlayerShips(j1, 4) = Ar_DBRegMarkets(Counter, 4) And Ar_PlayerShips(j1, 5) = Ar_DBRegMarkets(Counter, 2) Then
                             ' Each owned ship at this station sets bit 2 ^ its column 2 value.
                             ' Values 0 and 3 give 1 + 8 = 9.
-                            XVal += 2 ^ CDbl(Ar_PlayerShips(j1, 2))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(j1, 2)))
                         End If
                     Next
                     Mdata(I, 19) = XVal
@@ -131,8 +131,8 @@ Partial Module Paralell
             If AbortUpdate Then Exit For
             Fdate = Now
             Dim timediff As TimeSpan = Fdate.Subtract(Idate)
-            ProcTicks += timediff.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, timediff.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         ' This is set even after an abort, so the block is always reported finished.
         PP_Stations_BlockReady(I) = True
