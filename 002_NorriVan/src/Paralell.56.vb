@@ -150,7 +150,7 @@ Partial Module Paralell
                             Economy2 = "0"
                         Else
                             Economy1 = MS(0)
-                            Economy2 = MS(1)
+                            If MS.Length > 1 Then Economy2 = MS(1) Else Economy2 = "0"
                         End If
                     Else
                         Economy1 = "0"
@@ -178,12 +178,12 @@ Partial Module Paralell
 
                     'SHIPS PRESENT
                     'if mdata 19 = 0 then ships are not present
-                    XVal = 0
+                    Dim XVal As Long = 0
                     For X = 1 To AzPlayerShips
                         If (Ar_PlayerShips(X, 4) = Ar_DBRegMarkets(XBR, 4)) And (Ar_PlayerShips(X, 5) = Ar_DBRegMarkets(XBR, 2)) Then
                             ' Each matching ship sets the bit for its type number. Types 3 and 5
                             ' docked here give 8 + 32 = 40.
-                            XVal = XVal + (2 ^ CDbl(Ar_PlayerShips(X, 2)))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(X, 2)))
                         End If
                     Next
                     Mdata(SL, 19) = XVal
@@ -224,7 +224,7 @@ Partial Module Paralell
             ' written. The timing for that station is not counted.
             If AbortUpdate = True Then Exit For
             dtPP1 = Now
-            BRS_TS = dtPP1.Subtract(dtPP0) : ProcTicks += BRS_TS.Ticks : AzProcessed += 1
+            BRS_TS = dtPP1.Subtract(dtPP0) : Threading.Interlocked.Add(ProcTicks, BRS_TS.Ticks) : Threading.Interlocked.Increment(AzProcessed)
         Next XBR 'for loop increments, loads array start point for BR's array sections
 #End Region
         ' This is set even after an abort, so anything waiting on the block still sees it as
