@@ -201,16 +201,16 @@ Module Paralell
                         Files.Mdata(BlockID, 27) = ""
                     End If
 
-                    Files.XVal = 0
-                    ' Each of the player's ships docked at this station adds bit 2^type, e.g.
+                    Dim XVal As Long = 0
+                    ' Each of the player's ships docked at this station sets bit 2^type, e.g.
                     ' types 1 and 3 give 2 + 8 = 10.
                     For zu = 1 To Files.AzPlayerShips
                         If Files.Ar_PlayerShips(zu, 4) = Launch.Ar_DBRegMarkets(ii, 4) And Files.Ar_PlayerShips(zu, 5) = Launch.Ar_DBRegMarkets(ii, 2) Then
-                            Files.XVal = Files.XVal + 2 ^ CDbl(Files.Ar_PlayerShips(zu, 2))
+                            XVal = XVal Or CLng(2 ^ CDbl(Files.Ar_PlayerShips(zu, 2)))
                         End If
                     Next zu
 
-                    Files.Mdata(BlockID, 19) = Files.XVal
+                    Files.Mdata(BlockID, 19) = XVal
 
                     ' The first rare good matching column 38 wins; with no match column 20 keeps
                     ' its previous value.
@@ -254,9 +254,9 @@ Module Paralell
 
             T1 = Now
             T = T1.Subtract(T0)
-            Files.ProcTicks = Files.ProcTicks + T.Ticks
+            Threading.Interlocked.Add(Files.ProcTicks, T.Ticks)
 
-            Launch.AzProcessed = Launch.AzProcessed + 1
+            Threading.Interlocked.Increment(Launch.AzProcessed)
         Next ii
         ' The block is flagged ready whether the loop finished or was aborted.
         Files.PP_Stations_BlockReady(BlockID) = True
