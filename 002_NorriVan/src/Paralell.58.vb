@@ -142,7 +142,7 @@ Partial Module Paralell
                     secEcon = "0"
                 Else
                     primeEcon = sd(0)
-                    secEcon = sd(1)
+                    If sd.Length > 1 Then secEcon = sd(1) Else secEcon = "0"
                 End If
             Else
                 primeEcon = "0"
@@ -168,12 +168,12 @@ Partial Module Paralell
 
             ' Ship Based Supply
 
-            XVal = 0
+            Dim XVal As Long = 0
             ' Builds a bit mask of the owned ship types at this station, e.g. types 3 and 5 give 8
             ' + 32 = 40.
             For k = 1 To AzPlayerShips
                 If Ar_PlayerShips(k, 4) = Ar_DBRegMarkets(p, 4) And Ar_PlayerShips(k, 5) = Ar_DBRegMarkets(p, 2) Then
-                    XVal += 2 ^ (Ar_PlayerShips(k, 2))
+                    XVal = XVal Or CLng(2 ^ (Ar_PlayerShips(k, 2)))
                 End If
             Next
             Mdata(depth, 19) = XVal
@@ -214,8 +214,8 @@ Skip:
             If AbortUpdate Then Exit For
             o = Now
             Dim elapsedSpan As New TimeSpan(o.Subtract(f).Ticks)
-            ProcTicks += elapsedSpan.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, elapsedSpan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(depth) = True
     End Sub
