@@ -190,7 +190,7 @@ Partial Module Paralell
                             ec2 = "0"
                         Else
                             ec1 = exs(0)
-                            ec2 = exs(1)
+                            If exs.Length > 1 Then ec2 = exs(1) Else ec2 = "0"
                         End If
                     Else
                         ec1 = "0"
@@ -214,7 +214,7 @@ Partial Module Paralell
                         Mdata(pCore, 27) = ""
                     End If
                     'last visit
-                    XVal = 0
+                    Dim XVal As Long = 0
                     'ships
                     For Xsn = 1 To AzPlayerShips
                         'test if the ship is in same system
@@ -222,7 +222,7 @@ Partial Module Paralell
                          Ar_PlayerShips(Xsn, 5) = Ar_DBRegMarkets(x1, 2)) Then
                             ' Each ship at this station's system and name sets bit 2^(ship column
                             ' 2). For example, ships with values 0 and 3 give 1 + 8 = 9.
-                            XVal += Math.Pow(2, Ar_PlayerShips(Xsn, 2))
+                            XVal = XVal Or CLng(Math.Pow(2, Ar_PlayerShips(Xsn, 2)))
                         End If
                     Next
                     Mdata(pCore, 19) = XVal
@@ -268,8 +268,8 @@ Partial Module Paralell
             Dim dResult As TimeSpan
             dResult = timeF.Subtract(timeB)
             ' ProcTicks and AzProcessed are totals across all blocks and feed the progress text.
-            ProcTicks += dResult.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, dResult.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next x1
         PP_Stations_BlockReady(pCore) = True
     End Sub
@@ -469,8 +469,8 @@ NoST:
             timeF = DateAndTime.Now
             Dim dResult As TimeSpan
             dResult = timeF.Subtract(timeB)
-            ProcTicks += dResult.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, dResult.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next x1
         PP_Stations_BlockReady(pCore) = True
     End Sub
