@@ -54,8 +54,8 @@ NextMarket:
             EndTime = Now
             Dim ProcTime = EndTime.Subtract(StartTime)
             ' Every block adds to these same totals.
-            ProcTicks += ProcTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next I
         PP_Stations_BlockReady(Block) = True
     End Sub
@@ -95,8 +95,8 @@ NextMarket:
             'Timing
             EndTime = Now
             Dim ProcTime = EndTime.Subtract(StartTime)
-            ProcTicks += ProcTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next I
         PP_Stations_BlockReady(Block) = True
     End Sub
@@ -136,8 +136,8 @@ NextMarket:
             'Timing
             EndTime = Now
             Dim ProcTime = EndTime.Subtract(StartTime)
-            ProcTicks += ProcTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next I
         PP_Stations_BlockReady(Block) = True
     End Sub
@@ -177,8 +177,8 @@ NextMarket:
             'Timing
             EndTime = Now
             Dim ProcTime = EndTime.Subtract(StartTime)
-            ProcTicks += ProcTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next I
         PP_Stations_BlockReady(Block) = True
     End Sub
@@ -218,8 +218,8 @@ NextMarket:
             'Timing
             EndTime = Now
             Dim ProcTime = EndTime.Subtract(StartTime)
-            ProcTicks += ProcTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next I
         PP_Stations_BlockReady(Block) = True
     End Sub
@@ -260,8 +260,8 @@ NextMarket:
             'Timing
             EndTime = Now
             Dim ProcTime = EndTime.Subtract(StartTime)
-            ProcTicks += ProcTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next I
         PP_Stations_BlockReady(Block) = True 'Set Interlock
     End Sub
@@ -302,8 +302,8 @@ NextMarket:
             'Timing
             EndTime = Now
             Dim ProcTime = EndTime.Subtract(StartTime)
-            ProcTicks += ProcTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next I
         PP_Stations_BlockReady(Block) = True 'Set Interlock
     End Sub
@@ -344,8 +344,8 @@ NextMarket:
             'Timing
             EndTime = Now
             Dim ProcTime = EndTime.Subtract(StartTime)
-            ProcTicks += ProcTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next I
         PP_Stations_BlockReady(Block) = True 'Set Interlock
     End Sub
