@@ -55,8 +55,8 @@ Partial Module Paralell
             EndTime = Now
             ts = EndTime.Subtract(StartTime)
             ' ProcTicks and AzProcessed are totals that every block method adds to.
-            ProcTicks += ts.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ts.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(Block) = True
     End Sub
@@ -94,8 +94,8 @@ Partial Module Paralell
             If AbortUpdate = True Then Exit For
             EndTime = Now
             ts = EndTime.Subtract(StartTime)
-            ProcTicks += ts.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ts.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(Block) = True
     End Sub
@@ -133,8 +133,8 @@ Partial Module Paralell
             If AbortUpdate = True Then Exit For
             EndTime = Now
             ts = EndTime.Subtract(StartTime)
-            ProcTicks += ts.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ts.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(Block) = True
     End Sub
@@ -172,8 +172,8 @@ Partial Module Paralell
             If AbortUpdate = True Then Exit For
             EndTime = Now
             ts = EndTime.Subtract(StartTime)
-            ProcTicks += ts.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ts.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(Block) = True
     End Sub
@@ -211,8 +211,8 @@ Partial Module Paralell
             If AbortUpdate = True Then Exit For
             EndTime = Now
             ts = EndTime.Subtract(StartTime)
-            ProcTicks += ts.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ts.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(Block) = True
     End Sub
@@ -250,8 +250,8 @@ Partial Module Paralell
             If AbortUpdate = True Then Exit For
             EndTime = Now
             ts = EndTime.Subtract(StartTime)
-            ProcTicks += ts.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ts.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(Block) = True
     End Sub
@@ -289,8 +289,8 @@ Partial Module Paralell
             If AbortUpdate = True Then Exit For
             EndTime = Now
             ts = EndTime.Subtract(StartTime)
-            ProcTicks += ts.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ts.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(Block) = True
     End Sub
@@ -328,8 +328,8 @@ Partial Module Paralell
             If AbortUpdate = True Then Exit For
             EndTime = Now
             ts = EndTime.Subtract(StartTime)
-            ProcTicks += ts.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ts.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(Block) = True
     End Sub
