@@ -61,8 +61,8 @@ Partial Module Paralell
             Dim xdif = xfinish.Subtract(xstart)
             ' Ticks are 100-nanosecond units, so ProcTicks divided by AzProcessed gives the mean
             ' time per row.
-            ProcTicks += xdif.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, xdif.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j18
 
         ' Set even after an abort, since Exit For still reaches this line.
@@ -113,8 +113,8 @@ Partial Module Paralell
             If AbortUpdate Then Exit For
             xfinish = Now
             Dim xdif = xfinish.Subtract(xstart)
-            ProcTicks += xdif.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, xdif.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j19
 
         PP_Stations_BlockReady(xBlk) = True
@@ -164,8 +164,8 @@ Partial Module Paralell
             If AbortUpdate Then Exit For
             xfinish = Now
             Dim xdif = xfinish.Subtract(xstart)
-            ProcTicks += xdif.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, xdif.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j20
 
         PP_Stations_BlockReady(xBlk) = True
@@ -215,8 +215,8 @@ Partial Module Paralell
             If AbortUpdate Then Exit For
             xfinish = Now
             Dim xdif = xfinish.Subtract(xstart)
-            ProcTicks += xdif.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, xdif.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j21
 
         PP_Stations_BlockReady(xBlk) = True
@@ -266,8 +266,8 @@ Partial Module Paralell
             If AbortUpdate Then Exit For
             xfinish = Now
             Dim xdif = xfinish.Subtract(xstart)
-            ProcTicks += xdif.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, xdif.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j22
 
         PP_Stations_BlockReady(xBlk) = True
@@ -317,8 +317,8 @@ Partial Module Paralell
             If AbortUpdate Then Exit For
             xfinish = Now
             Dim xdif = xfinish.Subtract(xstart)
-            ProcTicks += xdif.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, xdif.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j23
 
         PP_Stations_BlockReady(xBlk) = True
@@ -368,8 +368,8 @@ Partial Module Paralell
             If AbortUpdate Then Exit For
             xfinish = Now
             Dim xdif = xfinish.Subtract(xstart)
-            ProcTicks += xdif.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, xdif.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j24
 
         PP_Stations_BlockReady(xBlk) = True
@@ -419,8 +419,8 @@ Partial Module Paralell
             If AbortUpdate Then Exit For
             xfinish = Now
             Dim xdif = xfinish.Subtract(xstart)
-            ProcTicks += xdif.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, xdif.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j25
 
         PP_Stations_BlockReady(xBlk) = True
