@@ -72,10 +72,10 @@ Partial Module Paralell
             ResultTime = EndTime.Subtract(StartTime)
             ' Ticks are 100-nanosecond units, summed across all blocks. Records skipped because
             ' they already have an ID still add their short time.
-            Files.ProcTicks += ResultTime.Ticks
+            Threading.Interlocked.Add(Files.ProcTicks, ResultTime.Ticks)
             ' This counts every record in the range, matched or not, including ones that already
             ' had an ID.
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Increment(Launch.AzProcessed)
         Next
 
         'Finished
@@ -130,8 +130,8 @@ Partial Module Paralell
 
             EndTime = Now
             ResultTime = EndTime.Subtract(StartTime)
-            Files.ProcTicks += ResultTime.Ticks
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Add(Files.ProcTicks, ResultTime.Ticks)
+            Threading.Interlocked.Increment(Launch.AzProcessed)
         Next
 
         'Finished
@@ -186,8 +186,8 @@ Partial Module Paralell
 
             EndTime = Now
             ResultTime = EndTime.Subtract(StartTime)
-            Files.ProcTicks += ResultTime.Ticks
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Add(Files.ProcTicks, ResultTime.Ticks)
+            Threading.Interlocked.Increment(Launch.AzProcessed)
         Next
 
         'Finished
@@ -242,8 +242,8 @@ Partial Module Paralell
 
             EndTime = Now
             ResultTime = EndTime.Subtract(StartTime)
-            Files.ProcTicks += ResultTime.Ticks
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Add(Files.ProcTicks, ResultTime.Ticks)
+            Threading.Interlocked.Increment(Launch.AzProcessed)
         Next
 
         'Finished
@@ -298,8 +298,8 @@ Partial Module Paralell
 
             EndTime = Now
             ResultTime = EndTime.Subtract(StartTime)
-            Files.ProcTicks += ResultTime.Ticks
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Add(Files.ProcTicks, ResultTime.Ticks)
+            Threading.Interlocked.Increment(Launch.AzProcessed)
         Next
 
         'Finished
@@ -354,8 +354,8 @@ Partial Module Paralell
 
             EndTime = Now
             ResultTime = EndTime.Subtract(StartTime)
-            Files.ProcTicks += ResultTime.Ticks
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Add(Files.ProcTicks, ResultTime.Ticks)
+            Threading.Interlocked.Increment(Launch.AzProcessed)
         Next
 
         'Finished
@@ -410,8 +410,8 @@ Partial Module Paralell
 
             EndTime = Now
             ResultTime = EndTime.Subtract(StartTime)
-            Files.ProcTicks += ResultTime.Ticks
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Add(Files.ProcTicks, ResultTime.Ticks)
+            Threading.Interlocked.Increment(Launch.AzProcessed)
         Next
 
         'Finished
