@@ -110,11 +110,11 @@ Partial Module Paralell
         Dim efox As Integer
         ' The block whose number equals UsedCPUCores is the last one and runs to the final index.
         ' That covers the leftover rows when BR does not divide the count evenly. For example,
-        ' with BR = 1000 and four cores, block 2 ends at D = 2000 and block 4 runs to UBound.
+        ' with BR = 1000 and four cores, block 2 ends at D = 1999 and block 4 runs to UBound.
         If UsedCPUCores = 1 Then
             efox = UBound(Ar_REF_Stardata)
         Else
-            efox = BR * 1
+            efox = BR * 1 - 1
         End If
         For D = Launch.BR * 0 To efox
             SD = Now
@@ -199,8 +199,8 @@ Partial Module Paralell
             SD2 = Now
             Dim SDE = SD2.Subtract(SD)
             ' Elapsed time for every visited row, updated or not, is added to ProcTicks.
-            ProcTicks += SDE.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, SDE.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
             ' The abort check runs after the row is counted, so an aborted block still reports the
             ' row it just finished.
             If AbortUpdate = True Then Exit For
@@ -222,9 +222,9 @@ Partial Module Paralell
         If UsedCPUCores = 2 Then
             efox = UBound(Ar_REF_Stardata)
         Else
-            efox = BR * 2
+            efox = BR * 2 - 1
         End If
-        ' Starts at BR * 1, which is the end value of block 1.
+        ' Starts at BR * 1, one past the end value of block 1.
         For D = Launch.BR * 1 To efox
             SD = Now
             If Launch.Ar_DBStars(D + 1, 18) > 0 Then
@@ -289,8 +289,8 @@ Partial Module Paralell
             End If
             SD2 = Now
             Dim SDE = SD2.Subtract(SD)
-            ProcTicks += SDE.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, SDE.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate = True Then Exit For
 
         Next D
@@ -308,9 +308,9 @@ Partial Module Paralell
         If UsedCPUCores = 3 Then
             efox = UBound(Ar_REF_Stardata)
         Else
-            efox = BR * 3
+            efox = BR * 3 - 1
         End If
-        ' Starts at BR * 2, which is the end value of block 2.
+        ' Starts at BR * 2, one past the end value of block 2.
         For D = Launch.BR * 2 To efox
             SD = Now
             If Launch.Ar_DBStars(D + 1, 18) > 0 Then
@@ -376,8 +376,8 @@ Partial Module Paralell
             End If
             SD2 = Now
             Dim SDE = SD2.Subtract(SD)
-            ProcTicks += SDE.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, SDE.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate = True Then Exit For
 
         Next D
