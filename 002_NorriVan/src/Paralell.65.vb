@@ -19,9 +19,9 @@ Partial Module Paralell
         If UsedCPUCores = BLK Then
             MaxEL = UBound(Ar_REF_Stardata)
         Else
-            MaxEL = BR * BLK
+            MaxEL = BR * BLK - 1
         End If
-        ' With BR = 1000 this block covers indices 3000 to 4000 inclusive.
+        ' With BR = 1000 this block covers indices 3000 to 3999 inclusive.
         MinEL = (BR * (BLK - 1))
 
         For i As Integer = MinEL To MaxEL
@@ -80,8 +80,8 @@ Partial Module Paralell
 
             Dim CoreStop As Date = Now
             Dim CoreRunTime As TimeSpan = CoreStop.Subtract(CoreStart)
-            ProcTicks += CoreRunTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, CoreRunTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             ' Checked after each element, so an abort stops the block after at most one more row.
             If AbortUpdate Then Exit For
@@ -108,7 +108,7 @@ Partial Module Paralell
         If UsedCPUCores = BLK Then
             MaxEL = UBound(Ar_REF_Stardata)
         Else
-            MaxEL = BR * BLK
+            MaxEL = BR * BLK - 1
         End If
         MinEL = (BR * (BLK - 1))
 
@@ -156,8 +156,8 @@ Partial Module Paralell
 
             Dim CoreStop As Date = Now
             Dim CoreRunTime As TimeSpan = CoreStop.Subtract(CoreStart)
-            ProcTicks += CoreRunTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, CoreRunTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             If AbortUpdate Then Exit For
 
@@ -182,7 +182,7 @@ Partial Module Paralell
         If UsedCPUCores = BLK Then
             MaxEL = UBound(Ar_REF_Stardata)
         Else
-            MaxEL = BR * BLK
+            MaxEL = BR * BLK - 1
         End If
         MinEL = (BR * (BLK - 1))
 
@@ -230,8 +230,8 @@ Partial Module Paralell
 
             Dim CoreStop As Date = Now
             Dim CoreRunTime As TimeSpan = CoreStop.Subtract(CoreStart)
-            ProcTicks += CoreRunTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, CoreRunTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             If AbortUpdate Then Exit For
 
