@@ -22,8 +22,8 @@ Partial Module Paralell
         If Launch.UsedCPUCores = block Then 'Last Block gets all remaining items
             BlockEnd = UBound(Files.Ar_REF_Stardata)
         Else
-            ' With BR = 1000, block 7 covers ssid 6000 to 7000, end inclusive.
-            BlockEnd = Launch.BR * block
+            ' With BR = 1000, block 7 covers ssid 6000 to 6999, end inclusive.
+            BlockEnd = Launch.BR * block - 1
         End If
 
         ' determine start systemID from PP
@@ -103,8 +103,8 @@ Partial Module Paralell
             ' Every ssid adds its elapsed ticks and one count, whether or not it was tracked or
             ' refreshed. The abort flag is read only after that, so the current system always
             ' completes.
-            Files.ProcTicks += BlockTime.Ticks
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Add(Files.ProcTicks, BlockTime.Ticks)
+            Threading.Interlocked.Increment(Launch.AzProcessed)
 
             ' user abort?
             If Files.AbortUpdate = True Then Exit For
@@ -132,7 +132,7 @@ Partial Module Paralell
         If Launch.UsedCPUCores = block Then 'Last Block gets all remaining items
             BlockEnd = UBound(Files.Ar_REF_Stardata)
         Else
-            BlockEnd = Launch.BR * block
+            BlockEnd = Launch.BR * block - 1
         End If
 
         ' determine start systemID from PP
@@ -198,8 +198,8 @@ Partial Module Paralell
             End If
             BlockDateStop = Now
             BlockTime = BlockDateStop.Subtract(BlockDateStart)
-            Files.ProcTicks += BlockTime.Ticks
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Add(Files.ProcTicks, BlockTime.Ticks)
+            Threading.Interlocked.Increment(Launch.AzProcessed)
 
             ' user abort?
             If Files.AbortUpdate = True Then Exit For
@@ -227,7 +227,7 @@ Partial Module Paralell
         If Launch.UsedCPUCores = block Then 'Last Block gets all remaining items
             BlockEnd = UBound(Files.Ar_REF_Stardata)
         Else
-            BlockEnd = Launch.BR * block
+            BlockEnd = Launch.BR * block - 1
         End If
 
         ' determine start systemID from PP
@@ -293,8 +293,8 @@ Partial Module Paralell
             End If
             BlockDateStop = Now
             BlockTime = BlockDateStop.Subtract(BlockDateStart)
-            Files.ProcTicks += BlockTime.Ticks
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Add(Files.ProcTicks, BlockTime.Ticks)
+            Threading.Interlocked.Increment(Launch.AzProcessed)
 
             ' user abort?
             If Files.AbortUpdate = True Then Exit For
