@@ -10,8 +10,8 @@ Partial Module Paralell
         Dim TimeS, TimeE As DateTime
         ' The block whose number equals UsedCPUCores runs to the last reference entry, so rows
         ' left over from the BR-sized division still get handled. Otherwise, with BR = 1000, block
-        ' 10 covers RefI 9000 to 10000.
-        Dim StartPos As Integer = If(UsedCPUCores = Block, UBound(Ar_REF_Stardata), (BR * Block))
+        ' 10 covers RefI 9000 to 9999.
+        Dim StartPos As Integer = If(UsedCPUCores = Block, UBound(Ar_REF_Stardata), (BR * Block) - 1)
         For RefI = (BR * (Block - 1)) To StartPos
             TimeS = Now
             Dim TimeC As TimeSpan
@@ -64,8 +64,8 @@ Partial Module Paralell
             ' per reference entry.
             TimeE = Now
             TimeC = TimeE - TimeS
-            ProcTicks += TimeC.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TimeC.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
             ' The abort flag is checked only after a row is finished, so a row is never left half
             ' written.
             If AbortUpdate Then Exit For
@@ -81,7 +81,7 @@ Partial Module Paralell
         PP_Systems_BlockReady(Block) = False
         Dim RefI As Integer
         Dim TimeS, TimeE As DateTime
-        Dim StartPos As Integer = If(UsedCPUCores = Block, UBound(Ar_REF_Stardata), (BR * Block))
+        Dim StartPos As Integer = If(UsedCPUCores = Block, UBound(Ar_REF_Stardata), (BR * Block) - 1)
         For RefI = (BR * (Block - 1)) To StartPos
             TimeS = Now
             Dim TimeC As TimeSpan
@@ -119,8 +119,8 @@ Partial Module Paralell
             End If
             TimeE = Now
             TimeC = TimeE - TimeS
-            ProcTicks += TimeC.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TimeC.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate Then Exit For
         Next RefI
         PP_Systems_BlockReady(Block) = True
@@ -134,7 +134,7 @@ Partial Module Paralell
         PP_Systems_BlockReady(Block) = False
         Dim RefI As Integer
         Dim TimeS, TimeE As DateTime
-        Dim StartPos As Integer = If(UsedCPUCores = Block, UBound(Ar_REF_Stardata), (BR * Block))
+        Dim StartPos As Integer = If(UsedCPUCores = Block, UBound(Ar_REF_Stardata), (BR * Block) - 1)
         For RefI = (BR * (Block - 1)) To StartPos
             TimeS = Now
             Dim TimeC As TimeSpan
@@ -172,8 +172,8 @@ Partial Module Paralell
             End If
             TimeE = Now
             TimeC = TimeE - TimeS
-            ProcTicks += TimeC.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TimeC.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate Then Exit For
         Next RefI
         PP_Systems_BlockReady(Block) = True
