@@ -23,10 +23,10 @@ Partial Module Paralell
         If UsedCPUCores = B Then
             LastRecord = UBound(Ar_REF_Stardata)
         Else
-            LastRecord = BR * B
+            LastRecord = BR * B - 1
         End If
 
-        ' Both bounds are inclusive. With BR = 1000, block 13 runs records 12000 to 13000.
+        ' Both bounds are inclusive. With BR = 1000, block 13 runs records 12000 to 12999.
         Dim FirstRecord = BR * (B - 1)
 
         For I = FirstRecord To LastRecord
@@ -105,8 +105,8 @@ Partial Module Paralell
             ' and unchanged ones.
             TimeEnd = Now()
             Dim Span = TimeEnd.Subtract(TimeStart)
-            ProcTicks += Span.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Span.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             ' Abort is checked only after a record is finished, so a row is never left half
             ' written back.
@@ -134,7 +134,7 @@ Partial Module Paralell
         If UsedCPUCores = B Then
             LastRecord = UBound(Ar_REF_Stardata)
         Else
-            LastRecord = BR * B
+            LastRecord = BR * B - 1
         End If
 
         Dim FirstRecord = BR * (B - 1)
@@ -200,8 +200,8 @@ Partial Module Paralell
 
             TimeEnd = Now()
             Dim Span = TimeEnd.Subtract(TimeStart)
-            ProcTicks += Span.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Span.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             If AbortUpdate Then Exit For
 
@@ -228,7 +228,7 @@ Partial Module Paralell
         If UsedCPUCores = B Then
             LastRecord = UBound(Ar_REF_Stardata)
         Else
-            LastRecord = BR * B
+            LastRecord = BR * B - 1
         End If
 
         Dim FirstRecord = BR * (B - 1)
@@ -294,8 +294,8 @@ Partial Module Paralell
 
             TimeEnd = Now()
             Dim Span = TimeEnd.Subtract(TimeStart)
-            ProcTicks += Span.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Span.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             If AbortUpdate Then Exit For
 
