@@ -19,11 +19,11 @@ Partial Module Paralell
         If Launch.UsedCPUCores = StepX Then
             Endx = UBound(Ar_REF_Stardata)
         Else
-            Endx = Launch.BR * (StepX)
+            Endx = Launch.BR * (StepX) - 1
         End If
 
         ' Both bounds are inclusive. For example, with BR = 1000 this block covers indexes 18000
-        ' through 19000.
+        ' through 18999.
         For x = Launch.BR * (StepX - 1) To Endx
             StartDateTime = Now
 
@@ -91,8 +91,8 @@ Partial Module Paralell
             EndDateTime = Now
             Elapsed = EndDateTime.Subtract(StartDateTime)
             ' Time and count are added for every index, skipped rows included.
-            ProcTicks += Elapsed.Ticks
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Elapsed.Ticks)
+            Threading.Interlocked.Increment(Launch.AzProcessed)
 
             ' Checked after each row, so the current row always finishes before stopping.
             If AbortUpdate = True Then
@@ -116,7 +116,7 @@ Partial Module Paralell
         If Launch.UsedCPUCores = StepX Then
             Endx = UBound(Ar_REF_Stardata)
         Else
-            Endx = Launch.BR * (StepX)
+            Endx = Launch.BR * (StepX) - 1
         End If
 
         For x = Launch.BR * (StepX - 1) To Endx
@@ -171,8 +171,8 @@ Partial Module Paralell
 
             EndDateTime = Now
             Elapsed = EndDateTime.Subtract(StartDateTime)
-            ProcTicks += Elapsed.Ticks
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Elapsed.Ticks)
+            Threading.Interlocked.Increment(Launch.AzProcessed)
 
             If AbortUpdate = True Then
                 Exit For
@@ -195,7 +195,7 @@ Partial Module Paralell
         If Launch.UsedCPUCores = StepX Then
             Endx = UBound(Ar_REF_Stardata)
         Else
-            Endx = Launch.BR * (StepX)
+            Endx = Launch.BR * (StepX) - 1
         End If
 
         For x = Launch.BR * (StepX - 1) To Endx
@@ -250,8 +250,8 @@ Partial Module Paralell
 
             EndDateTime = Now
             Elapsed = EndDateTime.Subtract(StartDateTime)
-            ProcTicks += Elapsed.Ticks
-            Launch.AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Elapsed.Ticks)
+            Threading.Interlocked.Increment(Launch.AzProcessed)
 
             If AbortUpdate = True Then
                 Exit For
