@@ -20,10 +20,10 @@ Partial Module Paralell
         Dim tt As TimeSpan
 
         Dim rg As Integer
-        ' The slice runs from BR*(bc-1) to BR*bc, both ends included. With BR = 1000 this block
-        ' covers a = 21000 to 22000. If this is the last block in use, it runs on to the end of
+        ' The slice runs from BR*(bc-1) to BR*bc - 1, both ends included. With BR = 1000 this block
+        ' covers a = 21000 to 21999. If this is the last block in use, it runs on to the end of
         ' Ar_REF_Stardata so the remainder is not lost.
-        If UsedCPUCores = bc Then rg = UBound(Ar_REF_Stardata) Else rg = (BR * bc)
+        If UsedCPUCores = bc Then rg = UBound(Ar_REF_Stardata) Else rg = (BR * bc) - 1
         For a = (BR * (bc - 1)) To rg
             '/// One row at a time
 
@@ -112,8 +112,8 @@ Partial Module Paralell
             tt = tf.Subtract(ti)
             ' ProcTicks and AzProcessed add up across all blocks, one step per row whether or not
             ' it was updated.
-            ProcTicks += tt.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, tt.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
             ' Abort is checked only after a row is finished, so a row is never left half written.
             If AbortUpdate Then Exit For
         Next
@@ -136,9 +136,9 @@ Partial Module Paralell
         Dim tt As TimeSpan
 
         Dim rg As Integer
-        ' With BR = 1000 this covers a = 22000 to 23000, or runs to the end of Ar_REF_Stardata
+        ' With BR = 1000 this covers a = 22000 to 22999, or runs to the end of Ar_REF_Stardata
         ' when this is the last block in use.
-        If UsedCPUCores = bc Then rg = UBound(Ar_REF_Stardata) Else rg = (BR * bc)
+        If UsedCPUCores = bc Then rg = UBound(Ar_REF_Stardata) Else rg = (BR * bc) - 1
         For a = (BR * (bc - 1)) To rg
             '/// One row at a time
 
@@ -209,8 +209,8 @@ Partial Module Paralell
 
             tf = Now
             tt = tf.Subtract(ti)
-            ProcTicks += tt.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, tt.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate Then Exit For
         Next
 
@@ -232,9 +232,9 @@ Partial Module Paralell
         Dim tt As TimeSpan
 
         Dim rg As Integer
-        ' With BR = 1000 this covers a = 23000 to 24000, or runs to the end of Ar_REF_Stardata
+        ' With BR = 1000 this covers a = 23000 to 23999, or runs to the end of Ar_REF_Stardata
         ' when this is the last block in use.
-        If UsedCPUCores = bc Then rg = UBound(Ar_REF_Stardata) Else rg = (BR * bc)
+        If UsedCPUCores = bc Then rg = UBound(Ar_REF_Stardata) Else rg = (BR * bc) - 1
         For a = (BR * (bc - 1)) To rg
             '/// One row at a time
 
@@ -305,8 +305,8 @@ Partial Module Paralell
 
             tf = Now
             tt = tf.Subtract(ti)
-            ProcTicks += tt.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, tt.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate Then Exit For
         Next
 
