@@ -18,8 +18,8 @@ Partial Module Paralell
         Dim Finish As Integer
         ' Only the block whose number equals UsedCPUCores runs to the last reference index, so any
         ' rounding remainder of BR lands in it. For example, with BR = 100, block 25 covers
-        ' indices 2400 to 2500 inclusive.
-        If UsedCPUCores = Block Then Begin = UBound(Ar_REF_Stardata) Else Begin = BR * Block
+        ' indices 2400 to 2499 inclusive.
+        If UsedCPUCores = Block Then Begin = UBound(Ar_REF_Stardata) Else Begin = BR * Block - 1
         Finish = BR * (Block - 1)
         For StarsProcessed = Finish To Begin
             Sys_Start_ticks = Now
@@ -73,7 +73,7 @@ Partial Module Paralell
             ' visited, not only refreshed ones.
             Sys_End_ticks = Now
             Dim dt As TimeSpan = Sys_End_ticks.Subtract(Sys_Start_ticks)
-            ProcTicks += dt.Ticks : AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, dt.Ticks) : Threading.Interlocked.Increment(AzProcessed)
             ' Abort is checked only after a record is finished, so a record is never left half
             ' written.
             If AbortUpdate = True Then Exit For
@@ -91,8 +91,8 @@ Partial Module Paralell
         PP_Systems_BlockReady(Block) = False
         Dim Begin As Integer
         Dim Finish As Integer
-        ' With BR = 100 this covers 2500 to 2600, or to the last index if 26 blocks are in use.
-        If UsedCPUCores = Block Then Begin = UBound(Ar_REF_Stardata) Else Begin = BR * Block
+        ' With BR = 100 this covers 2500 to 2599, or to the last index if 26 blocks are in use.
+        If UsedCPUCores = Block Then Begin = UBound(Ar_REF_Stardata) Else Begin = BR * Block - 1
         Finish = BR * (Block - 1)
         For StarsProcessed = Finish To Begin
             Sys_Start_ticks = Now
@@ -133,7 +133,7 @@ Partial Module Paralell
             End If
             Sys_End_ticks = Now
             Dim dt As TimeSpan = Sys_End_ticks.Subtract(Sys_Start_ticks)
-            ProcTicks += dt.Ticks : AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, dt.Ticks) : Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate = True Then Exit For
         Next
         PP_Systems_BlockReady(Block) = True
@@ -148,8 +148,8 @@ Partial Module Paralell
         PP_Systems_BlockReady(Block) = False
         Dim Begin As Integer
         Dim Finish As Integer
-        ' With BR = 100 this covers 2600 to 2700, or to the last index if 27 blocks are in use.
-        If UsedCPUCores = Block Then Begin = UBound(Ar_REF_Stardata) Else Begin = BR * Block
+        ' With BR = 100 this covers 2600 to 2699, or to the last index if 27 blocks are in use.
+        If UsedCPUCores = Block Then Begin = UBound(Ar_REF_Stardata) Else Begin = BR * Block - 1
         Finish = BR * (Block - 1)
         For StarsProcessed = Finish To Begin
             Sys_Start_ticks = Now
@@ -190,7 +190,7 @@ Partial Module Paralell
             End If
             Sys_End_ticks = Now
             Dim dt As TimeSpan = Sys_End_ticks.Subtract(Sys_Start_ticks)
-            ProcTicks += dt.Ticks : AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, dt.Ticks) : Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate = True Then Exit For
         Next
         PP_Systems_BlockReady(Block) = True
