@@ -38,13 +38,13 @@ Partial Module Paralell
         'N = Block number
         If UsedCPUCores = N Then
             ' The block whose number equals UsedCPUCores runs to the end of the array, so rows
-            ' past BR * N are still covered when the count does not divide evenly.
+            ' from BR * N on are still covered when the count does not divide evenly.
             S = UBound(Ar_REF_Stardata)
         Else
-            S = (BR * N)
+            S = (BR * N) - 1
         End If
         ' Both bounds are inclusive. For example, with BR = 1000, block 28 visits I = 27000 to
-        ' 28000.
+        ' 27999.
         X = BR * (N - 1)
         For I = X To S
 
@@ -148,8 +148,8 @@ Partial Module Paralell
             TN = D.Subtract(P)
             ' Elapsed time for each system is added to ProcTicks whether or not the row was
             ' updated.
-            ProcTicks = ProcTicks + TN.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, TN.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             ' This is checked after counting, so the current system is included in the totals
             ' before stopping.
@@ -198,7 +198,7 @@ Partial Module Paralell
         If UsedCPUCores = N Then
             S = UBound(Ar_REF_Stardata)
         Else
-            S = (BR * N)
+            S = (BR * N) - 1
         End If
         X = BR * (N - 1)
         For I = X To S
@@ -286,8 +286,8 @@ Partial Module Paralell
 
             D = Now
             TN = D.Subtract(P)
-            ProcTicks = ProcTicks + TN.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, TN.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             If AbortUpdate = True Then Exit For
 
@@ -333,7 +333,7 @@ Partial Module Paralell
         If UsedCPUCores = N Then
             S = UBound(Ar_REF_Stardata)
         Else
-            S = (BR * N)
+            S = (BR * N) - 1
         End If
         X = BR * (N - 1)
         For I = X To S
@@ -421,8 +421,8 @@ Partial Module Paralell
 
             D = Now
             TN = D.Subtract(P)
-            ProcTicks = ProcTicks + TN.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, TN.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             If AbortUpdate = True Then Exit For
 
