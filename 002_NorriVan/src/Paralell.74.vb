@@ -1,7 +1,7 @@
 Partial Module Paralell
     ''' <summary>
-    ''' Worker for block 31; it handles rows BR*30 through BR*31 inclusive, so with BR = 1000 that
-    ''' is rows 30000 to 31000.
+    ''' Worker for block 31; it handles rows BR*30 through BR*31 - 1, so with BR = 1000 that
+    ''' is rows 30000 to 30999.
     ''' </summary>
     Public Sub C32_Stars_Block31()
         Const BlkNr As Integer = 31
@@ -13,11 +13,11 @@ Partial Module Paralell
         Dim MaxRows As Integer
         Dim MinRows As Integer
         ' The block numbered like the core count runs to the end of the reference data, so
-        ' leftover rows past BR*BlkNr are not dropped.
+        ' leftover rows from BR*BlkNr on are not dropped.
         If UsedCPUCores = BlkNr Then
             MaxRows = UBound(Ar_REF_Stardata)
         Else
-            MaxRows = BR * (BlkNr)
+            MaxRows = BR * (BlkNr) - 1
         End If
         MinRows = BR * (BlkNr - 1)
 
@@ -75,8 +75,8 @@ Partial Module Paralell
             timeafter = Now
             spanafter = timeafter.Subtract(timebefore)
             ' Skipped rows are timed and counted too.
-            ProcTicks += spanafter.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, spanafter.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate Then Exit For
         Next rows
 
@@ -85,7 +85,7 @@ Partial Module Paralell
         PP_Systems_BlockReady(BlkNr) = True
     End Sub
     ''' <summary>
-    ''' Same as block 31, for rows BR*31 through BR*32.
+    ''' Same as block 31, for rows BR*31 through BR*32 - 1.
     ''' </summary>
     Public Sub C32_Stars_Block32()
         Const BlkNr As Integer = 32
@@ -99,7 +99,7 @@ Partial Module Paralell
         If UsedCPUCores = BlkNr Then
             MaxRows = UBound(Ar_REF_Stardata)
         Else
-            MaxRows = BR * (BlkNr)
+            MaxRows = BR * (BlkNr) - 1
         End If
         MinRows = BR * (BlkNr - 1)
 
@@ -146,8 +146,8 @@ Partial Module Paralell
             End If
             timeafter = Now
             spanafter = timeafter.Subtract(timebefore)
-            ProcTicks += spanafter.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, spanafter.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate Then Exit For
         Next rows
 
