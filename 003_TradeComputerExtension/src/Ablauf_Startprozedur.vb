@@ -156,6 +156,16 @@ Module Ablauf_Startprozedur
             Save_Player_Data()
         End If
 
+        ' With relay update management on, the trade range is capped at the information sphere
+        ' radius. This cap runs after the minimum of 25 above, so a radius below 25 leaves the
+        ' trade range below 25.
+        If Player.Relay_Service = True And Player.Relay_UpdateManagement = True Then
+            If Player.Trade_Range > Player.InformationSphere_Radius Then
+                Player.Trade_Range = Player.InformationSphere_Radius
+                Save_Player_Data()
+            End If
+        End If
+
         ' The finder search range may not exceed the trade range. It is checked after the trade
         ' range minimum has been applied.
         If Search_FinderRange > Player.Trade_Range Then
@@ -166,16 +176,6 @@ Module Ablauf_Startprozedur
         ' A planner range of 0 counts as unset and takes the trade range.
         If Search_PlannerRange = 0 Then
             Search_PlannerRange = Player.Trade_Range
-        End If
-
-        ' With relay update management on, the trade range is capped at the information sphere
-        ' radius. This cap runs after the minimum of 25 above, so a radius below 25 leaves the
-        ' trade range below 25.
-        If Player.Relay_Service = True And Player.Relay_UpdateManagement = True Then
-            If Player.Trade_Range > Player.InformationSphere_Radius Then
-                Player.Trade_Range = Player.InformationSphere_Radius
-                Save_Player_Data()
-            End If
         End If
 
         LoadUpdate(50)
