@@ -184,6 +184,7 @@ Module Config_File
             If Not System.IO.Directory.Exists(NetLog_Path) Then
                 If Not Game_Path = "" Then
                     NetLog_Path = Game_Path & "\Logs"
+                    NetLog_found = True
                 Else
                     NetLog_Path = ""
                     NetLog_found = False
@@ -1501,13 +1502,13 @@ Module Config_File
                 writer.WriteLine("   <Path_Settings")
                 ' The database folder is always written as AppPath & "\DB", whatever DatabasePath
                 ' currently holds.
-                writer.WriteLine("      Database=" & """" & AppPath & "\DB" & """")
-                writer.WriteLine("      GamePath=" & """" & Game_Path & """")
-                writer.WriteLine("      EDMCPath=" & """" & EDMC.InstallPath & """")
-                writer.WriteLine("      JournalPath=" & """" & SGPath & """")
-                writer.WriteLine("      NetLogPath=" & """" & NetLog_Path & """")
-                writer.WriteLine("      EDConfigPath=" & """" & AppLocalPath & """")
-                writer.WriteLine("      CartographyPicturePath=" & """" & CartoPicsPath & """")
+                writer.WriteLine("      Database=" & """" & System.Security.SecurityElement.Escape(AppPath & "\DB") & """")
+                writer.WriteLine("      GamePath=" & """" & System.Security.SecurityElement.Escape(Game_Path) & """")
+                writer.WriteLine("      EDMCPath=" & """" & System.Security.SecurityElement.Escape(EDMC.InstallPath) & """")
+                writer.WriteLine("      JournalPath=" & """" & System.Security.SecurityElement.Escape(SGPath) & """")
+                writer.WriteLine("      NetLogPath=" & """" & System.Security.SecurityElement.Escape(NetLog_Path) & """")
+                writer.WriteLine("      EDConfigPath=" & """" & System.Security.SecurityElement.Escape(AppLocalPath) & """")
+                writer.WriteLine("      CartographyPicturePath=" & """" & System.Security.SecurityElement.Escape(CartoPicsPath) & """")
                 writer.WriteLine("      EDSM_URL=" & """" & EDSM_URL & """")
                 writer.WriteLine("   >")
                 writer.WriteLine("   </Path_Settings>")
