@@ -15,8 +15,8 @@ Module EXT_EDMC
             EDMC_Import_MarketOutfitting()
             EDMC_Import_MarketShipyard()
             EDMC_Import_Personal()
-            ' The summary is not reset before this call, so a non-zero code from an earlier run
-            ' hides the codes of this run.
+            ' The summary is reset before this call, so only the codes of this run are reported.
+            EDMC.ErrorCode_Summary = 0
             EDMC_ErrorCodeSummary()
             EDMC.IsChecking = False
         End If
@@ -485,10 +485,10 @@ Module EXT_EDMC
             StreamReader.Close()
         End Using
 
-        ' When no star name is known yet, the third line's first column supplies it. The method
+        ' When no star name is known yet, the second line's first column supplies it. The method
         ' then returns without loading any prices.
         If Current.StarName = "" And x > 1 Then
-            Current.StarName = UCase(StationNameEDMC(2))
+            Current.StarName = UCase(StationNameEDMC(1))
             Exit Sub
         End If
 
@@ -629,7 +629,7 @@ Module EXT_EDMC
                 Azm = Ar_StationBubble.Count - 1
                 For Band As Integer = Azm To 0 Step -1
                     Azl = Ar_StationBubble(Band)
-                    If UCase(StationNameDB.Item(0)) = Ar_DBRegMarkets(Azl, 2) Then
+                    If UCase(StationNameDB.Item(StationNameDB.Count - 1)) = Ar_DBRegMarkets(Azl, 2) Then
                         DB_SystemID = Ar_DBRegMarkets(Azl, 3)
                         DB_StationBubbleID = Ar_DBRegMarkets(Azl, 1)
                         If Current.StarID = DB_SystemID And Current.MarketID = DB_StationBubbleID Then
@@ -707,7 +707,7 @@ Module EXT_EDMC
                 Azm = Ar_StationBubble.Count - 1
                 For Band As Integer = Azm To 0 Step -1
                     Azl = Ar_StationBubble(Band)
-                    If UCase(StationNameDB.Item(0)) = Ar_DBRegMarkets(Azl, 2) Then
+                    If UCase(StationNameDB.Item(StationNameDB.Count - 1)) = Ar_DBRegMarkets(Azl, 2) Then
                         DB_SystemID = Ar_DBRegMarkets(Azl, 3)
                         DB_StationBubbleID = Ar_DBRegMarkets(Azl, 1)
                         If Current.StarID = DB_SystemID And Current.MarketID = DB_StationBubbleID Then
@@ -985,18 +985,19 @@ Module EXT_EDMC
         Dim AzHangar As Integer = x - 1
         HangarBuffer = New Object(AzHangar, 8) {}
         For i As Integer = 1 To AzHangar
-
+            Dim TypeFound As Boolean = False
             For x = 1 To AzShips
                 If Ar_DBShips(x, 5) = UCase(Ar_ShipType.Item(i)) Then
                     ' m advances only when the ship type is found in Ar_DBShips, so buffer rows 1
                     ' to m hold only known types in file order.
                     m = m + 1
                     HangarBuffer(m, 2) = CInt(Ar_DBShips(x, 1))
+                    TypeFound = True
                     Exit For
                 End If
             Next
 
-            If Not IsNothing(HangarBuffer(m, 2)) Then
+            If TypeFound Then
                 HangarBuffer(m, 1) = CInt(Ar_ShipID.Item(i))
                 HangarBuffer(m, 3) = UCase(Ar_ShipName.Item(i))
                 HangarBuffer(m, 4) = UCase(Ar_ShipIDENT.Item(i))
