@@ -147,7 +147,7 @@ Module MD_DebugLog
                     file.WriteLine("Created: " & DateTime.UtcNow.ToString("dd-MM-yyyy HH-mm-ss"))
                     file.WriteLine("VELRELIN Version: " & TmpVersionNr)
                     file.WriteLine("------------------------------------------------------------------")
-                    file.WriteLine("[" & DateTime.UtcNow.ToString("hh:mm:ss") & "] " & eventText)
+                    file.WriteLine("[" & DateTime.UtcNow.ToString("HH:mm:ss") & "] " & eventText)
                 End Using
             End If
         End If
