@@ -240,7 +240,7 @@ Module MD_HUD
                                     POSData.BuyPrice.FontColor = Color.LimeGreen
                                 ElseIf Ar_TradeReg(I, 10) > (Ar_TradeReg(I, 8) * 0.1) Then
                                     POSData.BuyPrice.FontColor = Color.YellowGreen
-                                ElseIf Ar_TradeReg(I, 10) > Ar_TradeReg(I, 8) Then
+                                ElseIf Ar_TradeReg(I, 10) > 0 Then
                                     POSData.BuyPrice.FontColor = Color.Yellow
                                 Else
                                     POSData.BuyPrice.FontColor = Color.Red
@@ -254,7 +254,7 @@ Module MD_HUD
                                     '[SELL COLOR]
                                     If Ar_TradeReg(1, 10) > (Ar_TradeReg(1, 6) * 0.2) Then POSData.SellPrice.FontColor = Color.LimeGreen : Exit For
                                     If Ar_TradeReg(1, 10) > (Ar_TradeReg(1, 6) * 0.1) Then POSData.SellPrice.FontColor = Color.YellowGreen : Exit For
-                                    If Ar_TradeReg(1, 10) > Ar_TradeReg(1, 6) Then POSData.SellPrice.FontColor = Color.Yellow : Exit For
+                                    If Ar_TradeReg(1, 10) > 0 Then POSData.SellPrice.FontColor = Color.Yellow : Exit For
                                     POSData.SellPrice.FontColor = Color.Red : Exit For
 
                                 Else
@@ -264,7 +264,7 @@ Module MD_HUD
                                     '[SELL COLOR]
                                     If Ar_TradeReg(I + 1, 10) > (Ar_TradeReg(I + 1, 6) * 0.2) Then POSData.SellPrice.FontColor = Color.LimeGreen : Exit For
                                     If Ar_TradeReg(I + 1, 10) > (Ar_TradeReg(I + 1, 6) * 0.1) Then POSData.SellPrice.FontColor = Color.YellowGreen : Exit For
-                                    If Ar_TradeReg(I + 1, 10) > Ar_TradeReg(I + 1, 6) Then POSData.SellPrice.FontColor = Color.Yellow : Exit For
+                                    If Ar_TradeReg(I + 1, 10) > 0 Then POSData.SellPrice.FontColor = Color.Yellow : Exit For
                                     POSData.SellPrice.FontColor = Color.Red : Exit For
                                 End If
                             End If
@@ -566,7 +566,7 @@ Module MD_HUD
                         Panel_Classic.POS_Warning.Visible = False
                     Else
                         Panel_MainUI.Blinking.Stop()
-                        Panel_MainUI.POS_Warning.Enabled = False
+                        Panel_MainUI.POS_Warning.Visible = False
                     End If
 
                     '[LOCATION]
@@ -1132,7 +1132,7 @@ Module MD_HUD
                             Dim iLastup As Integer = Fix(UpdateDate.ToOADate) - Ar_DBRegMarkets(iRealDES, 10)
 
                             '[DISPLAY DATE]
-                            If Not DESData.Economy.Content = CL_No & " " & CL_Eco Then
+                            If Not Ar_DBRegMarkets(iRealDES, 7) = 0 Then
                                 If iLastup = 0 Then
                                     DESData.LastUpdate.Content = CL_Actual
                                     DESData.LastUpdate.FontColor = Color.LimeGreen
@@ -1223,7 +1223,7 @@ Module MD_HUD
                                             DESData.BuyPrice.FontColor = Color.LimeGreen
                                         ElseIf Ar_TradeReg(I, 10) > (Ar_TradeReg(I, 8) * 0.1) Then
                                             DESData.BuyPrice.FontColor = Color.YellowGreen
-                                        ElseIf Ar_TradeReg(I, 10) > Ar_TradeReg(I, 8) Then
+                                        ElseIf Ar_TradeReg(I, 10) > 0 Then
                                             DESData.BuyPrice.FontColor = Color.Yellow
                                         Else
                                             DESData.BuyPrice.FontColor = Color.Red
@@ -1235,7 +1235,7 @@ Module MD_HUD
                                             '[SELL COLOR]
                                             If Ar_TradeReg(1, 10) > (Ar_TradeReg(1, 6) * 0.2) Then DESData.SellPrice.FontColor = Color.LimeGreen : Exit For
                                             If Ar_TradeReg(1, 10) > (Ar_TradeReg(1, 6) * 0.1) Then DESData.SellPrice.FontColor = Color.YellowGreen : Exit For
-                                            If Ar_TradeReg(1, 10) > Ar_TradeReg(1, 6) Then DESData.SellPrice.FontColor = Color.Yellow : Exit For
+                                            If Ar_TradeReg(1, 10) > 0 Then DESData.SellPrice.FontColor = Color.Yellow : Exit For
                                             DESData.SellPrice.FontColor = Color.Red : Exit For
                                         Else
                                             ' With two stops this branch only runs for I = 1, so
@@ -1245,7 +1245,7 @@ Module MD_HUD
                                             '[SELL COLOR]
                                             If Ar_TradeReg(I + 1, 10) > (Ar_TradeReg(I + 1, 6) * 0.2) Then DESData.SellPrice.FontColor = Color.LimeGreen : Exit For
                                             If Ar_TradeReg(I + 1, 10) > (Ar_TradeReg(I + 1, 6) * 0.1) Then DESData.SellPrice.FontColor = Color.YellowGreen : Exit For
-                                            If Ar_TradeReg(I + 1, 10) > Ar_TradeReg(I + 1, 6) Then DESData.SellPrice.FontColor = Color.Yellow : Exit For
+                                            If Ar_TradeReg(I + 1, 10) > 0 Then DESData.SellPrice.FontColor = Color.Yellow : Exit For
                                             DESData.SellPrice.FontColor = Color.Red : Exit For
 
                                         End If
@@ -1255,7 +1255,7 @@ Module MD_HUD
                                         ' and buy price, sold at row 2.
                                         If I = AzTradeReg Then
 
-                                            If Ar_TradeReg(I, 7) > 1000 Then DESData.TradeGood.Content = Ar_DBRares(Ar_TradeReg(1, 7) - 1000, 2) Else DESData.TradeGood.Content = Ar_DBGoods(Ar_TradeReg(1, 7), 2)
+                                            If Ar_TradeReg(1, 7) > 1000 Then DESData.TradeGood.Content = Ar_DBRares(Ar_TradeReg(1, 7) - 1000, 2) Else DESData.TradeGood.Content = Ar_DBGoods(Ar_TradeReg(1, 7), 2)
 
                                             DESData.BuyPrice.Content = Ar_TradeReg(1, 8)
                                             DESData.SellPrice.Content = Ar_TradeReg(2, 6)
@@ -1271,7 +1271,7 @@ Module MD_HUD
                                                 DESData.BuyPrice.Content = Ar_TradeReg(I + 1, 8)
                                                 DESData.SellPrice.Content = Ar_TradeReg(1, 6)
                                             Else
-                                                DESData.Economy.Content = Ar_DBRegMarkets(iRealDES, 5)
+                                                DESData.TradeGood.Content = ""
                                                 DESData.BuyPrice.Content = ""
                                                 DESData.SellPrice.Content = ""
                                             End If
@@ -1291,7 +1291,7 @@ Module MD_HUD
                                             DESData.BuyPrice.FontColor = Color.LimeGreen
                                         ElseIf Ar_TradeReg(I, 10) > (Ar_TradeReg(I, 8) * 0.1) Then
                                             DESData.BuyPrice.FontColor = Color.YellowGreen
-                                        ElseIf Ar_TradeReg(I, 10) > Ar_TradeReg(I, 8) Then
+                                        ElseIf Ar_TradeReg(I, 10) > 0 Then
                                             DESData.BuyPrice.FontColor = Color.Yellow
                                         Else
                                             DESData.BuyPrice.FontColor = Color.Red
@@ -1301,12 +1301,12 @@ Module MD_HUD
                                         If I + 1 > AzTradeReg Then
                                             If Ar_TradeReg(1, 10) > (Ar_TradeReg(1, 6) * 0.2) Then DESData.SellPrice.FontColor = Color.LimeGreen : Exit For
                                             If Ar_TradeReg(1, 10) > (Ar_TradeReg(1, 6) * 0.1) Then DESData.SellPrice.FontColor = Color.YellowGreen : Exit For
-                                            If Ar_TradeReg(1, 10) > Ar_TradeReg(1, 6) Then DESData.SellPrice.FontColor = Color.Yellow : Exit For
+                                            If Ar_TradeReg(1, 10) > 0 Then DESData.SellPrice.FontColor = Color.Yellow : Exit For
                                             DESData.SellPrice.FontColor = Color.Red : Exit For
                                         Else
                                             If Ar_TradeReg(I + 1, 10) > (Ar_TradeReg(I + 1, 6) * 0.2) Then DESData.SellPrice.FontColor = Color.LimeGreen : Exit For
                                             If Ar_TradeReg(I + 1, 10) > (Ar_TradeReg(I + 1, 6) * 0.1) Then DESData.SellPrice.FontColor = Color.YellowGreen : Exit For
-                                            If Ar_TradeReg(I + 1, 10) > Ar_TradeReg(I + 1, 6) Then DESData.SellPrice.FontColor = Color.Yellow : Exit For
+                                            If Ar_TradeReg(I + 1, 10) > 0 Then DESData.SellPrice.FontColor = Color.Yellow : Exit For
                                             DESData.SellPrice.FontColor = Color.Red : Exit For
                                         End If
 
@@ -1671,7 +1671,7 @@ Module MD_HUD
 
                     SellPrice = ArData_Sell(Ar_TradeReg(RegIndex, 7), Ar_TradeReg(RegIndex + 1, 2))
                     BuyPrice2 = ArData_Buy(Ar_TradeReg(RegIndex + 1, 7), Ar_TradeReg(RegIndex + 1, 2))
-                    SellPrice2 = ArData_Sell(Ar_TradeReg(RegIndex + 1, 7), Ar_TradeReg(RegIndex, 2))
+                    SellPrice2 = ArData_Sell(Ar_TradeReg(RegIndex + 1, 7), Ar_TradeReg(1, 2))
 
                     Ar_TradeReg(RegIndex + 1, 6) = SellPrice
                     Ar_TradeReg(RegIndex + 1, 8) = BuyPrice2
