@@ -269,7 +269,7 @@ Partial Module MD_Journal
                 End If
                 ' Sorting waits until after the loop because x indexes TmpArray and
                 ' Ar_SystemFactions in parallel.
-                If AzSystemFactions > 1 And UBound(Ar_SystemFactions, 1) > 1 Then
+                If AzSystemFactions > 1 And UBound(Ar_SystemFactions, 1) > 0 Then
                     ArrSort(-6, Ar_SystemFactions, AzSystemFactions - 1)
                 End If
             End If
