@@ -315,9 +315,9 @@ Partial Module MD_Journal
                     ' Fields that are already non-zero keep their values.
                     If Ar_ShipData(x).ToString.Contains("MinJump") Then
                         Dim MinJ As Decimal = TryCDec(Entry("MinJump"), 0)
-                        Dim UnladM As Decimal = TryCDec(JEntry("UnladenMass"), 0)
-                        Dim MaxJ As Decimal = TryCDec(JEntry("MaxJumpRange"), 0)
-                        Dim Cargo As Decimal = TryCDec(JEntry("CargoCapacity"), 0)
+                        Dim UnladM As Decimal = TryCDec(Entry("UnladenMass"), 0)
+                        Dim MaxJ As Decimal = TryCDec(Entry("MaxJumpRange"), 0)
+                        Dim Cargo As Decimal = TryCDec(Entry("CargoCapacity"), 0)
                         Dim Fuel
                         Try
                             Fuel = JEntry("FuelCapacity")
