@@ -512,6 +512,7 @@ Partial Module MD_Journal
                             Current.MarketTypeID = 23
                         End If
                     End If
+                    MarketData(12) = Current.MarketTypeID
                 End If
 
                 ' Check market existence and fill in db variables
