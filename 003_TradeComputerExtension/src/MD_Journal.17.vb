@@ -237,9 +237,6 @@ Partial Module MD_Journal
 
         ' During startup the missions are only stored; sorting and UI notices are skipped.
         If VELRELIN_start = False Then
-            ' Sort Missions
-            If AzMissions > 1 Then ArrSort(UBound(Ar_Missions, 2), Ar_Missions, AzMissions - 1)
-
             If ShipDestination.Filter.Missions Then
                 ShipDestination.Mode.Mission = True
                 ShipDestination.Set_Destination_Mission(AzMissions)
@@ -264,6 +261,15 @@ Partial Module MD_Journal
                     End If
 
                 End If
+            End If
+
+            ' Sort Missions
+            If AzMissions > 1 Then ArrSort(UBound(Ar_Missions, 2), Ar_Missions, AzMissions - 1)
+            ' The sort moves rows, so the destination set above follows the new mission to its row.
+            If ShipDestination.Filter.Missions Then
+                For i = 0 To AzMissions - 1
+                    If Ar_Missions(i, 1) = MissionID Then ShipDestination.Destination.MissionID = i + 1
+                Next
             End If
 
             If VIP Then
