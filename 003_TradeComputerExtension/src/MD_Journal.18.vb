@@ -66,7 +66,15 @@ Partial Module MD_Journal
 			Dim Reward As Decimal = JEntry("Reward")
 
 			
-			Dim Donation As Decimal = JEntry("Donation")
+			Dim DonationEntry As Object = JEntry("Donation")
+			Dim Donation As Decimal = 0
+			If TypeOf DonationEntry Is System.Collections.IList Then
+				For Each DonationItem As Object In CType(DonationEntry, System.Collections.IList)
+					Donation += DonationItem("Donation")
+				Next
+			Else
+				Donation = DonationEntry
+			End If
 			Dim CommodityReward As Object = JEntry("CommodityReward")
 			Dim PermitsReward As Object = JEntry("PermitsReward")
 			
@@ -100,7 +108,7 @@ Partial Module MD_Journal
 			If Not IsNothing(PermitsReward) Then 
 				If PermitsReward.count > 0 Then
 					For i As Integer = 0 To (PermitsReward.count - 1) 
-						Rewards.Add(UCase(CStr(CommodityReward(i)("Name"))))
+						Rewards.Add(UCase(CStr(PermitsReward(i)("Name"))))
 						Message &= CheckLang("PERMIT TO") & " " & Rewards(i) & vbCrLf
 					Next
 				End If
