@@ -79,4 +79,16 @@ Public Class EDMCImportTests
         Assert.False(MD_VELRELIN_Vars.EDMC.File_MarketCommoditiesFound Or MD_VELRELIN_Vars.EDMC.File_PlayerFound)
     End Sub
 
+    <Fact>
+    Sub Connect_StarNameUnknown_MarketWithOneGood_TakesTheStarNameFromItsLine()
+        File.WriteAllText(Path.Combine(Journal, "Market.json"), "{ ""timestamp"":""2026-12-14T12:10:00Z"", ""event"":""Market"", ""MarketID"":128016640, ""StationName"":""Galileo"", ""StarSystem"":""Sol"", ""Items"":[ " &
+            "{ ""id"":128049154, ""Name"":""$gold_name;"", ""Name_Localised"":""Gold"", ""BuyPrice"":44100, ""SellPrice"":43700, ""MeanPrice"":47000, ""StockBracket"":2, ""DemandBracket"":0, ""Stock"":640, ""Demand"":0 } ] }")
+        GameReports(docked:=True)
+        MD_VELRELIN_Vars.Current.StarName = ""
+        EXT_EDMC.EDMC_ImportData()
+        EXT_EDMC.Get_EDMC_Commodities()
+
+        Assert.Equal("SOL", MD_VELRELIN_Vars.Current.StarName)
+    End Sub
+
 End Class
