@@ -109,6 +109,41 @@ Public Class TradePanelsTests
         Assert.Equal({"1", "ALPHA PORT", "2", "BETA PORT", "5", "GOLD", "2000", "10", "8", "BIOWASTE", "1460", "3460"}, route)
     End Sub
 
+    ' A looped route over three markets whose prices the game gave, priced at its second-to-last
+    ' stop: row 1 gets the sell price, at row 1's market, of the good bought at the last stop.
+    <Fact>
+    Sub RoutePrices_TheClosingLegSellsAtTheFirstMarket()
+        MD_VELRELIN_Vars.AzDBRegMarkets = 3
+        MD_VELRELIN_Vars.Ar_DBRegMarkets = New Object(3, 40) {}
+        For m = 1 To 3
+            Dim row = New Object() {Nothing, m, "PORT " & m, m, "STAR " & m, 0, 5, 4, 0, 100, 0, "", 1}
+            For c = 1 To 12
+                MD_VELRELIN_Vars.Ar_DBRegMarkets(m, c) = row(c)
+            Next
+            MD_VELRELIN_Vars.Ar_DBRegMarkets(m, 37) = ""
+        Next
+        MD_VELRELIN_Vars.Ar_StationBubble = Nothing
+        MD_VELRELIN_Vars.MatrixDataReady = False
+        MD_L1_Commodities.L1_Calc_MatrixData()
+
+        ' Gold is bought at market 1, coffee at 2, biowaste at 3; markets 1 and 2 buy biowaste at 90 and 30.
+        ReadMarket(1, "Star 1", "Port 1", String.Join(", ", Item(128049154, 40000, 39000, 500), Item(128049241, 0, 90, 0)))
+        ReadMarket(2, "Star 2", "Port 2", String.Join(", ", Item(128049154, 0, 42000, 0), Item(128049189, 1200, 1100, 800), Item(128049241, 0, 30, 0)))
+        ReadMarket(3, "Star 3", "Port 3", String.Join(", ", Item(128049189, 0, 1900, 0), Item(128049241, 40, 20, 900)))
+
+        ' The planner's rows: column 2 the market, column 7 the good bought there (gold 5, coffee 4, biowaste 8).
+        MD_VELRELIN_Vars.AzTradeReg = 3
+        MD_VELRELIN_Vars.Ar_TradeReg = New Object(4, 11) {}
+        For r = 1 To 3
+            MD_VELRELIN_Vars.Ar_TradeReg(r, 1) = r : MD_VELRELIN_Vars.Ar_TradeReg(r, 2) = r : MD_VELRELIN_Vars.Ar_TradeReg(r, 7) = {0, 5, 4, 8}(r) : MD_VELRELIN_Vars.Ar_TradeReg(r, 11) = 0
+        Next
+        MD_VELRELIN_Vars.SetLoop = True
+        MD_HUD.Route_Price_check(2)
+
+        Dim reg = MD_VELRELIN_Vars.Ar_TradeReg
+        Assert.Equal({"1200", "1900", "40", "90"}, {CStr(reg(2, 8)), CStr(reg(3, 6)), CStr(reg(3, 8)), CStr(reg(1, 6))})
+    End Sub
+
     ' The planner's travel time: past an hour it reads as hours and minutes, under an hour as
     ' minutes and seconds; the flight estimate (35 s a jump) is written the same way.
     <Fact>
