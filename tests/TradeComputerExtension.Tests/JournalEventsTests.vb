@@ -81,6 +81,22 @@ Public Class JournalEventsTests
         Assert.Equal(10000D, MD_VELRELIN_Vars.Player.BalanceTotal)
     End Sub
 
+    ' A completed donation mission whose Donation is a list of faction entries, as the journal samples in
+    ' MD_Journal.18 show it: reward and donation are booked, and the total keeps only the reward's rest.
+    <Fact>
+    Sub MissionCompleted_WithADonationList_BooksRewardAndDonation()
+        Directory.CreateDirectory(Path.Combine(Root, "DB"))
+        File.Copy(Path.Combine(StartRulesTests.BuildDir(), "TDM/VELRELIN_Missions.tdm"), Path.Combine(Root, "DB/VELRELIN_Missions.db"))
+        MD_VELRELIN_Vars.VELRELIN_start = True
+        MD_VELRELIN_Vars.Player.BalanceMission = 0
+        MD_VELRELIN_Vars.Player.BalanceDonation = 0
+        Feed("{ ""timestamp"":""2026-12-14T10:00:00Z"", ""event"":""MissionCompleted"", ""Faction"":""League of Nurma"", ""Name"":""Mission_Collect"", ""MissionID"":523121911, ""Commodity"":""$food_name;"", ""Commodity_Localised"":""Food"", ""Count"":298, ""TargetFaction"":""Nurma Pioneer Consortium"", ""Reward"":149000, ""Donation"":[ { ""Faction"":""Nurma Pioneer Consortium"", ""Donation"":149000 } ] }")
+
+        Assert.Equal(149000D, MD_VELRELIN_Vars.Player.BalanceMission)
+        Assert.Equal(149000D, MD_VELRELIN_Vars.Player.BalanceDonation)
+        Assert.Equal(10000D, MD_VELRELIN_Vars.Player.BalanceTotal)
+    End Sub
+
     ' Docked at Galileo, a station the program knows (the dock leaves its names and row as the current market), the
     ' game writes Outfitting.json beside the journal and an Outfitting line: the station's row keeps the game's IDs
     ' of the modules sold there, and its outfitting list finds each of them among the outfitting types.
