@@ -92,7 +92,7 @@ Partial Module Paralell
             Dim dteola As Double = Fix(dte.ToOADate)
             ' Population is written as a quoted string, while id64, the coordinates and the date
             ' are bare numbers.
-            Dim SysInfo$ = "{""id64"":" & id64 & ",""name"":""" & sysname & """,""x"":" & SX & ",""y"":" & SY & ",""z"":" & SZ _
+            Dim SysInfo$ = "{""id64"":" & id64 & ",""name"":""" & sysname & """,""x"":" & SX.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""y"":" & SY.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""z"":" & SZ.ToString(System.Globalization.CultureInfo.InvariantCulture) _
                      & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString & """,""state"":""" & state _
                      & """,""controllingFaction"":""" & controllingFactionName & """,""power"":""" & pwrValid & """,""date"":" & dteola & "}"
 
@@ -165,7 +165,7 @@ Partial Module Paralell
             Dim dte As Date = ConvertDate(dateob)
             Dim unixDte As Double = DateTimeToUnix(dte)
             Dim dteola As Double = Fix(dte.ToOADate)
-            Dim SysInfo$ = "{""id64"":" & id64 & ",""name"":""" & sysname & """,""x"":" & SX & ",""y"":" & SY & ",""z"":" & SZ _
+            Dim SysInfo$ = "{""id64"":" & id64 & ",""name"":""" & sysname & """,""x"":" & SX.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""y"":" & SY.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""z"":" & SZ.ToString(System.Globalization.CultureInfo.InvariantCulture) _
                      & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString & """,""state"":""" & state _
                      & """,""controllingFaction"":""" & controllingFactionName & """,""power"":""" & pwrValid & """,""date"":" & dteola & "}"
 
@@ -238,7 +238,7 @@ Partial Module Paralell
             Dim dte As Date = ConvertDate(dateob)
             Dim unixDte As Double = DateTimeToUnix(dte)
             Dim dteola As Double = Fix(dte.ToOADate)
-            Dim SysInfo$ = "{""id64"":" & id64 & ",""name"":""" & sysname & """,""x"":" & SX & ",""y"":" & SY & ",""z"":" & SZ _
+            Dim SysInfo$ = "{""id64"":" & id64 & ",""name"":""" & sysname & """,""x"":" & SX.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""y"":" & SY.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",""z"":" & SZ.ToString(System.Globalization.CultureInfo.InvariantCulture) _
                      & ",""allegiance"":""" & allegiance & """,""government"":""" & government & """,""economy"":""" & economy & """,""security"":""" & security & """,""population"":""" & population.ToString & """,""state"":""" & state _
                      & """,""controllingFaction"":""" & controllingFactionName & """,""power"":""" & pwrValid & """,""date"":" & dteola & "}"
 
