@@ -96,4 +96,35 @@ Public Class RelayRetryAndSystemsTests
         Next
     End Sub
 
+    <Fact>
+    Sub Systems_HoldTheirOwnPowerWhereAnId64BeginsAnother()
+        ' 32 systems, then 32 more whose id64 is the first digits of one of the first, with another
+        ' power; the second 32 fall into all 32 blocks.
+        Dim powers = {"Jerome Archer", "Nakato Kaine", "Aisling Duval", "Zemina Torval"}
+        Dim systems As New JArray
+        For i = 1 To 64
+            Dim n As Integer = (i - 1) Mod 32 + 1
+            Dim id64 As Long = 5000000000000L + n * 7919L
+            If i <= 32 Then id64 = id64 * 10 + 7
+            systems.Add(New JObject From {
+                {"id64", id64}, {"name", "Test " & i}, {"coords", New JObject From {{"x", n / 4}, {"y", -n / 8}, {"z", n}}},
+                {"allegiance", "Federation"}, {"government", "Democracy"}, {"primaryEconomy", "Industrial"}, {"security", "High"},
+                {"population", 1000 * i}, {"controllingPower", powers((n + If(i <= 32, 0, 1)) Mod 4)}, {"date", "2026-12-13 10:15:00+00"},
+                {"controllingFaction", New JObject From {{"id", i}, {"name", "Faction " & i}, {"allegiance", "Federation"}, {"government", "Democracy"}}}, {"factions", New JArray},
+                {"bodies", New JArray}, {"stations", New JArray}})
+        Next
+        Dim data As String = Path.Combine(Main, "systems.json")
+        File.WriteAllText(data, systems.ToString())
+        TakeFreePort()
+        Server = StartServerOnPort(data)
+        WriteRelayConfig(Main, Port, cores:=32)
+        RunRelay(Main, "", 120)
+
+        Dim written = File.ReadAllLines(Path.Combine(Dump, "Systems.jsonl")).Select(Function(l) JObject.Parse(l)).ToDictionary(Function(o) CLng(o("id64")))
+        Assert.Equal(64, written.Count)
+        For Each s As JObject In systems
+            Assert.Equal(CStr(s("controllingPower")), CStr(written(CLng(s("id64")))("power")))
+        Next
+    End Sub
+
 End Class
