@@ -193,7 +193,7 @@ Partial Module Paralell
                             PECP2 = "0"
                         Else
                             PECP1 = X(0)
-                            PECP2 = X(1)
+                            If X.Length > 1 Then PECP2 = X(1) Else PECP2 = "0"
                         End If
                     Else
                         PECP1 = "0"
@@ -217,13 +217,12 @@ Partial Module Paralell
                         Mdata(CoreNumber, 26) = "" : Mdata(CoreNumber, 27) = ""
                     End If
                     'AZ SHIP PARSER:
-                    XVal = 0 'WORKING VALUE
+                    Dim XVal As Long = 0 'WORKING VALUE
                     For MyCount = 1 To AzPlayerShips 'all ships the player owns or are guardians (ship id isn't in az shipyards block)
                         If Ar_PlayerShips(MyCount, 4) = Ar_DBRegMarkets(ii, 4) And Ar_PlayerShips(MyCount, 5) = Ar_DBRegMarkets(ii, 2) Then
                             ' Each matching ship adds 2 to the power of its id, so ids 0 and 3
-                            ' give 1 + 8 = 9. Two ships with the same id add the same power twice,
-                            ' which sets the next bit up instead.
-                            XVal = XVal + 2 ^ CDbl(Ar_PlayerShips(MyCount, 2)) 'add the azid to xval flag if its at the right system id  and station id
+                            ' give 1 + 8 = 9.
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(MyCount, 2))) 'add the azid to xval flag if its at the right system id  and station id
                         End If
                     Next
                     'b parser: after loop because multiple types of ships can be present
@@ -261,8 +260,8 @@ Partial Module Paralell
             If AbortUpdate = True Then Exit For
             EndDate = Now
             ThisTimeSpan = EndDate.Subtract(StartDate)
-            ProcTicks = ProcTicks + ThisTimeSpan.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, ThisTimeSpan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next ii
         ' Set only after every row is written back, so the waiting loop cannot pass this block
         ' while its rows are half updated. It is also set after an abort, so the wait still ends.

@@ -200,12 +200,12 @@ Partial Module Paralell
                     End If
                     'get the player ships
                     Dim I2 As Integer
-                    XVal = 0
+                    Dim XVal As Long = 0
                     ' Builds a bitmask of ship types owned at this system and station. Types 1 and
                     ' 3 give 2 + 8 = 10.
                     For I2 = 1 To AzPlayerShips
                         If Ar_PlayerShips(I2, 4) = Ar_DBRegMarkets(I, 4) And Ar_PlayerShips(I2, 5) = Ar_DBRegMarkets(I, 2) Then
-                            XVal = XVal + (2 ^ CDbl(Ar_PlayerShips(I2, 2)))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(I2, 2)))
                         End If
                     Next
                     MData(XCore, 19) = XVal
@@ -243,8 +243,8 @@ Partial Module Paralell
             Tempos3 = Now
             Dim t3 = Tempos3.Subtract(Tempos2)
             ' Time and count include skipped and empty stations as well.
-            ProcTicks += t3.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, t3.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(XCore) = True
     End Sub

@@ -81,9 +81,9 @@ Partial Module Paralell
 
                     ' Bitmask of the player's ships docked here, one bit per ship type. For
                     ' example, types 1 and 3 give 2+8=10.
-                    XVal = 0 : For X2 = 1 To AzPlayerShips
+                    Dim XVal As Long = 0 : For X2 = 1 To AzPlayerShips
                         If ((Ar_PlayerShips(X2, 4) = Ar_DBRegMarkets(X01, 4)) And (Ar_PlayerShips(X2, 5) = Ar_DBRegMarkets(X01, 2))) Then
-                            XVal = XVal + (2 ^ CDbl(Ar_PlayerShips(X2, 2)))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(X2, 2)))
                         End If
                     Next : MData(BlockID, 19) = XVal 'SSC/Fleets
                     'Search Ar_DBRares() for If Present at this System
@@ -108,7 +108,7 @@ Partial Module Paralell
 
             If AbortUpdate Then Exit For
             ' Skipped stations are timed and counted too.
-            S2 = Now() : ProcSpan = S2.Subtract(S1) : ProcTicks += ProcSpan.Ticks : AzProcessed += 1
+            S2 = Now() : ProcSpan = S2.Subtract(S1) : Threading.Interlocked.Add(ProcTicks, ProcSpan.Ticks) : Threading.Interlocked.Increment(AzProcessed)
         Next : PP_Stations_BlockReady(BlockID) = True
     End Sub
 End Module
