@@ -197,10 +197,10 @@ Partial Module Paralell
                     End If
                     ' Each matching player ship sets bit 2^type. Example: types 1 and 3 give 2 + 8
                     ' = 10.
-                    XVal = 0
+                    Dim XVal As Long = 0
                     For c = 1 To AzPlayerShips
                         If Ar_PlayerShips(c, 4) = Ar_DBRegMarkets(i, 4) And Ar_PlayerShips(c, 5) = Ar_DBRegMarkets(i, 2) Then
-                            XVal = XVal + 2 ^ CDbl(Ar_PlayerShips(c, 2))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(c, 2)))
                         End If
                     Next c
                     Mdata(BlockNr, 19) = XVal
@@ -236,8 +236,8 @@ Partial Module Paralell
             Else
                 t4 = Now
                 tDiff = t4.Subtract(t3)
-                ProcTicks = ProcTicks + tDiff.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, tDiff.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             End If
         Next
 

@@ -187,13 +187,13 @@ Module Paralell
                         Mdata(BlockNo, 27) = ""
                     End If
                     'get ship access
-                    XVal = 0
+                    Dim XVal As Long = 0
                     For Z = 1 To AzPlayerShips
                         If (Ar_PlayerShips(Z, 4) = Ar_DBRegMarkets(X, 4)) And (Ar_PlayerShips(Z, 5) = Ar_DBRegMarkets(X, 2)) Then
                             ' Each player ship whose columns 4 and 5 match this station's columns
-                            ' 4 and 2 adds bit 2^(ship column 2), so sizes 1 and 3 give 2 + 8 =
+                            ' 4 and 2 sets bit 2^(ship column 2), so sizes 1 and 3 give 2 + 8 =
                             ' 10.
-                            XVal = XVal + (2 ^ CDbl(Ar_PlayerShips(Z, 2)))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(Z, 2)))
                         End If
                     Next
                     Mdata(BlockNo, 19) = XVal
@@ -234,8 +234,8 @@ Module Paralell
             SS_Time = Now
             CC_Result = SS_Time.Subtract(CC_Time)
             ' Time and count include stations that were skipped or had no snapshot.
-            ProcTicks = ProcTicks + CC_Result.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, CC_Result.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(BlockNo) = True
     End Sub

@@ -194,11 +194,11 @@ Partial Module Paralell
                         Mdata(PrNum, 26) = ""
                         Mdata(PrNum, 27) = ""
                     End If
-                    XVal = 0
+                    Dim XVal As Long = 0
                     For k = 1 To AzPlayerShips
-                        ' Each player ship docked here adds bit 2^type. For example, ship types 1
+                        ' Each player ship docked here sets bit 2^type. For example, ship types 1
                         ' and 3 give 2 + 8 = 10.
-                        If Ar_PlayerShips(k, 4) = Ar_DBRegMarkets(i, 4) And Ar_PlayerShips(k, 5) = Ar_DBRegMarkets(i, 2) Then XVal = XVal + 2 ^ Ar_PlayerShips(k, 2)
+                        If Ar_PlayerShips(k, 4) = Ar_DBRegMarkets(i, 4) And Ar_PlayerShips(k, 5) = Ar_DBRegMarkets(i, 2) Then XVal = XVal Or CLng(2 ^ Ar_PlayerShips(k, 2))
                     Next k
                     Mdata(PrNum, 19) = XVal
                     For k = 1 To AzRares
@@ -233,8 +233,8 @@ Partial Module Paralell
             Dim TSpan As TimeSpan
             TSpan = EndT.Subtract(StartT)
             ' Time is accumulated for skipped stations as well as updated ones.
-            ProcTicks = ProcTicks + TSpan.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TSpan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
         PP_Stations_BlockReady(PrNum) = True
     End Sub
