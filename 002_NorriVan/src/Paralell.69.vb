@@ -20,7 +20,7 @@ Partial Module Paralell
         If UsedCPUCores = BlockNumber Then
             BlockMax = UBound(Ar_REF_Stardata)
         Else
-            BlockMax = BR * BlockNumber
+            BlockMax = BR * BlockNumber - 1
         End If
         ' Ar_DBStars rows sit one above the matching Ar_REF_Stardata index, hence Z + 1
         ' throughout. With BR = 100, this block starts at Z = 1500.
@@ -77,8 +77,8 @@ Partial Module Paralell
             ' measure rows visited, not rows changed.
             PP_End = Now
             PP_Time = PP_End.Subtract(PP_Start)
-            ProcTicks += PP_Time.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, PP_Time.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
             ' The abort check comes after counting, so the current row is finished and counted
             ' before the loop stops.
             If AbortUpdate Then Exit For
@@ -106,7 +106,7 @@ Partial Module Paralell
         If UsedCPUCores = BlockNumber Then
             BlockMax = UBound(Ar_REF_Stardata)
         Else
-            BlockMax = BR * BlockNumber
+            BlockMax = BR * BlockNumber - 1
         End If
         For Z As Integer = BR * (BlockNumber - 1) To BlockMax
             PP_Start = Now
@@ -151,8 +151,8 @@ Partial Module Paralell
             End If
             PP_End = Now
             PP_Time = PP_End.Subtract(PP_Start)
-            ProcTicks += PP_Time.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, PP_Time.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate Then Exit For
         Next
 
@@ -176,7 +176,7 @@ Partial Module Paralell
         If UsedCPUCores = BlockNumber Then
             BlockMax = UBound(Ar_REF_Stardata)
         Else
-            BlockMax = BR * BlockNumber
+            BlockMax = BR * BlockNumber - 1
         End If
         For Z As Integer = BR * (BlockNumber - 1) To BlockMax
             PP_Start = Now
@@ -221,8 +221,8 @@ Partial Module Paralell
             End If
             PP_End = Now
             PP_Time = PP_End.Subtract(PP_Start)
-            ProcTicks += PP_Time.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, PP_Time.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate Then Exit For
         Next
 
