@@ -98,9 +98,9 @@ Partial Module Paralell
             ' The date is written as an unquoted whole-day OLE number. Population is written as a
             ' quoted string.
             Dim sysstr As String = "{" & Chr(34) & "id64" & Chr(34) & ":" & SysID64 & "," & Chr(34) & "name" & Chr(34) & ":" & Chr(34) & SysName & Chr(34) & "," &
-                    Chr(34) & "x" & Chr(34) & ":" & sX & "," &
-                    Chr(34) & "y" & Chr(34) & ":" & sY & "," &
-                    Chr(34) & "z" & Chr(34) & ":" & sZ & "," &
+                    Chr(34) & "x" & Chr(34) & ":" & sX.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," &
+                    Chr(34) & "y" & Chr(34) & ":" & sY.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," &
+                    Chr(34) & "z" & Chr(34) & ":" & sZ.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," &
                     Chr(34) & "allegiance" & Chr(34) & ":" & Chr(34) & sAllegiance & Chr(34) & "," &
                     Chr(34) & "government" & Chr(34) & ":" & Chr(34) & sGovernment & Chr(34) & "," &
                     Chr(34) & "economy" & Chr(34) & ":" & Chr(34) & sEconomy & Chr(34) & "," &
@@ -215,9 +215,9 @@ Partial Module Paralell
             ' The date is written as an unquoted whole-day OLE number. Population is written as a
             ' quoted string.
             Dim sysstr As String = "{" & Chr(34) & "id64" & Chr(34) & ":" & SysID64 & "," & Chr(34) & "name" & Chr(34) & ":" & Chr(34) & SysName & Chr(34) & "," &
-                    Chr(34) & "x" & Chr(34) & ":" & sX & "," &
-                    Chr(34) & "y" & Chr(34) & ":" & sY & "," &
-                    Chr(34) & "z" & Chr(34) & ":" & sZ & "," &
+                    Chr(34) & "x" & Chr(34) & ":" & sX.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," &
+                    Chr(34) & "y" & Chr(34) & ":" & sY.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," &
+                    Chr(34) & "z" & Chr(34) & ":" & sZ.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," &
                     Chr(34) & "allegiance" & Chr(34) & ":" & Chr(34) & sAllegiance & Chr(34) & "," &
                     Chr(34) & "government" & Chr(34) & ":" & Chr(34) & sGovernment & Chr(34) & "," &
                     Chr(34) & "economy" & Chr(34) & ":" & Chr(34) & sEconomy & Chr(34) & "," &
@@ -332,9 +332,9 @@ Partial Module Paralell
             ' The date is written as an unquoted whole-day OLE number. Population is written as a
             ' quoted string.
             Dim sysstr As String = "{" & Chr(34) & "id64" & Chr(34) & ":" & SysID64 & "," & Chr(34) & "name" & Chr(34) & ":" & Chr(34) & SysName & Chr(34) & "," &
-                    Chr(34) & "x" & Chr(34) & ":" & sX & "," &
-                    Chr(34) & "y" & Chr(34) & ":" & sY & "," &
-                    Chr(34) & "z" & Chr(34) & ":" & sZ & "," &
+                    Chr(34) & "x" & Chr(34) & ":" & sX.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," &
+                    Chr(34) & "y" & Chr(34) & ":" & sY.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," &
+                    Chr(34) & "z" & Chr(34) & ":" & sZ.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," &
                     Chr(34) & "allegiance" & Chr(34) & ":" & Chr(34) & sAllegiance & Chr(34) & "," &
                     Chr(34) & "government" & Chr(34) & ":" & Chr(34) & sGovernment & Chr(34) & "," &
                     Chr(34) & "economy" & Chr(34) & ":" & Chr(34) & sEconomy & Chr(34) & "," &
