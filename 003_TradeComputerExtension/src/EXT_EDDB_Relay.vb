@@ -63,7 +63,7 @@ Module EXT_NorriVan
     Public AzRelayModLocations As Integer
     Public AzArr As Integer
 
-    Public ProcTicks As Decimal
+    Public ProcTicks As Long
 
     Public Last_EDDBStarUpdate As Date
     Public Last_EDDBStationUpdate As Date

@@ -555,7 +555,7 @@ Module MD_L0_StarSystems
 
         Next
 
-        AzProcessed += Kounta
+        Threading.Interlocked.Add(AzProcessed, Kounta)
 
         StarBubbleBlockReady(I) = True
 
@@ -588,7 +588,7 @@ Module MD_L0_StarSystems
 
         Next
 
-        AzProcessed += Kounta
+        Threading.Interlocked.Add(AzProcessed, Kounta)
 
         StarBubbleBlockReady(I) = True
 
@@ -621,7 +621,7 @@ Module MD_L0_StarSystems
 
         Next
 
-        AzProcessed += Kounta
+        Threading.Interlocked.Add(AzProcessed, Kounta)
 
         StarBubbleBlockReady(I) = True
 
@@ -656,7 +656,7 @@ Module MD_L0_StarSystems
 
         Next
 
-        AzProcessed += Kounta
+        Threading.Interlocked.Add(AzProcessed, Kounta)
 
         StarBubbleBlockReady(I) = True
 
@@ -750,7 +750,7 @@ Module MD_L0_StarSystems
 
         Next
 
-        AzProcessed += Kounta
+        Threading.Interlocked.Add(AzProcessed, Kounta)
 
         RegionBubbleBlockReady(I) = True
 
@@ -782,7 +782,7 @@ Module MD_L0_StarSystems
 
         Next
 
-        AzProcessed += Kounta
+        Threading.Interlocked.Add(AzProcessed, Kounta)
 
         RegionBubbleBlockReady(I) = True
 
@@ -814,7 +814,7 @@ Module MD_L0_StarSystems
 
         Next
 
-        AzProcessed += Kounta
+        Threading.Interlocked.Add(AzProcessed, Kounta)
 
         RegionBubbleBlockReady(I) = True
 
@@ -846,7 +846,7 @@ Module MD_L0_StarSystems
 
         Next
 
-        AzProcessed += Kounta
+        Threading.Interlocked.Add(AzProcessed, Kounta)
 
         RegionBubbleBlockReady(I) = True
 

@@ -212,7 +212,7 @@ Partial Module MD_L1_TradeStations
             End If
             ' Counts every origin in the block, including stale ones, so progress reaches the
             ' block size.
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         ' Row 0 is reserved for the count; results occupy rows 1 to RouteCount. The count is
         ' written before the ready flag so a reader that sees the flag also sees the final count.

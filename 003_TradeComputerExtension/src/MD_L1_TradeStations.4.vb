@@ -219,7 +219,7 @@ Partial Module MD_L1_TradeStations
 
             Next
             ' Counts only markets that passed the age check.
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         ' Element (Block, 0, 0) holds the route count for this block, and its routes sit in rows 1
         ' to BestRoute.

@@ -207,7 +207,7 @@ Partial Module MD_L1_TradeStations
             End If
             ' Counted for every source station, fresh or not, so progress reflects stations
             ' visited.
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
         Next idx
         ' Row 0, column 0 holds the number of routes, which are stored in rows 1 to idxNum.
         Ar_FinalPool(BlockNum, 0, 0) = idxNum

@@ -255,7 +255,7 @@ NextCycle:
                 Next w
             End If
             ' Counts every station of the block as progress, including those skipped for age.
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
         Next v
 
         ' Row 0, column 0 of this block holds the number of routes kept. Only rows 1 to tmpSum are

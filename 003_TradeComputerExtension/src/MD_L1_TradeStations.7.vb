@@ -220,7 +220,7 @@ Partial Module MD_L1_TradeStations
                 Next
             End If
             ' Counts every origin in the block, stale ones included.
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         Ar_FinalPool(BlockIndex, 0, 0) = RouteCount
         FindRouteBlockReady(BlockIndex) = True

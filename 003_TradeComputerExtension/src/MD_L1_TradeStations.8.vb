@@ -191,7 +191,7 @@ Rede04:
                 Next
             End If
 
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         ' Row 0, column 0 holds the number of routes this block wrote.
@@ -326,7 +326,7 @@ Red02:
                 Ar_StEff(Buy_Count, 5) = Sell_CountID
             End If
 
-            AzSEProcessed += 1
+            Threading.Interlocked.Increment(AzSEProcessed)
         Next
 
 

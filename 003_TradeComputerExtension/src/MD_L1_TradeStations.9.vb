@@ -69,7 +69,7 @@ Partial Module MD_L1_TradeStations
 
             ' This counts every station in the slice, including skipped ones. It is never reset
             ' here, so the total grows across all blocks.
-            AzSEProcessed = AzSEProcessed + 1
+            Threading.Interlocked.Increment(AzSEProcessed)
         Next
         ' Set only after the last row of the slice is written.
         StationEffiencyBlockReady(ABlock) = True
@@ -119,7 +119,7 @@ Partial Module MD_L1_TradeStations
                 Ar_StEff(ii, 5) = MaxSellG
             End If
 
-            AzSEProcessed = AzSEProcessed + 1
+            Threading.Interlocked.Increment(AzSEProcessed)
         Next
         StationEffiencyBlockReady(ABlock) = True
     End Sub
@@ -168,7 +168,7 @@ Partial Module MD_L1_TradeStations
                 Ar_StEff(ii, 5) = MaxSellG
             End If
 
-            AzSEProcessed = AzSEProcessed + 1
+            Threading.Interlocked.Increment(AzSEProcessed)
         Next
         StationEffiencyBlockReady(ABlock) = True
     End Sub
@@ -217,7 +217,7 @@ Partial Module MD_L1_TradeStations
                 Ar_StEff(ii, 5) = MaxSellG
             End If
 
-            AzSEProcessed = AzSEProcessed + 1
+            Threading.Interlocked.Increment(AzSEProcessed)
         Next
         StationEffiencyBlockReady(ABlock) = True
     End Sub
@@ -268,7 +268,7 @@ Partial Module MD_L1_TradeStations
                 Ar_StEff(ii, 5) = MaxSellG
             End If
 
-            AzSEProcessed = AzSEProcessed + 1
+            Threading.Interlocked.Increment(AzSEProcessed)
         Next
         StationEffiencyBlockReady(ABlock) = True
     End Sub

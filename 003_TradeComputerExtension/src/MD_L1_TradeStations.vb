@@ -107,7 +107,7 @@ Partial Module MD_L1_TradeStations
         Next
 
         ' Count is kept locally and added to the shared total once, when the block finishes.
-        AzProcessed += Count
+        Threading.Interlocked.Add(AzProcessed, Count)
         StationBubbleBlockReady(BR) = True
     End Sub
 
@@ -127,7 +127,7 @@ Partial Module MD_L1_TradeStations
                 End If
             End If
         Next
-        AzProcessed += Count
+        Threading.Interlocked.Add(AzProcessed, Count)
         StationBubbleBlockReady(BR) = True
     End Sub
 
@@ -147,7 +147,7 @@ Partial Module MD_L1_TradeStations
                 End If
             End If
         Next
-        AzProcessed += Count
+        Threading.Interlocked.Add(AzProcessed, Count)
         StationBubbleBlockReady(BR) = True
     End Sub
 
@@ -168,7 +168,7 @@ Partial Module MD_L1_TradeStations
             End If
         Next
 
-        AzProcessed += Count
+        Threading.Interlocked.Add(AzProcessed, Count)
         StationBubbleBlockReady(BR) = True
     End Sub
     '<------------------------------------------------------------>

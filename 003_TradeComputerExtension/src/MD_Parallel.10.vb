@@ -115,9 +115,9 @@ Partial Module MD_Parallel
             ' for skipped rows too.
             ProcEndTime = Now
             elapsedTime = ProcEndTime.Subtract(ProcStartTime)
-            EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + elapsedTime.Ticks
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, elapsedTime.Ticks)
             ' This is counted for every row in the range, whether it was refreshed or not.
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
             ' The abort is checked after the row is finished, so the current row is completed
             ' before the loop stops.
             If AbortUpdate Then
@@ -213,8 +213,8 @@ Partial Module MD_Parallel
             End If
             ProcEndTime = Now
             elapsedTime = ProcEndTime.Subtract(ProcStartTime)
-            EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + elapsedTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, elapsedTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate Then
                 Exit For
             End If
@@ -307,8 +307,8 @@ Partial Module MD_Parallel
             End If
             ProcEndTime = Now
             elapsedTime = ProcEndTime.Subtract(ProcStartTime)
-            EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + elapsedTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, elapsedTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate Then
                 Exit For
             End If

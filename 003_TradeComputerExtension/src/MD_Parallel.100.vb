@@ -267,8 +267,8 @@ Partial Module MD_Parallel
 			If AbortUpdate Then Exit For
 			DateTime_ProcEnd = Now
 			TimePassedProc = DateTime_ProcEnd.Subtract(DateTime_ProcStart)
-			EXT_NorriVan.ProcTicks += TimePassedProc.Ticks
-			AzProcessed += 1
+			Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, TimePassedProc.Ticks)
+			Threading.Interlocked.Increment(AzProcessed)
 		Next
 		PP_Station_BlockReady(i) = True
 	End Sub

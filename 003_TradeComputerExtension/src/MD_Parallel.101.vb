@@ -246,8 +246,8 @@ Module MD_Parallel
             End If
             EndTime = Now
             UseTimeSpan = EndTime.Subtract(StartTime)
-            ProcTicks += UseTimeSpan.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, UseTimeSpan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Station_BlockReady(i8) = True
     End Sub

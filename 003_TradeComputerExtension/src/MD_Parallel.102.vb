@@ -256,8 +256,8 @@ Partial Module MD_Parallel
             If AbortUpdate = True Then Exit For
             lStopp = Now
             lTime = lStopp.Subtract(lStart)
-            ProcTicks = ProcTicks + lTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, lTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         ' This flag is set even after an abort, marking the block as done.
         PP_Station_BlockReady(CPU) = True

@@ -250,8 +250,8 @@ Partial Module MD_Parallel
 
             Ende = Now
             Dim Spanne1 As TimeSpan = Ende.Subtract(Start)
-            ProcTicks = ProcTicks + Spanne1.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Spanne1.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         ' This flag is set only after the loop ends, including after an abort.
         PP_Station_BlockReady(CoreNo) = True

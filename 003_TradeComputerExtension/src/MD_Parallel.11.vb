@@ -111,8 +111,8 @@ Partial Module MD_Parallel
             ZeitS = tmpE.Subtract(tmpA) 'timing
             ' Elapsed time for every index, whether skipped or updated, is added to the shared
             ' ProcTicks total.
-            ProcTicks = CLng(ProcTicks + ZeitS.Ticks) 'timing
-            AzProcessed += 1 'count number of processed entries 
+            Threading.Interlocked.Add(ProcTicks, ZeitS.Ticks) 'timing
+            Threading.Interlocked.Increment(AzProcessed) 'count number of processed entries 
             ' The abort is checked only after the current record has been finished and timed.
             If AbortUpdate Then Exit For ' ExitBlock
         Next istar
@@ -209,8 +209,8 @@ Partial Module MD_Parallel
             End If
             tmpE = Now 'timing
             ZeitS = tmpE.Subtract(tmpA) 'timing
-            ProcTicks = CLng(ProcTicks + ZeitS.Ticks) 'timing
-            AzProcessed += 1 'count number of processed entries 
+            Threading.Interlocked.Add(ProcTicks, ZeitS.Ticks) 'timing
+            Threading.Interlocked.Increment(AzProcessed) 'count number of processed entries 
             If AbortUpdate Then Exit For ' ExitBlock
         Next istar
         ' Set even after an abort, once the loop has exited.
@@ -307,8 +307,8 @@ Partial Module MD_Parallel
             End If
             tmpE = Now 'timing
             ZeitS = tmpE.Subtract(tmpA) 'timing
-            ProcTicks = CLng(ProcTicks + ZeitS.Ticks) 'timing
-            AzProcessed += 1 'count number of processed entries 
+            Threading.Interlocked.Add(ProcTicks, ZeitS.Ticks) 'timing
+            Threading.Interlocked.Increment(AzProcessed) 'count number of processed entries 
             If AbortUpdate Then Exit For ' ExitBlock
         Next istar
         ' Set even after an abort, once the loop has exited.

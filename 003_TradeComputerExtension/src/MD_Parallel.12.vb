@@ -111,9 +111,9 @@ Partial Module MD_Parallel
             EndTime = Now
             StartCalc = EndTime.Subtract(StartTime)
             ' The elapsed time of every record, skipped ones included, is added to ProcTicks.
-            ProcTicks += StartCalc.Ticks
+            Threading.Interlocked.Add(ProcTicks, StartCalc.Ticks)
 
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
             ' Abort is checked only after a record is finished, so the current record is always
             ' completed.
             If AbortUpdate = True Then Exit For
@@ -208,9 +208,9 @@ Partial Module MD_Parallel
 
             EndTime = Now
             StartCalc = EndTime.Subtract(StartTime)
-            ProcTicks += StartCalc.Ticks
+            Threading.Interlocked.Add(ProcTicks, StartCalc.Ticks)
 
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate = True Then Exit For
         Next X
 
@@ -303,9 +303,9 @@ Partial Module MD_Parallel
 
             EndTime = Now
             StartCalc = EndTime.Subtract(StartTime)
-            ProcTicks += StartCalc.Ticks
+            Threading.Interlocked.Add(ProcTicks, StartCalc.Ticks)
 
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate = True Then Exit For
         Next X
 

@@ -100,8 +100,8 @@ Partial Module MD_Parallel
             DTotal = DEnd.Subtract(DStart)
             ' Time and count include rows that were skipped, so AzProcessed counts every record
             ' visited, whether or not anything changed.
-            EXT_NorriVan.ProcTicks += DTotal.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DTotal.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
             ' The abort is checked only after a record is done, so the current record is always
             ' finished before the block stops.
             If AbortUpdate = True Then Exit For
@@ -187,8 +187,8 @@ Partial Module MD_Parallel
 
             DEnd = Now
             DTotal = DEnd.Subtract(DStart)
-            EXT_NorriVan.ProcTicks += DTotal.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DTotal.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate = True Then Exit For
         Next
         PP_Stars_BlockReady(BlockNo) = True
@@ -272,8 +272,8 @@ Partial Module MD_Parallel
 
             DEnd = Now
             DTotal = DEnd.Subtract(DStart)
-            EXT_NorriVan.ProcTicks += DTotal.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DTotal.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate = True Then Exit For
         Next
         PP_Stars_BlockReady(BlockNo) = True

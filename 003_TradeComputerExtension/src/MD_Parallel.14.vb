@@ -98,8 +98,8 @@ Partial Module MD_Parallel
 
             ' Time and count include skipped rows, so progress always reaches the size of the
             ' share.
-            ProcTicks += TS1.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TS1.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             ' The stop request is checked only after a record is finished, so the current record
             ' is always completed.
@@ -188,8 +188,8 @@ Partial Module MD_Parallel
             TJ = Now
             TS1 = TJ.Subtract(TA)
 
-            ProcTicks += TS1.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TS1.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             If AbortUpdate Then
                 Exit For
@@ -276,8 +276,8 @@ Partial Module MD_Parallel
             TJ = Now
             TS1 = TJ.Subtract(TA)
 
-            ProcTicks += TS1.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TS1.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             If AbortUpdate Then
                 Exit For

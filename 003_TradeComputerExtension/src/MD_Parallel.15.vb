@@ -140,8 +140,8 @@ Partial Module MD_Parallel
             Elapsed = EndOfLoop.Subtract(StartOfLoop)
             ' Every index adds to the time and the count, whether or not it was refreshed, so
             ' AzProcessed advances once per index in the block.
-            ProcTicks = ProcTicks + Elapsed.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, Elapsed.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             ' Abort is checked only after an item finishes, so the current system is written back
             ' completely before the loop stops.
@@ -268,8 +268,8 @@ Partial Module MD_Parallel
 
             EndOfLoop = Now()
             Elapsed = EndOfLoop.Subtract(StartOfLoop)
-            ProcTicks = ProcTicks + Elapsed.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, Elapsed.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             If AbortUpdate = True Then Exit For
 
@@ -394,8 +394,8 @@ Partial Module MD_Parallel
 
             EndOfLoop = Now()
             Elapsed = EndOfLoop.Subtract(StartOfLoop)
-            ProcTicks = ProcTicks + Elapsed.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, Elapsed.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             If AbortUpdate = True Then Exit For
 

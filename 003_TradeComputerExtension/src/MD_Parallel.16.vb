@@ -129,8 +129,8 @@ Partial Module MD_Parallel
             SDs = SD2.Subtract(SD1)
             ' ProcTicks and AzProcessed are shared by all blocks and accumulate over every index,
             ' whether it was updated or skipped.
-            ProcTicks += SDs.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, SDs.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             ' The abort is checked only after a record is finished, so the current record is
             ' always completed.
@@ -253,8 +253,8 @@ Partial Module MD_Parallel
             ' finish the calculations
             SD2 = Now()
             SDs = SD2.Subtract(SD1)
-            ProcTicks += SDs.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, SDs.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             If AbortUpdate Then Exit For
 
@@ -374,8 +374,8 @@ Partial Module MD_Parallel
             ' finish the calculations
             SD2 = Now()
             SDs = SD2.Subtract(SD1)
-            ProcTicks += SDs.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, SDs.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             If AbortUpdate Then Exit For
 

@@ -153,8 +153,8 @@ Partial Module MD_Parallel
                     Dim tspan As TimeSpan = TF.Subtract(TS)
                     ' Time is summed in 100-nanosecond ticks across all blocks, so it is total
                     ' work time rather than elapsed time.
-                    EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + tspan.Ticks
-                    MD_VELRELIN_Vars.AzProcessed = MD_VELRELIN_Vars.AzProcessed + 1
+                    Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, tspan.Ticks)
+                    Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
                 End If
             Next
 
@@ -224,8 +224,8 @@ Partial Module MD_Parallel
                 Else
                     TF = DateAndTime.Now
                     Dim tspan As TimeSpan = TF.Subtract(TS)
-                    EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + tspan.Ticks
-                    MD_VELRELIN_Vars.AzProcessed = MD_VELRELIN_Vars.AzProcessed + 1
+                    Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, tspan.Ticks)
+                    Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
                 End If
             Next
 
@@ -293,8 +293,8 @@ Partial Module MD_Parallel
                 Else
                     TF = DateAndTime.Now
                     Dim tspan As TimeSpan = TF.Subtract(TS)
-                    EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + tspan.Ticks
-                    MD_VELRELIN_Vars.AzProcessed = MD_VELRELIN_Vars.AzProcessed + 1
+                    Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, tspan.Ticks)
+                    Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
                 End If
             Next
 

@@ -68,8 +68,8 @@ Partial Module MD_Parallel
                 CycEnd = Now
                 Dim DTM As TimeSpan = CycEnd.Subtract(CycStart)
                 ' ProcTicks and AzProcessed are shared totals added to by every block.
-                EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + DTM.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DTM.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next
 
         Catch ex As Exception
@@ -132,8 +132,8 @@ Partial Module MD_Parallel
 
                 CycEnd = Now
                 Dim DTM As TimeSpan = CycEnd.Subtract(CycStart)
-                EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + DTM.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DTM.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next
 
         Catch ex As Exception
@@ -194,8 +194,8 @@ Partial Module MD_Parallel
 
                 CycEnd = Now
                 Dim DTM As TimeSpan = CycEnd.Subtract(CycStart)
-                EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + DTM.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DTM.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next
 
         Catch ex As Exception

@@ -51,8 +51,8 @@ SkipStation:
                 If EDDB_Breaker = True Then PP_Initial_BlockReady(ActiveThread) = True : Exit Sub
                 AzEnd = Now
                 Tmp_NetTicks = AzEnd.Subtract(AzStart)
-                ProcTicks += Tmp_NetTicks.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, Tmp_NetTicks.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next FromSys
         Catch ex As Exception
             ' This builds the log text from FromSys and f as they were when the error was thrown.
@@ -104,8 +104,8 @@ SkipStation:
                 If EDDB_Breaker = True Then PP_Initial_BlockReady(ActiveThread) = True : Exit Sub
                 AzEnd = Now
                 Tmp_NetTicks = AzEnd.Subtract(AzStart)
-                ProcTicks += Tmp_NetTicks.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, Tmp_NetTicks.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next FromSys
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "C32_Initial_Block" & ActiveThread & vbNewLine & "StopID: " & FromSys & vbNewLine & "EDSM_Array_Count: " & UBound(Ar_EDDB, 1).ToString & "/" & AzEDDB & "/" & f & vbNewLine & "DistanceArray: " & UBound(Ar_StarDistance) & "/" & Ar_EDDB(FromSys, 3))
@@ -153,8 +153,8 @@ SkipStation:
                 If EDDB_Breaker = True Then PP_Initial_BlockReady(ActiveThread) = True : Exit Sub
                 AzEnd = Now
                 Tmp_NetTicks = AzEnd.Subtract(AzStart)
-                ProcTicks += Tmp_NetTicks.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, Tmp_NetTicks.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next FromSys
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "C32_Initial_Block" & ActiveThread & vbNewLine & "StopID: " & FromSys & vbNewLine & "EDSM_Array_Count: " & UBound(Ar_EDDB, 1).ToString & "/" & AzEDDB & "/" & f & vbNewLine & "DistanceArray: " & UBound(Ar_StarDistance) & "/" & Ar_EDDB(FromSys, 3))

@@ -71,8 +71,8 @@ Partial Module MD_Parallel
             Difference = StopTime.Subtract(StartTime)
             ' ProcTicks and AzProcessed are totals over all blocks. Rows skipped because they
             ' already had an ID still count as processed.
-            ProcTicks = ProcTicks + Difference.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, Difference.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(Block) = True
     End Sub
@@ -128,8 +128,8 @@ Partial Module MD_Parallel
             If AbortUpdate = True Then Exit For
             StopTime = Now
             Difference = StopTime.Subtract(StartTime)
-            ProcTicks = ProcTicks + Difference.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, Difference.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(Block) = True
     End Sub
@@ -185,8 +185,8 @@ Partial Module MD_Parallel
             If AbortUpdate = True Then Exit For
             StopTime = Now
             Difference = StopTime.Subtract(StartTime)
-            ProcTicks = ProcTicks + Difference.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, Difference.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(Block) = True
     End Sub
@@ -242,8 +242,8 @@ Partial Module MD_Parallel
             If AbortUpdate = True Then Exit For
             StopTime = Now
             Difference = StopTime.Subtract(StartTime)
-            ProcTicks = ProcTicks + Difference.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, Difference.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(Block) = True
     End Sub
@@ -299,8 +299,8 @@ Partial Module MD_Parallel
             If AbortUpdate = True Then Exit For
             StopTime = Now
             Difference = StopTime.Subtract(StartTime)
-            ProcTicks = ProcTicks + Difference.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, Difference.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(Block) = True
     End Sub
@@ -356,8 +356,8 @@ Partial Module MD_Parallel
             If AbortUpdate = True Then Exit For
             StopTime = Now
             Difference = StopTime.Subtract(StartTime)
-            ProcTicks = ProcTicks + Difference.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, Difference.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(Block) = True
     End Sub
@@ -414,8 +414,8 @@ Partial Module MD_Parallel
             If AbortUpdate = True Then Exit For
             StopTime = Now
             Difference = StopTime.Subtract(StartTime)
-            ProcTicks = ProcTicks + Difference.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, Difference.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(Block) = True
     End Sub

@@ -54,8 +54,8 @@ Partial Module MD_Parallel
                     EN = Now
                     ' Only stations that finish without a break add to the shared timing and
                     ' progress totals.
-                    ProcTicks += EN.Subtract(ST).Ticks
-                    AzProcessed += 1
+                    Threading.Interlocked.Add(ProcTicks, EN.Subtract(ST).Ticks)
+                    Threading.Interlocked.Increment(AzProcessed)
                 End If
             Next
         Catch ex As Exception
@@ -105,8 +105,8 @@ Partial Module MD_Parallel
                     Exit Sub
                 Else
                     EN = Now
-                    ProcTicks += EN.Subtract(ST).Ticks
-                    AzProcessed += 1
+                    Threading.Interlocked.Add(ProcTicks, EN.Subtract(ST).Ticks)
+                    Threading.Interlocked.Increment(AzProcessed)
                 End If
             Next
         Catch ex As Exception
@@ -154,8 +154,8 @@ Partial Module MD_Parallel
                     Exit Sub
                 Else
                     EN = Now
-                    ProcTicks += EN.Subtract(ST).Ticks
-                    AzProcessed += 1
+                    Threading.Interlocked.Add(ProcTicks, EN.Subtract(ST).Ticks)
+                    Threading.Interlocked.Increment(AzProcessed)
                 End If
             Next
         Catch ex As Exception

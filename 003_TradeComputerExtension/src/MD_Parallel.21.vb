@@ -67,8 +67,8 @@ Partial Module MD_Parallel
                 StopTime = Now
                 Dim ProcSpan As TimeSpan = StopTime.Subtract(StartTime)
                 ' Excluded and out-of-range items are counted and timed too.
-                ProcTicks += ProcSpan.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, ProcSpan.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "C32_Initial_Block" & Block & vbNewLine & "StopID: " & ArrayIndex & vbNewLine & "EDSM_Array_Count: " & UBound(Ar_EDDB).ToString & "/" & AzEDDB & "/" & OutputIndex & vbNewLine & "DistanceArray: " & UBound(Ar_StarDistance) & "/" & Ar_EDDB(ArrayIndex, 3))
@@ -126,8 +126,8 @@ Partial Module MD_Parallel
                 End If
                 StopTime = Now
                 Dim ProcSpan As TimeSpan = StopTime.Subtract(StartTime)
-                ProcTicks += ProcSpan.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, ProcSpan.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "C32_Initial_Block" & Block & vbNewLine & "StopID: " & ArrayIndex & vbNewLine & "EDSM_Array_Count: " & UBound(Ar_EDDB).ToString & "/" & AzEDDB & "/" & OutputIndex & vbNewLine & "DistanceArray: " & UBound(Ar_StarDistance) & "/" & Ar_EDDB(ArrayIndex, 3))
@@ -183,8 +183,8 @@ Partial Module MD_Parallel
                 End If
                 StopTime = Now
                 Dim ProcSpan As TimeSpan = StopTime.Subtract(StartTime)
-                ProcTicks += ProcSpan.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, ProcSpan.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "C32_Initial_Block" & Block & vbNewLine & "StopID: " & ArrayIndex & vbNewLine & "EDSM_Array_Count: " & UBound(Ar_EDDB).ToString & "/" & AzEDDB & "/" & OutputIndex & vbNewLine & "DistanceArray: " & UBound(Ar_StarDistance) & "/" & Ar_EDDB(ArrayIndex, 3))

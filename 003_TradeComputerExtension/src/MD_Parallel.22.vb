@@ -69,8 +69,8 @@ Partial Module MD_Parallel
                 ' stopped row is not counted.
                 FinTime = Now
                 SearchTime = FinTime.Subtract(StartTime)
-                ProcTicks += SearchTime.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, SearchTime.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next
         Catch ex As Exception
             ' After an error, the rows found so far are still counted below and the ready flag is
@@ -128,8 +128,8 @@ Partial Module MD_Parallel
                 End If
                 FinTime = Now
                 SearchTime = FinTime.Subtract(StartTime)
-                ProcTicks += SearchTime.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, SearchTime.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next
         Catch ex As Exception
             Call Debug_Errorlog(ex.ToString, "C32_Initial_Block" & BL & vbNewLine & "StopID: " & I & vbNewLine & "EDSM_Array_Count: " & UBound(Ar_EDDB).ToString & "/" & AzEDDB & "/" & IX & vbNewLine & "DistanceArray: " & UBound(Ar_StarDistance) & "/" & Ar_EDDB(I, 3))
@@ -184,8 +184,8 @@ Partial Module MD_Parallel
                 End If
                 FinTime = Now
                 SearchTime = FinTime.Subtract(StartTime)
-                ProcTicks += SearchTime.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, SearchTime.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next
         Catch ex As Exception
             Call Debug_Errorlog(ex.ToString, "C32_Initial_Block" & BL & vbNewLine & "StopID: " & I & vbNewLine & "EDSM_Array_Count: " & UBound(Ar_EDDB).ToString & "/" & AzEDDB & "/" & IX & vbNewLine & "DistanceArray: " & UBound(Ar_StarDistance) & "/" & Ar_EDDB(I, 3))

@@ -56,8 +56,8 @@ StarDistEntry:
                 End If
                 TickStop = Now
                 Dim TickCount = TickStop.Subtract(TickStart)
-                ProcTicks += TickCount.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, TickCount.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next
         Catch ex As Exception
             ' After a logged error the matches found so far are still stored, and the block still
@@ -119,8 +119,8 @@ StarDistEntry:
                 End If
                 TickStop = Now
                 Dim TickCount = TickStop.Subtract(TickStart)
-                ProcTicks += TickCount.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, TickCount.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "C32_Initial_Block" & Origin & vbNewLine &
@@ -177,8 +177,8 @@ StarDistEntry:
                 End If
                 TickStop = Now
                 Dim TickCount = TickStop.Subtract(TickStart)
-                ProcTicks += TickCount.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, TickCount.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "C32_Initial_Block" & Origin & vbNewLine &

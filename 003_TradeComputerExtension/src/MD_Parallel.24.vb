@@ -64,8 +64,8 @@ STEEXCskip1:
                 TP = TimeStamp1.Subtract(TimeStamp0)
                 ' Each station's elapsed time is added to the ProcTicks total that all blocks
                 ' share.
-                EXT_NorriVan.ProcTicks += TP.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, TP.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next z
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "C32_Initial_Block" & BV & vbCrLf & "StopID: " & z & vbCrLf & "EDSM_Array_Count: " & UBound(Ar_EDDB).ToString & "/" & AzEDDB & "/" & NewStationCounter & vbCrLf & "DistanceArray: " & UBound(Ar_StarDistance) & "/" & Ar_EDDB(z, 3))
@@ -123,8 +123,8 @@ STEEXCskip1:
                 End If
                 TimeStamp1 = Now
                 TP = TimeStamp1.Subtract(TimeStamp0)
-                EXT_NorriVan.ProcTicks += TP.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, TP.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next z
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "C32_Initial_Block" & BV & vbCrLf & "StopID: " & z & vbCrLf & "EDSM_Array_Count: " & UBound(Ar_EDDB).ToString & "/" & AzEDDB & "/" & NewStationCounter & vbCrLf & "DistanceArray: " & UBound(Ar_StarDistance) & "/" & Ar_EDDB(z, 3))
@@ -180,8 +180,8 @@ STEEXCskip1:
                 End If
                 TimeStamp1 = Now
                 TP = TimeStamp1.Subtract(TimeStamp0)
-                EXT_NorriVan.ProcTicks += TP.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, TP.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next z
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "C32_Initial_Block" & BV & vbCrLf & "StopID: " & z & vbCrLf & "EDSM_Array_Count: " & UBound(Ar_EDDB).ToString & "/" & AzEDDB & "/" & NewStationCounter & vbCrLf & "DistanceArray: " & UBound(Ar_StarDistance) & "/" & Ar_EDDB(z, 3))

@@ -66,8 +66,8 @@ Partial Module MD_Parallel
                 End If
                 Stoptime = Now
                 Duration = Stoptime.Subtract(Starttime)
-                ProcTicks += Duration.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, Duration.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next
         Catch ex As Exception
             Debug_Errorlog(ex.ToString(), "C32_Initial_Block" & CPUID & vbNewLine & "StopID: " & StopID & vbNewLine & "EDSM_Array_Count: " & UBound(Ar_EDDB).ToString & "/" & AzEDDB & "/" & DBCount & vbNewLine & "DistanceArray: " & UBound(Ar_StarDistance) & "/" & Ar_EDDB(StopID, 3))
@@ -125,8 +125,8 @@ Partial Module MD_Parallel
                 End If
                 Stoptime = Now
                 Duration = Stoptime.Subtract(Starttime)
-                ProcTicks += Duration.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, Duration.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next
         Catch ex As Exception
             Debug_Errorlog(ex.ToString(), "C32_Initial_Block" & CPUID & vbNewLine & "StopID: " & StopID & vbNewLine & "EDSM_Array_Count: " & UBound(Ar_EDDB).ToString & "/" & AzEDDB & "/" & DBCount & vbNewLine & "DistanceArray: " & UBound(Ar_StarDistance) & "/" & Ar_EDDB(StopID, 3))
@@ -182,8 +182,8 @@ Partial Module MD_Parallel
                 End If
                 Stoptime = Now
                 Duration = Stoptime.Subtract(Starttime)
-                ProcTicks += Duration.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, Duration.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next
         Catch ex As Exception
             Debug_Errorlog(ex.ToString(), "C32_Initial_Block" & CPUID & vbNewLine & "StopID: " & StopID & vbNewLine & "EDSM_Array_Count: " & UBound(Ar_EDDB).ToString & "/" & AzEDDB & "/" & DBCount & vbNewLine & "DistanceArray: " & UBound(Ar_StarDistance) & "/" & Ar_EDDB(StopID, 3))

@@ -47,7 +47,7 @@ Partial Module MD_Parallel
                 If EDDB_Breaker Then PP_Initial_BlockReady(Collector) = True : Exit Sub
                 ' Ticks and the processed count add up over all workers to give progress and
                 ' timing.
-                PP_StopTime = Now : ProcTicks += PP_StopTime.Subtract(PP_StartTime).Ticks : AzProcessed += 1
+                PP_StopTime = Now : Threading.Interlocked.Add(ProcTicks, PP_StopTime.Subtract(PP_StartTime).Ticks) : Threading.Interlocked.Increment(AzProcessed)
             Next
         Catch ex As Exception : Debug_Errorlog(ex.ToString, "C32_Initial_Block" & Collector & vbNewLine & "StopID: " & PP_TestID & vbNewLine & "EDSM_Array_Count: " & UBound(Ar_EDDB).ToString & "/" & AzEDDB & "/" & Z1_REF & vbNewLine & "DistanceArray: " & UBound(Ar_StarDistance) & "/" & Ar_EDDB(PP_TestID, 3))
         End Try
@@ -83,7 +83,7 @@ Partial Module MD_Parallel
                     End If
                 End If
                 If EDDB_Breaker Then PP_Initial_BlockReady(Collector) = True : Exit Sub
-                PP_StopTime = Now : ProcTicks += PP_StopTime.Subtract(PP_StartTime).Ticks : AzProcessed += 1
+                PP_StopTime = Now : Threading.Interlocked.Add(ProcTicks, PP_StopTime.Subtract(PP_StartTime).Ticks) : Threading.Interlocked.Increment(AzProcessed)
             Next
         Catch ex As Exception : Debug_Errorlog(ex.ToString, "C32_Initial_Block" & Collector & vbNewLine & "StopID: " & PP_TestID & vbNewLine & "EDSM_Array_Count: " & UBound(Ar_EDDB).ToString & "/" & AzEDDB & "/" & Z1_REF & vbNewLine & "DistanceArray: " & UBound(Ar_StarDistance) & "/" & Ar_EDDB(PP_TestID, 3))
         End Try
@@ -117,7 +117,7 @@ Partial Module MD_Parallel
                     End If
                 End If
                 If EDDB_Breaker Then PP_Initial_BlockReady(Collector) = True : Exit Sub
-                PP_StopTime = Now : ProcTicks += PP_StopTime.Subtract(PP_StartTime).Ticks : AzProcessed += 1
+                PP_StopTime = Now : Threading.Interlocked.Add(ProcTicks, PP_StopTime.Subtract(PP_StartTime).Ticks) : Threading.Interlocked.Increment(AzProcessed)
             Next
         Catch ex As Exception : Debug_Errorlog(ex.ToString, "C32_Initial_Block" & Collector & vbNewLine & "StopID: " & PP_TestID & vbNewLine & "EDSM_Array_Count: " & UBound(Ar_EDDB).ToString & "/" & AzEDDB & "/" & Z1_REF & vbNewLine & "DistanceArray: " & UBound(Ar_StarDistance) & "/" & Ar_EDDB(PP_TestID, 3))
         End Try

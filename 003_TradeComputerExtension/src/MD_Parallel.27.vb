@@ -61,8 +61,8 @@ Partial Module MD_Parallel
                 Dim Time As TimeSpan = Stop_.Subtract(Start)
                 ' Elapsed ticks and the processed count are added to totals that every block
                 ' updates.
-                EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + Time.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, Time.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next StopID
         Catch ex As Exception
             ' After the log entry, control falls through to the count and the ready flag. The
@@ -112,8 +112,8 @@ Partial Module MD_Parallel
                 End If
                 Stop_ = Now
                 Dim Time As TimeSpan = Stop_.Subtract(Start)
-                EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + Time.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, Time.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             Next StopID
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "C32_Initial_Block" & BLID & vbNewLine & "StopID: " & StopID & vbNewLine & "EDSM_Array_Count: " & UBound(Ar_EDDB, 1).ToString & "/" & AzEDDB & "/" & NewStations & vbNewLine & "DistanceArray: " & UBound(Ar_StarDistance, 1) & "/" & Ar_EDDB(StopID, 3))

@@ -124,10 +124,10 @@ Partial Module MD_Parallel
             Dim ProcRunTime As TimeSpan = ProcEndTime.Subtract(ProcStartTime)
             ' Adds this record's processing time in ticks of 100 ns to a total that all blocks
             ' share.
-            EXT_NorriVan.ProcTicks += ProcRunTime.Ticks
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, ProcRunTime.Ticks)
 
             ' This shared counter drives the progress bar in PP_Prices.
-            MD_VELRELIN_Vars.AzProcessed += 1
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next
         ' Signals PP_Prices that this block is done. It must stay the last step so no row is still
         ' being written when the wait ends.
@@ -168,10 +168,10 @@ Partial Module MD_Parallel
 
             Dim ProcEndTime As Date = Now
             Dim ProcRunTime As TimeSpan = ProcEndTime.Subtract(ProcStartTime)
-            EXT_NorriVan.ProcTicks += ProcRunTime.Ticks
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, ProcRunTime.Ticks)
 
 
-            MD_VELRELIN_Vars.AzProcessed += 1
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next
         MD_VELRELIN_Vars.PP_Prices_BlockReady(BlockNo) = True
     End Sub
@@ -210,9 +210,9 @@ Partial Module MD_Parallel
 
             Dim ProcEndTime As Date = Now
             Dim ProcRunTime As TimeSpan = ProcEndTime.Subtract(ProcStartTime)
-            EXT_NorriVan.ProcTicks += ProcRunTime.Ticks
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, ProcRunTime.Ticks)
 
-            MD_VELRELIN_Vars.AzProcessed += 1
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next
         MD_VELRELIN_Vars.PP_Prices_BlockReady(BlockNo) = True
     End Sub
@@ -251,9 +251,9 @@ Partial Module MD_Parallel
 
             Dim ProcEndTime As Date = Now
             Dim ProcRunTime As TimeSpan = ProcEndTime.Subtract(ProcStartTime)
-            EXT_NorriVan.ProcTicks += ProcRunTime.Ticks
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, ProcRunTime.Ticks)
 
-            MD_VELRELIN_Vars.AzProcessed += 1
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next
         MD_VELRELIN_Vars.PP_Prices_BlockReady(BlockNo) = True
     End Sub
@@ -292,9 +292,9 @@ Partial Module MD_Parallel
 
             Dim ProcEndTime As Date = Now
             Dim ProcRunTime As TimeSpan = ProcEndTime.Subtract(ProcStartTime)
-            EXT_NorriVan.ProcTicks += ProcRunTime.Ticks
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, ProcRunTime.Ticks)
 
-            MD_VELRELIN_Vars.AzProcessed += 1
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next
         MD_VELRELIN_Vars.PP_Prices_BlockReady(BlockNo) = True
     End Sub
@@ -333,9 +333,9 @@ Partial Module MD_Parallel
 
             Dim ProcEndTime As Date = Now
             Dim ProcRunTime As TimeSpan = ProcEndTime.Subtract(ProcStartTime)
-            EXT_NorriVan.ProcTicks += ProcRunTime.Ticks
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, ProcRunTime.Ticks)
 
-            MD_VELRELIN_Vars.AzProcessed += 1
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next
         MD_VELRELIN_Vars.PP_Prices_BlockReady(BlockNo) = True
     End Sub
@@ -374,9 +374,9 @@ Partial Module MD_Parallel
 
             Dim ProcEndTime As Date = Now
             Dim ProcRunTime As TimeSpan = ProcEndTime.Subtract(ProcStartTime)
-            EXT_NorriVan.ProcTicks += ProcRunTime.Ticks
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, ProcRunTime.Ticks)
 
-            MD_VELRELIN_Vars.AzProcessed += 1
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next
         MD_VELRELIN_Vars.PP_Prices_BlockReady(BlockNo) = True
     End Sub
@@ -415,9 +415,9 @@ Partial Module MD_Parallel
 
             Dim ProcEndTime As Date = Now
             Dim ProcRunTime As TimeSpan = ProcEndTime.Subtract(ProcStartTime)
-            EXT_NorriVan.ProcTicks += ProcRunTime.Ticks
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, ProcRunTime.Ticks)
 
-            MD_VELRELIN_Vars.AzProcessed += 1
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next
         MD_VELRELIN_Vars.PP_Prices_BlockReady(BlockNo) = True
     End Sub
@@ -456,9 +456,9 @@ Partial Module MD_Parallel
 
             Dim ProcEndTime As Date = Now
             Dim ProcRunTime As TimeSpan = ProcEndTime.Subtract(ProcStartTime)
-            EXT_NorriVan.ProcTicks += ProcRunTime.Ticks
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, ProcRunTime.Ticks)
 
-            MD_VELRELIN_Vars.AzProcessed += 1
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next
         MD_VELRELIN_Vars.PP_Prices_BlockReady(BlockNo) = True
     End Sub

@@ -68,8 +68,8 @@ Partial Module MD_Parallel
             endRow = Now
             deltaRow = endRow.Subtract(readyRow)
             ' ProcTicks and AzProcessed are totals shared by all blocks, not per block.
-            ProcTicks += deltaRow.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, deltaRow.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(BLK) = True
     End Sub
@@ -113,8 +113,8 @@ Partial Module MD_Parallel
             End If
             endRow = Now
             deltaRow = endRow.Subtract(readyRow)
-            ProcTicks += deltaRow.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, deltaRow.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(BLK) = True
     End Sub
@@ -158,8 +158,8 @@ Partial Module MD_Parallel
             End If
             endRow = Now
             deltaRow = endRow.Subtract(readyRow)
-            ProcTicks += deltaRow.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, deltaRow.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(BLK) = True
     End Sub
@@ -203,8 +203,8 @@ Partial Module MD_Parallel
             End If
             endRow = Now
             deltaRow = endRow.Subtract(readyRow)
-            ProcTicks += deltaRow.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, deltaRow.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(BLK) = True
     End Sub
@@ -248,8 +248,8 @@ Partial Module MD_Parallel
             End If
             endRow = Now
             deltaRow = endRow.Subtract(readyRow)
-            ProcTicks += deltaRow.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, deltaRow.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(BLK) = True
     End Sub
@@ -293,8 +293,8 @@ Partial Module MD_Parallel
             End If
             endRow = Now
             deltaRow = endRow.Subtract(readyRow)
-            ProcTicks += deltaRow.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, deltaRow.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(BLK) = True
     End Sub
@@ -339,8 +339,8 @@ Partial Module MD_Parallel
             End If
             endRow = Now
             deltaRow = endRow.Subtract(readyRow)
-            ProcTicks += deltaRow.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, deltaRow.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(BLK) = True
     End Sub

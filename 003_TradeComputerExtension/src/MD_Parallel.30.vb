@@ -77,8 +77,8 @@ Partial Module MD_Parallel
             TS = CT2.Subtract(CT1)
             ' ProcTicks and AzProcessed are running totals shared by all blocks, not values kept
             ' per block.
-            ProcTicks += TS.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TS.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(CoreIndex) = True
@@ -127,8 +127,8 @@ Partial Module MD_Parallel
             End If
             CT2 = Now
             TS = CT2.Subtract(CT1)
-            ProcTicks += TS.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TS.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(CoreIndex) = True
@@ -177,8 +177,8 @@ Partial Module MD_Parallel
             End If
             CT2 = Now
             TS = CT2.Subtract(CT1)
-            ProcTicks += TS.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TS.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(CoreIndex) = True
@@ -227,8 +227,8 @@ Partial Module MD_Parallel
             End If
             CT2 = Now
             TS = CT2.Subtract(CT1)
-            ProcTicks += TS.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TS.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(CoreIndex) = True
@@ -277,8 +277,8 @@ Partial Module MD_Parallel
             End If
             CT2 = Now
             TS = CT2.Subtract(CT1)
-            ProcTicks += TS.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TS.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(CoreIndex) = True
@@ -327,8 +327,8 @@ Partial Module MD_Parallel
             End If
             CT2 = Now
             TS = CT2.Subtract(CT1)
-            ProcTicks += TS.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TS.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(CoreIndex) = True
@@ -377,8 +377,8 @@ Partial Module MD_Parallel
             End If
             CT2 = Now
             TS = CT2.Subtract(CT1)
-            ProcTicks += TS.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TS.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(CoreIndex) = True
@@ -427,8 +427,8 @@ Partial Module MD_Parallel
             End If
             CT2 = Now
             TS = CT2.Subtract(CT1)
-            ProcTicks += TS.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TS.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(CoreIndex) = True
@@ -477,8 +477,8 @@ Partial Module MD_Parallel
             End If
             CT2 = Now
             TS = CT2.Subtract(CT1)
-            ProcTicks += TS.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TS.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(CoreIndex) = True
@@ -527,8 +527,8 @@ Partial Module MD_Parallel
             End If
             CT2 = Now
             TS = CT2.Subtract(CT1)
-            ProcTicks += TS.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TS.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(CoreIndex) = True
@@ -577,8 +577,8 @@ Partial Module MD_Parallel
             End If
             CT2 = Now
             TS = CT2.Subtract(CT1)
-            ProcTicks += TS.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TS.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Prices_BlockReady(CoreIndex) = True

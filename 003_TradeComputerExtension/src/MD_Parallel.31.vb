@@ -58,8 +58,8 @@ Partial Module MD_Parallel
             dsend = Now
             dt = dsend.Subtract(dstart)
             ' Adds the elapsed time per record in 100 ns ticks, so a 2 ms record adds 20,000.
-            ProcTicks += dt.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, dt.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
         ' Reached only when the whole range has been processed without cancellation.
         PP_Prices_BlockReady(PPNum) = True
@@ -97,8 +97,8 @@ Partial Module MD_Parallel
             If EDDB_Breaker Then PP_Prices_BlockReady(PPNum) = True : Exit Sub
             dsend = Now
             dt = dsend.Subtract(dstart)
-            ProcTicks += dt.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, dt.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
         PP_Prices_BlockReady(PPNum) = True
     End Sub
@@ -135,8 +135,8 @@ Partial Module MD_Parallel
             If EDDB_Breaker Then PP_Prices_BlockReady(PPNum) = True : Exit Sub
             dsend = Now
             dt = dsend.Subtract(dstart)
-            ProcTicks += dt.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, dt.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
         PP_Prices_BlockReady(PPNum) = True
     End Sub
@@ -173,8 +173,8 @@ Partial Module MD_Parallel
             If EDDB_Breaker Then PP_Prices_BlockReady(PPNum) = True : Exit Sub
             dsend = Now
             dt = dsend.Subtract(dstart)
-            ProcTicks += dt.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, dt.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
         PP_Prices_BlockReady(PPNum) = True
     End Sub
@@ -211,8 +211,8 @@ Partial Module MD_Parallel
             If EDDB_Breaker Then PP_Prices_BlockReady(PPNum) = True : Exit Sub
             dsend = Now
             dt = dsend.Subtract(dstart)
-            ProcTicks += dt.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, dt.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
         PP_Prices_BlockReady(PPNum) = True
     End Sub
@@ -249,8 +249,8 @@ Partial Module MD_Parallel
             If EDDB_Breaker Then PP_Prices_BlockReady(PPNum) = True : Exit Sub
             dsend = Now
             dt = dsend.Subtract(dstart)
-            ProcTicks += dt.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, dt.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
         PP_Prices_BlockReady(PPNum) = True
     End Sub
@@ -287,8 +287,8 @@ Partial Module MD_Parallel
             If EDDB_Breaker Then PP_Prices_BlockReady(PPNum) = True : Exit Sub
             dsend = Now
             dt = dsend.Subtract(dstart)
-            ProcTicks += dt.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, dt.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
         PP_Prices_BlockReady(PPNum) = True
     End Sub
@@ -325,8 +325,8 @@ Partial Module MD_Parallel
             If EDDB_Breaker Then PP_Prices_BlockReady(PPNum) = True : Exit Sub
             dsend = Now
             dt = dsend.Subtract(dstart)
-            ProcTicks += dt.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, dt.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
         PP_Prices_BlockReady(PPNum) = True
     End Sub
@@ -363,8 +363,8 @@ Partial Module MD_Parallel
             If EDDB_Breaker Then PP_Prices_BlockReady(PPNum) = True : Exit Sub
             dsend = Now
             dt = dsend.Subtract(dstart)
-            ProcTicks += dt.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, dt.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
         PP_Prices_BlockReady(PPNum) = True
     End Sub
@@ -401,8 +401,8 @@ Partial Module MD_Parallel
             If EDDB_Breaker Then PP_Prices_BlockReady(PPNum) = True : Exit Sub
             dsend = Now
             dt = dsend.Subtract(dstart)
-            ProcTicks += dt.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, dt.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
         PP_Prices_BlockReady(PPNum) = True
     End Sub
@@ -439,8 +439,8 @@ Partial Module MD_Parallel
             If EDDB_Breaker Then PP_Prices_BlockReady(PPNum) = True : Exit Sub
             dsend = Now
             dt = dsend.Subtract(dstart)
-            ProcTicks += dt.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, dt.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
         PP_Prices_BlockReady(PPNum) = True
     End Sub

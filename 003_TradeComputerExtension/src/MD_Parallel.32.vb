@@ -49,8 +49,8 @@ Partial Module MD_Parallel
             End If
             a = Now
             Dim tDiff As TimeSpan = a.Subtract(b)
-            ProcTicks += tDiff.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, tDiff.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Prices_BlockReady(CB) = True
     End Sub
@@ -391,8 +391,8 @@ Partial Module MD_Parallel
 
             a = Now
             Dim tDiff As TimeSpan = a.Subtract(b)
-            ProcTicks += tDiff.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, tDiff.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Station_BlockReady(CB) = True
     End Sub

@@ -277,8 +277,8 @@ Partial Module MD_Parallel
 
             EndTS = Now
             carr = EndTS.Subtract(StartTS)
-            ProcTicks += carr.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, carr.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_Station_BlockReady(i) = True

@@ -230,8 +230,8 @@ Partial Module MD_Parallel
             t1 = Now
             diff = t1.Subtract(t0)
             ' Skipped records are timed and counted as well.
-            ProcTicks = ProcTicks + diff.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, diff.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
 endSub:
         PP_Station_BlockReady(B) = True

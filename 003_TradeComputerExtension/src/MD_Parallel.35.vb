@@ -239,8 +239,8 @@ Partial Module MD_Parallel
             t2 = Now
             Dim Tds As TimeSpan = t2.Subtract(t1)
             ' Time and count are also added for skipped and empty records.
-            ProcTicks = ProcTicks + Tds.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Tds.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Station_BlockReady(CoreNr) = True
 

@@ -318,8 +318,8 @@ Partial Module MD_Parallel
             tSpan = PerfEndTime.Subtract(PerfStartTime)
             ' Ticks are 100-nanosecond units. ProcTicks and AzProcessed also count rows that were
             ' skipped or had no station.
-            EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + tSpan.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, tSpan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next  'ArrayFill
 

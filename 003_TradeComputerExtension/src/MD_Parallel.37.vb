@@ -290,8 +290,8 @@ Partial Module MD_Parallel
             EndTime = Now()
             ProcTest = EndTime.Subtract(StartTime)
             ' Time and count include stations that were skipped as unchanged.
-            EXT_NorriVan.ProcTicks += ProcTest.Ticks
-            MD_VELRELIN_Vars.AzProcessed += 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, ProcTest.Ticks)
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next i
 
         MD_VELRELIN_Vars.PP_Station_BlockReady(CpuCoreNr) = True

@@ -239,8 +239,8 @@ Partial Module MD_Parallel
             ST2 = Now()
             StatInfo = ST2.Subtract(ST1)
             ' Skipped and empty stations are timed and counted too.
-            ProcTicks += StatInfo.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, StatInfo.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Station_BlockReady(MyCorePart) = True
     End Sub

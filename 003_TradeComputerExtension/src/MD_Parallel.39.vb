@@ -247,8 +247,8 @@ Module MD_Parallel
             TimeAfter = Now
             TimeSpan = TimeAfter.Subtract(TimeBefore)
             ' ProcTicks is not indexed by block, so it sums the time of every block.
-            EXT_NorriVan.ProcTicks += TimeSpan.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, TimeSpan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         ' The flag is set even after an abort, so waiters see this block as finished.
         PP_Station_BlockReady(c) = True

@@ -73,8 +73,8 @@ Partial Module MD_Parallel
             Timex = TimeEnd.Subtract(TimeStr)
             ' ProcTicks and AzProcessed add up across every row of every block, which gives the
             ' total elapsed time and the progress count.
-            ProcTicks += Timex.Ticks
-            AzProcessed += 1&
+            Threading.Interlocked.Add(ProcTicks, Timex.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         ' The ready flag is set even after an abort, so anything waiting on this block is
@@ -127,8 +127,8 @@ Partial Module MD_Parallel
 
             TimeEnd = Now
             Timex = TimeEnd.Subtract(TimeStr)
-            ProcTicks += Timex.Ticks
-            AzProcessed += 1&
+            Threading.Interlocked.Add(ProcTicks, Timex.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_MarketIDs_BlockReady(Proc) = True
@@ -179,8 +179,8 @@ Partial Module MD_Parallel
 
             TimeEnd = Now
             Timex = TimeEnd.Subtract(TimeStr)
-            ProcTicks += Timex.Ticks
-            AzProcessed += 1&
+            Threading.Interlocked.Add(ProcTicks, Timex.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_MarketIDs_BlockReady(Proc) = True
@@ -231,8 +231,8 @@ Partial Module MD_Parallel
 
             TimeEnd = Now
             Timex = TimeEnd.Subtract(TimeStr)
-            ProcTicks += Timex.Ticks
-            AzProcessed += 1&
+            Threading.Interlocked.Add(ProcTicks, Timex.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_MarketIDs_BlockReady(Proc) = True
@@ -283,8 +283,8 @@ Partial Module MD_Parallel
 
             TimeEnd = Now
             Timex = TimeEnd.Subtract(TimeStr)
-            ProcTicks += Timex.Ticks
-            AzProcessed += 1&
+            Threading.Interlocked.Add(ProcTicks, Timex.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_MarketIDs_BlockReady(Proc) = True
@@ -335,8 +335,8 @@ Partial Module MD_Parallel
 
             TimeEnd = Now
             Timex = TimeEnd.Subtract(TimeStr)
-            ProcTicks += Timex.Ticks
-            AzProcessed += 1&
+            Threading.Interlocked.Add(ProcTicks, Timex.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_MarketIDs_BlockReady(Proc) = True
@@ -388,8 +388,8 @@ Partial Module MD_Parallel
 
             TimeEnd = Now
             Timex = TimeEnd.Subtract(TimeStr)
-            ProcTicks += Timex.Ticks
-            AzProcessed += 1&
+            Threading.Interlocked.Add(ProcTicks, Timex.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_MarketIDs_BlockReady(Proc) = True

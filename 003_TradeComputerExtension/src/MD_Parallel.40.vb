@@ -235,8 +235,8 @@ Partial Module MD_Parallel
             If AbortUpdate = True Then Exit For
             EndTime = Now
             span = EndTime.Subtract(StartTime)
-            ProcTicks += span.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, span.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Station_BlockReady(CoreID) = True
     End Sub

@@ -231,8 +231,8 @@ Partial Module MD_Parallel
             If AbortUpdate Then Exit For
             Stopt = Now()
             ThreadT = Stopt.Subtract(StartT)
-            ProcTicks += ThreadT.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ThreadT.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         ' The block is marked ready on abort as well as on completion.
         PP_Station_BlockReady(10) = True

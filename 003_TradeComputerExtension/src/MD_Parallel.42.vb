@@ -308,8 +308,8 @@ Partial Module MD_Parallel
             Diff1 = d2.Subtract(d1)
 
             ' Every record in range is timed and counted, whether it was skipped or updated.
-            ProcTicks += Diff1.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Diff1.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
 

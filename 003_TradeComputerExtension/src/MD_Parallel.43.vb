@@ -257,8 +257,8 @@ Partial Module MD_Parallel
             ' unchanged ones.
             AProcEndTime = Date.Now
             ASpanTime = AProcEndTime.Subtract(AProcStartTime)
-            ProcTicks += ASpanTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ASpanTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_Station_BlockReady(B) = True

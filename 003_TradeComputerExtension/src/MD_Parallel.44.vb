@@ -204,8 +204,8 @@ Partial Module MD_Parallel
             TickDifference = StopT.Subtract(StartT)
             ' Skipped stations are counted and timed as well, but a station ending in an abort is
             ' not.
-            ProcTicks += TickDifference.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TickDifference.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Station_BlockReady(13) = True

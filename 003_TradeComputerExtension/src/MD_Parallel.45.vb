@@ -263,8 +263,8 @@ Module MD_Parallel
             EndTime = Now
             Deltas = EndTime.Subtract(StartTime)
             ' Time and count include stations skipped as unchanged.
-            ProcTicks = ProcTicks + Deltas.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, Deltas.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Station_BlockReady(c) = True
     End Sub

@@ -322,10 +322,10 @@ Partial Module MD_Parallel
             End If
             finish = Now
             TimeSpan = finish.Subtract(start)
-            ProcTicks += TimeSpan.Ticks
+            Threading.Interlocked.Add(ProcTicks, TimeSpan.Ticks)
             ' Records with no text and skipped records are counted too, so AzProcessed follows
             ' rows visited, not rows updated.
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         ' This is reached both after a full run and after an abort, so the block always reports

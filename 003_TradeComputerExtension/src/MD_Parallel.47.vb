@@ -295,8 +295,8 @@ Partial Module MD_Parallel
             Dim QueryEnd As DateTime = Now
             sTime = QueryEnd.Subtract(QueryStart)
             ' Time and count include stations that were skipped as unchanged or empty.
-            ProcTicks += sTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, sTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Station_BlockReady(CPUID) = True
     End Sub

@@ -315,8 +315,8 @@ Partial Module MD_Parallel
             DiffTime = ToTime.Subtract(FromTime)
 
             ' Time and count are added for every station, skipped ones included.
-            ProcTicks += DiffTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, DiffTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
 

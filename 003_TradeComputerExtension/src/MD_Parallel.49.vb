@@ -257,8 +257,8 @@ Partial Module MD_Parallel
             dftTo = Now
             Dim TimeDiffTemp As TimeSpan = dftTo.Subtract(dtFrom)
             ' Time and count are added for every index, including skipped and empty stations.
-            ProcTicks += TimeDiffTemp.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TimeDiffTemp.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
         PP_Station_BlockReady(c) = True
     End Sub

@@ -54,8 +54,8 @@ Partial Module MD_Parallel
             BEndTime = Now
             BProcTime = BEndTime.Subtract(BStartTime)
             ' ProcTicks sums the time per row in 100 ns ticks, taken from Now at both ends.
-            ProcTicks += BProcTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, BProcTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(a) = True
     End Sub
@@ -92,8 +92,8 @@ Partial Module MD_Parallel
             If AbortUpdate Then Exit For
             BEndTime = Now
             BProcTime = BEndTime.Subtract(BStartTime)
-            ProcTicks += BProcTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, BProcTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(a) = True
     End Sub
@@ -130,8 +130,8 @@ Partial Module MD_Parallel
             If AbortUpdate Then Exit For
             BEndTime = Now
             BProcTime = BEndTime.Subtract(BStartTime)
-            ProcTicks += BProcTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, BProcTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(a) = True
     End Sub
@@ -168,8 +168,8 @@ Partial Module MD_Parallel
             If AbortUpdate Then Exit For
             BEndTime = Now
             BProcTime = BEndTime.Subtract(BStartTime)
-            ProcTicks += BProcTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, BProcTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(a) = True
     End Sub
@@ -206,8 +206,8 @@ Partial Module MD_Parallel
             If AbortUpdate Then Exit For
             BEndTime = Now
             BProcTime = BEndTime.Subtract(BStartTime)
-            ProcTicks += BProcTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, BProcTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(a) = True
     End Sub
@@ -244,8 +244,8 @@ Partial Module MD_Parallel
             If AbortUpdate Then Exit For
             BEndTime = Now
             BProcTime = BEndTime.Subtract(BStartTime)
-            ProcTicks += BProcTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, BProcTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(a) = True
     End Sub

@@ -223,8 +223,8 @@ Partial Module MD_Parallel
             If AbortUpdate Then Exit For
             EndTime = Date.Now
             TotalTime = EndTime.Subtract(StartTime)
-            ProcTicks += TotalTime.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, TotalTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         ' Set even after an abort.
         PP_Station_BlockReady(BlockNumber) = True

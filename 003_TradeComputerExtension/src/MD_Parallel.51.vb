@@ -322,8 +322,8 @@ Partial Module MD_Parallel
             mT2 = Now()
             mTS = mT2.Subtract(mT1)
             ' Skipped and unchanged records are also timed and counted.
-            ProcTicks += mTS.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, mTS.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next x
         PP_Station_BlockReady(y) = True
     End Sub

@@ -206,8 +206,8 @@ Partial Module MD_Parallel
             Dim DtEnd As Date = Now
             Dim DtDiff As TimeSpan = DtEnd.Subtract(DtStart)
             ' Time and count are added for skipped stations as well.
-            ProcTicks += DtDiff.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, DtDiff.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         ' Set only after the whole slice is done, so a waiter can treat true as "this block's rows

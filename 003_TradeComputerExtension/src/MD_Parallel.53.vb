@@ -271,8 +271,8 @@ Partial Module MD_Parallel
             EndTime = Now()
             Dim Diff As TimeSpan = EndTime.Subtract(StartTime)
             ' Skipped rows are timed and counted as well.
-            ProcTicks += Diff.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Diff.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Station_BlockReady(BlockNo) = True

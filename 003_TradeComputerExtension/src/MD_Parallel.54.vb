@@ -239,8 +239,8 @@ Partial Module MD_Parallel
             TickDiff = LaterTick.Subtract(NowTick)
             TickDif = TickDiff.Ticks
             ' ProcTicks sums per-record durations in 100 ns ticks, skipped records included.
-            ProcTicks += TickDif
-            AzProcessed += 1I
+            Threading.Interlocked.Add(ProcTicks, TickDif)
+            Threading.Interlocked.Increment(AzProcessed)
         Next ii
         PP_Station_BlockReady(CPUCoreNr) = True
     End Sub

@@ -330,9 +330,9 @@ Partial Module MD_Parallel
             Dim tspan As TimeSpan = EndDate.Subtract(StartDate)
 
             ' Skipped stations are timed and counted as well.
-            ProcTicks = ProcTicks + tspan.Ticks
+            Threading.Interlocked.Add(ProcTicks, tspan.Ticks)
 
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Increment(AzProcessed)
 
 
         Next
@@ -569,8 +569,8 @@ Partial Module MD_Parallel
             If AbortUpdate Then Exit For
             T2 = Now
             Dur = T2.Subtract(T1)
-            ProcTicks += Dur.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Dur.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Station_BlockReady(RowSt) = True
     End Sub

@@ -229,8 +229,8 @@ Partial Module MD_Parallel
             ' Time and count include stations that were skipped as unchanged.
             LoopEndTime = Now()
             Dim ProcTime As TimeSpan = LoopEndTime.Subtract(LoopStartTime)
-            ProcTicks += ProcTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next SArr
         PP_Station_BlockReady(TaskIndex) = True
     End Sub

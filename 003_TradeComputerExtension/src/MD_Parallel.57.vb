@@ -303,8 +303,8 @@ Partial Module MD_Parallel
 
             ProcEnd = Now
             TimeSpanResult = ProcEnd.Subtract(ProcStart)
-            ProcTicks += TimeSpanResult.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TimeSpanResult.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next x
 

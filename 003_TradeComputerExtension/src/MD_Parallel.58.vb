@@ -235,8 +235,8 @@ Partial Module MD_Parallel
             If AbortUpdate Then Exit For
             EndTicks = Now
             ElapsedTicks = EndTicks.Subtract(StartTicks)
-            ProcTicks += ElapsedTicks.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ElapsedTicks.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Station_BlockReady(BlockNo) = True
     End Sub

@@ -166,8 +166,8 @@ Partial Module MD_Parallel
             Finish = Now
             Dim Duration As System.TimeSpan = Finish.Subtract(Start)
             ' Time and count include skipped and empty rows.
-            ProcTicks = ProcTicks + Duration.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Duration.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next azSt
 
         PP_Station_BlockReady(Ct) = True

@@ -278,9 +278,9 @@ Partial Module MD_Parallel
 
             NewTic = Now
             ProcTic = NewTic.Subtract(OldTic)
-            ProcTicks += ProcTic.Ticks
+            Threading.Interlocked.Add(ProcTicks, ProcTic.Ticks)
             ' Every row visited counts, updated or not, because this drives the progress bar.
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
 
             ' Abort is checked after each row, so the current row always finishes.
             If AbortUpdate = True Then
@@ -397,8 +397,8 @@ Partial Module MD_Parallel
 
             NewTic = Now
             ProcTic = NewTic.Subtract(OldTic)
-            ProcTicks += ProcTic.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcTic.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             If AbortUpdate = True Then
                 Exit For

@@ -222,7 +222,7 @@ Partial Module MD_Parallel
             PrT1 = Now
             z0 = PrT1.Subtract(PrT0)
             ' Skipped and empty records are timed and counted too.
-            ProcTicks += z0.Ticks : AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, z0.Ticks) : Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Station_BlockReady(30) = True

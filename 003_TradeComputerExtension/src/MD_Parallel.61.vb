@@ -265,8 +265,8 @@ Partial Module MD_Parallel
             ' and empty entries.
             StopZ = Now()
             Dim TimeElapsed = StopZ.Subtract(StartZ)
-            EXT_NorriVan.ProcTicks += TimeElapsed.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, TimeElapsed.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Station_BlockReady(Pn) = True

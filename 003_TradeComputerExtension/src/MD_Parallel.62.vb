@@ -237,8 +237,8 @@ Partial Module MD_Parallel
             If AbortUpdate Then Exit For
             pt2 = Now
             Dim timespan As TimeSpan = pt2.Subtract(pt1)
-            ProcTicks += timespan.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, timespan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         ' This is set even after an abort, so the waiting caller is released.
         PP_Station_BlockReady(i) = 1

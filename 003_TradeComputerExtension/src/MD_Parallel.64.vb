@@ -392,8 +392,8 @@ Wait:
                 Ar_REF_Stations(StationID, 5) = StationID
 
                 ProcEnd = Now
-                ProcTicks += ProcEnd.Subtract(ProcStart).Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, ProcEnd.Subtract(ProcStart).Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 ' Checked after the row is stored, so the current record is still written when
                 ' another worker has set the breaker.
                 If EDDB_Breaker = True Then Exit Sub

@@ -72,8 +72,8 @@ Partial Module MD_Parallel
                 'KPI End datetime and calculate processing ticks
                 Time2 = Now
                 ' Ticks are 100-nanosecond units, so a row taking 2 ms adds 20,000.
-                ProcTicks += Time2.Subtract(Time1).Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, Time2.Subtract(Time1).Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
 
                 'BREAKER
                 If EDDB_Breaker Then Exit Sub
@@ -147,8 +147,8 @@ Partial Module MD_Parallel
 
                 'KPI End datetime and calculate processing ticks
                 Time2 = Now
-                ProcTicks += Time2.Subtract(Time1).Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, Time2.Subtract(Time1).Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
 
                 'BREAKER
                 If EDDB_Breaker Then Exit Sub
@@ -219,8 +219,8 @@ Partial Module MD_Parallel
 
                 'KPI End datetime and calculate processing ticks
                 Time2 = Now
-                ProcTicks += Time2.Subtract(Time1).Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, Time2.Subtract(Time1).Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
 
                 'BREAKER
                 If EDDB_Breaker Then Exit Sub
@@ -288,8 +288,8 @@ Partial Module MD_Parallel
 
                 'KPI End datetime and calculate processing ticks
                 Time2 = Now
-                ProcTicks += Time2.Subtract(Time1).Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, Time2.Subtract(Time1).Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
 
                 'BREAKER
                 If EDDB_Breaker Then Exit Sub
@@ -357,8 +357,8 @@ Partial Module MD_Parallel
 
                 'KPI End datetime and calculate processing ticks
                 Time2 = Now
-                ProcTicks += Time2.Subtract(Time1).Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, Time2.Subtract(Time1).Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
 
                 'BREAKER
                 If EDDB_Breaker Then Exit Sub
@@ -426,8 +426,8 @@ Partial Module MD_Parallel
 
                 'KPI End datetime and calculate processing ticks
                 Time2 = Now
-                ProcTicks += Time2.Subtract(Time1).Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, Time2.Subtract(Time1).Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
 
                 'BREAKER
                 If EDDB_Breaker Then Exit Sub

@@ -73,8 +73,8 @@ Partial Module MD_Parallel
                 Dim span = ProcTime2.Subtract(ProcTime1)
                 ' The time for each record, including the parsing above, is added to a total
                 ' shared by all blocks.
-                EXT_NorriVan.ProcTicks += span.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, span.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 ' Checked only after a record is stored. Leaving here skips the ready flag at the
                 ' end, so a stopped block stays marked not ready.
                 If EDDB_Breaker Then Exit Sub
@@ -141,8 +141,8 @@ Partial Module MD_Parallel
 
                 ProcTime2 = Now
                 Dim span = ProcTime2.Subtract(ProcTime1)
-                EXT_NorriVan.ProcTicks += span.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, span.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 ' Leaving here skips the ready flag below, so this block stays marked not ready.
                 If EDDB_Breaker Then Exit Sub
             Next y
@@ -205,8 +205,8 @@ Partial Module MD_Parallel
 
                 ProcTime2 = Now
                 Dim span = ProcTime2.Subtract(ProcTime1)
-                EXT_NorriVan.ProcTicks += span.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, span.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 ' Leaving here skips the ready flag below, so this block stays marked not ready.
                 If EDDB_Breaker Then Exit Sub
             Next y
@@ -269,8 +269,8 @@ Partial Module MD_Parallel
 
                 ProcTime2 = Now
                 Dim span = ProcTime2.Subtract(ProcTime1)
-                EXT_NorriVan.ProcTicks += span.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, span.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 ' Leaving here skips the ready flag below, so this block stays marked not ready.
                 If EDDB_Breaker Then Exit Sub
             Next y
@@ -333,8 +333,8 @@ Partial Module MD_Parallel
 
                 ProcTime2 = Now
                 Dim span = ProcTime2.Subtract(ProcTime1)
-                EXT_NorriVan.ProcTicks += span.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, span.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 ' Leaving here skips the ready flag below, so this block stays marked not ready.
                 If EDDB_Breaker Then Exit Sub
             Next y
@@ -398,8 +398,8 @@ Partial Module MD_Parallel
 
                 ProcTime2 = Now
                 Dim span = ProcTime2.Subtract(ProcTime1)
-                EXT_NorriVan.ProcTicks += span.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, span.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 ' Leaving here skips the ready flag below, so this block stays marked not ready.
                 If EDDB_Breaker Then Exit Sub
             Next y

@@ -69,8 +69,8 @@ Partial Module MD_Parallel
                 EndDate = Now
                 Dim DuTS As TimeSpan = EndDate.Subtract(StartDate)
                 ' Only the per-record work is timed, so setup before the loop is not counted.
-                EXT_NorriVan.ProcTicks += DuTS.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DuTS.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 ' Cancellation is checked after the record is stored and counted. The table
                 ' therefore never holds a half-written row from the step where the cancel was
                 ' seen.
@@ -130,8 +130,8 @@ Partial Module MD_Parallel
 
                 EndDate = Now
                 Dim DuTS As TimeSpan = EndDate.Subtract(StartDate)
-                EXT_NorriVan.ProcTicks += DuTS.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DuTS.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 If EDDB_Breaker = True Then Exit Sub
             Next
         Catch ex As Exception
@@ -186,8 +186,8 @@ Partial Module MD_Parallel
 
                 EndDate = Now
                 Dim DuTS As TimeSpan = EndDate.Subtract(StartDate)
-                EXT_NorriVan.ProcTicks += DuTS.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DuTS.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 If EDDB_Breaker = True Then Exit Sub
             Next
         Catch ex As Exception
@@ -242,8 +242,8 @@ Partial Module MD_Parallel
 
                 EndDate = Now
                 Dim DuTS As TimeSpan = EndDate.Subtract(StartDate)
-                EXT_NorriVan.ProcTicks += DuTS.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DuTS.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 If EDDB_Breaker = True Then Exit Sub
             Next
         Catch ex As Exception
@@ -298,8 +298,8 @@ Partial Module MD_Parallel
 
                 EndDate = Now
                 Dim DuTS As TimeSpan = EndDate.Subtract(StartDate)
-                EXT_NorriVan.ProcTicks += DuTS.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DuTS.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 If EDDB_Breaker = True Then Exit Sub
             Next
         Catch ex As Exception
@@ -355,8 +355,8 @@ Partial Module MD_Parallel
 
                 EndDate = Now
                 Dim DuTS As TimeSpan = EndDate.Subtract(StartDate)
-                EXT_NorriVan.ProcTicks += DuTS.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DuTS.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 If EDDB_Breaker = True Then Exit Sub
             Next
         Catch ex As Exception

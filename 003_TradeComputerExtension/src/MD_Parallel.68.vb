@@ -59,8 +59,8 @@ Partial Module MD_Parallel
                 ENDED = Now
                 ' These are the accumulated per-row time and row count that are shared by all
                 ' blocks and used for progress and timing.
-                ProcTicks += ENDED.Subtract(started).Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, ENDED.Subtract(started).Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 ' The stop flag is checked only after a row is fully stored, so the current row
                 ' always completes. Returning here skips the ready flag below.
                 If EDDB_Breaker = True Then
@@ -115,8 +115,8 @@ Partial Module MD_Parallel
                 Ar_REF_Stations(i_out, 4) = strName
                 Ar_REF_Stations(i_out, 5) = i_out
                 ENDED = Now
-                ProcTicks += ENDED.Subtract(started).Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, ENDED.Subtract(started).Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 ' Checked after the row is stored. Returning here leaves the ready flag False.
                 If EDDB_Breaker = True Then
                     Return
@@ -168,8 +168,8 @@ Partial Module MD_Parallel
                 Ar_REF_Stations(i_out, 4) = strName
                 Ar_REF_Stations(i_out, 5) = i_out
                 ENDED = Now
-                ProcTicks += ENDED.Subtract(started).Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, ENDED.Subtract(started).Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 ' Checked after the row is stored. Returning here leaves the ready flag False.
                 If EDDB_Breaker = True Then
                     Return
@@ -221,8 +221,8 @@ Partial Module MD_Parallel
                 Ar_REF_Stations(i_out, 4) = strName
                 Ar_REF_Stations(i_out, 5) = i_out
                 ENDED = Now
-                ProcTicks += ENDED.Subtract(started).Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, ENDED.Subtract(started).Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 ' Checked after the row is stored. Returning here leaves the ready flag False.
                 If EDDB_Breaker = True Then
                     Return
@@ -274,8 +274,8 @@ Partial Module MD_Parallel
                 Ar_REF_Stations(i_out, 4) = strName
                 Ar_REF_Stations(i_out, 5) = i_out
                 ENDED = Now
-                ProcTicks += ENDED.Subtract(started).Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, ENDED.Subtract(started).Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 ' Checked after the row is stored. Returning here leaves the ready flag False.
                 If EDDB_Breaker = True Then
                     Return
@@ -329,8 +329,8 @@ Partial Module MD_Parallel
                 Ar_REF_Stations(i_out, 4) = strName
                 Ar_REF_Stations(i_out, 5) = i_out
                 ENDED = Now
-                ProcTicks += ENDED.Subtract(started).Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, ENDED.Subtract(started).Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 ' Checked after the row is stored. Returning here leaves the ready flag False.
                 If EDDB_Breaker = True Then
                     Return

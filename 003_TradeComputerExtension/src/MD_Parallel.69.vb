@@ -60,8 +60,8 @@ Partial Module MD_Parallel
                 t2 = Now
                 ' Ticks are 100-nanosecond units. This adds the time spent on this row to the
                 ' shared total.
-                ProcTicks += t2.Subtract(t1).Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, t2.Subtract(t1).Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 ' Leaving here skips the line that sets the ready flag, so a cancelled block stays
                 ' marked not ready.
                 If EDDB_Breaker = True Then Exit Sub
@@ -119,8 +119,8 @@ Partial Module MD_Parallel
                 Ar_REF_Stations(StationID_EDDB, 5) = StationID_EDDB
 
                 t2 = Now
-                ProcTicks += t2.Subtract(t1).Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, t2.Subtract(t1).Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 If EDDB_Breaker = True Then Exit Sub
             Next
         Catch ex As Exception
@@ -172,8 +172,8 @@ Partial Module MD_Parallel
                 Ar_REF_Stations(StationID_EDDB, 5) = StationID_EDDB
 
                 t2 = Now
-                ProcTicks += t2.Subtract(t1).Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, t2.Subtract(t1).Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 If EDDB_Breaker = True Then Exit Sub
             Next
         Catch ex As Exception
@@ -225,8 +225,8 @@ Partial Module MD_Parallel
                 Ar_REF_Stations(StationID_EDDB, 5) = StationID_EDDB
 
                 t2 = Now
-                ProcTicks += t2.Subtract(t1).Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, t2.Subtract(t1).Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 If EDDB_Breaker = True Then Exit Sub
             Next
         Catch ex As Exception
@@ -278,8 +278,8 @@ Partial Module MD_Parallel
                 Ar_REF_Stations(StationID_EDDB, 5) = StationID_EDDB
 
                 t2 = Now
-                ProcTicks += t2.Subtract(t1).Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, t2.Subtract(t1).Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 If EDDB_Breaker = True Then Exit Sub
             Next
         Catch ex As Exception
@@ -331,8 +331,8 @@ Partial Module MD_Parallel
                 Ar_REF_Stations(StationID_EDDB, 5) = StationID_EDDB
 
                 t2 = Now
-                ProcTicks += t2.Subtract(t1).Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, t2.Subtract(t1).Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 If EDDB_Breaker = True Then Exit Sub
             Next
         Catch ex As Exception

@@ -97,9 +97,9 @@ Partial Module MD_Parallel
 
             T2 = Now
             Dim Span As TimeSpan = T2.Subtract(T1)
-            ProcTicks += Span.Ticks
+            Threading.Interlocked.Add(ProcTicks, Span.Ticks)
 
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
             ' This check comes after the counter, so the system just handled is counted before the
             ' loop stops.
             If AbortUpdate Then Exit For
@@ -179,9 +179,9 @@ Partial Module MD_Parallel
 
             T2 = Now
             Dim Span As TimeSpan = T2.Subtract(T1)
-            ProcTicks += Span.Ticks
+            Threading.Interlocked.Add(ProcTicks, Span.Ticks)
 
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate Then Exit For
 
         Next
@@ -259,9 +259,9 @@ Partial Module MD_Parallel
 
             T2 = Now
             Dim Span As TimeSpan = T2.Subtract(T1)
-            ProcTicks += Span.Ticks
+            Threading.Interlocked.Add(ProcTicks, Span.Ticks)
 
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
             If AbortUpdate Then Exit For
 
         Next

@@ -66,8 +66,8 @@ Partial Module MD_Parallel
 
                 Time2 = Now
                 Dim DelTime1 = Time2.Subtract(Time1)
-                EXT_NorriVan.ProcTicks += DelTime1.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DelTime1.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
                 ' A cancel leaves here without reaching the ready flag at the end, so
                 ' PP_EDDB_REF_Stations_BlockReady(32) stays False.
                 If EDDB_Breaker Then Exit Sub
@@ -214,8 +214,8 @@ Partial Module MD_Parallel
             Dim DelTime1 = Time2.Subtract(Time1)
             ' ProcTicks sums per-row time across all blocks, so with blocks running in parallel it
             ' can exceed the elapsed time, e.g. four blocks busy for 2 s each add 8 s.
-            EXT_NorriVan.ProcTicks += DelTime1.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DelTime1.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
 
         PP_Prices_BlockReady(pBlock) = True
@@ -266,8 +266,8 @@ Partial Module MD_Parallel
 
             Time2 = Now
             Dim DelTime1 = Time2.Subtract(Time1)
-            EXT_NorriVan.ProcTicks += DelTime1.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DelTime1.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
 
         PP_Prices_BlockReady(pBlock) = True
@@ -315,8 +315,8 @@ Partial Module MD_Parallel
 
             Time2 = Now
             Dim DelTime1 = Time2.Subtract(Time1)
-            EXT_NorriVan.ProcTicks += DelTime1.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DelTime1.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
 
         PP_Prices_BlockReady(pBlock) = True
@@ -365,8 +365,8 @@ Partial Module MD_Parallel
 
             Time2 = Now
             Dim DelTime1 = Time2.Subtract(Time1)
-            EXT_NorriVan.ProcTicks += DelTime1.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DelTime1.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
 
         PP_Prices_BlockReady(pBlock) = True
@@ -413,8 +413,8 @@ Partial Module MD_Parallel
 
             Time2 = Now
             Dim DelTime1 = Time2.Subtract(Time1)
-            EXT_NorriVan.ProcTicks += DelTime1.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DelTime1.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
 
         PP_Prices_BlockReady(pBlock) = True
@@ -461,8 +461,8 @@ Partial Module MD_Parallel
 
             Time2 = Now
             Dim DelTime1 = Time2.Subtract(Time1)
-            EXT_NorriVan.ProcTicks += DelTime1.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DelTime1.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
 
         PP_Prices_BlockReady(pBlock) = True
@@ -509,8 +509,8 @@ Partial Module MD_Parallel
 
             Time2 = Now
             Dim DelTime1 = Time2.Subtract(Time1)
-            EXT_NorriVan.ProcTicks += DelTime1.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DelTime1.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
 
         PP_Prices_BlockReady(pBlock) = True

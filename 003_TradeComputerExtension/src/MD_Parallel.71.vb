@@ -69,9 +69,9 @@ Partial Module MD_Parallel
             EndTime = Now
             ' Measures this one entry, from reading the slot to the cancel check.
             Dim elapsedSpan As TimeSpan = EndTime.Subtract(StartTime)
-            ProcTicks += elapsedSpan.Ticks
+            Threading.Interlocked.Add(ProcTicks, elapsedSpan.Ticks)
             ' Advances once per row, empty slots included.
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         ' Set only after every row of the slice has been handled.
@@ -120,8 +120,8 @@ Partial Module MD_Parallel
 
             EndTime = Now
             Dim elapsedSpan As TimeSpan = EndTime.Subtract(StartTime)
-            ProcTicks += elapsedSpan.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, elapsedSpan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_Prices_BlockReady(ThreadNum) = True
@@ -169,8 +169,8 @@ Partial Module MD_Parallel
 
             EndTime = Now
             Dim elapsedSpan As TimeSpan = EndTime.Subtract(StartTime)
-            ProcTicks += elapsedSpan.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, elapsedSpan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_Prices_BlockReady(ThreadNum) = True
@@ -218,8 +218,8 @@ Partial Module MD_Parallel
 
             EndTime = Now
             Dim elapsedSpan As TimeSpan = EndTime.Subtract(StartTime)
-            ProcTicks += elapsedSpan.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, elapsedSpan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_Prices_BlockReady(ThreadNum) = True
@@ -267,8 +267,8 @@ Partial Module MD_Parallel
 
             EndTime = Now
             Dim elapsedSpan As TimeSpan = EndTime.Subtract(StartTime)
-            ProcTicks += elapsedSpan.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, elapsedSpan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_Prices_BlockReady(ThreadNum) = True
@@ -316,8 +316,8 @@ Partial Module MD_Parallel
 
             EndTime = Now
             Dim elapsedSpan As TimeSpan = EndTime.Subtract(StartTime)
-            ProcTicks += elapsedSpan.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, elapsedSpan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_Prices_BlockReady(ThreadNum) = True
@@ -365,8 +365,8 @@ Partial Module MD_Parallel
 
             EndTime = Now
             Dim elapsedSpan As TimeSpan = EndTime.Subtract(StartTime)
-            ProcTicks += elapsedSpan.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, elapsedSpan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_Prices_BlockReady(ThreadNum) = True
@@ -414,8 +414,8 @@ Partial Module MD_Parallel
 
             EndTime = Now
             Dim elapsedSpan As TimeSpan = EndTime.Subtract(StartTime)
-            ProcTicks += elapsedSpan.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, elapsedSpan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_Prices_BlockReady(ThreadNum) = True
@@ -463,8 +463,8 @@ Partial Module MD_Parallel
 
             EndTime = Now
             Dim elapsedSpan As TimeSpan = EndTime.Subtract(StartTime)
-            ProcTicks += elapsedSpan.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, elapsedSpan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_Prices_BlockReady(ThreadNum) = True
@@ -512,8 +512,8 @@ Partial Module MD_Parallel
 
             EndTime = Now
             Dim elapsedSpan As TimeSpan = EndTime.Subtract(StartTime)
-            ProcTicks += elapsedSpan.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, elapsedSpan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_Prices_BlockReady(ThreadNum) = True
@@ -561,8 +561,8 @@ Partial Module MD_Parallel
 
             EndTime = Now
             Dim elapsedSpan As TimeSpan = EndTime.Subtract(StartTime)
-            ProcTicks += elapsedSpan.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, elapsedSpan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_Prices_BlockReady(ThreadNum) = True

@@ -76,10 +76,10 @@ Partial Module MD_Parallel
             ' ticks. ProcTicks is only meaningful when summed over many items.
             Ft = Now
             Ts = Ft.Subtract(Ct)
-            EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + Ts.Ticks
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, Ts.Ticks)
             ' This counts every item visited, including Nothing entries and lines that did not
             ' replace the stored price.
-            MD_VELRELIN_Vars.AzProcessed = MD_VELRELIN_Vars.AzProcessed + 1
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next ' --------- 
         MD_VELRELIN_Vars.PP_Prices_BlockReady(Block) = True
     End Sub
@@ -130,8 +130,8 @@ Partial Module MD_Parallel
             End If
             Ft = Now
             Ts = Ft.Subtract(Ct)
-            EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + Ts.Ticks
-            MD_VELRELIN_Vars.AzProcessed = MD_VELRELIN_Vars.AzProcessed + 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, Ts.Ticks)
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next ' --------- 
         MD_VELRELIN_Vars.PP_Prices_BlockReady(Block) = True
     End Sub
@@ -181,8 +181,8 @@ Partial Module MD_Parallel
             End If
             Ft = Now
             Ts = Ft.Subtract(Ct)
-            EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + Ts.Ticks
-            MD_VELRELIN_Vars.AzProcessed = MD_VELRELIN_Vars.AzProcessed + 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, Ts.Ticks)
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next ' --------- 
         MD_VELRELIN_Vars.PP_Prices_BlockReady(Block) = True
     End Sub
@@ -232,8 +232,8 @@ Partial Module MD_Parallel
             End If
             Ft = Now
             Ts = Ft.Subtract(Ct)
-            EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + Ts.Ticks
-            MD_VELRELIN_Vars.AzProcessed = MD_VELRELIN_Vars.AzProcessed + 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, Ts.Ticks)
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next ' --------- 
         MD_VELRELIN_Vars.PP_Prices_BlockReady(Block) = True
     End Sub
@@ -283,8 +283,8 @@ Partial Module MD_Parallel
             End If
             Ft = Now
             Ts = Ft.Subtract(Ct)
-            EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + Ts.Ticks
-            MD_VELRELIN_Vars.AzProcessed = MD_VELRELIN_Vars.AzProcessed + 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, Ts.Ticks)
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next ' --------- 
         MD_VELRELIN_Vars.PP_Prices_BlockReady(Block) = True
     End Sub
@@ -334,8 +334,8 @@ Partial Module MD_Parallel
             End If
             Ft = Now
             Ts = Ft.Subtract(Ct)
-            EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + Ts.Ticks
-            MD_VELRELIN_Vars.AzProcessed = MD_VELRELIN_Vars.AzProcessed + 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, Ts.Ticks)
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next ' --------- 
         MD_VELRELIN_Vars.PP_Prices_BlockReady(Block) = True
     End Sub
@@ -385,8 +385,8 @@ Partial Module MD_Parallel
             End If
             Ft = Now
             Ts = Ft.Subtract(Ct)
-            EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + Ts.Ticks
-            MD_VELRELIN_Vars.AzProcessed = MD_VELRELIN_Vars.AzProcessed + 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, Ts.Ticks)
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next ' --------- 
         MD_VELRELIN_Vars.PP_Prices_BlockReady(Block) = True
     End Sub
@@ -436,8 +436,8 @@ Partial Module MD_Parallel
             End If
             Ft = Now
             Ts = Ft.Subtract(Ct)
-            EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + Ts.Ticks
-            MD_VELRELIN_Vars.AzProcessed = MD_VELRELIN_Vars.AzProcessed + 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, Ts.Ticks)
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next ' --------- 
         MD_VELRELIN_Vars.PP_Prices_BlockReady(Block) = True
     End Sub
@@ -487,8 +487,8 @@ Partial Module MD_Parallel
             End If
             Ft = Now
             Ts = Ft.Subtract(Ct)
-            EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + Ts.Ticks
-            MD_VELRELIN_Vars.AzProcessed = MD_VELRELIN_Vars.AzProcessed + 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, Ts.Ticks)
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next ' --------- 
         MD_VELRELIN_Vars.PP_Prices_BlockReady(Block) = True
     End Sub
@@ -538,8 +538,8 @@ Partial Module MD_Parallel
             End If
             Ft = Now
             Ts = Ft.Subtract(Ct)
-            EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + Ts.Ticks
-            MD_VELRELIN_Vars.AzProcessed = MD_VELRELIN_Vars.AzProcessed + 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, Ts.Ticks)
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next ' --------- 
         MD_VELRELIN_Vars.PP_Prices_BlockReady(Block) = True
     End Sub
@@ -589,8 +589,8 @@ Partial Module MD_Parallel
             End If
             Ft = Now
             Ts = Ft.Subtract(Ct)
-            EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + Ts.Ticks
-            MD_VELRELIN_Vars.AzProcessed = MD_VELRELIN_Vars.AzProcessed + 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, Ts.Ticks)
+            Threading.Interlocked.Increment(MD_VELRELIN_Vars.AzProcessed)
         Next ' --------- 
         MD_VELRELIN_Vars.PP_Prices_BlockReady(Block) = True
     End Sub

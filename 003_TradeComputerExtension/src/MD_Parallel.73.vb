@@ -58,8 +58,8 @@ Partial Module MD_Parallel
             Else
                 T1 = Now
                 Sxx = T1.Subtract(T0)
-                ProcTicks += Sxx.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, Sxx.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             End If
         Next
 
@@ -104,8 +104,8 @@ Partial Module MD_Parallel
             Else
                 T1 = Now
                 Sxx = T1.Subtract(T0)
-                ProcTicks += Sxx.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, Sxx.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             End If
         Next
 
@@ -150,8 +150,8 @@ Partial Module MD_Parallel
             Else
                 T1 = Now
                 Sxx = T1.Subtract(T0)
-                ProcTicks += Sxx.Ticks
-                AzProcessed += 1
+                Threading.Interlocked.Add(ProcTicks, Sxx.Ticks)
+                Threading.Interlocked.Increment(AzProcessed)
             End If
         Next
 

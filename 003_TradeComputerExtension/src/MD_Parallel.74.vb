@@ -231,8 +231,8 @@ Partial Module MD_Parallel
             StopTicks = Now
             TotTicks = StopTicks.Subtract(NowTicks)
             ' ProcTicks sums per-station elapsed time in 100-nanosecond ticks.
-            EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + TotTicks.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, TotTicks.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
 

@@ -297,9 +297,9 @@ Partial Module MD_Parallel
             If AbortUpdate = True Then Exit For
             ThisProcs = Now
             LastProcTime = ThisProcs.Subtract(LastProcs)
-            ProcTicks += LastProcTime.Ticks
+            Threading.Interlocked.Add(ProcTicks, LastProcTime.Ticks)
             ' Skipped and empty rows are timed and counted too.
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next x
         ' The block is marked ready even after an abort.

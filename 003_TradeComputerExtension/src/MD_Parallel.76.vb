@@ -203,8 +203,8 @@ Partial Module MD_Parallel
             Dim procEnd = Now
             Dim procSpan = procEnd.Subtract(procStart)
             ' ProcTicks and AzProcessed are totals over all blocks, not just this one.
-            ProcTicks = ProcTicks + procSpan.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, procSpan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next RelayFrom
         PP_Station_BlockReady(CoreSet) = True
     End Sub

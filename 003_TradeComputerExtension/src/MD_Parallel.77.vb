@@ -244,8 +244,8 @@ Partial Module MD_Parallel
             Now2 = Now()
             Ts = Now2.Subtract(Now1)
             ' Time is summed per record, including records skipped as unchanged.
-            ProcTicks = ProcTicks + Ts.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, Ts.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         ' Also reached after an abort, so the caller always sees this block as done.

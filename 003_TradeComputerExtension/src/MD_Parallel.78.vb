@@ -188,8 +188,8 @@ Partial Module MD_Parallel
             _endLoop = Now()
             tspan = _endLoop.Subtract(_start)
             ' Time and count also include stations with no data or no newer update.
-            ProcTicks += tspan.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, tspan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
 

@@ -269,8 +269,8 @@ Partial Module MD_Parallel
             tick = fin.Subtract(start)
             ' Skipped and unchanged stations are still timed and counted, so progress covers every
             ' index in the block.
-            ProcTicks += tick.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, tick.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next x
         ' The block is reported ready even after an abort.
         PP_Station_BlockReady(BL) = True

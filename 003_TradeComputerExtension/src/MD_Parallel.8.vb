@@ -144,10 +144,10 @@ Partial Module MD_Parallel
             ' which all workers add to.
             PBC = Now
             Dim TSE As TimeSpan = PBC.Subtract(PB)
-            ProcTicks = ProcTicks + TSE.Ticks
+            Threading.Interlocked.Add(ProcTicks, TSE.Ticks)
 
             ' AzProcessed counts every visited entry, whether or not it was updated.
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
 
             ' The abort is checked after the current entry has finished and been counted, so a
             ' record is never left half copied back.
@@ -260,9 +260,9 @@ Partial Module MD_Parallel
 
             PBC = Now
             Dim TSE As TimeSpan = PBC.Subtract(PB)
-            ProcTicks = ProcTicks + TSE.Ticks
+            Threading.Interlocked.Add(ProcTicks, TSE.Ticks)
 
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
 
             If AbortUpdate Then Exit For
         Next
@@ -372,9 +372,9 @@ Partial Module MD_Parallel
 
             PBC = Now
             Dim TSE As TimeSpan = PBC.Subtract(PB)
-            ProcTicks = ProcTicks + TSE.Ticks
+            Threading.Interlocked.Add(ProcTicks, TSE.Ticks)
 
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
 
             If AbortUpdate Then Exit For
         Next

@@ -267,8 +267,8 @@ Partial Module MD_Parallel
             systimeend = Now
             tspan = systimeend.Subtract(systime)
             ' Time and count include stations skipped as unchanged or with no record.
-            ProcTicks = ProcTicks + tspan.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, tspan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next x
 
         PP_Station_BlockReady(i) = True

@@ -257,8 +257,8 @@ Partial Module MD_Parallel
             ' Every index is timed and counted, including skipped or empty stations.
             endtime = Now
             elapsedspan = endtime.Subtract(starttime)
-            EXT_NorriVan.ProcTicks += elapsedspan.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, elapsedspan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_Station_BlockReady(c) = True

@@ -313,9 +313,9 @@ Partial Module MD_Parallel
 
             ' Rows that are Nothing or unchanged are still timed and counted.
             ThreadDiff = ThreadFinish.Subtract(ThreadStart)
-            ProcTicks += ThreadDiff.Ticks
+            Threading.Interlocked.Add(ProcTicks, ThreadDiff.Ticks)
 
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_Station_BlockReady(BlockNo) = True

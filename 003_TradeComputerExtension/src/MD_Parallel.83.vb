@@ -244,8 +244,8 @@ Partial Module MD_Parallel
             End If
             ProcStop = Now()
             TR = ProcStop.Subtract(ProcStart)
-            ProcTicks += TR.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TR.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next I
         ' This is set even after an abort, so anything waiting on the block is released.
         PP_Station_BlockReady(K) = True

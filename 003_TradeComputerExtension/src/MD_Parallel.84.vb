@@ -261,8 +261,8 @@ Partial Module MD_Parallel
             If AbortUpdate = True Then Exit For
             Etime = Now()
             procinfo = Etime.Subtract(Stime)
-            EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + procinfo.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, procinfo.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next i
 
         ' The block is marked ready even after an abort, so anything waiting on this flag does not

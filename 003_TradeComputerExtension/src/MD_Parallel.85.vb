@@ -308,9 +308,9 @@ ExitLoop:
             ' Elapsed time per row is summed into ProcTicks as TimeSpan ticks, 10,000,000 per
             ' second.
             ProcTime = ProcStop.Subtract(ProcStart)
-            ProcTicks = ProcTicks + ProcTime.Ticks
+            Threading.Interlocked.Add(ProcTicks, ProcTime.Ticks)
 
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next i
 

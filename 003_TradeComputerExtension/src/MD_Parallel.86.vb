@@ -297,10 +297,10 @@ Partial Module MD_Parallel
             End If
             Timer2 = Now()
             Dim procTime As TimeSpan = Timer2.Subtract(Timer1)
-            EXT_NorriVan.ProcTicks = EXT_NorriVan.ProcTicks + procTime.Ticks
+            Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, procTime.Ticks)
             ' This counts every row in the range, including skipped and empty ones, so it tracks
             ' progress rather than updates.
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Increment(AzProcessed)
         Next ii
 
         ' This is set after the loop whether it finished or was aborted, so the block is always

@@ -252,8 +252,8 @@ Partial Module MD_Parallel
             ' Time is added for skipped records as well, so ProcTicks and AzProcessed count every
             ' record visited.
             TSpan = Trans_DT1.Subtract(Trans_DT)
-            ProcTicks += TSpan.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TSpan.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next K
         PP_Station_BlockReady(CoreNum) = True
     End Sub

@@ -235,8 +235,8 @@ Partial Module MD_Parallel
 
             EndTime = Now
             ProcTime = EndTime.Subtract(StartTime)
-            ProcTicks += ProcTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next x
         ' Set even after an abort, so waiters are always released.
         PP_Station_BlockReady(block) = True

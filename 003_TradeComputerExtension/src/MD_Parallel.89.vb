@@ -254,8 +254,8 @@ Partial Module MD_Parallel
             ProcessTimeEnd = Now
             Dim dResult As TimeSpan = ProcessTimeEnd.Subtract(ProcessTimeStart)
             ' Time and count include records skipped as up to date.
-            ProcTicks += dResult.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, dResult.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Station_BlockReady(BrCounter) = True
 

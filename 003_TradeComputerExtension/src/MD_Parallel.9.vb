@@ -122,8 +122,8 @@ Partial Module MD_Parallel
             ' visited.
             TimerEndRowCalcGal = Now
             TS = TimerEndRowCalcGal.Subtract(TimerStartRowCalcGal)
-            ProcTicks += TS.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TS.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             ' Abort is checked after the row is counted, so the current row is always finished and
             ' counted.
@@ -233,8 +233,8 @@ Partial Module MD_Parallel
 
             TimerEndRowCalcGal = Now
             TS = TimerEndRowCalcGal.Subtract(TimerStartRowCalcGal)
-            ProcTicks += TS.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TS.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             If AbortUpdate Then Exit For
 
@@ -341,8 +341,8 @@ Partial Module MD_Parallel
 
             TimerEndRowCalcGal = Now
             TS = TimerEndRowCalcGal.Subtract(TimerStartRowCalcGal)
-            ProcTicks += TS.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TS.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
             If AbortUpdate Then Exit For
 

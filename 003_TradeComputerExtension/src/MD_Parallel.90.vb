@@ -295,8 +295,8 @@ Partial Module MD_Parallel
             EndTime = Now
             dx = EndTime.Subtract(StartTime)
             ' Skipped and unchanged stations are timed and counted like updated ones.
-            ProcTicks += dx.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, dx.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next j
         MD_VELRELIN_Vars.PP_Station_BlockReady(17) = True
     End Sub

@@ -260,10 +260,10 @@ Partial Module MD_Parallel
             R2_T_End = Now
             Dim Time_Difference_R6 As TimeSpan
             Time_Difference_R6 = R2_T_End.Subtract(R2_T_Start)
-            ProcTicks = ProcTicks + Time_Difference_R6.Ticks
+            Threading.Interlocked.Add(ProcTicks, Time_Difference_R6.Ticks)
 
             ' Skipped stations are counted as processed too.
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Station_BlockReady(BlockNr) = True
 

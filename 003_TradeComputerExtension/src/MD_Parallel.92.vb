@@ -262,8 +262,8 @@ Partial Module MD_Parallel
             EndTime = Now()
             ProcTime = EndTime.Subtract(BeginTime)
             ' Time and count include skipped rows.
-            ProcTicks = ProcTicks + ProcTime.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, ProcTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_Station_BlockReady(c) = True
@@ -526,8 +526,8 @@ Partial Module MD_Parallel
             EndTime = Now()
             ProcTime = EndTime.Subtract(BeginTime)
             ' Time and count include skipped rows.
-            ProcTicks = ProcTicks + ProcTime.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, ProcTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_Station_BlockReady(c) = True

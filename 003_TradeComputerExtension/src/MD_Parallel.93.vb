@@ -212,8 +212,8 @@ Partial Module MD_Parallel
             Stop_ = Now()
             DiffTimer = Stop_.Subtract(Start)
             ' Time and count include records skipped as unchanged or empty.
-            ProcTicks = ProcTicks + DiffTimer.Ticks
-            AzProcessed = AzProcessed + 1
+            Threading.Interlocked.Add(ProcTicks, DiffTimer.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
 

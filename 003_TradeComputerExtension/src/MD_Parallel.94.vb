@@ -276,8 +276,8 @@ Partial Module MD_Parallel
             PEndTime = Now
             TimeDiff = PEndTime.Subtract(PStartTime)
             ' Time is summed for every row, skipped ones included.
-            ProcTicks += TimeDiff.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, TimeDiff.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
         PP_Station_BlockReady(BLOCKNR) = True

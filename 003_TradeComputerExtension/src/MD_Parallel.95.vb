@@ -211,8 +211,8 @@ Partial Module MD_Parallel
          StopTime = Now
          Dim Findx As New TimeSpan
          Findx = StopTime.Subtract(StartTime)
-         ProcTicks += Findx.Ticks
-         AzProcessed += 1
+         Threading.Interlocked.Add(ProcTicks, Findx.Ticks)
+         Threading.Interlocked.Increment(AzProcessed)
       Next
       PP_Station_BlockReady(Z) = True
 

@@ -297,8 +297,8 @@ Partial Module MD_Parallel
 
             t_end = Now
             t_elapsed = t_end.Subtract(t_start)
-            ProcTicks = ProcTicks + t_elapsed.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, t_elapsed.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
 
         Next
 

@@ -299,9 +299,9 @@ Partial Module MD_Parallel
             Finish = Now
             TVar = Finish.Subtract(Start)
             ' Skipped and empty stations still add their elapsed ticks and count as processed.
-            ProcTicks += TVar.Ticks
+            Threading.Interlocked.Add(ProcTicks, TVar.Ticks)
 
-            AzProcessed += 1
+            Threading.Interlocked.Increment(AzProcessed)
         Next
 
         PP_Station_BlockReady(Core) = True

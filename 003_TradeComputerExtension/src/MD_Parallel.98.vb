@@ -277,8 +277,8 @@ Partial Module MD_Parallel
             ProcTime = EndTime.Subtract(StartTime)
             ' Skipped and empty stations are counted and timed as well, so the totals cover every
             ' pass through the loop.
-            ProcTicks += ProcTime.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, ProcTime.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Station_BlockReady(Blocknr) = True
     End Sub

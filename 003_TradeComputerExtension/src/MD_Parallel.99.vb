@@ -292,8 +292,8 @@ Partial Module MD_Parallel
             ' Skipped rows are timed and counted too. A row that ends in an abort is not counted.
             TS4 = Now
             Span = TS4.Subtract(TS2)
-            ProcTicks += Span.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Span.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next x
 
         ' The flag is set even when the loop was left early by AbortUpdate.
@@ -592,8 +592,8 @@ Partial Module MD_Parallel
             ' Skipped rows are timed and counted too. A row that ends in an abort is not counted.
             TS4 = Now
             Span = TS4.Subtract(TS2)
-            ProcTicks += Span.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Span.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next x
 
         ' The flag is set even when the loop was left early by AbortUpdate.

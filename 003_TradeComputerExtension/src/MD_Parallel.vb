@@ -123,8 +123,8 @@ Partial Module MD_Parallel
             [End] = Now
             Intervall = [End].Subtract(Start)
             ' The time for each row is summed across all blocks for the remaining-time display.
-            ProcTicks += Intervall.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Intervall.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         ' Reached on normal completion and on abort alike, so the waiting loop is always released.
         PP_MarketIDs_BlockReady(ThisBlock) = True
@@ -165,8 +165,8 @@ Partial Module MD_Parallel
             If AbortUpdate Then Exit For
             [End] = Now
             Intervall = [End].Subtract(Start)
-            ProcTicks += Intervall.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Intervall.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(ThisBlock) = True
     End Sub
@@ -206,8 +206,8 @@ Partial Module MD_Parallel
             If AbortUpdate Then Exit For
             [End] = Now
             Intervall = [End].Subtract(Start)
-            ProcTicks += Intervall.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Intervall.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(ThisBlock) = True
     End Sub
@@ -247,8 +247,8 @@ Partial Module MD_Parallel
             If AbortUpdate Then Exit For
             [End] = Now
             Intervall = [End].Subtract(Start)
-            ProcTicks += Intervall.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Intervall.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(ThisBlock) = True
     End Sub
@@ -288,8 +288,8 @@ Partial Module MD_Parallel
             If AbortUpdate Then Exit For
             [End] = Now
             Intervall = [End].Subtract(Start)
-            ProcTicks += Intervall.Ticks
-            AzProcessed += 1
+            Threading.Interlocked.Add(ProcTicks, Intervall.Ticks)
+            Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_MarketIDs_BlockReady(ThisBlock) = True
     End Sub
