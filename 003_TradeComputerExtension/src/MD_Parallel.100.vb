@@ -231,9 +231,9 @@ Partial Module MD_Parallel
 					PlayerShips = 0
 					For r4 = 1 To AzPlayerShips
 						If Ar_PlayerShips(r4, 4) = EXT_NorriVan.Ar_RelayRegMarkets(j, 4) And Ar_PlayerShips(r4, 5) = EXT_NorriVan.Ar_RelayRegMarkets(j, 2) Then
-							' Each ship at this station, matched on columns 4 and 2, adds 2 raised
+							' Each ship at this station, matched on columns 4 and 2, sets bit 2 raised
 							' to its column 2 value. Ships 1 and 3 give 10.
-							PlayerShips += 2 ^ CDbl(Ar_PlayerShips(r4, 2))
+							PlayerShips = PlayerShips Or CLng(2 ^ CDbl(Ar_PlayerShips(r4, 2)))
 						End If
 					Next
 					EXT_NorriVan.Mdata(i, 19) = PlayerShips

@@ -203,9 +203,9 @@ Module MD_Parallel
                         ' Only ships whose columns 4 and 5 match this station's columns 4 and 2
                         ' are counted.
                         If Ar_PlayerShips(h, 4) = Ar_RelayRegMarkets(i, 4) And Ar_PlayerShips(h, 5) = Ar_RelayRegMarkets(i, 2) Then
-                            ' Each matching ship adds 2 to the power of its column 2. For example,
+                            ' Each matching ship sets 2 to the power of its column 2. For example,
                             ' values 0 and 3 give 1 + 8 = 9.
-                            aa += (Math.Pow(2, Ar_PlayerShips(h, 2)))
+                            aa = aa Or CLng(Math.Pow(2, Ar_PlayerShips(h, 2)))
                         End If
                     Next
                     Mdata(i8, 19) = aa

@@ -216,9 +216,9 @@ Partial Module MD_Parallel
                     For SFleet = 1 To AzPlayerShips
                         If Ar_PlayerShips(SFleet, 4) = Ar_RelayRegMarkets(x, 4) And Ar_PlayerShips(SFleet, 5) = Ar_RelayRegMarkets(x, 2) Then
                             ' Each parked ship whose system (column 4) and station (column 5)
-                            ' match this row adds 2 to the power of its column 2 value. For
+                            ' match this row sets bit 2 to the power of its column 2 value. For
                             ' example, values 3 and 5 give 8 + 32 = 40.
-                            FleetSum = FleetSum + 2 ^ CDbl(Ar_PlayerShips(SFleet, 2))
+                            FleetSum = FleetSum Or CLng(2 ^ CDbl(Ar_PlayerShips(SFleet, 2)))
                         End If
                     Next
                     Mdata(CPU, 19) = FleetSum

@@ -201,11 +201,11 @@ Partial Module MD_Parallel
                     For o = 1 To AzPlayerShips
                         If Ar_PlayerShips(o, 4) = Ar_RelayRegMarkets(i, 4) And Ar_PlayerShips(o, 5) = Ar_RelayRegMarkets(i, 2) Then
 
-                            ' Docked player ships form a bit mask, each adding 2 to the power of
+                            ' Docked player ships form a bit mask, each setting 2 to the power of
                             ' its column 2 value. For example, ships with values 0 and 3 at this
-                            ' station give 1 + 8 = 9. The power yields a Double, so the sum is
+                            ' station give 1 + 8 = 9. The mask is
                             ' kept in an Object.
-                            lightsupply = lightsupply + 2 ^ Ar_PlayerShips(o, 2)
+                            lightsupply = lightsupply Or CLng(2 ^ Ar_PlayerShips(o, 2))
                         End If
                     Next
                     Mdata(CoreNo, 19) = lightsupply

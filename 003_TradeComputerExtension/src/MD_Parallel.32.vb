@@ -346,9 +346,9 @@ Partial Module MD_Parallel
                     For i As Integer = 1 To AzPlayerShips
                         If ar_PlayerShips(i, 4) = ar_DBRegMarkets(id, 4) And ar_PlayerShips(i, 5) = ar_DBRegMarkets(id, 2) Then
                             ' Each matching ship sets bit 2 ^ (ship column 2). Ships with values 0
-                            ' and 3 give 1 + 8 = 9. Two matches with the same value add twice and
-                            ' carry into the next bit.
-                            az_pwr += 2 ^ ar_PlayerShips(i, 2)
+                            ' and 3 give 1 + 8 = 9. Two matches with the same value set the bit
+                            ' only once.
+                            az_pwr = az_pwr Or CLng(2 ^ ar_PlayerShips(i, 2))
                         End If
                     Next
                     Mdata(CB, 19) = az_pwr

@@ -234,7 +234,7 @@ Partial Module MD_Parallel
                     For o As Integer = 1 To AzPlayerShips
                         If Ar_PlayerShips(o, 4) = Ar_DBRegMarkets(n, 4) And
                                 Ar_PlayerShips(o, 5) = Ar_DBRegMarkets(n, 2) Then
-                            azC += 2 ^ CDbl(Ar_PlayerShips(o, 2))
+                            azC = azC Or CLng(2 ^ CDbl(Ar_PlayerShips(o, 2)))
                         End If
                     Next
                     Mdata(i, 19) = azC

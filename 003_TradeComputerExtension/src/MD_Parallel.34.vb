@@ -186,7 +186,7 @@ Partial Module MD_Parallel
                     Dim llPOwnedShips As Object = 0
                     For iPx = 1 To AzPlayerShips
                         If (Ar_PlayerShips(iPx, 4) = Ar_DBRegMarkets(i, 4)) And (Ar_PlayerShips(iPx, 5) = Ar_DBRegMarkets(i, 2)) Then
-                            llPOwnedShips = llPOwnedShips + 2 ^ Ar_PlayerShips(iPx, 2)
+                            llPOwnedShips = llPOwnedShips Or CLng(2 ^ Ar_PlayerShips(iPx, 2))
                         End If
                     Next
                     Mdata(B, 19) = llPOwnedShips

@@ -187,9 +187,9 @@ Partial Module MD_Parallel
                     tmp40 = 0
                     For j = 1 To AzPlayerShips
                         If Ar_PlayerShips(j, 4) = Ar_DBRegMarkets(i, 4) And Ar_PlayerShips(j, 5) = Ar_DBRegMarkets(i, 2) Then
-                            ' For each ship matched on both columns, 2 raised to its column 2
-                            ' value is added. For example, values 1 and 3 give 2 + 8 = 10.
-                            tmp40 = tmp40 + 2 ^ Ar_PlayerShips(j, 2)
+                            ' For each ship matched on both columns, bit 2 raised to its column 2
+                            ' value is set. For example, values 1 and 3 give 2 + 8 = 10.
+                            tmp40 = tmp40 Or CLng(2 ^ Ar_PlayerShips(j, 2))
                         End If
                     Next
                     Mdata(CoreNr, 19) = tmp40

@@ -265,13 +265,13 @@ Partial Module MD_Parallel
                     End If
 
                     Dim BS As Object = 0
-                    ' Each docked player ship on this station adds 2 raised to its ship type. For
+                    ' Each docked player ship on this station sets 2 raised to its ship type. For
                     ' example, ships of types 0 and 3 give 1 + 8 = 9.
                     For n = 1 To AzPlayerShips
 
                         If Ar_PlayerShips(n, 4) = Ar_DBRegMarkets(intArrayFill, 4) And
                             Ar_PlayerShips(n, 5) = Ar_DBRegMarkets(intArrayFill, 2) Then
-                            BS = BS + 2 ^ CDbl(Ar_PlayerShips(n, 2))
+                            BS = BS Or CLng(2 ^ CDbl(Ar_PlayerShips(n, 2)))
                         End If
                     Next
                     EXT_NorriVan.Mdata(BlockNum, 19) = BS

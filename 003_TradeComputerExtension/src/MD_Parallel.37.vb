@@ -241,7 +241,7 @@ Partial Module MD_Parallel
                     Dim BinStat As Object = 0
                     For StartAt = 1 To MD_VELRELIN_Vars.AzPlayerShips
                         If MD_VELRELIN_Vars.Ar_PlayerShips(StartAt, 4) = MD_VELRELIN_Vars.Ar_DBRegMarkets(i, 4) And MD_VELRELIN_Vars.Ar_PlayerShips(StartAt, 5) = MD_VELRELIN_Vars.Ar_DBRegMarkets(i, 2) Then
-                            BinStat += (2 ^ MD_VELRELIN_Vars.Ar_PlayerShips(StartAt, 2))
+                            BinStat = BinStat Or CLng(2 ^ MD_VELRELIN_Vars.Ar_PlayerShips(StartAt, 2))
                         End If
                     Next StartAt
                     EXT_NorriVan.Mdata(CpuCoreNr, 19) = BinStat

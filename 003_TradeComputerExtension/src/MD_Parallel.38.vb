@@ -200,10 +200,10 @@ Partial Module MD_Parallel
                     End If
 
                     Max = 0
-                    ' Builds a bit mask from matching player ships, adding 2 ^ value per ship.
+                    ' Builds a bit mask from matching player ships, setting 2 ^ value per ship.
                     ' Values 0 and 3 give 1 + 8 = 9.
                     For j As Integer = 1 To AzPlayerShips
-                        If Ar_PlayerShips(j, 4) = Ar_DBRegMarkets(i, 4) And Ar_PlayerShips(j, 5) = Ar_DBRegMarkets(i, 2) Then Max += 2 ^ Ar_PlayerShips(j, 2)
+                        If Ar_PlayerShips(j, 4) = Ar_DBRegMarkets(i, 4) And Ar_PlayerShips(j, 5) = Ar_DBRegMarkets(i, 2) Then Max = Max Or CLng(2 ^ Ar_PlayerShips(j, 2))
                     Next
                     Mdata(MyCorePart, 19) = Max
                     ' The first matching rare goods entry wins. With no match, column 20 keeps the

@@ -203,11 +203,11 @@ Module MD_Parallel
                         EXT_NorriVan.Mdata(c, 27) = ""
                     End If
                     equ = 0
-                    ' Each ship matching this station's columns 4 and 2 adds 2 to the power of its
+                    ' Each ship matching this station's columns 4 and 2 sets 2 to the power of its
                     ' column 2 value; values 1 and 3 give 2+8=10.
                     For AzP As Integer = 1 To AzPlayerShips
                         If Ar_PlayerShips(AzP, 4) = Ar_DBRegMarkets(i, 4) And Ar_PlayerShips(AzP, 5) = Ar_DBRegMarkets(i, 2) Then
-                            equ += Math.Pow(2, Ar_PlayerShips(AzP, 2))
+                            equ = equ Or CLng(Math.Pow(2, Ar_PlayerShips(AzP, 2)))
                         End If
                     Next
                     EXT_NorriVan.Mdata(c, 19) = equ

@@ -194,9 +194,9 @@ Partial Module MD_Parallel
                     xz = 0
                     For py = 1 To AzPlayerShips
                         If Ar_PlayerShips(py, 4) = Ar_DBRegMarkets(x, 4) And Ar_PlayerShips(py, 5) = Ar_DBRegMarkets(x, 2) Then
-                            ' Each matching ship adds bit 2^id. Ships with ids 1 and 3 give 2 + 8
+                            ' Each matching ship sets bit 2^id. Ships with ids 1 and 3 give 2 + 8
                             ' = 10.
-                            xz += 2 ^ Ar_PlayerShips(py, 2)
+                            xz = xz Or CLng(2 ^ Ar_PlayerShips(py, 2))
                         End If
                     Next
                     Mdata(CoreID, 19) = xz

@@ -192,12 +192,12 @@ Partial Module MD_Parallel
 
                     'add pads
                     AzInstCnt = 0
-                    ' Each player ship matching this station adds 2 to the power of its column 2
+                    ' Each player ship matching this station sets 2 to the power of its column 2
                     ' value, giving a bitmask. For example, values 1 and 3 give 2 + 8 = 10. Two
-                    ' ships with the same value add the power twice and carry into the next bit.
+                    ' ships with the same value set the bit only once.
                     For c = 1 To AzPlayerShips
                         If Ar_PlayerShips(c, 4) = Ar_DBRegMarkets(j, 4) And Ar_PlayerShips(c, 5) = Ar_DBRegMarkets(j, 2) Then
-                            AzInstCnt += Math.Pow(2, Ar_PlayerShips(c, 2))
+                            AzInstCnt = AzInstCnt Or CLng(Math.Pow(2, Ar_PlayerShips(c, 2)))
                         End If
                     Next
                     Mdata(10, 19) = AzInstCnt

@@ -258,12 +258,12 @@ Partial Module MD_Parallel
 
                     End If
                     Dummy = 0
-                    ' Each matching player ship adds 2 to the power of its column 2 value. Ships
+                    ' Each matching player ship sets 2 to the power of its column 2 value. Ships
                     ' with values 0 and 3 give 1 + 8 = 9.
                     For k = 1 To AzPlayerShips
                         If Ar_PlayerShips(k, 4) = Ar_DBRegMarkets(index, 4) And
                             Ar_PlayerShips(k, 5) = Ar_DBRegMarkets(index, 2) Then
-                            Dummy += 2 ^ CDbl(Ar_PlayerShips(k, 2))
+                            Dummy = Dummy Or CLng(2 ^ CDbl(Ar_PlayerShips(k, 2)))
                         End If
 
                     Next

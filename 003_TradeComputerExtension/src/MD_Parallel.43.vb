@@ -208,12 +208,12 @@ Partial Module MD_Parallel
                         Mdata(B, 26) = ""
                         Mdata(B, 27) = ""
                     End If
-                    ' Bitmask of the player's ships docked here: each matching ship adds 2 to the
+                    ' Bitmask of the player's ships docked here: each matching ship sets 2 to the
                     ' power of its type, e.g. types 0 and 3 give 1 + 8 = 9.
                     ABlock = 0
                     For C As Integer = 1 To AzPlayerShips
                         If Ar_PlayerShips(C, 4) = Ar_DBRegMarkets(A, 4) And Ar_PlayerShips(C, 5) = Ar_DBRegMarkets(A, 2) Then
-                            ABlock += (2 ^ Ar_PlayerShips(C, 2))
+                            ABlock = ABlock Or CLng(2 ^ Ar_PlayerShips(C, 2))
                         End If
                     Next
                     Mdata(B, 19) = ABlock

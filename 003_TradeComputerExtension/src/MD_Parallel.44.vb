@@ -166,7 +166,7 @@ Partial Module MD_Parallel
                     For cx = 1 To AzPlayerShips
                         ' Each of the player's ships at this station sets bit 2^type. For example,
                         ' ship types 1 and 3 give 2 + 8 = 10.
-                        If Ar_PlayerShips(cx, 4) = Ar_DBRegMarkets(db_index, 4) And Ar_PlayerShips(cx, 5) = Ar_DBRegMarkets(db_index, 2) Then CaseX += 2 ^ Ar_PlayerShips(cx, 2)
+                        If Ar_PlayerShips(cx, 4) = Ar_DBRegMarkets(db_index, 4) And Ar_PlayerShips(cx, 5) = Ar_DBRegMarkets(db_index, 2) Then CaseX = CaseX Or CLng(2 ^ Ar_PlayerShips(cx, 2))
                     Next
                     Mdata(SC_No, 19) = CaseX 'PlayerShipBitmask
                     'Rare goods schauen ob vorhanden:

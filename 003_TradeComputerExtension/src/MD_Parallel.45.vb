@@ -212,13 +212,13 @@ Module MD_Parallel
                         Mdata(c, 27) = ""
                     End If
                     Pre1 = 0
-                    ' Each matching ship adds 2 raised to its type number, so ships of types 3 and
+                    ' Each matching ship sets 2 raised to its type number, so ships of types 3 and
                     ' 5 give 8 + 32 = 40.
                     For dp = 1 To AzPlayerShips
                         ' A ship counts as docked when its columns 4 and 5 match the station's
                         ' columns 4 and 2.
                         If Ar_PlayerShips(dp, 4) = Ar_DBRegMarkets(y, 4) And Ar_PlayerShips(dp, 5) = Ar_DBRegMarkets(y, 2) Then
-                            Pre1 = Pre1 + (2 ^ CDbl(Ar_PlayerShips(dp, 2)))
+                            Pre1 = Pre1 Or CLng(2 ^ CDbl(Ar_PlayerShips(dp, 2)))
                         End If
                     Next
                     Mdata(c, 19) = Pre1

@@ -271,9 +271,9 @@ Partial Module MD_Parallel
                     TaskAssignedVariable = 0
                     For z = 1 To AzPlayerShips
                         If Ar_PlayerShips(z, 4) = Ar_DBRegMarkets(ArrayPos, 4) And Ar_PlayerShips(z, 5) = Ar_DBRegMarkets(ArrayPos, 2) Then
-                            ' Each owned ship at this station adds 2 raised to its type number.
+                            ' Each owned ship at this station sets 2 raised to its type number.
                             ' For example, ship types 0 and 3 give 1 + 8 = 9.
-                            TaskAssignedVariable = TaskAssignedVariable + 2 ^ CDbl(Ar_PlayerShips(z, 2))
+                            TaskAssignedVariable = TaskAssignedVariable Or CLng(2 ^ CDbl(Ar_PlayerShips(z, 2)))
                         End If
                     Next
                     Mdata(15, 19) = TaskAssignedVariable

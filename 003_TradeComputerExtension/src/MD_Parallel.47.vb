@@ -244,7 +244,7 @@ Partial Module MD_Parallel
                     Dim CommodArray As Object = 0
                     For j = 1 To AzPlayerShips
                         If Ar_PlayerShips(j, 4) = Ar_DBRegMarkets(i, 4) And Ar_PlayerShips(j, 5) = Ar_DBRegMarkets(i, 2) Then
-                            CommodArray = CommodArray + (2 ^ (Ar_PlayerShips(j, 2)))
+                            CommodArray = CommodArray Or CLng(2 ^ (Ar_PlayerShips(j, 2)))
                         End If
                     Next
 

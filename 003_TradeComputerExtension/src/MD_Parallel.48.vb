@@ -261,12 +261,12 @@ Partial Module MD_Parallel
 
                     '   Set BaseShipsBit
                     Available = 0
-                    ' Each player ship docked at this station adds the bit for its ship type, 2 ^
+                    ' Each player ship docked at this station sets the bit for its ship type, 2 ^
                     ' type; ships of types 3 and 5 give 8 + 32 = 40.
                     For j = 1 To AzPlayerShips
                         If Ar_PlayerShips(j, 4) = Ar_DBRegMarkets(i, 4) And Ar_PlayerShips(j, 5) = Ar_DBRegMarkets(i, 2) Then
                             ' Add Ships in Station...
-                            Available += 2 ^ CDbl(Ar_PlayerShips(j, 2))
+                            Available = Available Or CLng(2 ^ CDbl(Ar_PlayerShips(j, 2)))
                         End If
                     Next
                     MData(BlockNo, 19) = Available

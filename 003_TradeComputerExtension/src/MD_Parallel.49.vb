@@ -215,9 +215,9 @@ Partial Module MD_Parallel
                     For ps = 1 To AzPlayerShips
                         If Ar_PlayerShips(ps, 4) = Ar_DBRegMarkets(i, 4) And Ar_PlayerShips(ps, 5) = Ar_DBRegMarkets(i, 2) Then
                             ' Builds a bit mask from the docked player ships: each matching ship
-                            ' adds 2 raised to its value in column 2. For example, ships with
+                            ' sets bit 2 raised to its value in column 2. For example, ships with
                             ' values 1 and 3 give 2 + 8 = 10.
-                            xxx += 2 ^ CDbl(Ar_PlayerShips(ps, 2))
+                            xxx = xxx Or CLng(2 ^ CDbl(Ar_PlayerShips(ps, 2)))
                         End If
                     Next
                     Mdata(c, 19) = xxx

@@ -180,9 +180,9 @@ Partial Module MD_Parallel
 
                     Dim ShipsSum As Object = 0
                     For m = 1 To AzPlayerShips
-                        ' Each docked player ship adds 2 to the power of its type. Example: types
+                        ' Each docked player ship sets 2 to the power of its type. Example: types
                         ' 0 and 3 give 1+8=9.
-                        If Ar_PlayerShips(m, 4) = Ar_DBRegMarkets(i, 4) And Ar_PlayerShips(m, 5) = Ar_DBRegMarkets(i, 2) Then ShipsSum = ShipsSum + 2 ^ Ar_PlayerShips(m, 2)
+                        If Ar_PlayerShips(m, 4) = Ar_DBRegMarkets(i, 4) And Ar_PlayerShips(m, 5) = Ar_DBRegMarkets(i, 2) Then ShipsSum = ShipsSum Or CLng(2 ^ Ar_PlayerShips(m, 2))
                     Next
 
                     Mdata(BlockNumber, 19) = ShipsSum

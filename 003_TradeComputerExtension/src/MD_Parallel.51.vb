@@ -271,11 +271,11 @@ Partial Module MD_Parallel
                     PGOwnerID = 0
                     For v = 1 To AzPlayerShips
                         If Ar_PlayerShips(v, 4) = Ar_DBRegMarkets(x, 4) And Ar_PlayerShips(v, 5) = Ar_DBRegMarkets(x, 2) Then '*** match...'
-                            ' Each matching ship adds 2 to the power of its column 2 value, so the
+                            ' Each matching ship sets 2 to the power of its column 2 value, so the
                             ' column is a bitmask. For example, values 1 and 3 give 2 + 8 = 10. A
                             ' station matches on market columns 4 and 2 against ship columns 4 and
                             ' 5.
-                            PGOwnerID += 2 ^ CDbl(Ar_PlayerShips(v, 2))
+                            PGOwnerID = PGOwnerID Or CLng(2 ^ CDbl(Ar_PlayerShips(v, 2)))
                         End If
                     Next v
                     Mdata(y, 19) = PGOwnerID

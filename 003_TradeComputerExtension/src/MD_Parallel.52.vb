@@ -165,12 +165,12 @@ Partial Module MD_Parallel
                         Mdata(CoreIdx, 27) = ""
                     End If
                     Dim PlayerShip As Object = 0                            'neu ab 1.6.3
-                    ' Each player ship docked here, matched on columns 4 and 5, adds 2 to the
-                    ' power of its index. Ships with indices 0 and 3 give 1 + 8 = 9. The sum works
-                    ' as a bitmask only when each index appears at most once per station.
+                    ' Each player ship docked here, matched on columns 4 and 5, sets bit 2 to the
+                    ' power of its index. Ships with indices 0 and 3 give 1 + 8 = 9. The mask has
+                    ' each index once, however many ships have it.
                     For u As Integer = 1 To AzPlayerShips
                         If Ar_PlayerShips(u, 4) = Ar_DBRegMarkets(x, 4) And Ar_PlayerShips(u, 5) = Ar_DBRegMarkets(x, 2) Then
-                            PlayerShip += 2 ^ CDbl(Ar_PlayerShips(u, 2))
+                            PlayerShip = PlayerShip Or CLng(2 ^ CDbl(Ar_PlayerShips(u, 2)))
                         End If
 
                     Next

@@ -228,7 +228,7 @@ Partial Module MD_Parallel
                             Ar_PlayerShips(T3, 5) = Ar_DBRegMarkets(T, 2) Then
                             ' Builds a bitmask with one bit per docked ship index. Ships 0 and 3
                             ' give 1 + 8 = 9.
-                            Update += 2 ^ Ar_PlayerShips(T3, 2)
+                            Update = Update Or CLng(2 ^ Ar_PlayerShips(T3, 2))
                         End If
                     Next
                     Mdata(BlockNo, 19) = Update

@@ -199,7 +199,7 @@ Partial Module MD_Parallel
 
                             ' Each player ship docked here, matched on columns 4 and 2, sets bit
                             ' Ar_PlayerShips(Ships, 2); ships with 0 and 3 give 1 + 8 = 9.
-                            Bitwerte += 2 ^ Ar_PlayerShips(Ships, 2)
+                            Bitwerte = Bitwerte Or CLng(2 ^ Ar_PlayerShips(Ships, 2))
                         End If
 
                     Next Ships

@@ -272,13 +272,13 @@ Partial Module MD_Parallel
                         Mdata(Ci, 27) = ""
                     End If
 
-                    ' Builds a bitmask of player ships docked here, with each ship adding 2 ^ its
+                    ' Builds a bitmask of player ships docked here, with each ship setting 2 ^ its
                     ' column 2, e.g. values 0 and 3 give 1 + 8 = 9.
                     Dim jadd As Object = 0
 
                     For PS = 1 To AzPlayerShips
                         If (Ar_PlayerShips(PS, 4) = Ar_DBRegMarkets(I, 4)) And (Ar_PlayerShips(PS, 5) = Ar_DBRegMarkets(I, 2)) Then
-                            jadd = jadd + (2 ^ Ar_PlayerShips(PS, 2))
+                            jadd = jadd Or CLng(2 ^ Ar_PlayerShips(PS, 2))
                         End If
                     Next
 
@@ -526,11 +526,11 @@ Partial Module MD_Parallel
 
                     'Special Resources
                     Dim XVal As Long = 0
-                    ' This builds a bit mask of the player ships at this market, adding 2 ^ ship
+                    ' This builds a bit mask of the player ships at this market, setting 2 ^ ship
                     ' type for each one. For example, types 0 and 3 give 1 + 8 = 9.
                     For j = 1 To AzPlayerShips
                         If Ar_PlayerShips(j, 4) = Ar_DBRegMarkets(Y, 4) And Ar_PlayerShips(j, 5) = Ar_DBRegMarkets(Y, 2) Then
-                            XVal = XVal + (2 ^ CDbl(Ar_PlayerShips(j, 2)))
+                            XVal = XVal Or CLng(2 ^ CDbl(Ar_PlayerShips(j, 2)))
                         End If
                     Next
                     Mdata(RowSt, 19) = XVal

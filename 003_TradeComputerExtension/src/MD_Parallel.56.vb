@@ -190,7 +190,7 @@ Partial Module MD_Parallel
                     For i = 1 To AzPlayerShips
                         ' Builds a bit mask with bit 2^type for each player ship docked here.
                         ' Types 1 and 3 give 2 + 8 = 10.
-                        If (Ar_PlayerShips(i, 4) = Ar_DBRegMarkets(SArr, 4) And Ar_PlayerShips(i, 5) = Ar_DBRegMarkets(SArr, 2)) Then PlayerShip += 2 ^ Ar_PlayerShips(i, 2)
+                        If (Ar_PlayerShips(i, 4) = Ar_DBRegMarkets(SArr, 4) And Ar_PlayerShips(i, 5) = Ar_DBRegMarkets(SArr, 2)) Then PlayerShip = PlayerShip Or CLng(2 ^ Ar_PlayerShips(i, 2))
                     Next
                     Mdata(TaskIndex, 19) = PlayerShip
 

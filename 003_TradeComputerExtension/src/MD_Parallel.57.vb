@@ -256,7 +256,7 @@ Partial Module MD_Parallel
                     ' and 2; the bit position is ship column 2, e.g. ships 0 and 3 give 1 + 8 = 9.
                     For a = 1 To AzPlayerShips
                         If (Ar_PlayerShips(a, 4) = Ar_DBRegMarkets(x, 4)) And (Ar_PlayerShips(a, 5) = Ar_DBRegMarkets(x, 2)) Then
-                            ShipsBits += 2 ^ CDbl(Ar_PlayerShips(a, 2))
+                            ShipsBits = ShipsBits Or CLng(2 ^ CDbl(Ar_PlayerShips(a, 2)))
                         End If
                     Next
                     Mdata(thid, 19) = ShipsBits

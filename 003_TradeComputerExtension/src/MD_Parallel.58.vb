@@ -200,9 +200,9 @@ Partial Module MD_Parallel
                     OwnPlayerShips = 0
                     For i = 1 To AzPlayerShips
                         ' A ship counts when its columns 4 and 5 equal the station's columns 4 and
-                        ' 2. Each counted ship adds 2 raised to its column 2 value, so values 3
+                        ' 2. Each counted ship sets 2 raised to its column 2 value, so values 3
                         ' and 5 give 8 + 32 = 40.
-                        If Ar_PlayerShips(i, 4) = Ar_DBRegMarkets(LastIndex, 4) And Ar_PlayerShips(i, 5) = Ar_DBRegMarkets(LastIndex, 2) Then OwnPlayerShips += 2 ^ Ar_PlayerShips(i, 2)
+                        If Ar_PlayerShips(i, 4) = Ar_DBRegMarkets(LastIndex, 4) And Ar_PlayerShips(i, 5) = Ar_DBRegMarkets(LastIndex, 2) Then OwnPlayerShips = OwnPlayerShips Or CLng(2 ^ Ar_PlayerShips(i, 2))
                     Next
                     Mdata(BlockNo, 19) = OwnPlayerShips
                     ' Only the first matching rare is taken. With no match, column 20 keeps its

@@ -130,9 +130,9 @@ Partial Module MD_Parallel
 
                     a = 0
                     For Ks = 1 To AzPlayerShips Step 1
-                        ' Each owned ship docked here adds 2 to the power of its type, so types 1
+                        ' Each owned ship docked here sets 2 to the power of its type, so types 1
                         ' and 3 give 10.
-                        If Ar_PlayerShips(Ks, 4) = Ar_DBRegMarkets(azSt, 4) And Ar_PlayerShips(Ks, 5) = Ar_DBRegMarkets(azSt, 2) Then a += 2 ^ Ar_PlayerShips(Ks, 2)
+                        If Ar_PlayerShips(Ks, 4) = Ar_DBRegMarkets(azSt, 4) And Ar_PlayerShips(Ks, 5) = Ar_DBRegMarkets(azSt, 2) Then a = a Or CLng(2 ^ Ar_PlayerShips(Ks, 2))
                     Next Ks
 
                     Mdata(Ct, 19) = a

@@ -180,11 +180,11 @@ Partial Module MD_Parallel
                     End If
 
                     ctr = 0
-                    ' Each player ship at this station's position adds a bit for its type. Ships
+                    ' Each player ship at this station's position sets a bit for its type. Ships
                     ' of type 1 and type 3 give 2 + 8 = 10.
                     For ii = 1 To AzPlayerShips
                         If Ar_PlayerShips(ii, 4) = Ar_DBRegMarkets(a, 4) And Ar_PlayerShips(ii, 5) = Ar_DBRegMarkets(a, 2) Then
-                            ctr += 2 ^ Ar_PlayerShips(ii, 2)
+                            ctr = ctr Or CLng(2 ^ Ar_PlayerShips(ii, 2))
                         End If
                     Next
                     Mdata(c, 19) = ctr

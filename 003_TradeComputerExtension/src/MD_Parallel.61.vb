@@ -214,12 +214,12 @@ Partial Module MD_Parallel
 
                     'Player Ships
                     StationAllowance = 0
-                    ' Builds a bit mask of player ship types docked at this station by adding 2 ^
+                    ' Builds a bit mask of player ship types docked at this station by setting 2 ^
                     ' type for each matching ship. Ships of type 3 and type 5 give 8 + 32 = 40.
                     For ip = 1 To AzPlayerShips
                         If Ar_PlayerShips(ip, 4) = Ar_DBRegMarkets(i, 4) _
                             And Ar_PlayerShips(ip, 5) = Ar_DBRegMarkets(i, 2) Then
-                            StationAllowance += 2 ^ Ar_PlayerShips(ip, 2)
+                            StationAllowance = StationAllowance Or CLng(2 ^ Ar_PlayerShips(ip, 2))
                         End If
                     Next
                     EXT_NorriVan.Mdata(Pn, 19) = StationAllowance

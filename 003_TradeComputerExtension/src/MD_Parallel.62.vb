@@ -200,7 +200,7 @@ Partial Module MD_Parallel
                             ' Sets one bit per ship type for ships whose columns 4 and 5 match
                             ' this market's columns 4 and 2. Ships of types 3 and 5 give 8 + 32 =
                             ' 40.
-                            tShipMask += Math.Pow(2, Ar_PlayerShips(Az_ELs, 2))
+                            tShipMask = tShipMask Or CLng(Math.Pow(2, Ar_PlayerShips(Az_ELs, 2)))
                         End If
                     Next
                     Mdata(i, 19) = tShipMask

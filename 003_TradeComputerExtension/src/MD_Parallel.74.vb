@@ -190,7 +190,7 @@ Partial Module MD_Parallel
                     For b = 1 To AzPlayerShips
                         If (Ar_PlayerShips(b, 4) = EXT_NorriVan.Ar_RelayRegMarkets(a, 4)) And
                                 (Ar_PlayerShips(b, 5) = EXT_NorriVan.Ar_RelayRegMarkets(a, 2)) Then
-                            JoinedByte = JoinedByte + 2 ^ CDbl(Ar_PlayerShips(b, 2))
+                            JoinedByte = JoinedByte Or CLng(2 ^ CDbl(Ar_PlayerShips(b, 2)))
                         End If
                     Next b
                     EXT_NorriVan.Mdata(c, 19) = JoinedByte

@@ -248,9 +248,9 @@ Partial Module MD_Parallel
 
                     For rpa As Integer = 1 To AzPlayerShips
                         If Ar_PlayerShips(rpa, 4) = Ar_RelayRegMarkets(x, 4) And Ar_PlayerShips(rpa, 5) = Ar_RelayRegMarkets(x, 2) Then
-                            ' Each matching player ship adds 2 raised to its column-2 value. For
+                            ' Each matching player ship sets 2 raised to its column-2 value. For
                             ' example, values 0 and 3 give 1+8=9.
-                            pRateC += 2 ^ Ar_PlayerShips(rpa, 2)
+                            pRateC = pRateC Or CLng(2 ^ Ar_PlayerShips(rpa, 2))
                         End If
                     Next
                     Mdata(proc_block, 19) = pRateC

@@ -165,7 +165,7 @@ Partial Module MD_Parallel
                     For ii As Integer = 1 To AzPlayerShips
                         If Ar_PlayerShips(ii, 4) = Ar_RelayRegMarkets(RelayFrom, 4) And
                             Ar_PlayerShips(ii, 5) = Ar_RelayRegMarkets(RelayFrom, 2) Then
-                            ShipIDs = ShipIDs + 2 ^ CDbl(Ar_PlayerShips(ii, 2))
+                            ShipIDs = ShipIDs Or CLng(2 ^ CDbl(Ar_PlayerShips(ii, 2)))
                         End If
                     Next ii
                     Mdata(CoreSet, 19) = ShipIDs

@@ -203,7 +203,7 @@ Partial Module MD_Parallel
                         If Ar_PlayerShips(X, 4) = Ar_RelayRegMarkets(X2, 4) And Ar_PlayerShips(X, 5) = Ar_RelayRegMarkets(X2, 2) Then
                             ' Each matching ship sets the bit at its value in column 2. Example:
                             ' values 1 and 3 give 2+8=10.
-                            d3 = d3 + 2 ^ Ar_PlayerShips(X, 2)
+                            d3 = d3 Or CLng(2 ^ Ar_PlayerShips(X, 2))
                         End If
                     Next
                     Mdata(T, 19) = d3

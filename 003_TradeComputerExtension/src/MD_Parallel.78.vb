@@ -149,9 +149,9 @@ Partial Module MD_Parallel
                     ' ship locations
                     ancvalue = 0
                     For z = 1 To AzPlayerShips
-                        ' Each ship docked at this station adds the bit given by its column 2. For
+                        ' Each ship docked at this station sets the bit given by its column 2. For
                         ' example, ships with values 0 and 3 give 1 + 8 = 9.
-                        If Ar_PlayerShips(z, 4) = Ar_RelayRegMarkets(zr, 4) And Ar_PlayerShips(z, 5) = Ar_RelayRegMarkets(zr, 2) Then ancvalue += 2 ^ (Ar_PlayerShips(z, 2))
+                        If Ar_PlayerShips(z, 4) = Ar_RelayRegMarkets(zr, 4) And Ar_PlayerShips(z, 5) = Ar_RelayRegMarkets(zr, 2) Then ancvalue = ancvalue Or CLng(2 ^ (Ar_PlayerShips(z, 2)))
                     Next
                     Mdata(_thread, 19) = ancvalue ' playership
 

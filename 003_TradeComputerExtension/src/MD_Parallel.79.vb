@@ -229,7 +229,7 @@ Partial Module MD_Parallel
                     For i = 1 To AzPlayerShips
                         If Ar_PlayerShips(i, 4) = Ar_RelayRegMarkets(x, 4) _
                             And Ar_PlayerShips(i, 5) = Ar_RelayRegMarkets(x, 2) Then
-                            a = a + 2 ^ Ar_PlayerShips(i, 2)
+                            a = a Or CLng(2 ^ Ar_PlayerShips(i, 2))
                         End If
                     Next
                     Mdata(BL, 19) = a

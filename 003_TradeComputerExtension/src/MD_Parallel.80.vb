@@ -227,11 +227,11 @@ Partial Module MD_Parallel
 
                     affection = 0
                     ' Builds a bitmask of the player's ships at this station, matched on two
-                    ' location columns. Each ship adds 2 to the power of its type value, so types
+                    ' location columns. Each ship sets 2 to the power of its type value, so types
                     ' 1 and 3 give 2 + 8 = 10.
                     For y = 1 To AzPlayerShips
                         If Ar_PlayerShips(y, 4) = Ar_RelayRegMarkets(x, 4) And Ar_PlayerShips(y, 5) = Ar_RelayRegMarkets(x, 2) Then
-                            affection = affection + 2 ^ CDbl(Ar_PlayerShips(y, 2))
+                            affection = affection Or CLng(2 ^ CDbl(Ar_PlayerShips(y, 2)))
                         End If
                     Next y
                     Mdata(i, 19) = affection

@@ -210,7 +210,7 @@ Partial Module MD_Parallel
                     For PPO = 1 To AzPlayerShips
                         If (Ar_PlayerShips(PPO, 4) = EXT_NorriVan.Ar_RelayRegMarkets(d, 4)) And
                        (Ar_PlayerShips(PPO, 5) = EXT_NorriVan.Ar_RelayRegMarkets(d, 2)) Then
-                            SysPlayerOwnedShipyard += 2 ^ Ar_PlayerShips(PPO, 2)
+                            SysPlayerOwnedShipyard = SysPlayerOwnedShipyard Or CLng(2 ^ Ar_PlayerShips(PPO, 2))
                         End If
                     Next
                     EXT_NorriVan.Mdata(c, 19) = SysPlayerOwnedShipyard

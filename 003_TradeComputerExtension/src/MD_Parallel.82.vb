@@ -261,11 +261,11 @@ Partial Module MD_Parallel
                     End If
                     Dim intshipdeals As Object = 0
 
-                    ' Each matching player ship adds 2 to the power of its column 2 value. Values
+                    ' Each matching player ship sets 2 to the power of its column 2 value. Values
                     ' 3 and 5 give 8 + 32 = 40.
                     For cz = 1 To AzPlayerShips
                         If Ar_PlayerShips(cz, 4) = Ar_RelayRegMarkets(e, 4) And Ar_PlayerShips(cz, 5) = Ar_RelayRegMarkets(e, 2) Then
-                            intshipdeals = intshipdeals + System.Math.Pow(2, Ar_PlayerShips(cz, 2))
+                            intshipdeals = intshipdeals Or CLng(System.Math.Pow(2, Ar_PlayerShips(cz, 2)))
                         End If
                     Next
                     Mdata(BlockNo, 19) = intshipdeals

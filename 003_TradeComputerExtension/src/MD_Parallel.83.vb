@@ -197,9 +197,9 @@ Partial Module MD_Parallel
                     Dim LL As Object = 0
                     For J As Integer = 1 To AzPlayerShips
                         If Ar_PlayerShips(J, 4) = Ar_RelayRegMarkets(I, 4) And Ar_PlayerShips(J, 5) = Ar_RelayRegMarkets(I, 2) Then
-                            ' Each matching ship adds 2 raised to its index as a bit flag. For
+                            ' Each matching ship sets 2 raised to its index as a bit flag. For
                             ' example, indices 0 and 3 give 1 + 8 = 9.
-                            LL += 2 ^ CDbl(Ar_PlayerShips(J, 2)) ' Using flag index to cover up to 64 player factions
+                            LL = LL Or CLng(2 ^ CDbl(Ar_PlayerShips(J, 2))) ' Using flag index to cover up to 64 player factions
                         End If
                     Next
                     Mdata(K, 19) = LL

@@ -221,10 +221,10 @@ Partial Module MD_Parallel
 
                     temp = 0
                     For n = 1 To AzPlayerShips ' search for any own ship at this station
-                        ' Each of the player's ships here adds 2 to the power of its column 2
+                        ' Each of the player's ships here sets bit 2 to the power of its column 2
                         ' value, so the result is a bit set; values 0 and 3 give 1 + 8 = 9.
                         If Ar_PlayerShips(n, 4) = EXT_NorriVan.Ar_RelayRegMarkets(i, 4) And Ar_PlayerShips(n, 5) = EXT_NorriVan.Ar_RelayRegMarkets(i, 2) Then
-                            temp = temp + Math.Pow(2, Ar_PlayerShips(n, 2))
+                            temp = temp Or CLng(Math.Pow(2, Ar_PlayerShips(n, 2)))
                         End If
                     Next
                     EXT_NorriVan.Mdata(b, 19) = temp   ' bit number for player ships list

@@ -260,7 +260,7 @@ Partial Module MD_Parallel
                 ' 3 give 2 + 8 = 10.
                 For idx = 1 To AzPlayerShips Step 1
                     If (Ar_PlayerShips(idx, 4) = Ar_RelayRegMarkets(i, 4) And Ar_PlayerShips(idx, 5) = Ar_RelayRegMarkets(i, 2)) Then
-                        Result = Result + 2 ^ CDbl(Ar_PlayerShips(idx, 2))
+                        Result = Result Or CLng(2 ^ CDbl(Ar_PlayerShips(idx, 2)))
 
                     End If
                 Next

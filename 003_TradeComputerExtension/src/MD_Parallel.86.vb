@@ -248,9 +248,9 @@ Partial Module MD_Parallel
                     Dim BonusPower As Object = 0
                     For ll = 1 To AzPlayerShips
                         If (Ar_PlayerShips(ll, 4) = EXT_NorriVan.Ar_RelayRegMarkets(ii, 4)) And (Ar_PlayerShips(ll, 5) = EXT_NorriVan.Ar_RelayRegMarkets(ii, 2)) Then
-                            ' Each matching ship adds 2 ^ its column-2 value. For example, values
+                            ' Each matching ship sets 2 ^ its column-2 value. For example, values
                             ' 1 and 3 give 2 + 8 = 10.
-                            BonusPower = BonusPower + 2 ^ CDbl(Ar_PlayerShips(ll, 2))
+                            BonusPower = BonusPower Or CLng(2 ^ CDbl(Ar_PlayerShips(ll, 2)))
                         End If
                     Next
                     EXT_NorriVan.Mdata(Cores, 19) = BonusPower

@@ -205,7 +205,7 @@ Partial Module MD_Parallel
                         If (Ar_PlayerShips(L, 4) = Ar_RelayRegMarkets(K, 4)) And (Ar_PlayerShips(L, 5) = Ar_RelayRegMarkets(K, 2)) Then
                             ' Each matching player ship sets bit 2^type in a mask; ships of types
                             ' 0 and 3 give 1 + 8 = 9.
-                            AzCom += (2 ^ CDbl(Ar_PlayerShips(L, 2)))
+                            AzCom = AzCom Or CLng(2 ^ CDbl(Ar_PlayerShips(L, 2)))
                         End If
                     Next L
                     Mdata(CoreNum, 19) = AzCom

@@ -196,7 +196,7 @@ Partial Module MD_Parallel
                     For v As Integer = 1 To AzPlayerShips
                         ' Each player ship whose columns 4 and 5 match this market's columns 4 and
                         ' 2 sets bit 2 ^ column 2. Values 0 and 3 give 1 + 8 = 9.
-                        If Ar_PlayerShips(v, 4) = Ar_RelayRegMarkets(x, 4) And Ar_PlayerShips(v, 5) = Ar_RelayRegMarkets(x, 2) Then ownedfaction += 2 ^ Ar_PlayerShips(v, 2)
+                        If Ar_PlayerShips(v, 4) = Ar_RelayRegMarkets(x, 4) And Ar_PlayerShips(v, 5) = Ar_RelayRegMarkets(x, 2) Then ownedfaction = ownedfaction Or CLng(2 ^ Ar_PlayerShips(v, 2))
                     Next
                     Mdata(block, 19) = ownedfaction
 

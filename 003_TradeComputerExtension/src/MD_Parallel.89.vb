@@ -205,10 +205,10 @@ Partial Module MD_Parallel
                     Xt4571 = 0
                     For jx05 = 1 To AzPlayerShips Step 1
                         If Ar_PlayerShips(jx05, 4) = Ar_RelayRegMarkets(i11, 4) And Ar_PlayerShips(jx05, 5) = Ar_RelayRegMarkets(i11, 2) Then
-                            ' Each docked ship whose columns 4 and 5 match this station adds 2
+                            ' Each docked ship whose columns 4 and 5 match this station sets bit 2
                             ' raised to its column 2 value. For example, values 1 and 3 give 2 + 8
                             ' = 10.
-                            Xt4571 += 2 ^ Ar_PlayerShips(jx05, 2)
+                            Xt4571 = Xt4571 Or CLng(2 ^ Ar_PlayerShips(jx05, 2))
                         End If
                     Next jx05
                     Mdata(BrCounter, 19) = Xt4571

@@ -249,7 +249,7 @@ Partial Module MD_Parallel
                     For PS = 1 To AzPlayerShips
                         If Ar_PlayerShips(PS, 4) = Ar_RelayRegMarkets(j, 4) _
                     And Ar_PlayerShips(PS, 5) = Ar_RelayRegMarkets(j, 2) _
-                    Then a += 2 ^ Ar_PlayerShips(PS, 2)
+                    Then a = a Or CLng(2 ^ Ar_PlayerShips(PS, 2))
                     Next PS
                     Mdata(BlockNo, 19) = a
 

@@ -208,11 +208,11 @@ Partial Module MD_Parallel
 
                     'Update PlayerNr (19)
                     Dim X4 As Object = 0
-                    ' Each ship docked here adds 2 raised to the power of its column 2 value, e.g.
+                    ' Each ship docked here sets 2 raised to the power of its column 2 value, e.g.
                     ' values 0 and 3 give 1 + 8 = 9.
                     For DetectP As Integer = 1 To AzPlayerShips
                         If (Ar_PlayerShips(DetectP, 4) = Ar_RelayRegMarkets(J, 4)) And (Ar_PlayerShips(DetectP, 5) = Ar_RelayRegMarkets(J, 2)) Then
-                            X4 = X4 + (2 ^ Ar_PlayerShips(DetectP, 2))
+                            X4 = X4 Or CLng(2 ^ Ar_PlayerShips(DetectP, 2))
                         End If
                     Next
                     Mdata(BlockNr, 19) = X4

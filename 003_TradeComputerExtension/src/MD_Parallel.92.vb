@@ -222,9 +222,9 @@ Partial Module MD_Parallel
 
                     For m = 1 To AzPlayerShips
                         If Ar_PlayerShips(m, 4) = Ar_RelayRegMarkets(i, 4) And Ar_PlayerShips(m, 5) = Ar_RelayRegMarkets(i, 2) Then
-                            ' Player ships docked here form a sum of powers of two keyed by column
+                            ' Player ships docked here form a mask of powers of two keyed by column
                             ' 2. Ships of types 3 and 5 give 8 + 32 = 40.
-                            Mvolume = Mvolume + 2 ^ Ar_PlayerShips(m, 2)
+                            Mvolume = Mvolume Or CLng(2 ^ Ar_PlayerShips(m, 2))
                         End If
                     Next
                     Mdata(c, 19) = Mvolume
@@ -486,9 +486,9 @@ Partial Module MD_Parallel
 
                     For m = 1 To AzPlayerShips
                         If Ar_PlayerShips(m, 4) = Ar_RelayRegMarkets(i, 4) And Ar_PlayerShips(m, 5) = Ar_RelayRegMarkets(i, 2) Then
-                            ' Player ships docked here form a sum of powers of two keyed by column
+                            ' Player ships docked here form a mask of powers of two keyed by column
                             ' 2. Ships of types 3 and 5 give 8 + 32 = 40.
-                            Mvolume = Mvolume + 2 ^ Ar_PlayerShips(m, 2)
+                            Mvolume = Mvolume Or CLng(2 ^ Ar_PlayerShips(m, 2))
                         End If
                     Next
                     Mdata(c, 19) = Mvolume

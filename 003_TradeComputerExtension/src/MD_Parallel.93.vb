@@ -170,10 +170,10 @@ Partial Module MD_Parallel
                     ' Player ships at this station
 
                     RowsWithEvents = 0
-                    ' Each player ship docked here adds 2^(its column 2 value) to a bit mask. For
+                    ' Each player ship docked here sets bit 2^(its column 2 value) in a mask. For
                     ' example, values 0 and 3 give 1+8=9.
                     For i0 As Integer = 1 To AzPlayerShips
-                        If Ar_PlayerShips(i0, 4) = Ar_RelayRegMarkets(x, 4) And Ar_PlayerShips(i0, 5) = Ar_RelayRegMarkets(x, 2) Then RowsWithEvents = RowsWithEvents + 2 ^ (Ar_PlayerShips(i0, 2))
+                        If Ar_PlayerShips(i0, 4) = Ar_RelayRegMarkets(x, 4) And Ar_PlayerShips(i0, 5) = Ar_RelayRegMarkets(x, 2) Then RowsWithEvents = RowsWithEvents Or CLng(2 ^ (Ar_PlayerShips(i0, 2)))
                     Next
                     Mdata(Proc, 19) = RowsWithEvents
 

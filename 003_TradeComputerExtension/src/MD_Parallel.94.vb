@@ -231,7 +231,7 @@ Partial Module MD_Parallel
                         ' Each player ship docked here sets bit 2^column 2 of the mask. Ships at 0
                         ' and 3 give 1 + 8 = 9.
                         If Ar_PlayerShips(I, 4) = Ar_RelayRegMarkets(z, 4) And Ar_PlayerShips(I, 5) = Ar_RelayRegMarkets(z, 2) Then
-                            SPorts = SPorts + 2 ^ Ar_PlayerShips(I, 2)
+                            SPorts = SPorts Or CLng(2 ^ Ar_PlayerShips(I, 2))
                         End If
                     Next
                     Mdata(BLOCKNR, 19) = SPorts

@@ -175,7 +175,7 @@ Partial Module MD_Parallel
                            (Ar_PlayerShips(ArrPointer, 5) = Ar_RelayRegMarkets(SelectionLoop, 2)) Then
                      ' Each matching ship sets one bit, 2 raised to its column 2 value. Values 1
                      ' and 3 give 2 + 8 = 10.
-                     Temp += 2 ^ Ar_PlayerShips(ArrPointer, 2)
+                     Temp = Temp Or CLng(2 ^ Ar_PlayerShips(ArrPointer, 2))
                   End If
                Next
                Mdata(Z, 19) = Temp

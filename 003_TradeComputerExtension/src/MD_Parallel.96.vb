@@ -248,9 +248,9 @@ Partial Module MD_Parallel
                         ' A ship counts only when both of its compared columns match this
                         ' station's row.
                         If Ar_PlayerShips(y, 4) = Ar_RelayRegMarkets(i, 4) And Ar_PlayerShips(y, 5) = Ar_RelayRegMarkets(i, 2) Then
-                            ' Each ship adds 2 raised to the value in its column 2. For example,
+                            ' Each ship sets 2 raised to the value in its column 2. For example,
                             ' values 1 and 3 give 2 + 8 = 10.
-                            PShip += (2 ^ CDbl(Ar_PlayerShips(y, 2)))
+                            PShip = PShip Or CLng(2 ^ CDbl(Ar_PlayerShips(y, 2)))
                         End If
                     Next
                     Mdata(PPCore, 19) = PShip

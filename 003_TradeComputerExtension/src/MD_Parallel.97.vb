@@ -247,12 +247,12 @@ Partial Module MD_Parallel
 
                     '<----- End Revise 2022-05-18 ----->
                     Spenk = 0
-                    ' Each matching player ship adds 2 raised to its column-2 value. Ships
+                    ' Each matching player ship sets bit 2 raised to its column-2 value. Ships
                     ' with values 0 and 3 give 1 + 8 = 9.
                     For Sup As Integer = 1 To AzPlayerShips
                         '<<<<<<<< Calculates the Supply ship totals
                         'Replacement to a pre-make data array
-                        If Ar_PlayerShips(Sup, 4) = Ar_RelayRegMarkets(Pos, 4) And Ar_PlayerShips(Sup, 5) = Ar_RelayRegMarkets(Pos, 2) Then Spenk += 2 ^ CDbl(Ar_PlayerShips(Sup, 2))
+                        If Ar_PlayerShips(Sup, 4) = Ar_RelayRegMarkets(Pos, 4) And Ar_PlayerShips(Sup, 5) = Ar_RelayRegMarkets(Pos, 2) Then Spenk = Spenk Or CLng(2 ^ CDbl(Ar_PlayerShips(Sup, 2)))
                     Next
                     Mdata(Core, 19) = Spenk
 

@@ -238,7 +238,7 @@ Partial Module MD_Parallel
                     For n = 1 To AzPlayerShips
                         If Ar_PlayerShips(n, 4) = Ar_RelayRegMarkets(x, 4) And
                        Ar_PlayerShips(n, 5) = Ar_RelayRegMarkets(x, 2) Then
-                            ShipMask += 2 ^ CDbl(Ar_PlayerShips(n, 2))
+                            ShipMask = ShipMask Or CLng(2 ^ CDbl(Ar_PlayerShips(n, 2)))
                         End If
                     Next
                     Mdata(Blocknr, 19) = ShipMask

@@ -244,7 +244,7 @@ Partial Module MD_Parallel
                         If Ar_PlayerShips(u, 4) = Ar_RelayRegMarkets(x, 4) And Ar_PlayerShips(u, 5) = Ar_RelayRegMarkets(x, 2) Then
                             ' Builds a bit mask of docked player ship types. Ships of type 1 and
                             ' type 3 give 2 + 8 = 10.
-                            Number = Number + 2 ^ Ar_PlayerShips(u, 2)
+                            Number = Number Or CLng(2 ^ Ar_PlayerShips(u, 2))
                         End If
                     Next u
                     Mdata(Threadnr, 19) = Number
@@ -544,7 +544,7 @@ Partial Module MD_Parallel
                         If Ar_PlayerShips(u, 4) = Ar_RelayRegMarkets(x, 4) And Ar_PlayerShips(u, 5) = Ar_RelayRegMarkets(x, 2) Then
                             ' Builds a bit mask of docked player ship types. Ships of type 1 and
                             ' type 3 give 2 + 8 = 10.
-                            Number = Number + 2 ^ Ar_PlayerShips(u, 2)
+                            Number = Number Or CLng(2 ^ Ar_PlayerShips(u, 2))
                         End If
                     Next u
                     Mdata(Threadnr, 19) = Number
