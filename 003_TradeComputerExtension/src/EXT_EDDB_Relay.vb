@@ -378,7 +378,7 @@ Module EXT_NorriVan
             Debug_EDDB_Log("Creating VELRELIN to EDDB Station ID reference with " & UsedCPUCores & " CPU cores")
 
             If uboundREF < UsedCPUCores Then
-                BR = uboundREF
+                BR = uboundREF + 1
                 Call New Action(AddressOf C32_EDDB_REF_Stations_Block1).BeginInvoke(Nothing, Nothing)
                 Do Until PP_EDDB_REF_Stations_BlockReady(1)
                     Application.DoEvents()
@@ -1010,7 +1010,7 @@ Module EXT_NorriVan
         AzProcessed = 0
 
         If UBound(Ar_REF_Stardata) < UsedCPUCores Then
-            BR = UBound(Ar_REF_Stardata)
+            BR = UBound(Ar_REF_Stardata) + 1
             Call New Action(AddressOf C32_Stars_Block1).BeginInvoke(Nothing, Nothing)
             Do Until PP_Stars_BlockReady(1)
                 Application.DoEvents()

@@ -28,11 +28,11 @@ Partial Module MD_Parallel
 
         ' Only the block whose number equals UsedCPUCores runs to the last reference entry, so
         ' that block also takes the remainder of an uneven split. Other blocks span BR * (Z - 1)
-        ' through BR * Z inclusive. With BR = 1000, block 12 covers 11000 to 12000.
+        ' through BR * Z - 1. With BR = 1000, block 12 covers 11000 to 11999.
         If UsedCPUCores = Z Then
             BlkEnd = UBound(EXT_NorriVan.Ar_REF_Stardata)
         Else
-            BlkEnd = EXT_NorriVan.BR * Z
+            BlkEnd = EXT_NorriVan.BR * Z - 1
         End If
         BlkStart = EXT_NorriVan.BR * (Z - 1)
 
@@ -141,11 +141,11 @@ Partial Module MD_Parallel
         Dim ProcEndTime As DateTime
         Dim elapsedTime As TimeSpan
 
-        ' With BR = 1000, block 13 covers 12000 to 13000 unless it is the last block.
+        ' With BR = 1000, block 13 covers 12000 to 12999 unless it is the last block.
         If UsedCPUCores = Z Then
             BlkEnd = UBound(EXT_NorriVan.Ar_REF_Stardata)
         Else
-            BlkEnd = EXT_NorriVan.BR * Z
+            BlkEnd = EXT_NorriVan.BR * Z - 1
         End If
         BlkStart = EXT_NorriVan.BR * (Z - 1)
 
@@ -235,11 +235,11 @@ Partial Module MD_Parallel
         Dim ProcEndTime As DateTime
         Dim elapsedTime As TimeSpan
 
-        ' With BR = 1000, block 14 covers 13000 to 14000 unless it is the last block.
+        ' With BR = 1000, block 14 covers 13000 to 13999 unless it is the last block.
         If UsedCPUCores = Z Then
             BlkEnd = UBound(EXT_NorriVan.Ar_REF_Stardata)
         Else
-            BlkEnd = EXT_NorriVan.BR * Z
+            BlkEnd = EXT_NorriVan.BR * Z - 1
         End If
         BlkStart = EXT_NorriVan.BR * (Z - 1)
 

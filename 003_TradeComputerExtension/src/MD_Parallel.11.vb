@@ -15,10 +15,10 @@ Partial Module MD_Parallel
         If UsedCPUCores = BN Then
             UBstardata = UBound(Ar_REF_Stardata)
         Else
-            ' Block BN covers indices BR*(BN-1) to BR*BN, so with BR = 1000 block 15 runs from
-            ' 14000 to 15000. The block numbered UsedCPUCores runs instead to the end of the
+            ' Block BN covers indices BR*(BN-1) to BR*BN-1, so with BR = 1000 block 15 runs from
+            ' 14000 to 14999. The block numbered UsedCPUCores runs instead to the end of the
             ' reference data, which picks up the remainder after the last full block.
-            UBstardata = BR * BN
+            UBstardata = BR * BN - 1
         End If
 
         For istar As Integer = BR * (BN - 1) To UBstardata
@@ -121,7 +121,7 @@ Partial Module MD_Parallel
     End Sub
     Public Sub C32_Stars_Block16()
         ' Same steps as block 15, applied to block 16's range. With BR = 1000 it runs from 15000
-        ' to 16000, or to the end of the data when it is the last used block.
+        ' to 15999, or to the end of the data when it is the last used block.
         Dim BN As Integer = 16 ' Block Number
         PP_Stars_BlockReady(BN) = False
         Dim tmpA As Date 'for timing test
@@ -132,7 +132,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = BN Then
             UBstardata = UBound(Ar_REF_Stardata)
         Else
-            UBstardata = BR * BN
+            UBstardata = BR * BN - 1
         End If
 
         For istar As Integer = BR * (BN - 1) To UBstardata
@@ -219,7 +219,7 @@ Partial Module MD_Parallel
     End Sub
     Public Sub C32_Stars_Block17()
         ' Same steps as block 15, applied to block 17's range. With BR = 1000 it runs from 16000
-        ' to 17000, or to the end of the data when it is the last used block.
+        ' to 16999, or to the end of the data when it is the last used block.
         Dim BN As Integer = 17 ' Block Number
         PP_Stars_BlockReady(BN) = False
         Dim tmpA As Date 'for timing test
@@ -230,7 +230,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = BN Then
             UBstardata = UBound(Ar_REF_Stardata)
         Else
-            UBstardata = BR * BN
+            UBstardata = BR * BN - 1
         End If
 
         For istar As Integer = BR * (BN - 1) To UBstardata

@@ -24,11 +24,11 @@ Partial Module MD_Parallel
         If UsedCPUCores = ThreadNo Then
             anzBlocks = UBound(Ar_REF_Stardata)
         Else
-            anzBlocks = BR * ThreadNo
+            anzBlocks = BR * ThreadNo - 1
         End If
 
         ' With BR = 100, this block starts at X = 1700 and, unless it is the last block, ends at X
-        ' = 1800.
+        ' = 1799.
         For X = BR * (ThreadNo - 1) To anzBlocks
 
             StartTime = Now
@@ -139,7 +139,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = ThreadNo Then
             anzBlocks = UBound(Ar_REF_Stardata)
         Else
-            anzBlocks = BR * ThreadNo
+            anzBlocks = BR * ThreadNo - 1
         End If
 
         For X = BR * (ThreadNo - 1) To anzBlocks
@@ -234,7 +234,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = ThreadNo Then
             anzBlocks = UBound(Ar_REF_Stardata)
         Else
-            anzBlocks = BR * ThreadNo
+            anzBlocks = BR * ThreadNo - 1
         End If
 
         For X = BR * (ThreadNo - 1) To anzBlocks

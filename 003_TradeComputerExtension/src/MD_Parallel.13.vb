@@ -13,11 +13,11 @@ Partial Module MD_Parallel
 
         ' The last block in use runs to the end of the list, which picks up the remainder that BR
         ' does not divide evenly. Otherwise, with BR = 1000, this block covers items 20000 to
-        ' 21000.
+        ' 20999.
         If UsedCPUCores = BlockNo Then
             LoopEnd = UBound(EXT_NorriVan.Ar_REF_Stardata)
         Else
-            LoopEnd = EXT_NorriVan.BR * BlockNo
+            LoopEnd = EXT_NorriVan.BR * BlockNo - 1
         End If
         Dim cVal As String
         Dim itemp As Integer, stemp As String
@@ -122,7 +122,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = BlockNo Then
             LoopEnd = UBound(EXT_NorriVan.Ar_REF_Stardata)
         Else
-            LoopEnd = EXT_NorriVan.BR * BlockNo
+            LoopEnd = EXT_NorriVan.BR * BlockNo - 1
         End If
         Dim cVal As String
         Dim itemp As Integer, stemp As String
@@ -207,7 +207,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = BlockNo Then
             LoopEnd = UBound(EXT_NorriVan.Ar_REF_Stardata)
         Else
-            LoopEnd = EXT_NorriVan.BR * BlockNo
+            LoopEnd = EXT_NorriVan.BR * BlockNo - 1
         End If
         Dim cVal As String
         Dim itemp As Integer, stemp As String

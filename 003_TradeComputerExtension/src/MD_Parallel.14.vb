@@ -18,11 +18,11 @@ Partial Module MD_Parallel
 
         ' The block numbered UsedCPUCores runs to the last index of Ar_REF_Stardata, so the rows
         ' left over after the even split are not lost. With BR = 1000, block 24 otherwise covers
-        ' indexes 23000 to 24000.
+        ' indexes 23000 to 23999.
         If UsedCPUCores = pp_Block Then
             TR = UBound(Ar_REF_Stardata)
         Else
-            TR = BR * pp_Block
+            TR = BR * pp_Block - 1
         End If
 
         For Zaehler2 = BR * (pp_Block - 1) To TR
@@ -130,7 +130,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = pp_Block Then
             TR = UBound(Ar_REF_Stardata)
         Else
-            TR = BR * pp_Block
+            TR = BR * pp_Block - 1
         End If
 
         For Zaehler2 = BR * (pp_Block - 1) To TR
@@ -218,7 +218,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = pp_Block Then
             TR = UBound(Ar_REF_Stardata)
         Else
-            TR = BR * pp_Block
+            TR = BR * pp_Block - 1
         End If
 
         For Zaehler2 = BR * (pp_Block - 1) To TR

@@ -7,9 +7,9 @@ Partial Module MD_Parallel
 #Region "Parallel Procedures C32"
 
     ''' <summary>
-    ''' Refreshes star indexes BR*26 through BR*27, both ends inclusive. When this is the last core
+    ''' Refreshes star indexes BR*26 through BR*27-1. When this is the last core
     ''' in use, it runs to the end of Ar_REF_Stardata instead. For example, with BR = 1000 it covers
-    ''' 26000 to 27000.
+    ''' 26000 to 26999.
     ''' </summary>
     Public Sub C32_Stars_Block27()
 
@@ -30,7 +30,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = CoreIndex Then
             UpperIndexToProcess = UBound(Ar_REF_Stardata)
         Else
-            UpperIndexToProcess = BR * CoreIndex
+            UpperIndexToProcess = BR * CoreIndex - 1
         End If
 
         For FST As Integer = (BR * (CoreIndex - 1)) To UpperIndexToProcess
@@ -154,7 +154,7 @@ Partial Module MD_Parallel
     End Sub
 
     ''' <summary>
-    ''' This has the same steps as block 27 and covers indexes BR*27 through BR*28, or to the end of
+    ''' This has the same steps as block 27 and covers indexes BR*27 through BR*28-1, or to the end of
     ''' the list when this is the last used core.
     ''' </summary>
     Public Sub C32_Stars_Block28()
@@ -172,7 +172,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = CoreIndex Then
             UpperIndexToProcess = UBound(Ar_REF_Stardata)
         Else
-            UpperIndexToProcess = BR * CoreIndex
+            UpperIndexToProcess = BR * CoreIndex - 1
         End If
 
         For FST As Integer = (BR * (CoreIndex - 1)) To UpperIndexToProcess
@@ -280,7 +280,7 @@ Partial Module MD_Parallel
     End Sub
 
     ''' <summary>
-    ''' This has the same steps as block 27 and covers indexes BR*28 through BR*29, or to the end of
+    ''' This has the same steps as block 27 and covers indexes BR*28 through BR*29-1, or to the end of
     ''' the list when this is the last used core.
     ''' </summary>
     Public Sub C32_Stars_Block29()
@@ -298,7 +298,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = CoreIndex Then
             UpperIndexToProcess = UBound(Ar_REF_Stardata)
         Else
-            UpperIndexToProcess = BR * CoreIndex
+            UpperIndexToProcess = BR * CoreIndex - 1
         End If
 
         For FST As Integer = (BR * (CoreIndex - 1)) To UpperIndexToProcess

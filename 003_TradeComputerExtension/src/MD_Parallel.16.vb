@@ -17,13 +17,13 @@ Partial Module MD_Parallel
         Dim SDs As TimeSpan
 
         ' Only the block whose number equals UsedCPUCores runs to the end of Ar_REF_Stardata. That
-        ' picks up the remainder left over by BR; every other block stops at BR * BC.
+        ' picks up the remainder left over by BR; every other block stops at BR * BC - 1.
         If UsedCPUCores = BC Then
             UBnd = UBound(Ar_REF_Stardata)
         Else
-            UBnd = BR * BC
+            UBnd = BR * BC - 1
         End If
-        ' With BR = 1000, block 30 covers indexes 29000 to 30000.
+        ' With BR = 1000, block 30 covers indexes 29000 to 29999.
         LBnd = BR * (BC - 1)
 
         For u = LBnd To UBnd   ' go through all systems of the database
@@ -161,9 +161,9 @@ Partial Module MD_Parallel
         If UsedCPUCores = BC Then
             UBnd = UBound(Ar_REF_Stardata)
         Else
-            UBnd = BR * BC
+            UBnd = BR * BC - 1
         End If
-        ' With BR = 1000, block 31 covers indexes 30000 to 31000.
+        ' With BR = 1000, block 31 covers indexes 30000 to 30999.
         LBnd = BR * (BC - 1)
 
         For u = LBnd To UBnd   ' go through all systems of the database
@@ -282,9 +282,9 @@ Partial Module MD_Parallel
         If UsedCPUCores = BC Then
             UBnd = UBound(Ar_REF_Stardata)
         Else
-            UBnd = BR * BC
+            UBnd = BR * BC - 1
         End If
-        ' With BR = 1000, block 32 covers indexes 31000 to 32000.
+        ' With BR = 1000, block 32 covers indexes 31000 to 31999.
         LBnd = BR * (BC - 1)
 
         For u = LBnd To UBnd   ' go through all systems of the database

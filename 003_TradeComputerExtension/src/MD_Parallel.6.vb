@@ -175,10 +175,10 @@ Partial Module MD_Parallel
         If UsedCPUCores = Thread Then
             Uplim = UBound(Ar_REF_Stardata)
         Else
-            Uplim = BR * Thread
+            Uplim = BR * Thread - 1
         End If
 
-        ' With BR = 1000, block 2 runs lup from 1000 to 2000 inclusive.
+        ' With BR = 1000, block 2 runs lup from 1000 to 1999.
         For lup As Integer = BR * (Thread - 1) To Uplim
 
             OldTic = Now
@@ -309,7 +309,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = Thread Then
             Uplim = UBound(Ar_REF_Stardata)
         Else
-            Uplim = BR * Thread
+            Uplim = BR * Thread - 1
         End If
 
         For lup As Integer = BR * (Thread - 1) To Uplim

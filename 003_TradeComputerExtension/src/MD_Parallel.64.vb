@@ -361,7 +361,7 @@ Wait:
         Dim FromEntry As Integer
         If UsedCPUCores = Block Then
             ArUntil = UBound(Ar_REF_Stationdata)
-        Else : ArUntil = BR * Block : End If
+        Else : ArUntil = BR * Block - 1 : End If
 
         Try
 

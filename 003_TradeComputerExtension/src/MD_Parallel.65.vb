@@ -28,19 +28,18 @@ Partial Module MD_Parallel
         S_name = "name"
 
         ' The slice bounds are row indexes into Ar_REF_Stationdata. With BR = 1000 and ProcID 2,
-        ' rows 1000 through 2000 are read.
+        ' rows 1000 through 1999 are read.
         Dim MaxItem As Integer
         ' The block whose ProcID equals UsedCPUCores also takes the rows left over past BR *
         ' ProcID, up to the last element.
         If UsedCPUCores = ProcID Then
             MaxItem = UBound(Ar_REF_Stationdata)
         Else
-            MaxItem = BR * ProcID
+            MaxItem = BR * ProcID - 1
         End If
 
         Try
-            ' For includes both ends, so row BR * ProcID is also the first row of block ProcID +
-            ' 1. Both blocks write the same values for that row.
+            ' The slice ends one row before BR * ProcID, the first row of block ProcID + 1.
             For i = BR * (ProcID - 1) To MaxItem
                 'KPI Start datetime
                 Time1 = Now
@@ -92,7 +91,7 @@ Partial Module MD_Parallel
     End Sub
 
     ''' <summary>
-    ''' Same steps as Block2 with ProcID 3. It reads from row BR * 2 to BR * 3, or to the last
+    ''' Same steps as Block2 with ProcID 3. It reads from row BR * 2 to BR * 3 - 1, or to the last
     ''' element when UsedCPUCores is 3.
     ''' </summary>
     Public Sub C32_EDDB_REF_Stations_Block3()
@@ -119,7 +118,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = ProcID Then
             MaxItem = UBound(Ar_REF_Stationdata)
         Else
-            MaxItem = BR * ProcID
+            MaxItem = BR * ProcID - 1
         End If
 
         Try
@@ -164,7 +163,7 @@ Partial Module MD_Parallel
     End Sub
 
     ''' <summary>
-    ''' Same steps as Block2 with ProcID 4. It reads from row BR * 3 to BR * 4, or to the last
+    ''' Same steps as Block2 with ProcID 4. It reads from row BR * 3 to BR * 4 - 1, or to the last
     ''' element when UsedCPUCores is 4.
     ''' </summary>
     Public Sub C32_EDDB_REF_Stations_Block4()
@@ -191,7 +190,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = ProcID Then
             MaxItem = UBound(Ar_REF_Stationdata)
         Else
-            MaxItem = BR * ProcID
+            MaxItem = BR * ProcID - 1
         End If
 
         Try
@@ -233,7 +232,7 @@ Partial Module MD_Parallel
     End Sub
 
     ''' <summary>
-    ''' Same steps as Block2 with ProcID 5. It reads from row BR * 4 to BR * 5, or to the last
+    ''' Same steps as Block2 with ProcID 5. It reads from row BR * 4 to BR * 5 - 1, or to the last
     ''' element when UsedCPUCores is 5.
     ''' </summary>
     Public Sub C32_EDDB_REF_Stations_Block5()
@@ -260,7 +259,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = ProcID Then
             MaxItem = UBound(Ar_REF_Stationdata)
         Else
-            MaxItem = BR * ProcID
+            MaxItem = BR * ProcID - 1
         End If
 
         Try
@@ -302,7 +301,7 @@ Partial Module MD_Parallel
     End Sub
 
     ''' <summary>
-    ''' Same steps as Block2 with ProcID 6. It reads from row BR * 5 to BR * 6, or to the last
+    ''' Same steps as Block2 with ProcID 6. It reads from row BR * 5 to BR * 6 - 1, or to the last
     ''' element when UsedCPUCores is 6.
     ''' </summary>
     Public Sub C32_EDDB_REF_Stations_Block6()
@@ -329,7 +328,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = ProcID Then
             MaxItem = UBound(Ar_REF_Stationdata)
         Else
-            MaxItem = BR * ProcID
+            MaxItem = BR * ProcID - 1
         End If
 
         Try
@@ -371,7 +370,7 @@ Partial Module MD_Parallel
     End Sub
 
     ''' <summary>
-    ''' Same steps as Block2 with ProcID 7. It reads from row BR * 6 to BR * 7, or to the last
+    ''' Same steps as Block2 with ProcID 7. It reads from row BR * 6 to BR * 7 - 1, or to the last
     ''' element when UsedCPUCores is 7.
     ''' </summary>
     Public Sub C32_EDDB_REF_Stations_Block7()
@@ -398,7 +397,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = ProcID Then
             MaxItem = UBound(Ar_REF_Stationdata)
         Else
-            MaxItem = BR * ProcID
+            MaxItem = BR * ProcID - 1
         End If
 
         Try

@@ -32,12 +32,12 @@ Partial Module MD_Parallel
         If UsedCPUCores = BlockIndex Then
             LoopUp = UBound(Ar_REF_Stationdata)
         Else
-            LoopUp = EXT_NorriVan.BR * BlockIndex
+            LoopUp = EXT_NorriVan.BR * BlockIndex - 1
         End If
 
         Try
             ' With BR = 1000, block 8 starts at record 7000 and, unless it is the last block, ends
-            ' at record 8000.
+            ' at record 7999.
             For y = EXT_NorriVan.BR * (BlockIndex - 1) To LoopUp
                 ProcTime1 = Now
 
@@ -113,7 +113,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = BlockIndex Then
             LoopUp = UBound(Ar_REF_Stationdata)
         Else
-            LoopUp = EXT_NorriVan.BR * BlockIndex
+            LoopUp = EXT_NorriVan.BR * BlockIndex - 1
         End If
 
         Try
@@ -177,7 +177,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = BlockIndex Then
             LoopUp = UBound(Ar_REF_Stationdata)
         Else
-            LoopUp = EXT_NorriVan.BR * BlockIndex
+            LoopUp = EXT_NorriVan.BR * BlockIndex - 1
         End If
 
         Try
@@ -241,7 +241,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = BlockIndex Then
             LoopUp = UBound(Ar_REF_Stationdata)
         Else
-            LoopUp = EXT_NorriVan.BR * BlockIndex
+            LoopUp = EXT_NorriVan.BR * BlockIndex - 1
         End If
 
         Try
@@ -305,7 +305,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = BlockIndex Then
             LoopUp = UBound(Ar_REF_Stationdata)
         Else
-            LoopUp = EXT_NorriVan.BR * BlockIndex
+            LoopUp = EXT_NorriVan.BR * BlockIndex - 1
         End If
 
         Try
@@ -370,7 +370,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = BlockIndex Then
             LoopUp = UBound(Ar_REF_Stationdata)
         Else
-            LoopUp = EXT_NorriVan.BR * BlockIndex
+            LoopUp = EXT_NorriVan.BR * BlockIndex - 1
         End If
 
         Try

@@ -32,7 +32,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = BlockID Then
             BR = UBound(Ar_REF_Stationdata)
         Else
-            BR = (EXT_NorriVan.BR * BlockID)
+            BR = (EXT_NorriVan.BR * BlockID - 1)
         End If
 
         Try
@@ -108,7 +108,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = BlockID Then
             BR = UBound(Ar_REF_Stationdata)
         Else
-            BR = (EXT_NorriVan.BR * BlockID)
+            BR = (EXT_NorriVan.BR * BlockID - 1)
         End If
 
         Try
@@ -164,7 +164,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = BlockID Then
             BR = UBound(Ar_REF_Stationdata)
         Else
-            BR = (EXT_NorriVan.BR * BlockID)
+            BR = (EXT_NorriVan.BR * BlockID - 1)
         End If
 
         Try
@@ -220,7 +220,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = BlockID Then
             BR = UBound(Ar_REF_Stationdata)
         Else
-            BR = (EXT_NorriVan.BR * BlockID)
+            BR = (EXT_NorriVan.BR * BlockID - 1)
         End If
 
         Try
@@ -276,7 +276,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = BlockID Then
             BR = UBound(Ar_REF_Stationdata)
         Else
-            BR = (EXT_NorriVan.BR * BlockID)
+            BR = (EXT_NorriVan.BR * BlockID - 1)
         End If
 
         Try
@@ -333,7 +333,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = BlockID Then
             BR = UBound(Ar_REF_Stationdata)
         Else
-            BR = (EXT_NorriVan.BR * BlockID)
+            BR = (EXT_NorriVan.BR * BlockID - 1)
         End If
 
         Try

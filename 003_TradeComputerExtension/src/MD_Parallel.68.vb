@@ -32,11 +32,11 @@ Partial Module MD_Parallel
         If (UsedCPUCores = block) Then
             loopTo = UBound(Ar_REF_Stationdata)
         Else
-            loopTo = BR * block
+            loopTo = BR * block - 1
         End If
         Try
             ' The slice starts at BR * (block - 1). For example, with BR = 1000 block 20 reads
-            ' rows 19000 to 20000, unless it is the last block.
+            ' rows 19000 to 19999, unless it is the last block.
             Dim loopTo1 As Integer = CInt(BR * (block - 1))
             For intOut = loopTo1 To loopTo
                 started = Now
@@ -98,7 +98,7 @@ Partial Module MD_Parallel
         If (UsedCPUCores = block) Then
             loopTo = UBound(Ar_REF_Stationdata)
         Else
-            loopTo = BR * block
+            loopTo = BR * block - 1
         End If
         Try
             Dim loopTo1 As Integer = CInt(BR * (block - 1))
@@ -151,7 +151,7 @@ Partial Module MD_Parallel
         If (UsedCPUCores = block) Then
             loopTo = UBound(Ar_REF_Stationdata)
         Else
-            loopTo = BR * block
+            loopTo = BR * block - 1
         End If
         Try
             Dim loopTo1 As Integer = CInt(BR * (block - 1))
@@ -204,7 +204,7 @@ Partial Module MD_Parallel
         If (UsedCPUCores = block) Then
             loopTo = UBound(Ar_REF_Stationdata)
         Else
-            loopTo = BR * block
+            loopTo = BR * block - 1
         End If
         Try
             Dim loopTo1 As Integer = CInt(BR * (block - 1))
@@ -257,7 +257,7 @@ Partial Module MD_Parallel
         If (UsedCPUCores = block) Then
             loopTo = UBound(Ar_REF_Stationdata)
         Else
-            loopTo = BR * block
+            loopTo = BR * block - 1
         End If
         Try
             Dim loopTo1 As Integer = CInt(BR * (block - 1))
@@ -312,7 +312,7 @@ Partial Module MD_Parallel
         If (UsedCPUCores = block) Then
             loopTo = UBound(Ar_REF_Stationdata)
         Else
-            loopTo = BR * block
+            loopTo = BR * block - 1
         End If
         Try
             Dim loopTo1 As Integer = CInt(BR * (block - 1))

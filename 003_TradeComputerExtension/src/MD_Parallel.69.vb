@@ -2,7 +2,7 @@ Partial Module MD_Parallel
 
     ''' <summary>
     ''' Processes one slice of Ar_REF_Stationdata for the parallel station import. It reads rows BR
-    ''' * (Block - 1) through BR * Block, or through the last row when this is the highest block in
+    ''' * (Block - 1) through BR * Block - 1, or through the last row when this is the highest block in
     ''' use. Each row is written into the row of Ar_REF_Stations whose index equals its station id.
     ''' </summary>
     Public Sub C32_EDDB_REF_Stations_Block26()
@@ -26,8 +26,8 @@ Partial Module MD_Parallel
         If UsedCPUCores = Block Then
             UB = UBound(Ar_REF_Stationdata)
         Else
-            ' With BR = 1000 and Block = 26, the loop covers rows 25000 to 26000 inclusive.
-            UB = BR * Block
+            ' With BR = 1000 and Block = 26, the loop covers rows 25000 to 25999.
+            UB = BR * Block - 1
         End If
         Try
             For i = BR * (Block - 1) To UB
@@ -98,7 +98,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = Block Then
             UB = UBound(Ar_REF_Stationdata)
         Else
-            UB = BR * Block
+            UB = BR * Block - 1
         End If
         Try
             For i = BR * (Block - 1) To UB
@@ -151,7 +151,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = Block Then
             UB = UBound(Ar_REF_Stationdata)
         Else
-            UB = BR * Block
+            UB = BR * Block - 1
         End If
         Try
             For i = BR * (Block - 1) To UB
@@ -204,7 +204,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = Block Then
             UB = UBound(Ar_REF_Stationdata)
         Else
-            UB = BR * Block
+            UB = BR * Block - 1
         End If
         Try
             For i = BR * (Block - 1) To UB
@@ -257,7 +257,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = Block Then
             UB = UBound(Ar_REF_Stationdata)
         Else
-            UB = BR * Block
+            UB = BR * Block - 1
         End If
         Try
             For i = BR * (Block - 1) To UB
@@ -310,7 +310,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = Block Then
             UB = UBound(Ar_REF_Stationdata)
         Else
-            UB = BR * Block
+            UB = BR * Block - 1
         End If
         Try
             For i = BR * (Block - 1) To UB

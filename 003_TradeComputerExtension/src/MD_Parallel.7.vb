@@ -28,10 +28,10 @@ Partial Module MD_Parallel
         If UsedCPUCores = BC Then
             SystemsMax = UBound(Ar_REF_Stardata)
         Else
-            SystemsMax = BR * BC
+            SystemsMax = BR * BC - 1
         End If
-        ' Bounds are inclusive. With BR = 1000, block 3 covers SysID 2000 to 3000. Table rows are
-        ' one higher than reference indexes, so these are rows 2001 to 3001.
+        ' With BR = 1000, block 3 covers SysID 2000 to 2999. Table rows are
+        ' one higher than reference indexes, so these are rows 2001 to 3000.
         For SysID As Integer = BR * (BC - 1) To SystemsMax
             T1 = Now
 
@@ -109,7 +109,7 @@ Partial Module MD_Parallel
     End Sub
 
     ''' <summary>
-    ''' Same steps as block 3, for block 4. With BR = 1000 it covers SysID 3000 to 4000, or runs to
+    ''' Same steps as block 3, for block 4. With BR = 1000 it covers SysID 3000 to 3999, or runs to
     ''' the end of the reference data when four cores are used.
     ''' </summary>
     Public Sub C32_Stars_Block4()
@@ -124,7 +124,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = BC Then
             SystemsMax = UBound(Ar_REF_Stardata)
         Else
-            SystemsMax = BR * BC
+            SystemsMax = BR * BC - 1
         End If
         For SysID As Integer = BR * (BC - 1) To SystemsMax
             T1 = Now
@@ -189,7 +189,7 @@ Partial Module MD_Parallel
     End Sub
 
     ''' <summary>
-    ''' Same steps as block 3, for block 5. With BR = 1000 it covers SysID 4000 to 5000, or runs to
+    ''' Same steps as block 3, for block 5. With BR = 1000 it covers SysID 4000 to 4999, or runs to
     ''' the end of the reference data when five cores are used.
     ''' </summary>
     Public Sub C32_Stars_Block5()
@@ -204,7 +204,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = BC Then
             SystemsMax = UBound(Ar_REF_Stardata)
         Else
-            SystemsMax = BR * BC
+            SystemsMax = BR * BC - 1
         End If
         For SysID As Integer = BR * (BC - 1) To SystemsMax
             T1 = Now

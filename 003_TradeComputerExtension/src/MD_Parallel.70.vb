@@ -32,12 +32,12 @@ Partial Module MD_Parallel
         Dim AzArr As Integer
 
         ' Only the block numbered UsedCPUCores runs to the upper bound of the source array.
-        ' Otherwise the range runs from BR * 31 to BR * 32, both inclusive, e.g. 31000 to 32000
+        ' Otherwise the range runs from BR * 31 to BR * 32 - 1, e.g. 31000 to 31999
         ' with BR = 1000.
         If UsedCPUCores = pBlock Then
             AzArr = UBound(Ar_REF_Stationdata)
         Else
-            AzArr = EXT_NorriVan.BR * pBlock
+            AzArr = EXT_NorriVan.BR * pBlock - 1
         End If
 
         Try

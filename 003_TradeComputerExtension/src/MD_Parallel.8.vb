@@ -38,9 +38,9 @@ Partial Module MD_Parallel
 
         ' Only the worker whose number equals UsedCPUCores runs to the end of the reference data.
         ' This picks up any rows left over when the slices are BR wide. For example, with BR =
-        ' 1000 block 6 starts at 5000 and stops at 6000, unless it is the last worker, in which
+        ' 1000 block 6 starts at 5000 and stops at 5999, unless it is the last worker, in which
         ' case it stops at UBound.
-        If UsedCPUCores = Block Then EndBlock = UBound(Ar_REF_Stardata) Else EndBlock = (BR * Block)
+        If UsedCPUCores = Block Then EndBlock = UBound(Ar_REF_Stardata) Else EndBlock = (BR * Block - 1)
         StartBlock = (BR * (Block - 1))
 
         For n = StartBlock To EndBlock
@@ -175,9 +175,9 @@ Partial Module MD_Parallel
         Dim StartBlock As Integer
         Dim EndBlock As Integer
 
-        ' Block 7 starts at BR * 6 and ends at BR * 7, unless it is the last used worker, in which
+        ' Block 7 starts at BR * 6 and ends at BR * 7 - 1, unless it is the last used worker, in which
         ' case it runs to the end of the reference data.
-        If UsedCPUCores = Block Then EndBlock = UBound(Ar_REF_Stardata) Else EndBlock = (BR * Block)
+        If UsedCPUCores = Block Then EndBlock = UBound(Ar_REF_Stardata) Else EndBlock = (BR * Block - 1)
         StartBlock = (BR * (Block - 1))
 
         For n = StartBlock To EndBlock
@@ -287,9 +287,9 @@ Partial Module MD_Parallel
         Dim StartBlock As Integer
         Dim EndBlock As Integer
 
-        ' Block 8 starts at BR * 7 and ends at BR * 8, unless it is the last used worker, in which
+        ' Block 8 starts at BR * 7 and ends at BR * 8 - 1, unless it is the last used worker, in which
         ' case it runs to the end of the reference data.
-        If UsedCPUCores = Block Then EndBlock = UBound(Ar_REF_Stardata) Else EndBlock = (BR * Block)
+        If UsedCPUCores = Block Then EndBlock = UBound(Ar_REF_Stardata) Else EndBlock = (BR * Block - 1)
         StartBlock = (BR * (Block - 1))
 
         For n = StartBlock To EndBlock

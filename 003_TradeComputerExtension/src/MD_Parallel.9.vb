@@ -33,10 +33,10 @@ Partial Module MD_Parallel
         If UsedCPUCores = iThread Then
             StopRow = UBound(Ar_REF_Stardata)
         Else
-            StopRow = BR * iThread
+            StopRow = BR * iThread - 1
         End If
         ' Example: with BR = 1000, block 9 starts at row 8000 and, unless it is the last block,
-        ' stops at row 9000 inclusive.
+        ' stops at row 8999.
         StartRow = BR * (iThread - 1)
 
         For RowCOunter = StartRow To StopRow
@@ -163,7 +163,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = iThread Then
             StopRow = UBound(Ar_REF_Stardata)
         Else
-            StopRow = BR * iThread
+            StopRow = BR * iThread - 1
         End If
         StartRow = BR * (iThread - 1)
 
@@ -271,7 +271,7 @@ Partial Module MD_Parallel
         If UsedCPUCores = iThread Then
             StopRow = UBound(Ar_REF_Stardata)
         Else
-            StopRow = BR * iThread
+            StopRow = BR * iThread - 1
         End If
         StartRow = BR * (iThread - 1)
 
