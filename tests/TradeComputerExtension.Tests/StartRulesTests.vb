@@ -34,6 +34,20 @@ Public Class StartRulesTests
     End Sub
 
     <Fact>
+    Sub VELRELIN_config_AGameFolderWithAnAmpersandIsReadBack()
+        Dim game = Path.Combine(Root, "Games & Co")
+        Directory.CreateDirectory(game)
+        File.WriteAllText(Path.Combine(game, "EliteDangerous64.exe"), "")
+        MD_VELRELIN_Vars.Game_Path = game
+        MD_VELRELIN_Vars.Manual_Commodities = New List(Of Long)
+        Config_File.Save_VELRELIN_config()
+
+        Config_File.Read_VELRELIN_config()
+
+        Assert.Equal(game, MD_VELRELIN_Vars.Game_Path)
+    End Sub
+
+    <Fact>
     Sub EDJournal_bestimmen_TakesJournalLastOrElseTheNewestJournal()
         MD_VELRELIN_Vars.SGPath = Root
         File.WriteAllText(Path.Combine(Root, "Journal.2026-12-14T110000.01.log"), "")
