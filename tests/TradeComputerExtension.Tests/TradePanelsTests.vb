@@ -46,6 +46,23 @@ Public Class TradePanelsTests
         Scan_Elite.Market_ReadFile()
     End Sub
 
+    ' The program's market table: market m at star m, named after its star, then the price matrix
+    ' over the given station bubble.
+    Sub RegisterMarkets(bubble As Integer(), ParamArray stars As String())
+        MD_VELRELIN_Vars.AzDBRegMarkets = stars.Length
+        MD_VELRELIN_Vars.Ar_DBRegMarkets = New Object(stars.Length, 40) {}
+        For m = 1 To stars.Length
+            Dim row = New Object() {Nothing, m, stars(m - 1) & " PORT", m, stars(m - 1), 0, 5, 4, 0, 100, 0, "", 1}
+            For c = 1 To 12
+                MD_VELRELIN_Vars.Ar_DBRegMarkets(m, c) = row(c)
+            Next
+            MD_VELRELIN_Vars.Ar_DBRegMarkets(m, 37) = ""
+        Next
+        MD_VELRELIN_Vars.Ar_StationBubble = bubble
+        MD_VELRELIN_Vars.MatrixDataReady = False
+        MD_L1_Commodities.L1_Calc_MatrixData()
+    End Sub
+
     ' One item of Market.json: the game's ID of the good, its buy and sell price and the stock.
     Shared Function Item(edID As Long, buy As Integer, sell As Integer, stock As Integer) As String
         Return "{ ""id"":" & edID & ", ""Name"":""$x_name;"", ""BuyPrice"":" & buy & ", ""SellPrice"":" & sell & ", ""MeanPrice"":" & sell & ", ""Stock"":" & stock & ", ""Demand"":0, ""Rare"":false }"
@@ -69,18 +86,7 @@ Public Class TradePanelsTests
             MD_VELRELIN_Vars.Ar_DBStars(s, 5) = 0
         Next
         MD_VELRELIN_Vars.Ar_StarDistance = New Object() {0, 0, 10}
-        MD_VELRELIN_Vars.AzDBRegMarkets = 2
-        MD_VELRELIN_Vars.Ar_DBRegMarkets = New Object(2, 40) {}
-        For m = 1 To 2
-            Dim row = New Object() {Nothing, m, If(m = 1, "ALPHA PORT", "BETA PORT"), m, If(m = 1, "ALPHA", "BETA"), 0, 5, 4, 0, 100, 0, "", 1}
-            For c = 1 To 12
-                MD_VELRELIN_Vars.Ar_DBRegMarkets(m, c) = row(c)
-            Next
-            MD_VELRELIN_Vars.Ar_DBRegMarkets(m, 37) = ""
-        Next
-        MD_VELRELIN_Vars.Ar_StationBubble = New Integer() {1, 2}
-        MD_VELRELIN_Vars.MatrixDataReady = False
-        MD_L1_Commodities.L1_Calc_MatrixData()
+        RegisterMarkets(New Integer() {1, 2}, "ALPHA", "BETA")
 
         ' Gold pays 2,000 one way; coffee 700 or biowaste 1,460 the other: the best trip pays 3,460.
         ReadMarket(1, "Alpha", "Alpha Port", String.Join(", ", Item(128049154, 40000, 39000, 500), Item(128049189, 0, 1900, 0), Item(128049241, 0, 1500, 0)))
@@ -113,23 +119,12 @@ Public Class TradePanelsTests
     ' stop: row 1 gets the sell price, at row 1's market, of the good bought at the last stop.
     <Fact>
     Sub RoutePrices_TheClosingLegSellsAtTheFirstMarket()
-        MD_VELRELIN_Vars.AzDBRegMarkets = 3
-        MD_VELRELIN_Vars.Ar_DBRegMarkets = New Object(3, 40) {}
-        For m = 1 To 3
-            Dim row = New Object() {Nothing, m, "PORT " & m, m, "STAR " & m, 0, 5, 4, 0, 100, 0, "", 1}
-            For c = 1 To 12
-                MD_VELRELIN_Vars.Ar_DBRegMarkets(m, c) = row(c)
-            Next
-            MD_VELRELIN_Vars.Ar_DBRegMarkets(m, 37) = ""
-        Next
-        MD_VELRELIN_Vars.Ar_StationBubble = Nothing
-        MD_VELRELIN_Vars.MatrixDataReady = False
-        MD_L1_Commodities.L1_Calc_MatrixData()
+        RegisterMarkets(Nothing, "STAR 1", "STAR 2", "STAR 3")
 
         ' Gold is bought at market 1, coffee at 2, biowaste at 3; markets 1 and 2 buy biowaste at 90 and 30.
-        ReadMarket(1, "Star 1", "Port 1", String.Join(", ", Item(128049154, 40000, 39000, 500), Item(128049241, 0, 90, 0)))
-        ReadMarket(2, "Star 2", "Port 2", String.Join(", ", Item(128049154, 0, 42000, 0), Item(128049189, 1200, 1100, 800), Item(128049241, 0, 30, 0)))
-        ReadMarket(3, "Star 3", "Port 3", String.Join(", ", Item(128049189, 0, 1900, 0), Item(128049241, 40, 20, 900)))
+        ReadMarket(1, "Star 1", "Star 1 Port", String.Join(", ", Item(128049154, 40000, 39000, 500), Item(128049241, 0, 90, 0)))
+        ReadMarket(2, "Star 2", "Star 2 Port", String.Join(", ", Item(128049154, 0, 42000, 0), Item(128049189, 1200, 1100, 800), Item(128049241, 0, 30, 0)))
+        ReadMarket(3, "Star 3", "Star 3 Port", String.Join(", ", Item(128049189, 0, 1900, 0), Item(128049241, 40, 20, 900)))
 
         ' The planner's rows: column 2 the market, column 7 the good bought there (gold 5, coffee 4, biowaste 8).
         MD_VELRELIN_Vars.AzTradeReg = 3
