@@ -61,10 +61,10 @@ Partial Module MD_Journal
         Dim Amount As Decimal = JEntry("Amount")
         Dim BrokerPercent As Decimal = JEntry("BrokerPercentage")
 
-        Player.BalanceTotal -= Amount - BrokerPercent
-        Player.BalanceFine += Amount + BrokerPercent
+        Player.BalanceTotal -= Amount + (Amount * BrokerPercent / 100)
+        Player.BalanceFine += Amount + (Amount * BrokerPercent / 100)
 
-        Session_Fine += Amount + BrokerPercent
+        Session_Fine += Amount + (Amount * BrokerPercent / 100)
 
         If EveRep.RewardsPaid = True Then Panel_EventReporter.EventBar(CheckLang("FINES PAID"), 3, 2, 1000)
 
@@ -139,12 +139,6 @@ Partial Module MD_Journal
         Dim Empire As Integer = JEntry("Empire")
         Dim Federation As Integer = JEntry("Federation")
 
-        Player.CombatRankValue = Combat
-        Player.TradeRankValue = Trade
-        Player.ExploreRankValue = Explorer
-        Player.EmpireRankValue = Empire
-        Player.FederationRankValue = Federation
-
         If EveRep.Progress = True Then
 
             If Combat > Player.CombatRankValue Then Panel_EventReporter.EventBar(CheckLang("COMBAT RANK") & " " & CheckLang("PROGRESS"), 2, 1, 1000)
@@ -154,6 +148,12 @@ Partial Module MD_Journal
             If Federation > Player.FederationRankValue Then Panel_EventReporter.EventBar(CheckLang("FEDERATION RANK") & " " & CheckLang("PROGRESS"), 2, 1, 1000)
 
         End If
+
+        Player.CombatRankValue = Combat
+        Player.TradeRankValue = Trade
+        Player.ExploreRankValue = Explorer
+        Player.EmpireRankValue = Empire
+        Player.FederationRankValue = Federation
 
     End Sub
     Public Sub Event_Promotion() 'The commander achieves a new rank.
@@ -166,24 +166,24 @@ Partial Module MD_Journal
         Dim Empire As Integer = JEntry("Empire")
         Dim Federation As Integer = JEntry("Federation")
 
-        ' Combat, trade and explore levels of 0 or 1 leave the stored rank untouched.
-        If Combat > 1 Then
+        ' Combat, trade and explore levels of 0 leave the stored rank untouched.
+        If Combat > 0 Then
             If EveRep.Progress = True Then Panel_EventReporter.EventBar(CheckLang("COMBAT RANK") & " " & CheckLang("PROMOTION"), 2, 1, 1000)
-            Player.CombatRankLevel = Combat
+            Player.CombatRankLevel = Combat + 1
             ' The level is stored even when it lies beyond Ar_DBRanks. In that case the previous
             ' rank name is kept, so the lookup cannot index past the table.
             If Player.CombatRankLevel <= UBound(Ar_DBRanks) Then Player.CombatRank = Ar_DBRanks(Player.CombatRankLevel, 2)
         End If
 
-        If Trade > 1 Then
+        If Trade > 0 Then
             If EveRep.Progress = True Then Panel_EventReporter.EventBar(CheckLang("TRADE RANK") & " " & CheckLang("PROMOTION"), 2, 1, 1000)
-            Player.TradeRankLevel = Trade
+            Player.TradeRankLevel = Trade + 1
             If Player.TradeRankLevel <= UBound(Ar_DBRanks) Then Player.TradeRank = Ar_DBRanks(Player.TradeRankLevel, 3)
         End If
 
-        If Explore > 1 Then
+        If Explore > 0 Then
             If EveRep.Progress = True Then Panel_EventReporter.EventBar(CheckLang("EXPLORER RANK") & " " & CheckLang("PROMOTION"), 2, 1, 1000)
-            Player.ExploreRankLevel = Explore
+            Player.ExploreRankLevel = Explore + 1
             If Player.ExploreRankLevel <= UBound(Ar_DBRanks) Then Player.ExploreRank = Ar_DBRanks(Player.ExploreRankLevel, 4)
         End If
 
@@ -213,6 +213,16 @@ Partial Module MD_Journal
         Dim Empire As Integer = JEntry("Empire")
         Dim Federation As Integer = JEntry("Federation")
 
+        If EveRep.Progress = True Then
+
+            If Combat > Player.CombatRankLevel Then Panel_EventReporter.EventBar(CheckLang("COMBAT RANK") & " " & CheckLang("PROMOTION"), 2, 1, 1000)
+            If Trade > Player.TradeRankLevel Then Panel_EventReporter.EventBar(CheckLang("TRADE RANK") & " " & CheckLang("PROMOTION"), 2, 1, 1000)
+            If Explore > Player.ExploreRankLevel Then Panel_EventReporter.EventBar(CheckLang("EXPLORER RANK") & " " & CheckLang("PROMOTION"), 2, 1, 1000)
+            If Empire > Player.EmpireRankLevel Then Panel_EventReporter.EventBar(CheckLang("EMPIRE RANK") & " " & CheckLang("PROMOTION"), 2, 1, 1000)
+            If Federation > Player.FederationRankLevel Then Panel_EventReporter.EventBar(CheckLang("FEDERATION RANK") & " " & CheckLang("PROMOTION"), 2, 1, 1000)
+
+        End If
+
         Player.CombatRankLevel = Combat
         Player.CombatRank = Ar_DBRanks(Player.CombatRankLevel, 2)
 
@@ -234,16 +244,6 @@ Partial Module MD_Journal
         If Player.FederationRankLevel + 1 > UBound(Ar_DBFactionRank) Then Player.FederationRankLevel = UBound(Ar_DBFactionRank) - 1
         ' Column 3 of Ar_DBFactionRank holds empire rank names and column 4 federation rank names.
         Player.FederationRank = Ar_DBFactionRank(Player.FederationRankLevel + 1, 4)
-
-        If EveRep.Progress = True Then
-
-            If Combat > Player.CombatRankLevel Then Panel_EventReporter.EventBar(CheckLang("COMBAT RANK") & " " & CheckLang("PROMOTION"), 2, 1, 1000)
-            If Trade > Player.TradeRankLevel Then Panel_EventReporter.EventBar(CheckLang("TRADE RANK") & " " & CheckLang("PROMOTION"), 2, 1, 1000)
-            If Explore > Player.ExploreRankLevel Then Panel_EventReporter.EventBar(CheckLang("EXPLORER RANK") & " " & CheckLang("PROMOTION"), 2, 1, 1000)
-            If Empire > Player.EmpireRankLevel Then Panel_EventReporter.EventBar(CheckLang("EMPIRE RANK") & " " & CheckLang("PROMOTION"), 2, 1, 1000)
-            If Federation > Player.FederationRankLevel Then Panel_EventReporter.EventBar(CheckLang("FEDERATION RANK") & " " & CheckLang("PROMOTION"), 2, 1, 1000)
-
-        End If
 
     End Sub
     Public Sub Event_Reputation() 'At startup, current reputation levels are displayed.
