@@ -102,9 +102,9 @@ Partial Module MD_Journal
 
                 ' The same net amount goes to the total, bounty and session figures so they stay
                 ' in step.
-                Player.BalanceTotal += Payout - BrokerPerc
-                Player.BalanceBounty += Payout - BrokerPerc
-                Session_Bounty += Payout - BrokerPerc
+                Player.BalanceTotal += Payout - (Payout * BrokerPerc / 100)
+                Player.BalanceBounty += Payout - (Payout * BrokerPerc / 100)
+                Session_Bounty += Payout - (Payout * BrokerPerc / 100)
 
         End Select
 
