@@ -93,6 +93,7 @@ Partial Module MD_Journal
                         End If
                     Next
 
+                    If lnData.Length = 0 Then Exit Sub
                     MD_VELRELIN_Vars.ExploreData(18) = ""
                     For arn As Integer = 0 To lnData.Length - 1
                         If IsNothing(lnData(arn)) = False Then
