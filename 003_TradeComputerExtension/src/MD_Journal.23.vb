@@ -19,7 +19,7 @@ Partial Module MD_Journal
                 ' Column 21 is a bitmask of ship types offered at this market. Example: ShipTypeID
                 ' 3 adds 2^3 = 8. This runs before the loop below replaces CurrentShip, so it
                 ' marks the ship just stored (sell price 0), not the new one.
-                MD_VELRELIN_Vars.Ar_DBRegMarkets(MD_VELRELIN_Vars.Current.MarketID, 21) += 2 ^ MD_VELRELIN_Vars.CurrentShip.ShipTypeID
+                If (Val(MD_VELRELIN_Vars.Ar_DBRegMarkets(MD_VELRELIN_Vars.Current.MarketID, 21)) And 2 ^ MD_VELRELIN_Vars.CurrentShip.ShipTypeID) = 0 Then MD_VELRELIN_Vars.Ar_DBRegMarkets(MD_VELRELIN_Vars.Current.MarketID, 21) += 2 ^ MD_VELRELIN_Vars.CurrentShip.ShipTypeID
                 MD_SQLite_Database_Access.AddData_MarketData(MD_VELRELIN_Vars.Current.MarketID)
                 MD_SQLite_Database_Access.DB_RegMarkets_ModEntry()
             End If
@@ -101,16 +101,20 @@ Partial Module MD_Journal
             Else
                 iStarID = Stars_FindID(sStarSystemName, 0)
             End If
+            Dim iSellTypeID As Long = -1
+            For i = 1 To MD_VELRELIN_Vars.AzShips
+                If MD_VELRELIN_Vars.Ar_DBShips(i, 6) = sShipType Then iSellTypeID = MD_VELRELIN_Vars.Ar_DBShips(i, 1) : Exit For
+            Next i
             Dim AzDBRegMarkets As Long = MD_VELRELIN_Vars.AzDBRegMarkets
             For i = 1 To AzDBRegMarkets
                 ' A mask below 2^ShipTypeID cannot contain that bit, so those rows are skipped
                 ' before the bit test.
-                If iStarID = MD_VELRELIN_Vars.Ar_DBRegMarkets(i, 3) And MD_VELRELIN_Vars.Ar_DBRegMarkets(i, 21) >= 2 ^ MD_VELRELIN_Vars.CurrentShip.ShipTypeID Then
+                If iStarID = MD_VELRELIN_Vars.Ar_DBRegMarkets(i, 3) And iSellTypeID >= 0 And MD_VELRELIN_Vars.Ar_DBRegMarkets(i, 21) >= 2 ^ iSellTypeID Then
                     ' The bit test is nonzero only if the bit is set, so subtracting it clears
                     ' just that bit. Example: mask 12 with type 2 (4) gives 12 And 4 = 4, leaving
                     ' 8. Only the first matching market in the star system is changed.
-                    If Val(MD_VELRELIN_Vars.Ar_DBRegMarkets(i, 21)) And 2 ^ MD_VELRELIN_Vars.CurrentShip.ShipTypeID Then
-                        MD_VELRELIN_Vars.Ar_DBRegMarkets(i, 21) -= 2 ^ MD_VELRELIN_Vars.CurrentShip.ShipTypeID
+                    If Val(MD_VELRELIN_Vars.Ar_DBRegMarkets(i, 21)) And 2 ^ iSellTypeID Then
+                        MD_VELRELIN_Vars.Ar_DBRegMarkets(i, 21) -= 2 ^ iSellTypeID
                         MD_SQLite_Database_Access.AddData_MarketData(i)
                         MD_SQLite_Database_Access.DB_RegMarkets_ModEntry()
                         Exit For
@@ -134,6 +138,7 @@ Partial Module MD_Journal
             MD_VELRELIN_Vars.Player.BalanceTotal += nSellPrice
             MD_VELRELIN_Vars.Player.BalanceShipyard -= nSellPrice
             MD_VELRELIN_Vars.Session_Shipyard -= nSellPrice
+            MD_VELRELIN_Subs.RemovePlayerShip(iSellShipID)
         End If
 
     End Sub
