@@ -295,7 +295,15 @@ Partial Module MD_Journal
             ' This is a fractional distance (58.040329 in the sample). Decimal keeps the digits
             ' after the point.
             Dim Greatest_Distance_From_Start As Decimal = CDec(Exploration.Item("Greatest_Distance_From_Start"))
-            Dim Time_Played As Decimal = CDec(Exploration.Item("Time_Played"))
+            ' Time_Played can come as duration text such as "PT2677H34M46S". That form is read as
+            ' a count of seconds. A plain number is taken as it is.
+            Dim Time_Played_Text As String = CStr(Exploration.Item("Time_Played"))
+            Dim Time_Played As Decimal
+            If Time_Played_Text Like "P*" Then
+                Time_Played = CDec(System.Xml.XmlConvert.ToTimeSpan(Time_Played_Text).TotalSeconds)
+            Else
+                Time_Played = CDec(Exploration.Item("Time_Played"))
+            End If
 
             ' Exploration profit is written to both Player.BalanceExplore and Stats.ExploreProfit.
             Player.BalanceExplore = Exploration_Profits
