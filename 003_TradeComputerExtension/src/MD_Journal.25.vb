@@ -285,11 +285,12 @@ Partial Module MD_Journal
             Current.MarketID = 0
             Current.MarketName = ""
             Current.ShipState = LastState
-            If EveRep.Flight = False Then Exit Sub
-            Panel_EventReporter.EventBar(CheckLang("TOUCHDOWN"), 3, 0, 1000)
-            Panel_EventReporter.EventBar(CheckLang("POSITION COORDINATES"), 3, 0, 1000)
-            Panel_EventReporter.EventBar(CheckLang("LATITUDE") & ": " & Current.Latitude & "°", 3, 0, 1000)
-            Panel_EventReporter.EventBar(CheckLang("LONGITUDE") & ": " & Current.Longitude & "°", 3, 0, 1000)
+            If EveRep.Flight = True Then
+                Panel_EventReporter.EventBar(CheckLang("TOUCHDOWN"), 3, 0, 1000)
+                Panel_EventReporter.EventBar(CheckLang("POSITION COORDINATES"), 3, 0, 1000)
+                Panel_EventReporter.EventBar(CheckLang("LATITUDE") & ": " & Current.Latitude & "°", 3, 0, 1000)
+                Panel_EventReporter.EventBar(CheckLang("LONGITUDE") & ": " & Current.Longitude & "°", 3, 0, 1000)
+            End If
         End If
 
         If Not IsNothing(Jump_Location) Then Current.StarName = Jump_Location
