@@ -27,7 +27,7 @@ Partial Module MD_Journal
         CL_LastShipState = Current.ShipState
         Current.ShipState = ShipState
         Call POS_Data_Update()
-        If StationType = "FLEETCARRIER" Then Current.IsCarrier = False
+        If StationType = "FLEETCARRIER" Then Current.IsCarrier = True
         If ClassicUI Then
             ' Planetary still holds its value from before this event here; it is only recomputed
             ' further down, and only outside startup.
