@@ -145,8 +145,8 @@ Partial Module MD_Journal
         If CheckNewEvent(Timestamp, False) Then
 
             Dim DataType As String = JEntry("Type")
-            ' Stays 0 if the current system is not in the route, and that 0 is then written to
-            ' column 5.
+            ' Stays 0 if the current system is not in the route, and that mission is then
+            ' skipped.
             Dim StarID As Integer = 0
 
             If DataType = "TouristBeacon" Then
@@ -178,6 +178,7 @@ Partial Module MD_Journal
 
                                 'Get WP entry from previous system in route sting array
                                 'And add to Misson DB
+                                If StarID = 0 Then Continue For
                                 Ar_Missions(i, 5) = StarID
                                 ' Copies the mission row from index 1 upward. Index 0 of
                                 ' MissionData is not written here.
