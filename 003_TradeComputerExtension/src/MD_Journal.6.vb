@@ -462,7 +462,7 @@ Partial Module MD_Journal
                     ' Counter is reused here as a row index into Ar_DBRegMarkets, taken from
                     ' column 2 of Ar_Objects. Columns 7, 8, 12 and 32 then give economy A, economy
                     ' B, market type and visits.
-                    Counter = Ar_Objects(0, 2)
+                    Counter = Ar_Objects(Counter, 2)
 
                     Current.MarketPresent = True
                     Current.EconomyAID = Ar_DBRegMarkets(Counter, 7)
