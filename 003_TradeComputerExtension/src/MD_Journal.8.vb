@@ -176,6 +176,9 @@ Partial Module MD_Journal
                             Current.StationAllegiance = Ar_DBAllegiance(Ar_DBRegMarkets(a, 6), 2)
                             Debug_Eventlog("Market found at ID " & Current.MarketID)
                             AddData_MarketData(a) : MarketData(3) = Current.StarID : MarketData(4) = Current.StarName : MarketData(5) = Current.BodyID
+                            For b As Integer = 1 To UBound(Ar_DBRegMarkets, 2)
+                                Ar_DBRegMarkets(a, b) = MarketData(b)
+                            Next b
                             DB_RegMarkets_ModEntry()
                             If VELRELIN_start = False Then SubEvent_Marketfound()
                             Exit For
@@ -269,6 +272,7 @@ Partial Module MD_Journal
 
                     ' in case the items above didn't work
                     If MarketData(12) = 0 Then
+                        Current.MarketTypeID = 0
                         For a = 1 To AzType
                             If Replace(Ar_DBType(a, 2), " ", "").ToString.Contains(Replace(StationType, " ", "")) = True Then
                                 Current.MarketTypeID = Ar_DBType(a, 1)
@@ -301,6 +305,7 @@ Partial Module MD_Journal
                                     Current.MarketTypeID = 23
                                 End If
                         End Select
+                        MarketData(12) = Current.MarketTypeID
                     End If
 
 
