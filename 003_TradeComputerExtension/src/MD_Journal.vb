@@ -311,7 +311,7 @@ Partial Module MD_Journal
                         If EventName = "Touchdown" Then
                             Touchdown = True
                         End If
-                        If EventName = "Liftoff" Then
+                        If EventName = "Liftoff" And Not Touchdown Then
                             Liftoff = True
                         End If
                     End If
@@ -319,8 +319,8 @@ Partial Module MD_Journal
                     EventName = ""
                 End Try
             Next
-            ' Counts any Touchdown or Liftoff after that entry, regardless of their order. Both
-            ' give normal flight; Touchdown alone gives landed.
+            ' Counts Touchdowns after that entry, and a Liftoff only if it is newer than all of
+            ' them. Both give normal flight; Touchdown alone gives landed.
             If Touchdown And Liftoff Then
                 CL_LastShipState = Current.ShipState
                 Current.ShipState = CL_NormalFlight
