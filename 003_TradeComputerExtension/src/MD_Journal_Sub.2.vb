@@ -115,7 +115,7 @@ Partial Module MD_Journal_Sub
             MarketData(22) = ""
             '
             ' get LandingPadSize, Distance from Star
-            If MarketEID = SettleID And Current.PlanetRadius <> 0 And Current.Planetary = True Then                             ' make sure planet is in the same body
+            If MarketEID = SettleID And Current.Planetary = True Then                             ' make sure planet is in the same body
                 Try
                     If Current.PlanetRadius = 0 Then Current.PlanetRadius = Convert.ToDouble(GetPlanetRadius())                           ' get planet radius from Game.log when running from Saved Data. This happens when Planet Radius is 0!
                     MarketData(23) = SettleLat
