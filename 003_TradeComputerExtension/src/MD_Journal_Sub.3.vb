@@ -17,7 +17,7 @@ Partial Module MD_Journal_Sub
             'need to prevent reset of lat/lon when reloading game would show ship coming in at exit beacon???
             If Not FinalLoadJD Then
 
-                If MarketEID = SettleID And Not Current.PlanetRadius = Nothing And Current.Planetary Then
+                If MarketEID = SettleID And Current.Planetary Then
                     'calculate lat/lon for settlements on planets
                     Try
                         If Current.PlanetRadius = Nothing Then
@@ -163,7 +163,7 @@ Partial Module MD_Journal_Sub
 
             MarketData(38) = Current.EDMarketID
 
-            If Not Current.BodyName = "" Or MarketData(30) <> "" Then
+            If Not Current.BodyName = "" Or MarketData(30) = "" Then
                 MarketData(30) = Current.BodyName
             End If
         End If
