@@ -146,7 +146,7 @@ Partial Module MD_Journal_Sub
         ' Rows are 1-based. Column 1 is the kind (1 = market index from Ar_StationBubble, 2 = body
         ' index in Ar_CartoBodies) and column 2 is that index. The bound leaves room for every
         ' station and body.
-        Dim StationArr As Object = New Object(Ar_StationBubble.Count + AzCartoBodies, 2) {}
+        Dim StationArr As Object = New Object(If(IsNothing(Ar_StationBubble), 0, Ar_StationBubble.Count) + AzCartoBodies, 2) {}
 
         If Not IsNothing(Ar_StationBubble) Then
             For i = 0 To Ar_StationBubble.Count - 1
