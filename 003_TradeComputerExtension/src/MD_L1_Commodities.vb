@@ -329,10 +329,14 @@ Module MD_L1_Commodities
             If MinPrice = Integer.MaxValue Then MinPrice = 0
             MD_VELRELIN_Vars.Ar_MinMaxPrices(i, 1) = MinPrice
             MD_VELRELIN_Vars.Ar_MinMaxPrices(i, 2) = MaxPrice
+            MaxPrice = Integer.MinValue
+            MinPrice = Integer.MaxValue
             For j = 1 To [iS]
                 MaxPrice = Math.Max(MaxPrice, Ar_TsellPSell(j))
                 MinPrice = Math.Min(MinPrice, Ar_TsellPSell(j))
             Next
+            If MaxPrice = Integer.MinValue Then MaxPrice = 0
+            If MinPrice = Integer.MaxValue Then MinPrice = 0
             MD_VELRELIN_Vars.Ar_MinMaxPrices(i, 3) = MinPrice
             MD_VELRELIN_Vars.Ar_MinMaxPrices(i, 4) = MaxPrice
 
