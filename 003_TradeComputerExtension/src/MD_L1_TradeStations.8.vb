@@ -43,7 +43,7 @@ Partial Module MD_L1_TradeStations
                     StationProcessed(B, A) = True
                     If Ar_DBRegMarkets(Ar_MarketPool(B), 10) < (LastUpdateInt - PAge) Then Continue For
                     Sell = Ar_DBRegMarkets(Ar_MarketPool(B), 3)
-                    Station2X = GetStarDistance(Buy, Sell)
+                    Station2X = GetStarDistance(Ar_DBRegMarkets(Ar_MarketPool(A), 3), Sell)
                     If Station2X > Station2Station Then Continue For
 
                     ' Rows are filled from 0 up and can reach AzGoods. Column 0 is never written.
@@ -146,6 +146,7 @@ Rede04:
                         X5C = 0
                         ' The return leg sells at A, so it is filtered by A's contraband list.
                         FilterContraband = TextToList(Ar_DBRegMarkets(Ar_MarketPool(A), 37))
+                        CBp = FilterContraband.Count > 0 AndAlso FilterContraband(0) > AzGoods
                         For C = 0 To WHM_Sell - 1
                             If Filter_Contraband Then
                                 If CBp Then
