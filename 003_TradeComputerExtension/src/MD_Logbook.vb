@@ -50,7 +50,7 @@ Public Module MD_Logbook
                     CLB_LocName = Current.MarketName
                 End If
                 If Current.Storedname <> "" Then
-                    Ar_DBLogbook(AzLogbook, 5) = Current.Storedname
+                    Ar_DBLogbook(AzLogbook, 5) = UCase(Current.Storedname)
                     CLB_LocName = UCase(Current.Storedname)
                 End If
             Else
