@@ -265,7 +265,7 @@ Module MD_Panel_Positions
                             ctrl.Font = New Font("Wingdings", Ar_CtrlData(pn, 5, x1, ctrlAzSub) * x2)
                         End If
 
-                        If Right(ctrl.Name, 4) = "_WD2" Or Microsoft.VisualBasic.Left(ctrl.Name, 5) = "Fail" Or Microsoft.VisualBasic.Right(ctrl.Name, 5) = "close" Or Mid(ctrl.Name, 4, 3) = "Del" Or
+                        If Right(ctrl.Name, 4) = "_WD2" Or Microsoft.VisualBasic.Left(ctrl.Name, 4) = "Fail" Or Microsoft.VisualBasic.Right(ctrl.Name, 5) = "close" Or Mid(ctrl.Name, 4, 3) = "Del" Or
                                 Microsoft.VisualBasic.Left(ctrl.Name, 9) = "SS_Region" Or Microsoft.VisualBasic.Left(ctrl.Name, 9) = "BTN_Store" Then
                             ctrl.Font = New Font("Wingdings 2", Ar_CtrlData(pn, 5, x1, ctrlAzSub) * x2)
                         End If
@@ -341,12 +341,12 @@ Module MD_Panel_Positions
             ' the half of the screen height its Top is in. For example, X 1920, width 2560 and a
             ' panel 1600 wide give Left 2400.
             frm.Left = CInt(PP.X + (PP.Width / 2) - (frm.Width / 2))
-            If frm.Top > ScreenSize.Height / 2 Then frm.Top = PP.Y + PP.Height - frm.Height Else frm.Top = PP.Y
+            If frm.Top > PP.Y + PP.Height / 2 Then frm.Top = PP.Y + PP.Height - frm.Height Else frm.Top = PP.Y
             Ar_DBPanel(1, 3) = frm.Left : Ar_DBPanel(1, 4) = frm.Top
         End If
         If frm.Name = "Panel_MainUI" Then
             frm.Left = CInt(PP.X + (PP.Width / 2) - (frm.Width / 2))
-            If frm.Top > ScreenSize.Height / 2 Then frm.Top = PP.Y + PP.Height - frm.Height Else frm.Top = PP.Y
+            If frm.Top > PP.Y + PP.Height / 2 Then frm.Top = PP.Y + PP.Height - frm.Height Else frm.Top = PP.Y
             Ar_DBPanel(1, 3) = frm.Left : Ar_DBPanel(1, 4) = frm.Top
         End If
         If frm.Name = "Panel_Options" Then
@@ -424,12 +424,12 @@ Module MD_Panel_Positions
             ' Vertically the panel always ends on the top or bottom edge. Values outside the
             ' monitor are clamped, and otherwise the half it sits in decides. For example, with
             ' height 1080 and a panel 400 high the threshold is (1080 - 400) / 2 = 340, so Top 500
-            ' goes to the bottom at Y + 680. The threshold is measured without PP.Y.
+            ' goes to the bottom at Y + 680. The threshold is measured from PP.Y.
             If frm.Top < PP.Y Then
                 frm.Top = PP.Y
             ElseIf frm.Top + frm.Height > PP.Y + PP.Height Then
                 frm.Top = PP.Y + PP.Height - frm.Height
-            ElseIf frm.Top > (PP.Height - frm.Height) / 2 Then
+            ElseIf frm.Top > PP.Y + (PP.Height - frm.Height) / 2 Then
                 frm.Top = PP.Y + PP.Height - frm.Height
             Else
                 frm.Top = PP.Y
@@ -458,8 +458,8 @@ Module MD_Panel_Positions
                     If stfc_c Then
                         Panel_Summary.Left = PP.X + PP.Width - Panel_Summary.Summary_BG.Width
                         stfc_c = False : stfc_s = True
-                        Dim c_c As Boolean = Panel_Summary.Left < PP.X + (PP.Width / 3) Or Panel_Cargo.Left < PP.X + (PP.Width / 3)
-                        If (Panel_Summary.Left >= PP.X + (PP.Width / 3) And Panel_Summary.Left < PP.X + ((PP.Width / 3) * 2)) Or (Panel_Cargo.Left >= PP.X + (PP.Width / 3) And Panel_Cargo.Left < PP.X + ((PP.Width / 3) * 2)) Then stfc_s = False
+                        Dim c_c As Boolean = Panel_Summary.Left < PP.X + (PP.Width / 3) Or Panel_Waypoints.Left < PP.X + (PP.Width / 3)
+                        If (Panel_Summary.Left >= PP.X + (PP.Width / 3) And Panel_Summary.Left < PP.X + ((PP.Width / 3) * 2)) Or (Panel_Waypoints.Left >= PP.X + (PP.Width / 3) And Panel_Waypoints.Left < PP.X + ((PP.Width / 3) * 2)) Then stfc_s = False
                         If stfc_s Then
                             frm.Left = PP.X + ((PP.Width - frm.Width) / 2)
                         Else
@@ -470,8 +470,8 @@ Module MD_Panel_Positions
                         If stfc_s Then
                             Panel_Summary.Left = PP.X + ((PP.Width - Panel_Summary.Summary_BG.Width) / 2)
                             stfc_c = True : stfc_s = False
-                            Dim c_c As Boolean = Panel_Summary.Left < PP.X + (PP.Width / 3) Or Panel_Cargo.Left < PP.X + (PP.Width / 3)
-                            If Panel_Summary.Left >= PP.X + ((PP.Width / 3) * 2) Or Panel_Cargo.Left >= PP.X + ((PP.Width / 3) * 2) Then stfc_c = False
+                            Dim c_c As Boolean = Panel_Summary.Left < PP.X + (PP.Width / 3) Or Panel_Waypoints.Left < PP.X + (PP.Width / 3)
+                            If Panel_Summary.Left >= PP.X + ((PP.Width / 3) * 2) Or Panel_Waypoints.Left >= PP.X + ((PP.Width / 3) * 2) Then stfc_c = False
                             If stfc_c Then
                                 frm.Left = PP.X + PP.Width - frm.Width
                             Else
@@ -480,8 +480,8 @@ Module MD_Panel_Positions
                         Else
                             Panel_Summary.Left = PP.X
                             stfc_c = True : stfc_s = True
-                            If Panel_Summary.Left >= PP.X + ((PP.Width / 3) * 2) Or Panel_Cargo.Left >= PP.X + ((PP.Width / 3) * 2) Then stfc_c = False
-                            If (Panel_Summary.Left >= PP.X + (PP.Width / 3) And Panel_Summary.Left < PP.X + ((PP.Width / 3) * 2)) Or (Panel_Cargo.Left >= PP.X + (PP.Width / 3) And Panel_Cargo.Left < PP.X + ((PP.Width / 3) * 2)) Then stfc_s = False
+                            If Panel_Summary.Left >= PP.X + ((PP.Width / 3) * 2) Or Panel_Waypoints.Left >= PP.X + ((PP.Width / 3) * 2) Then stfc_c = False
+                            If (Panel_Summary.Left >= PP.X + (PP.Width / 3) And Panel_Summary.Left < PP.X + ((PP.Width / 3) * 2)) Or (Panel_Waypoints.Left >= PP.X + (PP.Width / 3) And Panel_Waypoints.Left < PP.X + ((PP.Width / 3) * 2)) Then stfc_s = False
                             If stfc_s Then
                                 frm.Left = PP.X + ((PP.Width - frm.Width) / 2)
                             Else
@@ -564,7 +564,11 @@ Module MD_Panel_Positions
                     ElseIf frm.Left = PP.X + PP.Width - frm.Width Then
                         frm.Left = PP.X + PP.Width - Panel_Waypoints.FRM_Bookmarks.Width - frm.Width
                     ElseIf frm.Left + frm.Width > PP.X + ((PP.Width - frm.Width) / 2) Then
-                        frm.Left = Panel_Waypoints.Left - frm.Width
+                        If Panel_Waypoints.Left - frm.Width < PP.X Then
+                            frm.Left = Panel_Waypoints.Left + Panel_Waypoints.FRM_Bookmarks.Width
+                        Else
+                            frm.Left = Panel_Waypoints.Left - frm.Width
+                        End If
                     Else
                         frm.Left = Panel_Waypoints.Left + Panel_Waypoints.FRM_Bookmarks.Width
                     End If
@@ -579,7 +583,7 @@ Module MD_Panel_Positions
                 frm.Top = PP.Y
             ElseIf frm.Top + frm.Height > PP.Y + PP.Height Then
                 frm.Top = PP.Y + PP.Height - frm.Height
-            ElseIf frm.Top > (PP.Height - frm.Height) / 2 Then
+            ElseIf frm.Top > PP.Y + (PP.Height - frm.Height) / 2 Then
                 frm.Top = PP.Y + PP.Height - frm.Height
             Else
                 frm.Top = PP.Y
@@ -712,7 +716,7 @@ Module MD_Panel_Positions
                 frm.Top = PP.Y
             ElseIf frm.Top + frm.Height > PP.Y + PP.Height Then
                 frm.Top = PP.Y + PP.Height - frm.Height
-            ElseIf frm.Top > (PP.Height - frm.Height) / 2 Then
+            ElseIf frm.Top > PP.Y + (PP.Height - frm.Height) / 2 Then
                 frm.Top = PP.Y + PP.Height - frm.Height
             Else
                 frm.Top = PP.Y
@@ -851,7 +855,7 @@ Module MD_Panel_Positions
                 frm.Left = PP.X
             ElseIf frm.Left + frm.Width > PP.X + PP.Width Then
                 frm.Left = PP.X + PP.Width - frm.Width
-            ElseIf frm.Left > (PP.Width - frm.Width) / 2 Then
+            ElseIf frm.Left > PP.X + (PP.Width - frm.Width) / 2 Then
                 frm.Left = PP.X + PP.Width - frm.Width
             Else
                 frm.Left = PP.X
