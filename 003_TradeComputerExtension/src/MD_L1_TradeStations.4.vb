@@ -44,8 +44,11 @@ Partial Module MD_L1_TradeStations
                 ' pair that is rejected here is never examined again, from either side or by any
                 ' block.
                 If Not StationProcessed(ID, StationNr2) And Not ID = StationNr2 Then
-                    StationProcessed(ID, StationNr2) = True
-                    StationProcessed(StationNr2, ID) = True
+                    SyncLock StationProcessed
+                        If StationProcessed(ID, StationNr2) Then Continue For
+                        StationProcessed(ID, StationNr2) = True
+                        StationProcessed(StationNr2, ID) = True
+                    End SyncLock
                 Else
                     Continue For
                 End If
@@ -170,6 +173,8 @@ Partial Module MD_L1_TradeStations
 
                     'Checking for the Second Object
                     NormalList = TextToList(CStr(Ar_DBRegMarkets(Ar_MarketPool(ID), 37)))
+                    FilterContraband = False
+                    If NormalList.Count > 0 Then If NormalList(0) > AzGoods Then FilterContraband = True
 
                     For b = 0 To Count_Buygood - 1
 
