@@ -42,8 +42,11 @@ Partial Module MD_L1_TradeStations
                     ' any pass sharing this matrix. The mark is set before the freshness and
                     ' distance checks, so a pair rejected here is never tried again.
                     If StationProcessed(idx, TidxLoop) = False And idx <> TidxLoop Then
-                        StationProcessed(idx, TidxLoop) = True
-                        StationProcessed(TidxLoop, idx) = True
+                        SyncLock StationProcessed
+                            If StationProcessed(idx, TidxLoop) Then Continue For
+                            StationProcessed(idx, TidxLoop) = True
+                            StationProcessed(TidxLoop, idx) = True
+                        End SyncLock
                         If Ar_DBRegMarkets(Ar_MarketPool(TidxLoop), 10) >= (efftime2 - PAge) Then
                             Dim destination As Integer = CInt(Ar_DBRegMarkets(Ar_MarketPool(TidxLoop), 3))
                             stationtostation = GetStarDistance(regionwise, destination)
