@@ -44,8 +44,11 @@ Partial Module MD_L1_TradeStations
                     ' whichever block reaches it first. The mark is set before the age check, so a
                     ' stale partner is not checked again.
                     If StationProcessed(VSPCount, SCount) = False And VSPCount <> SCount Then
-                        StationProcessed(VSPCount, SCount) = True
-                        StationProcessed(SCount, VSPCount) = True
+                        SyncLock StationProcessed
+                            If StationProcessed(VSPCount, SCount) Then Continue For
+                            StationProcessed(VSPCount, SCount) = True
+                            StationProcessed(SCount, VSPCount) = True
+                        End SyncLock
                         If Ar_DBRegMarkets(Ar_MarketPool(SCount), 10) >= Ar_CurrentDate - PAge Then
                             '3 Calculate distance between buy station and sell station.
                             SellStationID = Ar_DBRegMarkets(Ar_MarketPool(SCount), 3)
@@ -164,6 +167,7 @@ Partial Module MD_L1_TradeStations
                                             ' On the return leg, goods are sold at the origin, so
                                             ' the origin market's column 37 list applies.
                                             MGOODLIST = TextToList(Ar_DBRegMarkets(Ar_MarketPool(VSPCount), 37))
+                                            ContrabandFilterEnabled = MGOODLIST.Count > 0 AndAlso MGOODLIST(0) > AzGoods
                                             For LCount = 0 To RouteCounter_Sell - 1
                                                 If Filter_Contraband = True Then
 
