@@ -282,7 +282,7 @@ Partial Module MD_L1_TradeStations
             For StopID = (BRT(2) * (BR - 1)) To (BRT(2) * BR - 1)
                 StationID = Ar_StationBubble(StopID)
 
-                If Current.StarID = Nothing Then
+                If Current.StarID = Nothing Or Ar_DBRegMarkets(StationID, 10) = 0 Or Ar_DBRegMarkets(StationID, 7) = 0 Then
                     Ar_MarketDiscount(StationID) = 0
 
                 Else
@@ -319,7 +319,7 @@ Partial Module MD_L1_TradeStations
             For StopID = (BRT(2) * (BR - 1)) To (BRT(2) * BR - 1)
                 StationID = Ar_StationBubble(StopID)
 
-                If Current.StarID = Nothing Then
+                If Current.StarID = Nothing Or Ar_DBRegMarkets(StationID, 10) = 0 Or Ar_DBRegMarkets(StationID, 7) = 0 Then
                     Ar_MarketDiscount(StationID) = 0
 
                 Else
@@ -356,7 +356,7 @@ Partial Module MD_L1_TradeStations
             For StopID = (BRT(2) * (BR - 1)) To (Ar_StationBubble.Count - 1)
                 StationID = Ar_StationBubble(StopID)
 
-                If Current.StarID = Nothing Then
+                If Current.StarID = Nothing Or Ar_DBRegMarkets(StationID, 10) = 0 Or Ar_DBRegMarkets(StationID, 7) = 0 Then
                     Ar_MarketDiscount(StationID) = 0
 
                 Else
