@@ -189,6 +189,7 @@ Partial Module MD_L1_TradeStations
                                         finalStation = 0
                                         'cycle trough whole Good list
                                         GoodList = TextToList(Ar_DBRegMarkets(Ar_MarketPool(v), 37))
+                                        ContrabandStationDetected = GoodList.Count > 0 AndAlso GoodList(0) > AzGoods
 
                                         For i = 0 To iReverseCount - 1
                                             'Add Profit2 if Contraband filter is active
