@@ -31,8 +31,11 @@ Partial Module MD_L1_TradeStations
                             ' Both orderings are marked before any age or distance test, so each
                             ' unordered pair is evaluated once, and a rejected pair is never
                             ' retried from the other side.
-                            StationProcessed(i1, i4) = True
-                            StationProcessed(i4, i1) = True
+                            SyncLock StationProcessed
+                                If StationProcessed(i1, i4) Then Continue For
+                                StationProcessed(i1, i4) = True
+                                StationProcessed(i4, i1) = True
+                            End SyncLock
 
                             If Ar_DBRegMarkets(Ar_MarketPool(i4), 10) >= SecondsNow - PAge Then
                                 Dim DP2Sys As Integer = Ar_DBRegMarkets(Ar_MarketPool(i4), 3)
@@ -155,6 +158,7 @@ Partial Module MD_L1_TradeStations
                                         GewinnMid = 0
                                         SysLegalString = Ar_DBRegMarkets(Ar_MarketPool(i1), 37)
                                         SysLegalList = TextToList(SysLegalString)
+                                        FullLegal = SysLegalList.Count > 0 AndAlso SysLegalList(0) > AzGoods
 
                                         For i8 As Integer = 0 To count2 - 1
                                             If Filter_Contraband = True Then

@@ -50,8 +50,11 @@ Partial Module MD_L1_TradeStations
                         ' directions handled in this pass. The pair stays marked even when the
                         ' second station then fails the age or distance test, so it is not tried
                         ' again.
-                        StationProcessed(v, w) = True
-                        StationProcessed(w, v) = True
+                        SyncLock StationProcessed
+                            If StationProcessed(v, w) Then Continue For
+                            StationProcessed(v, w) = True
+                            StationProcessed(w, v) = True
+                        End SyncLock
                         If Ar_DBRegMarkets(Ar_MarketPool(w), 10) >= Gjdate - PAge Then
                             iSellMarketID = Ar_DBRegMarkets(Ar_MarketPool(w), 3)
 

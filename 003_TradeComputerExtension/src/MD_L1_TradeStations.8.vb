@@ -39,8 +39,11 @@ Partial Module MD_L1_TradeStations
                     ' pass covers both directions: ArA holds goods bought at A and sold at B, and
                     ' ArB holds the reverse.
                     If StationProcessed(A, B) Or A = B Then Continue For
-                    StationProcessed(A, B) = True
-                    StationProcessed(B, A) = True
+                    SyncLock StationProcessed
+                        If StationProcessed(A, B) Then Continue For
+                        StationProcessed(A, B) = True
+                        StationProcessed(B, A) = True
+                    End SyncLock
                     If Ar_DBRegMarkets(Ar_MarketPool(B), 10) < (LastUpdateInt - PAge) Then Continue For
                     Sell = Ar_DBRegMarkets(Ar_MarketPool(B), 3)
                     Station2X = GetStarDistance(Ar_DBRegMarkets(Ar_MarketPool(A), 3), Sell)
