@@ -68,15 +68,10 @@ Public Class TradePanelsTests
         Return "{ ""id"":" & edID & ", ""Name"":""$x_name;"", ""BuyPrice"":" & buy & ", ""SellPrice"":" & sell & ", ""MeanPrice"":" & sell & ", ""Stock"":" & stock & ", ""Demand"":0, ""Rare"":false }"
     End Function
 
-    ' Two markets ten light years apart whose prices the game gave in Market.json: the route
-    ' finder's good list is made from the prices just read (the goods no market trades are left
-    ' out), and its search finds the best round trip, here with the last good of the pool (Biowaste)
-    ' on the way back.
-    <Fact>
-    Sub RouteFinder_FindsTheBestRoundTripBetweenTwoMarketsReadFromTheGame()
-        With MD_VELRELIN_Vars.Current
-            .StarID = 1
-        End With
+    ' Alpha and Beta, ten light years apart, with the prices the game gave in Market.json, and the
+    ' route finder's good list made from them.
+    Sub TwoMarketsTenLightYearsApart(alphaItems As String, betaItems As String)
+        MD_VELRELIN_Vars.Current.StarID = 1
         MD_VELRELIN_Vars.AzDBStars = 2
         MD_VELRELIN_Vars.Ar_DBStars = New Object(2, 19) {}
         For s = 1 To 2
@@ -87,10 +82,8 @@ Public Class TradePanelsTests
         Next
         MD_VELRELIN_Vars.Ar_StarDistance = New Object() {0, 0, 10}
         RegisterMarkets(New Integer() {1, 2}, "ALPHA", "BETA")
-
-        ' Gold pays 2,000 one way; coffee 700 or biowaste 1,460 the other: the best trip pays 3,460.
-        ReadMarket(1, "Alpha", "Alpha Port", String.Join(", ", Item(128049154, 40000, 39000, 500), Item(128049189, 0, 1900, 0), Item(128049241, 0, 1500, 0)))
-        ReadMarket(2, "Beta", "Beta Port", String.Join(", ", Item(128049154, 0, 42000, 0), Item(128049189, 1200, 1100, 800), Item(128049241, 40, 30, 900)))
+        ReadMarket(1, "Alpha", "Alpha Port", alphaItems)
+        ReadMarket(2, "Beta", "Beta Port", betaItems)
 
         MD_VELRELIN_Vars.AutoSelect_Commodities = True
         MD_VELRELIN_Vars.Manual_Commodities = New List(Of Long)
@@ -100,19 +93,66 @@ Public Class TradePanelsTests
         Using finder As New Panel_Route_Finder
             finder.Set_ComExclude()
         End Using
-        Assert.Equal({1, 1, 1, 0, 0, 1, 1, 0}, MD_VELRELIN_Vars.Ar_Exclude.Skip(1).Take(8).ToArray())
+    End Sub
 
+    ' The finder's search over the two markets; the one route found, by its twelve columns.
+    Function FindTheRoute(contraband As Boolean) As String()
         MD_VELRELIN_Vars.All_Ana = False : MD_VELRELIN_Vars.All_Emp = False : MD_VELRELIN_Vars.All_All = False : MD_VELRELIN_Vars.All_Ind = False : MD_VELRELIN_Vars.All_Fed = False
         MD_VELRELIN_Vars.Pad_sml = False : MD_VELRELIN_Vars.Pad_med = False : MD_VELRELIN_Vars.Pad_lrg = False
         MD_VELRELIN_Vars.FPlanetary = True : MD_VELRELIN_Vars.FSpace = True
         MD_VELRELIN_Vars.Search_FinderRange = 50 : MD_VELRELIN_Vars.Station2Station = 50 : MD_VELRELIN_Vars.Distance2Star = 5000
         MD_VELRELIN_Vars.PAge = 9999 : MD_VELRELIN_Vars.PStock = 1 : MD_VELRELIN_Vars.PRoute = 100
-        MD_VELRELIN_Vars.Filter_Contraband = False
+        MD_VELRELIN_Vars.Filter_Contraband = contraband
         MD_L1_TradeStations.L1_Calc_Find_Routes()
 
         Assert.Equal(1, UBound(MD_VELRELIN_Vars.Ar_MarketList, 1) + 1)
-        Dim route = Enumerable.Range(1, 12).Select(Function(c) CStr(MD_VELRELIN_Vars.Ar_MarketList(0, c))).ToArray()
-        Assert.Equal({"1", "ALPHA PORT", "2", "BETA PORT", "5", "GOLD", "2000", "10", "8", "BIOWASTE", "1460", "3460"}, route)
+        Return Enumerable.Range(1, 12).Select(Function(c) CStr(MD_VELRELIN_Vars.Ar_MarketList(0, c))).ToArray()
+    End Function
+
+    ' Two markets whose prices the game gave: the route finder's good list is made from the prices
+    ' just read (the goods no market trades are left out), and its search finds the best round trip,
+    ' here with the last good of the pool (Biowaste) on the way back.
+    <Fact>
+    Sub RouteFinder_FindsTheBestRoundTripBetweenTwoMarketsReadFromTheGame()
+        ' Gold pays 2,000 one way; coffee 700 or biowaste 1,460 the other: the best trip pays 3,460.
+        TwoMarketsTenLightYearsApart(String.Join(", ", Item(128049154, 40000, 39000, 500), Item(128049189, 0, 1900, 0), Item(128049241, 0, 1500, 0)),
+                                     String.Join(", ", Item(128049154, 0, 42000, 0), Item(128049189, 1200, 1100, 800), Item(128049241, 40, 30, 900)))
+        Assert.Equal({1, 1, 1, 0, 0, 1, 1, 0}, MD_VELRELIN_Vars.Ar_Exclude.Skip(1).Take(8).ToArray())
+
+        Assert.Equal({"1", "ALPHA PORT", "2", "BETA PORT", "5", "GOLD", "2000", "10", "8", "BIOWASTE", "1460", "3460"}, FindTheRoute(False))
+    End Sub
+
+    ' The same markets with tea, which Beta sells dear but no market buys for more than 50 over its
+    ' lowest price: tea stays out of the good list. With the contraband filter on, each leg is
+    ' matched against the list of the market it sells at, in that list's own form: Beta's by the
+    ' program's good IDs (tea, 3), Alpha's by the game's IDs (biowaste), so coffee is the way back.
+    <Fact>
+    Sub RouteFinder_SellRangeAndContrabandListsOfBothForms()
+        TwoMarketsTenLightYearsApart(String.Join(", ", Item(128049154, 40000, 39000, 500), Item(128049189, 0, 1900, 0), Item(128049241, 0, 1500, 0), Item(128049188, 1000, 900, 100)),
+                                     String.Join(", ", Item(128049154, 0, 42000, 0), Item(128049189, 1200, 1100, 800), Item(128049241, 40, 30, 900), Item(128049188, 3000, 1050, 100)))
+        Assert.Equal({1, 1, 1, 0, 0, 1, 1, 0}, MD_VELRELIN_Vars.Ar_Exclude.Skip(1).Take(8).ToArray())
+
+        MD_VELRELIN_Vars.Ar_DBRegMarkets(1, 37) = "128049241"
+        MD_VELRELIN_Vars.Ar_DBRegMarkets(2, 37) = "3"
+        Assert.Equal({"1", "ALPHA PORT", "2", "BETA PORT", "5", "GOLD", "2000", "10", "4", "COFFEE", "700", "2700"}, FindTheRoute(True))
+    End Sub
+
+    ' The navigation panel's discount: a station selling below the mean price gets the difference,
+    ' a station with no primary economy (column 7 = 0) gets 0, whichever of the four blocks takes
+    ' it (here the last).
+    <Fact>
+    Sub StationDiscounts_AStationWithoutAnEconomyGetsNone()
+        MD_VELRELIN_Vars.Current.StarID = 1
+        MD_VELRELIN_Vars.ShipDestination.Filter.Commodities = False
+        RegisterMarkets(New Integer() {1, 2, 3, 4}, "STAR 1", "STAR 2", "STAR 3", "STAR 4")
+        For m = 1 To 4
+            ReadMarket(m, "Star " & m, "Star " & m & " Port", Item(128049154, 30000, 39000, 500))
+        Next
+        MD_VELRELIN_Vars.Ar_DBRegMarkets(4, 7) = 0
+
+        MD_L1_TradeStations.L1_Calc_TradeStation_Discounts()
+
+        Assert.Equal({-9000, -9000, -9000, 0}, Enumerable.Range(1, 4).Select(Function(m) CInt(MD_VELRELIN_Vars.Ar_MarketDiscount(m))).ToArray())
     End Sub
 
     ' A looped route over three markets whose prices the game gave, priced at its second-to-last
