@@ -129,4 +129,158 @@ Public Class JournalEventsTests
         Assert.Equal("128064103,128064033,128049381,128666644,128049250", MD_VELRELIN_Vars.Ar_DBRegMarkets(1, 39))
     End Sub
 
+    ' A voucher handed in and fines paid through a broker: the journal's BrokerPercentage is a percentage of
+    ' the sum, so the broker keeps 25 of every 100 credits of the vouchers and takes 25 more on every 100 of fines.
+    <Fact>
+    Sub BrokerPercentage_IsAPercentOfTheVouchersAndOfTheFines()
+        Directory.CreateDirectory(Path.Combine(Root, "DB"))
+        File.Copy(Path.Combine(StartRulesTests.BuildDir(), "TDM/VELRELIN_History.tdm"), Path.Combine(Root, "DB/VELRELIN_History.db"))
+        MD_VELRELIN_Vars.VELRELIN_start = False
+        MD_VELRELIN_Vars.EveRep.RewardsPaid = False
+        MD_VELRELIN_Vars.AzBounty = 0
+        MD_VELRELIN_Vars.Player.BalanceBounty = 0
+        MD_VELRELIN_Vars.Player.BalanceFine = 0
+        MD_VELRELIN_Vars.Session_Bounty = 0
+        MD_VELRELIN_Vars.Session_Fine = 0
+        Feed("{ ""timestamp"":""2026-12-14T10:00:00Z"", ""event"":""RedeemVoucher"", ""Type"":""bounty"", ""Amount"":1500, ""Factions"":[ { ""Faction"":""Jet Corp."", ""Amount"":1200 }, { ""Faction"":""Bee Scouts"", ""Amount"":800 } ], ""BrokerPercentage"":25.000000 }",
+             "{ ""timestamp"":""2026-12-14T10:01:00Z"", ""event"":""PayFines"", ""Amount"":400, ""AllFines"":true, ""ShipID"":1, ""BrokerPercentage"":25.000000 }")
+
+        Assert.Equal(1500D, MD_VELRELIN_Vars.Player.BalanceBounty)
+        Assert.Equal(1500D, MD_VELRELIN_Vars.Session_Bounty)
+        Assert.Equal(500D, MD_VELRELIN_Vars.Player.BalanceFine)
+        Assert.Equal(500D, MD_VELRELIN_Vars.Session_Fine)
+        Assert.Equal(11000D, MD_VELRELIN_Vars.Player.BalanceTotal)
+    End Sub
+
+    ' Rank (at each start) and Promotion give the journal's level, 0 for Harmless or Penniless, which reads row
+    ' level + 1 of the rank table; a rise against what the player had gets a notice, as does a Progress rise.
+    <Fact>
+    Sub Ranks_ReadTheRowAboveTheJournalLevelAndARiseGetsANotice()
+        My.Computer.FileSystem.CopyDirectory(Path.Combine(StartRulesTests.BuildDir(), "TDM"), Path.Combine(Root, "TDM"))
+        Directory.CreateDirectory(Path.Combine(Root, "DB"))
+        Ablauf_Startprozedur.Check_Databases()
+        MD_Import_DBs.IMP_RoleRanks()
+        MD_Import_DBs.IMP_FactionRank()
+        MD_VELRELIN_Vars.VELRELIN_LanguageID = 0
+        MD_Language.CL_Preprocess()
+        MD_VELRELIN_Vars.VELRELIN_start = False
+        MD_VELRELIN_Vars.EventReporter = False
+        MD_VELRELIN_Vars.EveRep.Progress = True
+        With MD_VELRELIN_Vars.Player
+            .CombatRankLevel = 1 : .TradeRankLevel = 1 : .ExploreRankLevel = 1 : .EmpireRankLevel = 0 : .FederationRankLevel = 0
+            .CombatRankValue = 10 : .TradeRankValue = 0 : .ExploreRankValue = 0 : .EmpireRankValue = 0 : .FederationRankValue = 0
+        End With
+        Dim log = Global.Trade_Computer_Extension.My.MyProject.Forms.Panel_EventReporter.Event_Log
+        log.Items.Clear()
+        Feed("{ ""timestamp"":""2026-12-14T10:00:00Z"", ""event"":""Rank"", ""Combat"":2, ""Trade"":0, ""Explore"":1, ""Empire"":0, ""Federation"":0, ""CQC"":0 }",
+             "{ ""timestamp"":""2026-12-14T10:00:01Z"", ""event"":""Progress"", ""Combat"":40, ""Trade"":0, ""Explore"":0, ""Empire"":0, ""Federation"":0, ""CQC"":0 }",
+             "{ ""timestamp"":""2026-12-14T10:02:00Z"", ""event"":""Promotion"", ""Combat"":3 }",
+             "{ ""timestamp"":""2026-12-14T10:03:00Z"", ""event"":""Promotion"", ""Trade"":1 }")
+        MD_VELRELIN_Vars.EveRep.Progress = False
+
+        Assert.Equal(4, MD_VELRELIN_Vars.Player.CombatRankLevel)
+        Assert.Equal("COMPETENT", MD_VELRELIN_Vars.Player.CombatRank.ToUpperInvariant())
+        Assert.Equal(2, MD_VELRELIN_Vars.Player.TradeRankLevel)
+        Assert.Equal("MOSTLY PENNILESS", MD_VELRELIN_Vars.Player.TradeRank.ToUpperInvariant())
+        Assert.Equal("MOSTLY AIMLESS", MD_VELRELIN_Vars.Player.ExploreRank.ToUpperInvariant())
+        Assert.Equal({"COMBAT RANK PROMOTION", "EXPLORER RANK PROMOTION", "COMBAT RANK PROGRESS", "COMBAT RANK PROMOTION", "TRADE RANK PROMOTION"},
+                     log.Items.Cast(Of String)().Select(Function(s) s.Substring(s.IndexOf(": ") + 2)))
+    End Sub
+
+    ' The Statistics entry as the sample in MD_Journal.24 shows it, Time_Played as duration text: it is kept as
+    ' seconds, and the blocks after Exploration are still stored.
+    <Fact>
+    Sub Statistics_WithTimePlayedAsDurationText_StoresItAndTheLaterBlocks()
+        MD_VELRELIN_Vars.Stats.TimePlayed = 0
+        MD_VELRELIN_Vars.Stats.SystemsVisited = 0
+        MD_VELRELIN_Vars.Stats.PassengerBulk = 0
+        Feed("{ ""timestamp"":""2026-12-14T10:00:00Z"", ""event"":""Statistics"", ""Exploration"":{ ""Systems_Visited"":266.0, ""Exploration_Profits"":101685.0, ""Greatest_Distance_From_Start"":58.040329, ""Time_Played"":""PT2677H34M46S"" }, " &
+             """Passengers"":{ ""Passengers_Missions_Bulk"":1.0, ""Passengers_Missions_VIP"":1.0, ""Passengers_Missions_Delivered"":2.0, ""Passengers_Missions_Ejected"":4.0 } }")
+
+        Assert.Equal(266D, MD_VELRELIN_Vars.Stats.SystemsVisited)
+        Assert.Equal(2677D * 3600 + 34 * 60 + 46, MD_VELRELIN_Vars.Stats.TimePlayed)
+        Assert.Equal(1D, MD_VELRELIN_Vars.Stats.PassengerBulk)
+    End Sub
+
+    ' Galileo keeps a stored Cobra MkIII (type 3) and Adder (type 7): market mask 2^3 + 2^7 = 136. Storing the
+    ' flown Cobra there when buying an Anaconda leaves the mask as it is; selling the stored Adder from the
+    ' Anaconda clears the Adder's bit, and the Adder leaves the commander's ship list.
+    <Fact>
+    Sub StoredShips_KeepOneBitPerTypeAndASaleClearsTheSoldShipsType()
+        My.Computer.FileSystem.CopyDirectory(Path.Combine(StartRulesTests.BuildDir(), "TDM"), Path.Combine(Root, "TDM"))
+        Directory.CreateDirectory(Path.Combine(Root, "DB"))
+        Ablauf_Startprozedur.Check_Databases()
+        MD_Import_DBs.IMP_ShipTypes()
+        Using con As New Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(Root, "DB/VELRELIN_RMarkets.db") & ";")
+            con.Open()
+            Call New Data.SQLite.SQLiteCommand("INSERT INTO public_Markets VALUES (1, 'GALILEO', 1, 'SOL', 0, 0, 0, 0, 500, 46300, '10:00:00', 0, 0, 0, 0, 0, 0, 0, 0, 0, 136, '', 0, 0, 0, '', '', '', '', '', 0, 1, 0, 46300, 0, 0, '', 128016640, '', '')", con).ExecuteNonQuery()
+        End Using
+        MD_SQLite_Database_Access.DB_RegMarkets_IMPORT()
+        MD_VELRELIN_Vars.VELRELIN_start = False
+        MD_VELRELIN_Vars.EDMC.ServiceActivated = False
+        MD_VELRELIN_Vars.EveRep.BuyItems = False : MD_VELRELIN_Vars.EveRep.SellItems = False
+        MD_VELRELIN_Vars.Current.MarketID = 1 : MD_VELRELIN_Vars.Current.StarID = 1 : MD_VELRELIN_Vars.Current.Registered = True
+        MD_VELRELIN_Vars.CurrentShip.ShipID = 1 : MD_VELRELIN_Vars.CurrentShip.ShipTypeID = 3
+        MD_VELRELIN_Vars.ShipTime = Date.UtcNow
+        MD_VELRELIN_Vars.Ar_PlayerShips = New Object(3, 8) {}
+        For Each ship In {(1, 1, 3), (2, 2, 7), (3, 3, 3)}
+            MD_VELRELIN_Vars.Ar_PlayerShips(ship.Item1, 1) = ship.Item2
+            MD_VELRELIN_Vars.Ar_PlayerShips(ship.Item1, 2) = ship.Item3
+            MD_VELRELIN_Vars.Ar_PlayerShips(ship.Item1, 8) = 0
+        Next
+        MD_VELRELIN_Vars.AzPlayerShips = 3
+        Feed("{ ""timestamp"":""2026-12-14T10:00:00Z"", ""event"":""ShipyardBuy"", ""ShipType"":""anaconda"", ""ShipPrice"":1000, ""StoreOldShip"":""CobraMkIII"", ""StoreShipID"":1, ""MarketID"":128016640 }",
+             "{ ""timestamp"":""2026-12-14T10:01:00Z"", ""event"":""ShipyardSell"", ""ShipType"":""adder"", ""SellShipID"":2, ""ShipPrice"":200, ""MarketID"":128016640 }")
+
+        Assert.Equal(8D, CDec(MD_VELRELIN_Vars.Ar_DBRegMarkets(1, 21)))
+        MD_SQLite_Database_Access.DB_RegMarkets_IMPORT()
+        Assert.Equal(8D, CDec(MD_VELRELIN_Vars.Ar_DBRegMarkets(1, 21)))
+        Assert.Equal({1, 3}, Enumerable.Range(1, MD_VELRELIN_Vars.AzPlayerShips).Select(Function(i) CInt(MD_VELRELIN_Vars.Ar_PlayerShips(i, 1))))
+        Assert.Equal(9200D, MD_VELRELIN_Vars.Player.BalanceTotal)
+    End Sub
+
+    ' A touchdown the commander flies moves the location to the body named, whether or not flight notices are on.
+    <Fact>
+    Sub Touchdown_WithFlightNoticesOff_StillSetsTheLocation()
+        MD_VELRELIN_Vars.VELRELIN_start = False
+        MD_VELRELIN_Vars.EveRep.Flight = False
+        MD_VELRELIN_Vars.Current.ShipState = "IN FLIGHT"
+        MD_VELRELIN_Vars.Current.StarName = "SOL" : MD_VELRELIN_Vars.Current.BodyName = "EARTH" : MD_VELRELIN_Vars.Current.BodyID = 3
+        Feed("{ ""timestamp"":""2026-12-14T10:00:00Z"", ""event"":""Touchdown"", ""PlayerControlled"":true, ""Latitude"":12.5, ""Longitude"":-40.25, ""NearestDestination"":"""", ""StarSystem"":""Wregoe AB-C d1-23"", ""SystemAddress"":123, ""Body"":""Wregoe AB-C d1-23 A 1"", ""BodyID"":7, ""OnStation"":false, ""OnPlanet"":true }")
+
+        Assert.Equal("WREGOE AB-C D1-23", MD_VELRELIN_Vars.Current.StarName)
+        Assert.Equal("WREGOE AB-C D1-23 A 1", MD_VELRELIN_Vars.Current.BodyName)
+        Assert.Equal(7, MD_VELRELIN_Vars.Current.BodyID)
+    End Sub
+
+    ' An exploration runs, its record for Sol holds notes, and the commander analyses a plant in a system the
+    ' exploration has no record for: the notes of the record last worked on stay as they were.
+    <Fact>
+    Sub ScanOrganic_InASystemTheExplorationLacks_LeavesTheLastRecordsNotes()
+        Directory.CreateDirectory(Path.Combine(Root, "DB"))
+        File.Copy(Path.Combine(StartRulesTests.BuildDir(), "TDM/VELRELIN_Explorations.tdm"), Path.Combine(Root, "DB/VELRELIN_Explorations.db"))
+        Dim notes = "SOL A 1:" & Environment.NewLine & "Bacterium"
+        Using con As New Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(Root, "DB/VELRELIN_Explorations.db") & ";")
+            con.Open()
+            Dim cmd As New Data.SQLite.SQLiteCommand("INSERT INTO public_Explorations VALUES ('TRIP', 1, 'SOL', 0, '2026-12-14', '09:00:00', 16, 0, 0, 0, 0, 0, '', '', 1, '1', 0, @notes)", con)
+            cmd.Parameters.AddWithValue("@notes", notes)
+            cmd.ExecuteNonQuery()
+        End Using
+        Dim rows = MD_Query.Get_ExplorationData("TRIP")
+        For e As Integer = 1 To 18
+            MD_VELRELIN_Vars.ExploreData(e) = rows(1, e)
+        Next
+        MD_VELRELIN_Vars.VELRELIN_start = False
+        MD_VELRELIN_Vars.EveRep.Scan = False
+        MD_VELRELIN_Vars.AzCartoBodies = 0
+        MD_VELRELIN_Vars.Player.ExplorationActive = True
+        MD_VELRELIN_Vars.Player.ExplorationName = "TRIP"
+        MD_VELRELIN_Vars.Current.StarID = 9 : MD_VELRELIN_Vars.Current.StarName = "ALPHA CENTAURI" : MD_VELRELIN_Vars.Current.BodyName = "ALPHA CENTAURI A 1"
+        Feed("{ ""timestamp"":""2026-12-14T10:00:00Z"", ""event"":""ScanOrganic"", ""ScanType"":""Analyse"", ""Genus"":""$Codex_Ent_Bacterial_Genus_Name;"", ""Genus_Localised"":""Bacterium"", ""Species"":""$Codex_Ent_Bacterial_01_Name;"", ""Species_Localised"":""Bacterium Aurasus"", ""Variant"":""$Codex_Ent_Bacterial_01_Teal_Name;"", ""Variant_Localised"":""Bacterium Aurasus - Teal"", ""SystemAddress"":123, ""Body"":7 }")
+
+        MD_VELRELIN_Vars.Player.ExplorationActive = False
+
+        Assert.Equal(notes, CStr(MD_Query.Get_ExplorationData("TRIP")(1, 18)))
+    End Sub
+
 End Class
