@@ -179,17 +179,14 @@ Partial Module MD_VELRELIN_Subs
                     File.Delete(Player.Folder & "\SHIPS\ID" & Ar_PlayerShips(n, 1) & "_" & Replace(UCase(Ar_DBShips(Ar_PlayerShips(n, 2), 2)), " ", "") & ".png")
                 End If
 
-                ' The ReDim below drops the last row, so this relies on the sort placing the
-                ' marker ID 99999 last; real ship IDs must stay below it.
+                ' The sort places the marker ID 99999 last, where the lowered count leaves it out;
+                ' real ship IDs must stay below it.
                 Ar_PlayerShips(n, 1) = 99999
                 ArrSort(1, Ar_PlayerShips, AzPlayerShips)
 
                 AzPlayerShips -= 1
-                ' When the last ship goes, the array keeps its old size and only the count falls
-                ' to zero.
+                ' The array keeps its size; only the count falls.
                 If AzPlayerShips <= 0 Then Exit For
-
-                ReDim Preserve Ar_PlayerShips(AzPlayerShips, 8)
 
                 Exit Sub
 
