@@ -91,7 +91,7 @@ Partial Module MD_SQLite_Database_Access
         m_sqlCmd = New SQLiteCommand("begin", m_dbConn)
         m_sqlCmd.ExecuteNonQuery()
 
-        sqlQuery = "UPDATE public_Explorations SET `ExplorationName`=@colName, `StarID`=@ColStarID, `SystemName`=@colSystemName, `Distance`=@colDistance, `VisitDate`=@colDate, `VisitTime`=@colTime, `Fuel`=@colFuel, `ScanBasic`=@colSBasic, `ScanDetail`=@colSDetail, `NavScanBasic`=@colNSBasic, `NavScanDetail`=@colNSDetail, `Profit`=@colProfit, `ScannedStarsID`=@colSSID, `ScannedPlanetsID`=@colSPID, `ShipID`=@colShipID, `FlightPlan`=@colFlightPlan, `Waypoint`=@colWaypoint, `Notes`=@colNotes WHERE ExplorationName=@colName AND StarID=@colStarID AND VisitDate=@colDate AND VisitTime=@colTime"
+        sqlQuery = "UPDATE public_Explorations SET `ExplorationName`=@colName, `StarID`=@colStarID, `SystemName`=@colSystemName, `Distance`=@colDistance, `VisitDate`=@colDate, `VisitTime`=@colTime, `Fuel`=@colFuel, `ScanBasic`=@colSBasic, `ScanDetail`=@colSDetail, `NavScanBasic`=@colNSBasic, `NavScanDetail`=@colNSDetail, `Profit`=@colProfit, `ScannedStarsID`=@colSSID, `ScannedPlanetsID`=@colSPID, `ShipID`=@colShipID, `FlightPlan`=@colFlightPlan, `Waypoint`=@colWaypoint, `Notes`=@colNotes WHERE ExplorationName=@colName AND StarID=@colStarID AND VisitDate=@colDate AND VisitTime=@colTime"
 
         m_sqlCmd = New SQLiteCommand(sqlQuery, m_dbConn)
 
