@@ -30,7 +30,7 @@ Module MD_Panel_Positions
         Ar_CtrlData = New Object(26, 7, 250, 290) {}
         ' Index 1 captures the top or bottom variant of the main interface, chosen by whether its
         ' saved Top lies in the upper half of the screen. Indexes 9 and 17 to 19 get no capture.
-        If Ar_DBPanel(1, 4) < ScreenSize.Height / 2 Then
+        If Ar_DBPanel(1, 4) < ScreenSize.Y + ScreenSize.Height / 2 Then
             If ClassicUI Then Store_PanelData(Panel_Classic_top, 1) Else Store_PanelData(Panel_MainUI_top, 1)
         Else
             If ClassicUI Then Store_PanelData(Panel_Classic_bottom, 1) Else Store_PanelData(Panel_MainUI_Bottom, 1)
@@ -701,7 +701,11 @@ Module MD_Panel_Positions
                     ElseIf frm.Left = PP.X + PP.Width - frm.Width Then
                         frm.Left = PP.X + PP.Width - Panel_Cargo.FRM_Commodities.Width - frm.Width
                     ElseIf frm.Left + frm.Width > PP.X + ((PP.Width - frm.Width) / 2) Then
-                        frm.Left = Panel_Cargo.Left - frm.Width
+                        If Panel_Cargo.Left - frm.Width < PP.X Then
+                            frm.Left = Panel_Cargo.Left + Panel_Cargo.FRM_Commodities.Width
+                        Else
+                            frm.Left = Panel_Cargo.Left - frm.Width
+                        End If
                     Else
                         frm.Left = Panel_Cargo.Left + Panel_Cargo.FRM_Commodities.Width
                     End If
@@ -836,7 +840,11 @@ Module MD_Panel_Positions
                         ElseIf frm.Left = PP.X + PP.Width - frm.Width Then
                             frm.Left = PP.X + PP.Width - Panel_Cargo.FRM_Commodities.Width - frm.Width
                         ElseIf frm.Left + frm.Width > PP.X + ((PP.Width - frm.Width) / 2) Then
-                            frm.Left = Panel_Cargo.Left - frm.Width
+                            If Panel_Cargo.Left - frm.Width < PP.X Then
+                                frm.Left = Panel_Cargo.Left + Panel_Cargo.FRM_Commodities.Width
+                            Else
+                                frm.Left = Panel_Cargo.Left - frm.Width
+                            End If
                         Else
                             frm.Left = Panel_Cargo.Left + Panel_Cargo.FRM_Commodities.Width
                         End If
