@@ -97,6 +97,26 @@ Public Class JournalEventsTests
         Assert.Equal(10000D, MD_VELRELIN_Vars.Player.BalanceTotal)
     End Sub
 
+    ' A tourist beacon scanned in a system that is not on the active route mission's route: the
+    ' mission keeps its next waypoint; no 0 is put in its place and written to the mission database.
+    <Fact>
+    Sub TouristBeacon_OffTheMissionsRoute_KeepsItsNextWaypoint()
+        Directory.CreateDirectory(Path.Combine(Root, "DB"))
+        File.Copy(Path.Combine(StartRulesTests.BuildDir(), "TDM/VELRELIN_Missions.tdm"), Path.Combine(Root, "DB/VELRELIN_Missions.db"))
+        MD_VELRELIN_Vars.VELRELIN_start = False
+        MD_VELRELIN_Vars.AzMissions = 1
+        MD_VELRELIN_Vars.Ar_Missions = New Object(1, 27) {}
+        MD_VELRELIN_Vars.Ar_Missions(0, 1) = 523121911
+        MD_VELRELIN_Vars.Ar_Missions(0, 4) = "ALPHA;BETA;GAMMA"
+        MD_VELRELIN_Vars.Ar_Missions(0, 5) = 42
+        MD_VELRELIN_Vars.ShipDestination.Destination.MissionID = 1
+        MD_VELRELIN_Vars.Current.StarName = "DELTA"
+        Feed("{ ""timestamp"":""2026-12-14T10:00:00Z"", ""event"":""DataScanned"", ""Type"":""TouristBeacon"" }")
+        MD_VELRELIN_Vars.ShipDestination.Destination.MissionID = 0
+
+        Assert.Equal(42, CInt(MD_VELRELIN_Vars.Ar_Missions(0, 5)))
+    End Sub
+
     ' Docked at Galileo, a station the program knows (the dock leaves its names and row as the current market), the
     ' game writes Outfitting.json beside the journal and an Outfitting line: the station's row keeps the game's IDs
     ' of the modules sold there, and its outfitting list finds each of them among the outfitting types.
