@@ -254,7 +254,7 @@ Partial Module MD_VELRELIN_Subs
 
             ' A panel in the upper half of the screen puts the time above its top line, otherwise
             ' below its bottom line.
-            If Ar_DBPanel(1, 4) < ScreenSize.Height / 2 Then
+            If Ar_DBPanel(1, 4) < ScreenSize.Y + ScreenSize.Height / 2 Then
 
                 Panel_Classic.TXT_Time.Top = Panel_Classic.POS_TopLine.Top - Panel_Classic.TXT_Time.Height
                 Panel_Classic.TXT_Time.Left = Panel_Classic.POS_TopLine.Left + Panel_Classic.POS_TopLine.Width - Panel_Classic.TXT_Time.Width
@@ -310,7 +310,7 @@ Partial Module MD_VELRELIN_Subs
 
             End If
 
-            If Ar_DBPanel(1, 4) < ScreenSize.Height / 2 Then
+            If Ar_DBPanel(1, 4) < ScreenSize.Y + ScreenSize.Height / 2 Then
 
                 Panel_MainUI.TXT_Time.Top = Panel_MainUI.POS_TopLine.Top - Panel_MainUI.TXT_Time.Height
                 Panel_MainUI.TXT_Time.Left = Panel_MainUI.POS_TopLine.Left + Panel_MainUI.POS_TopLine.Width - Panel_MainUI.TXT_Time.Width

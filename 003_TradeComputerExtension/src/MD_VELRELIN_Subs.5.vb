@@ -74,7 +74,7 @@ Partial Module MD_VELRELIN_Subs
                 Application.DoEvents()
                 ' Picks the slide target by comparing this value against half the screen height;
                 ' on a 1080 pixel screen the cut-off is 540.
-                If Ar_DBPanel(1, 4) > ScreenSize.Height / 2 Then
+                If Ar_DBPanel(1, 4) > ScreenSize.Y + ScreenSize.Height / 2 Then
                     ' The loop grows the blenders one pixel per step from their current height; if
                     ' that is already past the target, it runs zero times. A 280 pixel slide takes
                     ' at least 1.4 seconds at 5 ms per step.
@@ -109,7 +109,7 @@ Partial Module MD_VELRELIN_Subs
                 Panel_MainUI.Blender3.BringToFront()
                 If RouteFinderManager.Enabled = True Or RouteFinderManager.Guidance = True Or Panel_Cont.Visible = True Then Panel_MainUI.BTN_Locked.BringToFront()
                 Application.DoEvents()
-                If Ar_DBPanel(1, 4) > ScreenSize.Height / 2 Then
+                If Ar_DBPanel(1, 4) > ScreenSize.Y + ScreenSize.Height / 2 Then
                     For Runs = Panel_MainUI.Blender1.Height To Panel_MainUI.DISP_POS_State.Top + Panel_MainUI.DISP_POS_State.Height + 2 - Panel_Classic.Blender1.Top
                         Panel_MainUI.Blender1.Height = Runs
                         Panel_MainUI.Blender2.Height = Runs

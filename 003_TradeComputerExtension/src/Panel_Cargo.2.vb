@@ -71,7 +71,7 @@ Partial Public Class Panel_Cargo
             BTN_Cargo_TopLine.Visible = False
             BTN_Delete.Visible = False
 
-            If Me.Top > ScreenSize.Height / 2 Then
+            If Me.Top > ScreenSize.Y + ScreenSize.Height / 2 Then
                 Me.Top = ScreenSize.Y + ScreenSize.Height - Me.Height
             Else
                 Me.Top = ScreenSize.Y
@@ -275,7 +275,7 @@ Partial Public Class Panel_Cargo
             Me.Refresh()
             ' Parks the form 5 px past the nearer screen edge so the opening slide brings it in
             ' from outside the screen.
-            If Me.Top > (ScreenSize.Y + ScreenSize.Height) / 2 Then
+            If Me.Top > ScreenSize.Y + ScreenSize.Height / 2 Then
                 'bottom
                 Me.Top = ScreenSize.Y + ScreenSize.Height + 5
             Else

@@ -166,7 +166,7 @@ Partial Public Class Panel_Classic
                 ' The panel grows away from its own screen edge. In the upper half of the screen
                 ' the top stays fixed and the bottom lines move down. Otherwise the bottom lines
                 ' stay fixed and the displays and top lines move up.
-                If Ar_DBPanel(1, 4) < (ScreenSize.Height / 2) Then
+                If Ar_DBPanel(1, 4) < (ScreenSize.Y + ScreenSize.Height / 2) Then
                     POS_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height
                     DES_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height
                     If BTN_DB_Option1.Visible = True Then
@@ -221,7 +221,7 @@ Partial Public Class Panel_Classic
 
                 Panel_PositionDisplay.Height = HUD_BaseHeight
                 Panel_DestinationDisplay.Height = HUD_BaseHeight
-                If Ar_DBPanel(1, 4) < (ScreenSize.Height / 2) Then
+                If Ar_DBPanel(1, 4) < (ScreenSize.Y + ScreenSize.Height / 2) Then
                     POS_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height
                     DES_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height
                     If BTN_DB_Option1.Visible = True Then
@@ -265,7 +265,7 @@ Partial Public Class Panel_Classic
 
                 Panel_PositionDisplay.Height = HUD_BaseHeight * 1.5
                 Panel_DestinationDisplay.Height = HUD_BaseHeight * 1.5
-                If Ar_DBPanel(1, 4) < (ScreenSize.Height / 2) Then
+                If Ar_DBPanel(1, 4) < (ScreenSize.Y + ScreenSize.Height / 2) Then
                     POS_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height
                     DES_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height
                     If BTN_DB_Option1.Visible = True Then
@@ -321,7 +321,7 @@ Partial Public Class Panel_Classic
             Panel_PositionDisplay.Height = HUD_BaseHeight * 0.6
             Panel_DestinationDisplay.Height = HUD_BaseHeight * 0.6
         End If
-        If Ar_DBPanel(1, 4) < (ScreenSize.Height / 2) Then
+        If Ar_DBPanel(1, 4) < (ScreenSize.Y + ScreenSize.Height / 2) Then
             POS_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height
             DES_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height
             If BTN_DB_Option1.Visible = True Then

@@ -66,7 +66,7 @@ Partial Public Class Panel_Classic
             ' In the upper half the bottom lines follow the displays' lower edge. In the lower
             ' half the bottom lines stay fixed and the displays and top lines are placed above
             ' them, so a height change grows upward.
-            If Ar_DBPanel(1, 4) < ScreenSize.Height / 2 Then
+            If Ar_DBPanel(1, 4) < ScreenSize.Y + ScreenSize.Height / 2 Then
                 POS_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height
                 DES_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height
             Else

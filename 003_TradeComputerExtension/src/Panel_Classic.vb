@@ -49,7 +49,7 @@ Partial Public Class Panel_Classic
         ' In the upper half of the screen, the displays grow downward and the bottom lines follow
         ' their new lower edge. Otherwise the bottom lines stay put and everything above them
         ' moves up, so the panel grows upward.
-        If Ar_DBPanel(1, 4) < ScreenSize.Height / 2 Then
+        If Ar_DBPanel(1, 4) < ScreenSize.Y + ScreenSize.Height / 2 Then
             POS_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height
             DES_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height
         Else

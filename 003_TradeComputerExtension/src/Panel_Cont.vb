@@ -441,7 +441,7 @@ Public Class Panel_Cont
                                 ' In the top half the bottom lines go under the displays; in the
                                 ' bottom half the displays are placed above the bottom lines so
                                 ' they grow upward.
-                                If CTRPanel.Top < ScreenSize.Height / 2 Then
+                                If CTRPanel.Top < ScreenSize.Y + ScreenSize.Height / 2 Then
                                     Panel_Classic.POS_BottomLine.Top = Panel_Classic.Panel_PositionDisplay.Top + Panel_Classic.Panel_PositionDisplay.Height
                                     Panel_Classic.DES_BottomLine.Top = Panel_Classic.Panel_PositionDisplay.Top + Panel_Classic.Panel_PositionDisplay.Height
 
@@ -476,7 +476,7 @@ Public Class Panel_Cont
                                 Value_PanelSize.Text = Ar_DBPanel(1, 5) & " %"
                                 Value_Opacity.Text = Ar_DBPanel(1, 6) & " %"
                                 Value_FontSize.Text = Ar_DBPanel(1, 7) & " %"
-                                If CTRPanel.Top < ScreenSize.Height / 2 Then
+                                If CTRPanel.Top < ScreenSize.Y + ScreenSize.Height / 2 Then
                                     Panel_MainUI.POS_BottomLine.Top = Panel_MainUI.Panel_PositionDisplay.Top + Panel_MainUI.Panel_PositionDisplay.Height
                                     Panel_MainUI.DES_BottomLine.Top = Panel_MainUI.Panel_PositionDisplay.Top + Panel_MainUI.Panel_PositionDisplay.Height
 
@@ -506,7 +506,7 @@ Public Class Panel_Cont
                                             Panel_Classic.Panel_DestinationDisplay.Height = HUD_BaseHeight * 1.5
                                         End If
                                     End If
-                                    If CTRPanel.Top < ScreenSize.Height / 2 Then
+                                    If CTRPanel.Top < ScreenSize.Y + ScreenSize.Height / 2 Then
                                         Panel_Classic.POS_BottomLine.Top = Panel_Classic.Panel_PositionDisplay.Top + Panel_Classic.Panel_PositionDisplay.Height
                                         Panel_Classic.DES_BottomLine.Top = Panel_Classic.Panel_PositionDisplay.Top + Panel_Classic.Panel_PositionDisplay.Height
                                     Else
@@ -535,7 +535,7 @@ Public Class Panel_Cont
                                         Panel_MainUI.POS_GIF.Height = Panel_MainUI.POS_GIF.Width
 
                                     End If
-                                    If CTRPanel.Top < ScreenSize.Height / 2 Then
+                                    If CTRPanel.Top < ScreenSize.Y + ScreenSize.Height / 2 Then
                                         Panel_MainUI.POS_BottomLine.Top = Panel_MainUI.Panel_PositionDisplay.Top + Panel_MainUI.Panel_PositionDisplay.Height
                                         Panel_MainUI.DES_BottomLine.Top = Panel_MainUI.Panel_PositionDisplay.Top + Panel_MainUI.Panel_PositionDisplay.Height
                                     Else

@@ -136,7 +136,7 @@ Partial Public Class Panel_MainUI
                 TXT_MenuInfo.Text = CL_TradeOverview
                 ' If Ar_DBPanel(1, 4) lies in the lower half of the screen the tooltip goes above
                 ' TopMidLine, otherwise 2 px below BotMidLine.
-                If Ar_DBPanel(1, 4) > ScreenSize.Height / 2 Then
+                If Ar_DBPanel(1, 4) > ScreenSize.Y + ScreenSize.Height / 2 Then
                     TXT_MenuInfo.Top = TopMidLine.Top - TXT_MenuInfo.Height
                 Else
                     TXT_MenuInfo.Top = BotMidLine.Top + BotMidLine.Height + 2
@@ -337,7 +337,7 @@ Partial Public Class Panel_MainUI
     Private Sub BTN_Routes_Animation()
         Dim ShowMenuInvoke As Action = Sub()
                                            '===================
-                                           If Ar_DBPanel(1, 4) > ScreenSize.Height / 2 Then
+                                           If Ar_DBPanel(1, 4) > ScreenSize.Y + ScreenSize.Height / 2 Then
                                                ' A bar in the lower half opens the submenu upward,
                                                ' 3.5 button heights above TopLeftLine. Otherwise it
                                                ' opens below BotMidLine after a one-button gap.

@@ -16,7 +16,7 @@ Partial Public Class Panel_MainUI
             TXT_MenuInfo.Text = CL_Connect
             ' The tooltip goes above the top line when the panel sits in the lower half of the
             ' screen, and below the bottom line otherwise.
-            If Ar_DBPanel(1, 4) > ScreenSize.Height / 2 Then
+            If Ar_DBPanel(1, 4) > ScreenSize.Y + ScreenSize.Height / 2 Then
                 TXT_MenuInfo.Top = TopMidLine.Top - TXT_MenuInfo.Height - 1
             Else
                 TXT_MenuInfo.Top = BotMidLine.Top + BotMidLine.Height + 2

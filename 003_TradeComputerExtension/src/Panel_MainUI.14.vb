@@ -143,7 +143,7 @@ Partial Public Class Panel_MainUI
         TXT_MenuInfo.Text = LANG_CommandButtons(elementNum - 1)
         ' When Ar_DBPanel(1, 4) lies in the lower half of the screen, the text goes above the top
         ' middle line. Otherwise it goes below the bottom middle line.
-        If Ar_DBPanel(1, 4) > (ScreenSize.Height / 2) Then
+        If Ar_DBPanel(1, 4) > (ScreenSize.Y + ScreenSize.Height / 2) Then
             TXT_MenuInfo.Top = TopMidLine.Top - TXT_MenuInfo.Height - 1
         Else
             TXT_MenuInfo.Top = BotMidLine.Top + BotMidLine.Height + 2

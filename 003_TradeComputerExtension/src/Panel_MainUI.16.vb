@@ -376,7 +376,7 @@ Partial Public Class Panel_MainUI
         Panel_DestinationDisplay.Height = CInt(HUD_BaseHeight * 0.6)
 
         'Check which side is HUD is on
-        If Ar_DBPanel(1, 4) < ScreenSize.Height / 2 Then
+        If Ar_DBPanel(1, 4) < ScreenSize.Y + ScreenSize.Height / 2 Then
 
             'Adjust Lines to Panels.
 
@@ -448,7 +448,7 @@ Partial Public Class Panel_MainUI
         Panel_DestinationDisplay.Height = HUD_BaseHeight
 
         'Check which side is HUD is on
-        If Ar_DBPanel(1, 4) < ScreenSize.Height / 2 Then
+        If Ar_DBPanel(1, 4) < ScreenSize.Y + ScreenSize.Height / 2 Then
 
             'Adjust Lines to Panels.
             POS_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height

@@ -26,7 +26,7 @@ Partial Public Class Panel_MainUI
             ' Panels in the top half of the screen keep their Top and grow downward, so the lines
             ' and buttons below them move. Panels in the bottom half keep their bottom lines
             ' fixed, so the panels and the lines above them move up.
-            If Ar_DBPanel(1, 4) < ScreenSize.Height / 2 Then
+            If Ar_DBPanel(1, 4) < ScreenSize.Y + ScreenSize.Height / 2 Then
                 'Position display at top
                 POS_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height
                 DES_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height
@@ -107,7 +107,7 @@ Partial Public Class Panel_MainUI
             Panel_DestinationDisplay.Height = HUD_BaseHeight * 0.6
         End If
 
-        If Ar_DBPanel(1, 4) < ScreenSize.Height / 2 Then
+        If Ar_DBPanel(1, 4) < ScreenSize.Y + ScreenSize.Height / 2 Then
             'Position display at top
             POS_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height
             DES_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height

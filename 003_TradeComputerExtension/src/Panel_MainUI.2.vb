@@ -31,7 +31,7 @@ Partial Public Class Panel_MainUI
         ' Column 4 of row 1 is the stored top. In the upper half, the bottom lines follow the
         ' display's lower edge. Otherwise the displays grow upward from the fixed bottom lines,
         ' and the top lines move above them.
-        If Ar_DBPanel(1, 4) < ScreenSize.Height / 2 Then
+        If Ar_DBPanel(1, 4) < ScreenSize.Y + ScreenSize.Height / 2 Then
             'Pos at top
             POS_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height
             DES_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height
@@ -252,7 +252,7 @@ Partial Public Class Panel_MainUI
                 Ar_DBPanel(1, 4) = Me.Top
             End If
             ' Mirror case for moving into the upper half, with the top clamped to 0.
-            If Mem_Top = 1 And Me.Top < ScreenSize.Height / 2 Then
+            If Mem_Top = 1 And Me.Top < ScreenSize.Y + ScreenSize.Height / 2 Then
                 'pos at top
                 Store_PanelData(Panel_MainUI_top, 1)
                 Setup_Panel(Me, 1, False, 0)
@@ -280,7 +280,7 @@ Partial Public Class Panel_MainUI
                 End If
             End If
 
-            If Ar_DBPanel(1, 4) < ScreenSize.Height / 2 Then
+            If Ar_DBPanel(1, 4) < ScreenSize.Y + ScreenSize.Height / 2 Then
                 'Pos at top
                 POS_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height
                 DES_BottomLine.Top = Panel_PositionDisplay.Top + Panel_PositionDisplay.Height

@@ -288,7 +288,7 @@ Partial Public Class Panel_MainUI
                 ' TopLeftLine. Otherwise it opens below BotMidLine. If the three entries share one
                 ' height h, the stack spans h + h/2 + h + h/2 + h = 4h, so a 5h offset leaves
                 ' about one h of gap.
-                If MD_VELRELIN_Vars.Ar_DBPanel(1, 4) > ScreenSize.Height / 2 Then
+                If MD_VELRELIN_Vars.Ar_DBPanel(1, 4) > ScreenSize.Y + ScreenSize.Height / 2 Then
                     BTN_Options.Top = CInt(TopLeftLine.Top - 5 * BTN_Options.Height)
                 Else
                     BTN_Options.Top = BotMidLine.Top + BotMidLine.Height + BTN_Options.Height

@@ -482,7 +482,7 @@ Partial Public Class Panel_Options
 
             ' Column 4 is compared with the screen height: with a height of 1080, a stored 300 is
             ' below 540, so the top layout is stored.
-            If Ar_DBPanel(1, 4) < ScreenSize.Height / 2 Then
+            If Ar_DBPanel(1, 4) < ScreenSize.Y + ScreenSize.Height / 2 Then
                 Store_PanelData(Panel_Classic_top, 1)
             Else
                 Store_PanelData(Panel_Classic_bottom, 1)
@@ -537,7 +537,7 @@ Partial Public Class Panel_Options
             Save_VELRELIN_config()
 
             ' The same half-screen test picks the top or the bottom main layout.
-            If Ar_DBPanel(1, 4) < ScreenSize.Height / 2 Then
+            If Ar_DBPanel(1, 4) < ScreenSize.Y + ScreenSize.Height / 2 Then
                 Store_PanelData(Panel_MainUI_top, 1)
             Else
                 Store_PanelData(Panel_MainUI_Bottom, 1)

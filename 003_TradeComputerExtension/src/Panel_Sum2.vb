@@ -58,7 +58,7 @@ Public Class Panel_Sum2
             BTN_Summary.Visible = True
         End If
 
-        If Me.Left > ScreenSize.Width / 2 Then
+        If Me.Left > ScreenSize.X + ScreenSize.Width / 2 Then
             IsRight = True
         Else
             IsRight = False
@@ -224,7 +224,7 @@ Public Class Panel_Sum2
 
         ' Side test on release: with a 1920-wide screen and a 196-wide panel, a Left of 1058 or
         ' more counts as right.
-        If Me.Left >= (ScreenSize.Width + Me.Width) / 2 Then
+        If Me.Left >= ScreenSize.X + (ScreenSize.Width + Me.Width) / 2 Then
             IsRight = True
         Else
             IsRight = False
@@ -353,7 +353,7 @@ Public Class Panel_Sum2
 
         ' Direction comes from the stored left position in Ar_DBPanel row 15, compared with half
         ' of screen width minus panel width. At or past that point the panel slides in leftwards.
-        If Ar_DBPanel(15, 3) >= (ScreenSize.Width - Me.Width) / 2 Then
+        If Ar_DBPanel(15, 3) >= ScreenSize.X + (ScreenSize.Width - Me.Width) / 2 Then
 
             ' Each tick moves Maxwidth / cnt pixels, e.g. 196 / 10 = 19.6, rounded when assigned
             ' to Left. Ten ticks therefore do not add up to exactly the width, so the last tick
@@ -394,7 +394,7 @@ Public Class Panel_Sum2
     Public Sub BGW_Summary_close_SizeChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs)
 
         ' Mirror of the open test: right-side panels slide right to close, others slide left.
-        If Ar_DBPanel(15, 3) >= (ScreenSize.Width - Me.Width) / 2 Then
+        If Ar_DBPanel(15, 3) >= ScreenSize.X + (ScreenSize.Width - Me.Width) / 2 Then
 
             Me.Left = Me.Left + (1 / cnt * Maxwidth)
 

@@ -179,7 +179,7 @@ Partial Public Class Panel_Summary
         BTN_Hide.Visible = False
         Me.Refresh()
 
-        If Ar_DBPanel(15, 4) >= ((ScreenSize.Height - Me.Height) / 2) Then
+        If Ar_DBPanel(15, 4) >= ScreenSize.Y + ((ScreenSize.Height - Me.Height) / 2) Then
             If PanelAnimationOff = False Then
                 Slide_out()
                 BGW_Summary_close.RunWorkerAsync()

@@ -238,7 +238,7 @@ Partial Public Class Panel_Waypoints
 
         ' Before opening, the panel is parked 5 px off-screen on the nearer edge, so the slide
         ' starts out of view.
-        If Top > (ScreenSize.Y + ScreenSize.Height) / 2 Then
+        If Top > ScreenSize.Y + ScreenSize.Height / 2 Then
             Top = ScreenSize.Y + ScreenSize.Height + 5
         Else
             Top = ScreenSize.Y - Height - 5
