@@ -117,21 +117,29 @@ Public Class JournalEventsTests
         Assert.Equal(42, CInt(MD_VELRELIN_Vars.Ar_Missions(0, 5)))
     End Sub
 
+    ' The program's databases made from its templates, with Galileo at Sol registered as market 1 and the
+    ' given mask of the ship types stored there.
+    Sub DatabasesWithGalileo(storedShipTypes As Integer)
+        My.Computer.FileSystem.CopyDirectory(Path.Combine(StartRulesTests.BuildDir(), "TDM"), Path.Combine(Root, "TDM"))
+        Directory.CreateDirectory(Path.Combine(Root, "DB"))
+        Ablauf_Startprozedur.Check_Databases()
+        Using con As New Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(Root, "DB/VELRELIN_RMarkets.db") & ";")
+            con.Open()
+            Dim cmd As New Data.SQLite.SQLiteCommand("INSERT INTO public_Markets VALUES (1, 'GALILEO', 1, 'SOL', 0, 0, 0, 0, 500, 46300, '10:00:00', 0, 0, 0, 0, 0, 0, 0, 0, 0, @ships, '', 0, 0, 0, '', '', '', '', '', 0, 1, 0, 46300, 0, 0, '', 128016640, '', '')", con)
+            cmd.Parameters.AddWithValue("@ships", storedShipTypes)
+            cmd.ExecuteNonQuery()
+        End Using
+        MD_SQLite_Database_Access.DB_RegMarkets_IMPORT()
+    End Sub
+
     ' Docked at Galileo, a station the program knows (the dock leaves its names and row as the current market), the
     ' game writes Outfitting.json beside the journal and an Outfitting line: the station's row keeps the game's IDs
     ' of the modules sold there, and its outfitting list finds each of them among the outfitting types.
     <Fact>
     Sub Outfitting_StoresTheDockedStationsModulesByTheirGameIDs()
-        My.Computer.FileSystem.CopyDirectory(Path.Combine(StartRulesTests.BuildDir(), "TDM"), Path.Combine(Root, "TDM"))
-        Directory.CreateDirectory(Path.Combine(Root, "DB"))
-        Ablauf_Startprozedur.Check_Databases()
+        DatabasesWithGalileo(0)
         MD_Import_DBs.IMP_LOG_OutfitTypes()
         MD_Language.CL_Preprocess()
-        Using con As New Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(Root, "DB/VELRELIN_RMarkets.db") & ";")
-            con.Open()
-            Call New Data.SQLite.SQLiteCommand("INSERT INTO public_Markets VALUES (1, 'GALILEO', 1, 'SOL', 0, 0, 0, 0, 500, 46300, '10:00:00', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, '', 0, 0, 0, '', '', '', '', '', 0, 1, 0, 46300, 0, 0, '', 128016640, '', '')", con).ExecuteNonQuery()
-        End Using
-        MD_SQLite_Database_Access.DB_RegMarkets_IMPORT()
         File.Copy(StartRulesTests.RepoDir("stubs/game/Saved Games/Frontier Developments/Elite Dangerous/Outfitting.json"), Path.Combine(Root, "Outfitting.json"))
         MD_VELRELIN_Vars.SGPath = Root
         MD_VELRELIN_Vars.VELRELIN_start = False
@@ -227,15 +235,8 @@ Public Class JournalEventsTests
     ' Anaconda clears the Adder's bit, and the Adder leaves the commander's ship list.
     <Fact>
     Sub StoredShips_KeepOneBitPerTypeAndASaleClearsTheSoldShipsType()
-        My.Computer.FileSystem.CopyDirectory(Path.Combine(StartRulesTests.BuildDir(), "TDM"), Path.Combine(Root, "TDM"))
-        Directory.CreateDirectory(Path.Combine(Root, "DB"))
-        Ablauf_Startprozedur.Check_Databases()
+        DatabasesWithGalileo(136)
         MD_Import_DBs.IMP_ShipTypes()
-        Using con As New Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(Root, "DB/VELRELIN_RMarkets.db") & ";")
-            con.Open()
-            Call New Data.SQLite.SQLiteCommand("INSERT INTO public_Markets VALUES (1, 'GALILEO', 1, 'SOL', 0, 0, 0, 0, 500, 46300, '10:00:00', 0, 0, 0, 0, 0, 0, 0, 0, 0, 136, '', 0, 0, 0, '', '', '', '', '', 0, 1, 0, 46300, 0, 0, '', 128016640, '', '')", con).ExecuteNonQuery()
-        End Using
-        MD_SQLite_Database_Access.DB_RegMarkets_IMPORT()
         MD_VELRELIN_Vars.VELRELIN_start = False
         MD_VELRELIN_Vars.EDMC.ServiceActivated = False
         MD_VELRELIN_Vars.EveRep.BuyItems = False : MD_VELRELIN_Vars.EveRep.SellItems = False
