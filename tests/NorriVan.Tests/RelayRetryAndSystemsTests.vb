@@ -66,28 +66,37 @@ Public Class RelayRetryAndSystemsTests
         Assert.Equal("http://127.0.0.1:" & Port & "/second/galaxy_stations.json.gz", Files.DownloadServerAddressStations(Launch.SelectedServerID))
     End Sub
 
-    <Fact>
-    Sub Systems_HoldThePowerAndZOfEverySystemInAll32Blocks()
-        ' 64 systems, each with a power and its own z, read by 32 blocks two batches over.
-        Dim powers = {"Jerome Archer", "Nakato Kaine", "Aisling Duval", "Zemina Torval"}
-        Dim systems As New JArray
-        For i = 1 To 64
-            systems.Add(New JObject From {
-                {"id64", 5000000000000L + i * 7919L}, {"name", "Test " & i},
-                {"coords", New JObject From {{"x", i / 4}, {"y", -i / 8}, {"z", If(i Mod 2 = 0, 1, -1) * (i + 0.25)}}},
-                {"allegiance", "Federation"}, {"government", "Democracy"}, {"primaryEconomy", "Industrial"}, {"security", "High"},
-                {"population", 1000 * i}, {"controllingPower", powers(i Mod 4)}, {"date", "2026-12-13 10:15:00+00"},
-                {"controllingFaction", New JObject From {{"id", i}, {"name", "Faction " & i}, {"allegiance", "Federation"}, {"government", "Democracy"}}}, {"factions", New JArray},
-                {"bodies", New JArray}, {"stations", New JArray}})
-        Next
+    ''' <summary>A populated system of the dump, with no factions, bodies or stations.</summary>
+    Shared Function DumpSystem(id64 As Long, i As Integer, x As Double, y As Double, z As Double, power As String) As JObject
+        Return New JObject From {
+            {"id64", id64}, {"name", "Test " & i}, {"coords", New JObject From {{"x", x}, {"y", y}, {"z", z}}},
+            {"allegiance", "Federation"}, {"government", "Democracy"}, {"primaryEconomy", "Industrial"}, {"security", "High"},
+            {"population", 1000 * i}, {"controllingPower", power}, {"date", "2026-12-13 10:15:00+00"},
+            {"controllingFaction", New JObject From {{"id", i}, {"name", "Faction " & i}, {"allegiance", "Federation"}, {"government", "Democracy"}}}, {"factions", New JArray},
+            {"bodies", New JArray}, {"stations", New JArray}}
+    End Function
+
+    ''' <summary>Runs the relay on 32 cores against the stand-in server serving these systems; Systems.jsonl by id64.</summary>
+    Function RelayOn32Cores(systems As JArray) As Dictionary(Of Long, JObject)
         Dim data As String = Path.Combine(Main, "systems.json")
         File.WriteAllText(data, systems.ToString())
         TakeFreePort()
         Server = StartServerOnPort(data)
         WriteRelayConfig(Main, Port, cores:=32)
         RunRelay(Main, "", 120)
+        Return File.ReadAllLines(Path.Combine(Dump, "Systems.jsonl")).Select(Function(l) JObject.Parse(l)).ToDictionary(Function(o) CLng(o("id64")))
+    End Function
 
-        Dim written = File.ReadAllLines(Path.Combine(Dump, "Systems.jsonl")).Select(Function(l) JObject.Parse(l)).ToDictionary(Function(o) CLng(o("id64")))
+    <Fact>
+    Sub Systems_HoldThePowerAndZOfEverySystemInAll32Blocks()
+        ' 64 systems, each with a power and its own z, read by 32 blocks two batches over.
+        Dim powers = {"Jerome Archer", "Nakato Kaine", "Aisling Duval", "Zemina Torval"}
+        Dim systems As New JArray
+        For i = 1 To 64
+            systems.Add(DumpSystem(5000000000000L + i * 7919L, i, i / 4, -i / 8, If(i Mod 2 = 0, 1, -1) * (i + 0.25), powers(i Mod 4)))
+        Next
+        Dim written = RelayOn32Cores(systems)
+
         Assert.Equal(64, written.Count)
         For Each s As JObject In systems
             Dim w = written(CLng(s("id64")))
@@ -106,21 +115,10 @@ Public Class RelayRetryAndSystemsTests
             Dim n As Integer = (i - 1) Mod 32 + 1
             Dim id64 As Long = 5000000000000L + n * 7919L
             If i <= 32 Then id64 = id64 * 10 + 7
-            systems.Add(New JObject From {
-                {"id64", id64}, {"name", "Test " & i}, {"coords", New JObject From {{"x", n / 4}, {"y", -n / 8}, {"z", n}}},
-                {"allegiance", "Federation"}, {"government", "Democracy"}, {"primaryEconomy", "Industrial"}, {"security", "High"},
-                {"population", 1000 * i}, {"controllingPower", powers((n + If(i <= 32, 0, 1)) Mod 4)}, {"date", "2026-12-13 10:15:00+00"},
-                {"controllingFaction", New JObject From {{"id", i}, {"name", "Faction " & i}, {"allegiance", "Federation"}, {"government", "Democracy"}}}, {"factions", New JArray},
-                {"bodies", New JArray}, {"stations", New JArray}})
+            systems.Add(DumpSystem(id64, i, n / 4, -n / 8, n, powers((n + If(i <= 32, 0, 1)) Mod 4)))
         Next
-        Dim data As String = Path.Combine(Main, "systems.json")
-        File.WriteAllText(data, systems.ToString())
-        TakeFreePort()
-        Server = StartServerOnPort(data)
-        WriteRelayConfig(Main, Port, cores:=32)
-        RunRelay(Main, "", 120)
+        Dim written = RelayOn32Cores(systems)
 
-        Dim written = File.ReadAllLines(Path.Combine(Dump, "Systems.jsonl")).Select(Function(l) JObject.Parse(l)).ToDictionary(Function(o) CLng(o("id64")))
         Assert.Equal(64, written.Count)
         For Each s As JObject In systems
             Assert.Equal(CStr(s("controllingPower")), CStr(written(CLng(s("id64")))("power")))
