@@ -396,7 +396,7 @@ Wait:
                 Threading.Interlocked.Increment(AzProcessed)
                 ' Checked after the row is stored, so the current record is still written when
                 ' another worker has set the breaker.
-                If EDDB_Breaker = True Then Exit Sub
+                If EDDB_Breaker = True Then Exit For
 
             Next a
         Catch ex As Exception
