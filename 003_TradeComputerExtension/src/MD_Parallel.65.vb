@@ -75,7 +75,7 @@ Partial Module MD_Parallel
                 Threading.Interlocked.Increment(AzProcessed)
 
                 'BREAKER
-                If EDDB_Breaker Then Exit Sub
+                If EDDB_Breaker Then Exit For
             Next
 
         Catch ex As Exception
@@ -85,8 +85,7 @@ Partial Module MD_Parallel
             Debug_Errorlog(ex.ToString, "EDDB_REF_Stations_Block" & ProcID & vbNewLine & "StationID EDDB: " & S_id_eddb & vbNewLine & "SystemID EDDB: " & S_system_id_eddb & vbNewLine & "# REF_Stations: " & UBound(Ar_REF_Stations))
         End Try
         ' This line is also reached after a logged exception, so True means the block finished or
-        ' stopped on an error. The Exit Sub on EDDB_Breaker returns before this line and leaves
-        ' the flag False.
+        ' stopped on an error or on EDDB_Breaker.
         PP_EDDB_REF_Stations_BlockReady(ProcID) = True
     End Sub
 
@@ -150,7 +149,7 @@ Partial Module MD_Parallel
                 Threading.Interlocked.Increment(AzProcessed)
 
                 'BREAKER
-                If EDDB_Breaker Then Exit Sub
+                If EDDB_Breaker Then Exit For
             Next
 
         Catch ex As Exception
@@ -222,7 +221,7 @@ Partial Module MD_Parallel
                 Threading.Interlocked.Increment(AzProcessed)
 
                 'BREAKER
-                If EDDB_Breaker Then Exit Sub
+                If EDDB_Breaker Then Exit For
             Next
 
         Catch ex As Exception
@@ -291,7 +290,7 @@ Partial Module MD_Parallel
                 Threading.Interlocked.Increment(AzProcessed)
 
                 'BREAKER
-                If EDDB_Breaker Then Exit Sub
+                If EDDB_Breaker Then Exit For
             Next
 
         Catch ex As Exception
@@ -360,7 +359,7 @@ Partial Module MD_Parallel
                 Threading.Interlocked.Increment(AzProcessed)
 
                 'BREAKER
-                If EDDB_Breaker Then Exit Sub
+                If EDDB_Breaker Then Exit For
             Next
 
         Catch ex As Exception
@@ -429,7 +428,7 @@ Partial Module MD_Parallel
                 Threading.Interlocked.Increment(AzProcessed)
 
                 'BREAKER
-                If EDDB_Breaker Then Exit Sub
+                If EDDB_Breaker Then Exit For
             Next
 
         Catch ex As Exception

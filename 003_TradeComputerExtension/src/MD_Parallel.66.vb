@@ -75,9 +75,8 @@ Partial Module MD_Parallel
                 ' shared by all blocks.
                 Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, span.Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                ' Checked only after a record is stored. Leaving here skips the ready flag at the
-                ' end, so a stopped block stays marked not ready.
-                If EDDB_Breaker Then Exit Sub
+                ' Checked only after a record is stored. A stopped block is still marked ready.
+                If EDDB_Breaker Then Exit For
             Next y
         Catch ex As Exception
             ' The logged ids are the last values assigned, which may belong to the previous record
@@ -86,7 +85,7 @@ Partial Module MD_Parallel
             Debug_Errorlog(ex.ToString, "EDDB_REF_Stations_Block" & CStr(BlockIndex) & vbNewLine & "StationID EDDB: " & CStr(SID_StationId) & vbNewLine & "SystemID EDDB: " & CStr(SID_SystemId) & vbNewLine & "# REF_Stations: " & CStr(UBound(Ar_REF_Stations)))
         End Try
 
-        ' Reached when the loop completes or after an exception, never after a stop request.
+        ' Reached when the loop completes, after an exception or after a stop request.
         PP_EDDB_REF_Stations_BlockReady(BlockIndex) = True
     End Sub
     ''' <summary>
@@ -143,8 +142,7 @@ Partial Module MD_Parallel
                 Dim span = ProcTime2.Subtract(ProcTime1)
                 Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, span.Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                ' Leaving here skips the ready flag below, so this block stays marked not ready.
-                If EDDB_Breaker Then Exit Sub
+                If EDDB_Breaker Then Exit For
             Next y
         Catch ex As Exception
             ' The block ends at the failing record, and the ready flag below is still set.
@@ -207,8 +205,7 @@ Partial Module MD_Parallel
                 Dim span = ProcTime2.Subtract(ProcTime1)
                 Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, span.Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                ' Leaving here skips the ready flag below, so this block stays marked not ready.
-                If EDDB_Breaker Then Exit Sub
+                If EDDB_Breaker Then Exit For
             Next y
         Catch ex As Exception
             ' The block ends at the failing record, and the ready flag below is still set.
@@ -271,8 +268,7 @@ Partial Module MD_Parallel
                 Dim span = ProcTime2.Subtract(ProcTime1)
                 Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, span.Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                ' Leaving here skips the ready flag below, so this block stays marked not ready.
-                If EDDB_Breaker Then Exit Sub
+                If EDDB_Breaker Then Exit For
             Next y
         Catch ex As Exception
             ' The block ends at the failing record, and the ready flag below is still set.
@@ -335,8 +331,7 @@ Partial Module MD_Parallel
                 Dim span = ProcTime2.Subtract(ProcTime1)
                 Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, span.Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                ' Leaving here skips the ready flag below, so this block stays marked not ready.
-                If EDDB_Breaker Then Exit Sub
+                If EDDB_Breaker Then Exit For
             Next y
         Catch ex As Exception
             ' The block ends at the failing record, and the ready flag below is still set.
@@ -400,8 +395,7 @@ Partial Module MD_Parallel
                 Dim span = ProcTime2.Subtract(ProcTime1)
                 Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, span.Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                ' Leaving here skips the ready flag below, so this block stays marked not ready.
-                If EDDB_Breaker Then Exit Sub
+                If EDDB_Breaker Then Exit For
             Next y
         Catch ex As Exception
             ' The block ends at the failing record, and the ready flag below is still set.

@@ -9,8 +9,7 @@ Partial Module MD_Parallel
     ''' </summary>
     Public Sub C32_EDDB_REF_Stations_Block14()
         Dim BlockID As Integer = 14
-        ' The ready flag stays False until the loop ends. A cancelled run exits early and leaves
-        ' it False. A run stopped by an exception still sets it True.
+        ' The ready flag stays False until the loop ends, is cancelled or stops on an exception.
         PP_EDDB_REF_Stations_BlockReady(BlockID) = False
 
         Dim StartDate As Date
@@ -74,7 +73,7 @@ Partial Module MD_Parallel
                 ' Cancellation is checked after the record is stored and counted. The table
                 ' therefore never holds a half-written row from the step where the cancel was
                 ' seen.
-                If EDDB_Breaker = True Then Exit Sub
+                If EDDB_Breaker = True Then Exit For
             Next
         Catch ex As Exception
             ' R_ID and R_SystemID hold the last values assigned. If the failing conversion came
@@ -132,7 +131,7 @@ Partial Module MD_Parallel
                 Dim DuTS As TimeSpan = EndDate.Subtract(StartDate)
                 Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DuTS.Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                If EDDB_Breaker = True Then Exit Sub
+                If EDDB_Breaker = True Then Exit For
             Next
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "EDDB_REF_Stations_Block" & BlockID & vbNewLine & "StationID EDDB: " & R_ID & vbNewLine & "SystemID EDDB: " & R_SystemID & vbNewLine & "# REF_Stations: " & UBound(Ar_REF_Stations))
@@ -188,7 +187,7 @@ Partial Module MD_Parallel
                 Dim DuTS As TimeSpan = EndDate.Subtract(StartDate)
                 Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DuTS.Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                If EDDB_Breaker = True Then Exit Sub
+                If EDDB_Breaker = True Then Exit For
             Next
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "EDDB_REF_Stations_Block" & BlockID & vbNewLine & "StationID EDDB: " & R_ID & vbNewLine & "SystemID EDDB: " & R_SystemID & vbNewLine & "# REF_Stations: " & UBound(Ar_REF_Stations))
@@ -244,7 +243,7 @@ Partial Module MD_Parallel
                 Dim DuTS As TimeSpan = EndDate.Subtract(StartDate)
                 Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DuTS.Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                If EDDB_Breaker = True Then Exit Sub
+                If EDDB_Breaker = True Then Exit For
             Next
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "EDDB_REF_Stations_Block" & BlockID & vbNewLine & "StationID EDDB: " & R_ID & vbNewLine & "SystemID EDDB: " & R_SystemID & vbNewLine & "# REF_Stations: " & UBound(Ar_REF_Stations))
@@ -300,7 +299,7 @@ Partial Module MD_Parallel
                 Dim DuTS As TimeSpan = EndDate.Subtract(StartDate)
                 Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DuTS.Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                If EDDB_Breaker = True Then Exit Sub
+                If EDDB_Breaker = True Then Exit For
             Next
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "EDDB_REF_Stations_Block" & BlockID & vbNewLine & "StationID EDDB: " & R_ID & vbNewLine & "SystemID EDDB: " & R_SystemID & vbNewLine & "# REF_Stations: " & UBound(Ar_REF_Stations))
@@ -357,7 +356,7 @@ Partial Module MD_Parallel
                 Dim DuTS As TimeSpan = EndDate.Subtract(StartDate)
                 Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DuTS.Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                If EDDB_Breaker = True Then Exit Sub
+                If EDDB_Breaker = True Then Exit For
             Next
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "EDDB_REF_Stations_Block" & BlockID & vbNewLine & "StationID EDDB: " & R_ID & vbNewLine & "SystemID EDDB: " & R_SystemID & vbNewLine & "# REF_Stations: " & UBound(Ar_REF_Stations))

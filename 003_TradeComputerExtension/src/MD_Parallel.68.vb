@@ -13,8 +13,8 @@ Partial Module MD_Parallel
     ''' </summary>
     Public Sub C32_EDDB_REF_Stations_Block20()
         Dim block As Integer = 20
-        ' Cleared first. It turns True only at the end of the sub, after the loop ends or an error
-        ' is logged, but not after a stop request.
+        ' Cleared first. It turns True only at the end of the sub, after the loop ends, an error
+        ' is logged or a stop request.
         PP_EDDB_REF_Stations_BlockReady(block) = False
         Dim started As Date
         Dim ENDED As Date
@@ -62,9 +62,9 @@ Partial Module MD_Parallel
                 Threading.Interlocked.Add(ProcTicks, ENDED.Subtract(started).Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
                 ' The stop flag is checked only after a row is fully stored, so the current row
-                ' always completes. Returning here skips the ready flag below.
+                ' always completes.
                 If EDDB_Breaker = True Then
-                    Return
+                    Exit For
                 End If
             Next
         Catch ex As Exception
@@ -82,7 +82,7 @@ Partial Module MD_Parallel
     ''' </summary>
     Public Sub C32_EDDB_REF_Stations_Block21()
         Dim block As Integer = 21
-        ' Cleared first. It turns True only at the end of the sub, not after a stop request.
+        ' Cleared first. It turns True only at the end of the sub.
         PP_EDDB_REF_Stations_BlockReady(block) = False
         Dim started As Date
         Dim ENDED As Date
@@ -117,9 +117,9 @@ Partial Module MD_Parallel
                 ENDED = Now
                 Threading.Interlocked.Add(ProcTicks, ENDED.Subtract(started).Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                ' Checked after the row is stored. Returning here leaves the ready flag False.
+                ' Checked after the row is stored.
                 If EDDB_Breaker = True Then
-                    Return
+                    Exit For
                 End If
             Next
         Catch ex As Exception
@@ -135,7 +135,7 @@ Partial Module MD_Parallel
     ''' </summary>
     Public Sub C32_EDDB_REF_Stations_Block22()
         Dim block As Integer = 22
-        ' Cleared first. It turns True only at the end of the sub, not after a stop request.
+        ' Cleared first. It turns True only at the end of the sub.
         PP_EDDB_REF_Stations_BlockReady(block) = False
         Dim started As Date
         Dim ENDED As Date
@@ -170,9 +170,9 @@ Partial Module MD_Parallel
                 ENDED = Now
                 Threading.Interlocked.Add(ProcTicks, ENDED.Subtract(started).Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                ' Checked after the row is stored. Returning here leaves the ready flag False.
+                ' Checked after the row is stored.
                 If EDDB_Breaker = True Then
-                    Return
+                    Exit For
                 End If
             Next
         Catch ex As Exception
@@ -188,7 +188,7 @@ Partial Module MD_Parallel
     ''' </summary>
     Public Sub C32_EDDB_REF_Stations_Block23()
         Dim block As Integer = 23
-        ' Cleared first. It turns True only at the end of the sub, not after a stop request.
+        ' Cleared first. It turns True only at the end of the sub.
         PP_EDDB_REF_Stations_BlockReady(block) = False
         Dim started As Date
         Dim ENDED As Date
@@ -223,9 +223,9 @@ Partial Module MD_Parallel
                 ENDED = Now
                 Threading.Interlocked.Add(ProcTicks, ENDED.Subtract(started).Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                ' Checked after the row is stored. Returning here leaves the ready flag False.
+                ' Checked after the row is stored.
                 If EDDB_Breaker = True Then
-                    Return
+                    Exit For
                 End If
             Next
         Catch ex As Exception
@@ -241,7 +241,7 @@ Partial Module MD_Parallel
     ''' </summary>
     Public Sub C32_EDDB_REF_Stations_Block24()
         Dim block As Integer = 24
-        ' Cleared first. It turns True only at the end of the sub, not after a stop request.
+        ' Cleared first. It turns True only at the end of the sub.
         PP_EDDB_REF_Stations_BlockReady(block) = False
         Dim started As Date
         Dim ENDED As Date
@@ -276,9 +276,9 @@ Partial Module MD_Parallel
                 ENDED = Now
                 Threading.Interlocked.Add(ProcTicks, ENDED.Subtract(started).Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                ' Checked after the row is stored. Returning here leaves the ready flag False.
+                ' Checked after the row is stored.
                 If EDDB_Breaker = True Then
-                    Return
+                    Exit For
                 End If
             Next
         Catch ex As Exception
@@ -296,7 +296,7 @@ Partial Module MD_Parallel
     ''' </summary>
     Public Sub C32_EDDB_REF_Stations_Block25()
         Dim block As Integer = 25
-        ' Cleared first. It turns True only at the end of the sub, not after a stop request.
+        ' Cleared first. It turns True only at the end of the sub.
         PP_EDDB_REF_Stations_BlockReady(block) = False
         Dim started As Date
         Dim ENDED As Date
@@ -331,9 +331,9 @@ Partial Module MD_Parallel
                 ENDED = Now
                 Threading.Interlocked.Add(ProcTicks, ENDED.Subtract(started).Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                ' Checked after the row is stored. Returning here leaves the ready flag False.
+                ' Checked after the row is stored.
                 If EDDB_Breaker = True Then
-                    Return
+                    Exit For
                 End If
             Next
         Catch ex As Exception

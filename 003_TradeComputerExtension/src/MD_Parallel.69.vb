@@ -62,9 +62,7 @@ Partial Module MD_Parallel
                 ' shared total.
                 Threading.Interlocked.Add(ProcTicks, t2.Subtract(t1).Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                ' Leaving here skips the line that sets the ready flag, so a cancelled block stays
-                ' marked not ready.
-                If EDDB_Breaker = True Then Exit Sub
+                If EDDB_Breaker = True Then Exit For
             Next
         Catch ex As Exception
             ' If the id parse itself failed, StationID and SystemID still hold the previous row's
@@ -121,7 +119,7 @@ Partial Module MD_Parallel
                 t2 = Now
                 Threading.Interlocked.Add(ProcTicks, t2.Subtract(t1).Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                If EDDB_Breaker = True Then Exit Sub
+                If EDDB_Breaker = True Then Exit For
             Next
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "EDDB_REF_Stations_Block" & Block _
@@ -174,7 +172,7 @@ Partial Module MD_Parallel
                 t2 = Now
                 Threading.Interlocked.Add(ProcTicks, t2.Subtract(t1).Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                If EDDB_Breaker = True Then Exit Sub
+                If EDDB_Breaker = True Then Exit For
             Next
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "EDDB_REF_Stations_Block" & Block _
@@ -227,7 +225,7 @@ Partial Module MD_Parallel
                 t2 = Now
                 Threading.Interlocked.Add(ProcTicks, t2.Subtract(t1).Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                If EDDB_Breaker = True Then Exit Sub
+                If EDDB_Breaker = True Then Exit For
             Next
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "EDDB_REF_Stations_Block" & Block _
@@ -280,7 +278,7 @@ Partial Module MD_Parallel
                 t2 = Now
                 Threading.Interlocked.Add(ProcTicks, t2.Subtract(t1).Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                If EDDB_Breaker = True Then Exit Sub
+                If EDDB_Breaker = True Then Exit For
             Next
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "EDDB_REF_Stations_Block" & Block _
@@ -333,7 +331,7 @@ Partial Module MD_Parallel
                 t2 = Now
                 Threading.Interlocked.Add(ProcTicks, t2.Subtract(t1).Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                If EDDB_Breaker = True Then Exit Sub
+                If EDDB_Breaker = True Then Exit For
             Next
         Catch ex As Exception
             Debug_Errorlog(ex.ToString, "EDDB_REF_Stations_Block" & Block _

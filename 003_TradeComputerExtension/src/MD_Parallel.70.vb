@@ -68,9 +68,7 @@ Partial Module MD_Parallel
                 Dim DelTime1 = Time2.Subtract(Time1)
                 Threading.Interlocked.Add(EXT_NorriVan.ProcTicks, DelTime1.Ticks)
                 Threading.Interlocked.Increment(AzProcessed)
-                ' A cancel leaves here without reaching the ready flag at the end, so
-                ' PP_EDDB_REF_Stations_BlockReady(32) stays False.
-                If EDDB_Breaker Then Exit Sub
+                If EDDB_Breaker Then Exit For
             Next i
         Catch ex As Exception
             ' An exception on any record skips the rest of this block's range. The log shows the
