@@ -61,10 +61,11 @@ Partial Module MD_Journal
         Dim Amount As Decimal = JEntry("Amount")
         Dim BrokerPercent As Decimal = JEntry("BrokerPercentage")
 
-        Player.BalanceTotal -= Amount + (Amount * BrokerPercent / 100)
-        Player.BalanceFine += Amount + (Amount * BrokerPercent / 100)
+        Dim Fine As Decimal = Amount + (Amount * BrokerPercent / 100)
+        Player.BalanceTotal -= Fine
+        Player.BalanceFine += Fine
 
-        Session_Fine += Amount + (Amount * BrokerPercent / 100)
+        Session_Fine += Fine
 
         If EveRep.RewardsPaid = True Then Panel_EventReporter.EventBar(CheckLang("FINES PAID"), 3, 2, 1000)
 
