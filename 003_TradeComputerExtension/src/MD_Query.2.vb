@@ -248,7 +248,7 @@ Partial Module MD_Query
 
         SQLStr = ""
         If Filter_Name_Active Then
-            Filter = Replace(Filter_Name_Value, "*", "[*]")
+            Filter = Filter_Name_Value
             Filter = Replace(Filter, "'", "''")
             SQLStr = "SELECT DISTINCT StarID FROM public_CartoStars WHERE StarName LIKE '%" & Filter & "%'"
         End If
