@@ -103,6 +103,7 @@ Partial Module MD_Query
             Dim MissionID As New List(Of Integer)
             Dim MissionHistoryID As New List(Of Integer)
             Dim References As New List(Of Integer)
+            StarSpanShipID = New List(Of Integer)
             Using db As SQLiteConnection = New SQLiteConnection(ConStars)
                 db.Open()
                 Using cmd As SQLiteCommand = New SQLiteCommand(sql, db)
@@ -274,7 +275,7 @@ Partial Module MD_Query
                 SelRef = RefStarID(RefIndex)
             Else
                 If StarSpanShipID.Count > 0 Then RefStarID.Add(StarSpanShipID(0))
-                SelRef = RefStarID(RefStarID.Count - 1)
+                If RefStarID.Count > 0 Then SelRef = RefStarID(RefStarID.Count - 1)
             End If
 
             ' Every copy other than the chosen one has its references moved to SelRef and is then
