@@ -157,7 +157,7 @@ Partial Module MD_Query
                     Stars_AddEntry(AzDBStars)
                 Else
                     ' Sternname in EDSM nicht gefunden, dann aus allen Tabellen löschen.
-                    CMD = "DELETE FROM public_CartoStars WHERE StarID= " & StarID(I2) & " AND StarName= @colStarName"
+                    CMD = "DELETE FROM public_CartoStars WHERE StarID= " & StarID(I2) & " AND StarName LIKE @colStarName"
                     SQLcommand = New SQLiteCommand(CMD, SQLConnect)
                     SQLcommand.Parameters.AddWithValue("@colStarName", StarName(I2) & "%")
                     SQLcommand.ExecuteNonQuery()
