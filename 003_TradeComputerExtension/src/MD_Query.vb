@@ -34,7 +34,7 @@ Partial Module MD_Query
         Dim AzList As New List(Of Integer)
         For fD As Integer = 1 To AzDBRegMarkets
             ' Column 3 of a market row is the key into Ar_StarDistance.
-            If Ar_DBRegMarkets(fD, 39).ToString.Contains(ID) And Ar_StarDistance(Ar_DBRegMarkets(fD, 3)) <= Player.Trade_Range Then
+            If Array.Exists(Ar_DBRegMarkets(fD, 39).ToString.Split(","c), Function(s) s.Trim() = ID.ToString) And Ar_StarDistance(Ar_DBRegMarkets(fD, 3)) <= Player.Trade_Range Then
                 AzList.Add(fD)
             End If
         Next
@@ -522,6 +522,7 @@ Partial Module MD_Query
         ' The query is reset so the second pass is built from scratch. filter_name is also taken
         ' again, this time without the "*" replacement.
         query = ""
+        prevStarID = 0
         If Filter_Name_Active = True Then
             filter_name = Filter_Name_Value
             query = "SELECT DISTINCT StarID FROM public_CartoBodies WHERE BodyID <> 0 AND BodyName LIKE @BodyName"
@@ -581,9 +582,8 @@ Partial Module MD_Query
                     If reader.HasRows Then
                         Do While reader.Read = True
 
-                            ' prevStarID still holds the last value from the first pass. A star
-                            ' added there has no body rows, so it can never come back from this
-                            ' table, and the carried-over value cannot hide a new star.
+                            ' prevStarID is reset before this pass, so no value carried over from
+                            ' the first pass can hide a star here.
                             If prevStarID <> reader.GetValue(0) Then
                                 prevStarID = reader.GetValue(0)
                                 FindDups.Add(prevStarID)
