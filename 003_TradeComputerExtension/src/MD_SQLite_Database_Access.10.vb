@@ -220,7 +220,7 @@ Partial Module MD_SQLite_Database_Access
 
 
 
-                                        ef(cr, ur) = Convert.ToDouble(Coso.Replace(".", ","))
+                                        ef(cr, ur) = Convert.ToDouble(Coso.Replace(",", "."), Globalization.CultureInfo.InvariantCulture)
 
                                     End Try
 
