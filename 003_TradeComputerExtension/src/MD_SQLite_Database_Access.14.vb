@@ -164,7 +164,7 @@ Partial Module MD_SQLite_Database_Access
                                         Try
 
                                             zz = DBread4.GetString(c)
-                                            Ar_DBStarsB(r, c) = Convert.ToDouble(zz.Replace(".", ","))
+                                            Ar_DBStarsB(r, c) = Convert.ToDouble(zz.Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
                                         Catch ex2 As Exception
                                             ' A coordinate that cannot be read either way is
                                             ' stored as 0 rather than failing the import.
