@@ -167,6 +167,8 @@ Partial Module MD_SQLite_Database_Access
             sqlite_cmd = New SQLiteCommand(Sql, sqlite_conn)
             sqlite_cmd.ExecuteNonQuery()
 
+            DataCount = 32
+
         End If
 
         If DataCount = 32 Then
