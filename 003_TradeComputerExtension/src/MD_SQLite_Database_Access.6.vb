@@ -43,7 +43,7 @@ retry:
             With VELRELIN_Launcher_UI
                 ' Scales the row index to 0–100. For example, with 201 rows, row 100 gives 100 /
                 ' 200 * 100 = 50.
-                .EDDB_Progressbar.Value = (i / (Az_EDDB_Factions - 1) * 100)
+                .EDDB_Progressbar.Value = (i / Math.Max(Az_EDDB_Factions - 1, 1) * 100)
             End With
             ' Keeps the UI responsive during long imports. Any database routine started meanwhile
             ' waits on the flag.
