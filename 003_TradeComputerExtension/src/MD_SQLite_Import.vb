@@ -93,16 +93,16 @@ Module MD_SQLite_Import
                                 SQ_Red.Read()
                                 For SqliteData = 0 To IDF - 1
                                     ' Columns 2 to 4 are stored as Double. If the provider cannot
-                                    ' return a value as Double, it is read as text, its points are
-                                    ' turned into commas, and it is parsed with the current
-                                    ' culture. For example, "12.5" becomes "12,5", so the result
-                                    ' depends on that culture's decimal separator.
+                                    ' return a value as Double, it is read as text, its commas are
+                                    ' turned into points, and it is parsed with the invariant
+                                    ' culture. For example, "12,5" becomes "12.5", so the result
+                                    ' does not depend on the current culture.
                                     If SqliteData >= 2 And SqliteData <= 4 Then
                                         Try
                                             DataArray(CurrentRecord, SqliteData) = SQ_Red.GetDouble(SqliteData)
                                         Catch ex As Exception
                                             DSData = SQ_Red.GetString(SqliteData)
-                                            DataArray(CurrentRecord, SqliteData) = Convert.ToDouble(DSData.Replace(".", ","))
+                                            DataArray(CurrentRecord, SqliteData) = Convert.ToDouble(DSData.Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
                                         End Try
                                     Else
                                         DataArray(CurrentRecord, SqliteData) = SQ_Red.GetValue(SqliteData)
