@@ -41,7 +41,15 @@ Module MD_SQLite_Query
             Using SQLcmd As New System.Data.SQLite.SQLiteCommand(SQL_Qry, SQL_Connect)
                 Using reader As System.Data.SQLite.SQLiteDataReader = SQLcmd.ExecuteReader
                     Dim RowCount As Integer
-                    RowCount = reader.StepCount
+                    ' The reader cannot tell the row count in advance, so the query is run once more
+                    ' to count its rows.
+                    Using sc_cmd_rows As New System.Data.SQLite.SQLiteCommand(SQL_Qry, SQL_Connect)
+                        Using sc_reader_rows As System.Data.SQLite.SQLiteDataReader = sc_cmd_rows.ExecuteReader
+                            While sc_reader_rows.Read()
+                                RowCount += 1
+                            End While
+                        End Using
+                    End Using
                     ' The table is sized rows by columns, for example 3 rows and 7 columns give
                     ' Ar_Query(2, 6). AzQuery keeps the row count for callers.
                     ReDim MD_VELRELIN_Vars.Ar_Query(RowCount - 1, Columns - 1)
@@ -58,7 +66,7 @@ Module MD_SQLite_Query
                                             MD_VELRELIN_Vars.Ar_Query(output_row_column, output_col_column) = reader.GetDouble(output_col_column)
                                         Catch ex As Exception
                                             Dim TestSTR As String = reader.GetString(output_col_column)
-                                            MD_VELRELIN_Vars.Ar_Query(output_row_column, output_col_column) = Convert.ToDouble(TestSTR.Replace(".", ","))
+                                            MD_VELRELIN_Vars.Ar_Query(output_row_column, output_col_column) = Convert.ToDouble(TestSTR.Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
                                         End Try
                                     Else
                                         MD_VELRELIN_Vars.Ar_Query(output_row_column, output_col_column) = reader.GetValue(output_col_column)
