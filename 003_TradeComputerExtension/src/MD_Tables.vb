@@ -81,7 +81,7 @@ Module MD_Tables
                 If IsDBNull(Arr(I, 12)) = True Then Arr(I, 12) = ""
                 If IsDBNull(Arr(I, 13)) = True Then Arr(I, 13) = ""
                 If IsDBNull(Arr(I, 14)) = True Then Arr(I, 14) = 0
-                If IsDBNull(Arr(I, 15)) = True Then Arr(I, 15) = ""
+                If IsDBNull(Arr(I, 15)) = True Then Arr(I, 15) = 0
                 If IsDBNull(Arr(I, 16)) = True Then Arr(I, 16) = 0
                 If IsDBNull(Arr(I, 17)) = True Then Arr(I, 17) = 0
                 If IsDBNull(Arr(I, 18)) = True Then Arr(I, 18) = 0
@@ -416,7 +416,7 @@ Module MD_Tables
                 If IsDBNull(Arr(I, 8)) = True Then Arr(I, 8) = 0
                 If IsDBNull(Arr(I, 9)) = True Then Arr(I, 9) = 0
                 If IsDBNull(Arr(I, 10)) = True Then Arr(I, 10) = 0
-                If IsDBNull(Arr(I, 11)) = True Then Arr(I, 11) = ""
+                If IsDBNull(Arr(I, 11)) = True Then Arr(I, 11) = 0
                 If IsDBNull(Arr(I, 12)) = True Then Arr(I, 12) = 0
                 If IsDBNull(Arr(I, 13)) = True Then Arr(I, 13) = 0
                 If IsDBNull(Arr(I, 14)) = True Then Arr(I, 14) = 0
