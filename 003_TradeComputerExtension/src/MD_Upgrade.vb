@@ -196,7 +196,7 @@ Module MD_Upgrade
             MsgBox("Upgrade failed!" & vbNewLine & " Error Message: " & ex.Message)
         End Try
 
-        VELRELIN_Launcher_UI.StandbyGif.Visible = True
+        VELRELIN_Launcher_UI.StandbyGif.Visible = False
         Application.DoEvents()
     End Sub
 End Module
