@@ -103,6 +103,7 @@ Partial Module MD_VELRELIN_Subs
         If DynamicCores Then
             CPUCores = Environment.ProcessorCount
             Dim cpuCounter As New PerformanceCounter("Processor", "% Processor Time", "_Total")
+            cpuCounter.NextValue()
             System.Threading.Thread.Sleep(500)
             Application.DoEvents()
             Dim cpuUsage As Single = cpuCounter.NextValue()
@@ -163,9 +164,9 @@ Partial Module MD_VELRELIN_Subs
                         Text_Stripped = Asc(Text)
                     End If
                     If Text_Stripped = 9 Or Text_Stripped = 160 Or Text_Stripped = 32 Then
-                        ' Replace removes every occurrence of the leading character, not just the
-                        ' indent, so an indented "<Network" line still matches below.
-                        Text = Replace(Text, Chr(Text_Stripped), "")
+                        ' TrimStart removes only the leading indent, so an indented "<Network" line
+                        ' still matches below.
+                        Text = Text.TrimStart(Chr(Text_Stripped))
                     End If
                     If Text = "<Network" Then
                         sw.WriteLine(Text)
@@ -187,8 +188,8 @@ Partial Module MD_VELRELIN_Subs
         ' Nothing is copied while journals are being processed.
         If ProcessJournals Then
         Else
-            ' A Nothing text is skipped; an empty string still goes through to SetText.
-            If IsNothing(TSC.ClipText) Then
+            ' A Nothing or empty text is skipped, as SetText does not accept either.
+            If String.IsNullOrEmpty(TSC.ClipText) Then
             Else
                 Try
                     Dim thread As New Thread(AddressOf TSC.STAThreadEntryPointGen)
