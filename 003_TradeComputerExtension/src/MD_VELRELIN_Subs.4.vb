@@ -430,6 +430,7 @@ Partial Module MD_VELRELIN_Subs
             Panel_MainUI.Invalidate()
 
             Thread.Sleep(10)
+            Application.DoEvents()
 
         Next
 
