@@ -110,7 +110,7 @@ Partial Module MD_VELRELIN_Subs
                 If RouteFinderManager.Enabled = True Or RouteFinderManager.Guidance = True Or Panel_Cont.Visible = True Then Panel_MainUI.BTN_Locked.BringToFront()
                 Application.DoEvents()
                 If Ar_DBPanel(1, 4) > ScreenSize.Y + ScreenSize.Height / 2 Then
-                    For Runs = Panel_MainUI.Blender1.Height To Panel_MainUI.DISP_POS_State.Top + Panel_MainUI.DISP_POS_State.Height + 2 - Panel_Classic.Blender1.Top
+                    For Runs = Panel_MainUI.Blender1.Height To Panel_MainUI.DISP_POS_State.Top + Panel_MainUI.DISP_POS_State.Height + 2 - Panel_MainUI.Blender1.Top
                         Panel_MainUI.Blender1.Height = Runs
                         Panel_MainUI.Blender2.Height = Runs
                         Panel_MainUI.Blender3.Height = Runs
