@@ -186,7 +186,7 @@ Partial Module MD_VELRELIN_Subs
         End If
 
         If sBody.Length > 0 Then
-            AddMailParam(sAllParam, "body=" & sBody.Replace(vbLf, "%0d").Replace(vbCr, "%0a"))
+            AddMailParam(sAllParam, "body=" & sBody.Replace(vbLf, "%0a").Replace(vbCr, "%0d"))
         End If
 
         Process.Start("mailto: " & sRecipient & sAllParam)
