@@ -112,19 +112,24 @@ Partial Module MD_VELRELIN_Subs
 
         FPURL = "https://spansh.co.uk/api/results/" & idx
         Dim AzStarRows As List(Of Integer) = Query_FindEmptyEntries()
-        ' Waits 3 seconds before a single request for the results, with no retry.
-        Threading.Thread.Sleep(3000)
-        Try
-            json = n0.DownloadString(FPURL)
-        Catch ex As Exception
-            MsgBox("NEUTRON HIGHWAY ROUTE PLOTTER" & vbNewLine & ex.Message, MsgBoxStyle.Information, "NHRP ERROR")
-            Panel_Cartography.Wait_For_EDSM.Visible = False
-            Panel_Cartography.BTN_GetRoute_WD3.ForeColor = Color.Red
-            Application.DoEvents()
-            Threading.Thread.Sleep(2000)
-            Panel_Cartography.BTN_GetRoute_WD3.ForeColor = Color.White
-            Exit Sub
-        End Try
+        ' Waits 3 seconds before each request for the results, and asks again while no result
+        ' has been returned, up to 20 requests.
+        Dim ResTries As Integer = 0
+        Do
+            Threading.Thread.Sleep(3000)
+            Try
+                json = n0.DownloadString(FPURL)
+            Catch ex As Exception
+                MsgBox("NEUTRON HIGHWAY ROUTE PLOTTER" & vbNewLine & ex.Message, MsgBoxStyle.Information, "NHRP ERROR")
+                Panel_Cartography.Wait_For_EDSM.Visible = False
+                Panel_Cartography.BTN_GetRoute_WD3.ForeColor = Color.Red
+                Application.DoEvents()
+                Threading.Thread.Sleep(2000)
+                Panel_Cartography.BTN_GetRoute_WD3.ForeColor = Color.White
+                Exit Sub
+            End Try
+            ResTries += 1
+        Loop While IsNothing(JsonConvert.DeserializeObject(Of Object)(json)("result")) AndAlso ResTries < 20
 
         Dim RSet As Object = JsonConvert.DeserializeObject(Of Object)(json)("result")
         Dim FPL As Object = Nothing
