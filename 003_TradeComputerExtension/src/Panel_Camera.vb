@@ -1,6 +1,6 @@
 Public Class Panel_Camera
     Private Sub Panel_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, MD_VELRELIN_Vars.VELRELIN_Color, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, Me.ClientRectangle, MD_VELRELIN_Vars.VELRELIN_Color, ButtonBorderStyle.Solid)
     End Sub
 
     Private Sub Me_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
