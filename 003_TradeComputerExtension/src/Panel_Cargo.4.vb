@@ -233,7 +233,7 @@ Partial Public Class Panel_Cargo
         N = Val(Strings.Right(Ctrl.Name, 2))
         If N = 0 Then N = Val(Strings.Right(Ctrl.Name, 1))
 
-        Ctrls = Me.Controls.Find("Good" & N, True)
+        Ctrls = Me.Controls.Find("Material" & N, True)
         ' The sound and the move happen only when the highlight changes row, not on every mouse
         ' move.
         If Not Material_Highlight.Top = Ctrls(0).Top - 2 Then
