@@ -178,7 +178,7 @@ Partial Public Class Panel_Cartography
 
         BTN_ScrollLeft_WD3.Text = "t"
 
-        If ((ScrollID + 10) > AzSystemData) Then
+        If ((ScrollID + 10) >= AzSystemData) Then
             BTN_ScrollRight_WD3.Visible = False
         Else
             BTN_ScrollRight_WD3.Text = "u"
