@@ -21,7 +21,7 @@ Partial Public Class Panel_Cartography
         Dim divtx As Decimal = 1086500000000D
         Dim infobvolPML As Decimal
         ' The raw pressure in column 14 is divided by this to give the ATMOS figure.
-        Dim divpre As Decimal = 101125
+        Dim divpre As Decimal = 101325
         Dim n As String
 
         'BODY INFO
