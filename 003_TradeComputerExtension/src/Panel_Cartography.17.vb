@@ -231,15 +231,8 @@ Partial Public Class Panel_Cartography
         'remove added solids from Starlist
         For s As Integer = 0 To AddedSolids.Count - 1
             For A As Integer = 0 To StarTable.Rows.Count - 1
-                If StarTable.Rows(A)(6).ToString.Contains("," & AddedSolids(s)) Then
-                    StarTable.Rows(A)(6) = Replace(StarTable.Rows(A)(6), "," & AddedSolids(s), "")
-                End If
-                If StarTable.Rows(A)(6).ToString.Contains(AddedSolids(s) & ",") Then
-                    StarTable.Rows(A)(6) = Replace(StarTable.Rows(A)(6), AddedSolids(s) & ",", "")
-                End If
-                If StarTable.Rows(A)(6).ToString.Contains(AddedSolids(s)) Then
-                    StarTable.Rows(A)(6) = Replace(StarTable.Rows(A)(6), AddedSolids(s), "")
-                End If
+                Dim RemoveID As String = AddedSolids(s).ToString
+                StarTable.Rows(A)(6) = String.Join(",", StarTable.Rows(A)(6).ToString.Split(",").Where(Function(c As String) c <> RemoveID))
                 If AddedSolids(s) = StarTable.Rows(A)(2) Then
                     ' Leaving the inner loop right after RemoveAt keeps the row index valid.
                     ' Star_Cnt falls by one per removed row.
@@ -453,9 +446,9 @@ Partial Public Class Panel_Cartography
                             If RId = R(2) Then
                                 R(6) = 0
                                 R(7) = RId
+                                ID_Found = True
+                                Exit For
                             End If
-                            ID_Found = True
-                            Exit For
                         Next
                         If ID_Found = False Then
                             If LastEDSMID = R_View Then
