@@ -279,8 +279,8 @@ Partial Public Class Panel_Cartography
             BlinkColor = Color.Red
             InfoLabel.Text = CL_NotEnoughData
             InfoLabel.Width = InfoLabel.PreferredWidth
-            InfoLabel.Top = (Panel_SystemMap.Height / 2) - (InfoLabel.Height / 2)
-            InfoLabel.Left = (Panel_SystemMap.Width / 2) - (InfoLabel.Width / 2)
+            InfoLabel.Top = (Panel_SystemMap_Expanded.Height / 2) - (InfoLabel.Height / 2)
+            InfoLabel.Left = (Panel_SystemMap_Expanded.Width / 2) - (InfoLabel.Width / 2)
             Panel_SystemMap_Expanded.Controls.Add(InfoLabel)
             Line1.Width = InfoLabel.Width
             Line1.Height = 3
@@ -376,9 +376,9 @@ Partial Public Class Panel_Cartography
                         If CheckBary(0) = 0 And Not CheckBary(10) And CheckBary(8) <> 0 Then ' The use of "Check" precedes new values to not confuse them with those of the current Bary object (YO, Top may also be destroyed this way)
                             Dim CheckParent As Integer = CheckBary(2)
                             Dim CheckList() As String = CheckBary(6).ToString.Split(",")
-                            ' The sort is by string, so for {"9", "10"} element 0 is "10", not the
+                            ' The sort is numeric, so for {"9", "10"} element 0 is "9", the
                             ' numerically smallest ID.
-                            Array.Sort(CheckList)
+                            Array.Sort(CheckList, Function(a, b) Val(a).CompareTo(Val(b)))
                             If CheckList.Length > 0 AndAlso CheckTop > CInt(CheckList(0)) AndAlso CheckX_rad = CheckParent Then ' First value looks for the closest barycenter below the current barycenter as to obtain the width of the barycenter bracket in all cases
                                 ' Writing column 10 into the table ensures each inserted
                                 ' barycentre is placed only once across all stars in this pass.
@@ -609,7 +609,14 @@ Partial Public Class Panel_Cartography
                                     End If
 
 
-                                    Dim BarYConn As New Label With {.Name = "BCY" & Bar(Bar.Count - 1),
+                                    Dim BC_Owner As String = ""
+                                    For Each OwnerRow As DataRow In StarTable.Rows
+                                        If OwnerRow(6).ToString = AddParentList(AddParentList.Count - 1) Then
+                                            BC_Owner = OwnerRow(2).ToString
+                                            Exit For
+                                        End If
+                                    Next
+                                    Dim BarYConn As New Label With {.Name = "BCY" & BC_Owner,
                                                                    .BackColor = Color.Silver,
                                                                    .Top = YR1,
                                                                    .Left = SO - 20 * (BC_cnt + 1 - ac_cnt),
