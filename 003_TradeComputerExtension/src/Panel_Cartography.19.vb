@@ -143,6 +143,7 @@ Partial Public Class Panel_Cartography
     Private Sub Panel_MouseMove(sender As Object, e As MouseEventArgs) Handles Panel_SystemMap_Expanded.MouseMove
         If e.Button = MouseButtons.Left And MD_VELRELIN_Vars.drag = True Then
             Dim Difference As New Point(_StartPoint.X - Control.MousePosition.X, _StartPoint.Y - Control.MousePosition.Y)
+            _StartPoint = New Point(_StartPoint.X - Difference.X, _StartPoint.Y - Difference.Y)
             ' AutoScrollPosition reads back negative offsets but is set with positive ones. The
             ' current value is negated before the mouse delta is subtracted.
             Panel_SystemMap_Expanded.AutoScrollPosition = New Point(-Panel_SystemMap_Expanded.AutoScrollPosition.X - Difference.X, -Panel_SystemMap_Expanded.AutoScrollPosition.Y - Difference.Y)
