@@ -41,7 +41,7 @@ Partial Public Class Panel_Cartography
 
 
         ExplorationView.Invoke(Sub()
-                                   ExplorationView.ImageList = imgR
+                                   ExplorationView.StateImageList = imgR
                                End Sub)
         temp_List = MD_Query.Get_ExplorationNames()
 
