@@ -1012,7 +1012,7 @@ Partial Public Class Panel_Cartography
         Value_HLPlanetGravity.Text = Format(HL_PlanetGravity, "#,##0.000") & " / " & Format(HL_PlanetGravityMin, "#,##0.000") & " g"
 
         'PLANET ATMOSPHERE
-        Value_HLPlanetPressure.Text = Format(HL_PlanetPress / 101125, "#,##0.000") & " / " & Format(HL_PlanetPressMin / 101125, "#,##0.000") & " " & CheckLang("ATMOS")
+        Value_HLPlanetPressure.Text = Format(HL_PlanetPress / 101325, "#,##0.000") & " / " & Format(HL_PlanetPressMin / 101325, "#,##0.000") & " " & CheckLang("ATMOS")
 
         'PLANET TEMPERATURE
         Value_HLPlanetTemp.Text = Format(HL_PlanetTemp, "#,##0") & " / " & Format(HL_PlanetTempMin, "#,##0") & " °K"
