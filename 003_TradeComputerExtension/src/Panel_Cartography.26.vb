@@ -152,6 +152,7 @@ Partial Public Class Panel_Cartography
     ''' DarkGray is used as the disabled state.
     ''' </summary>
     Sub Check_AddStarSystem()
+        Value_DB_StarSystemName.ForeColor = Color.White
         If Value_DB_StarSystemName.Text = CL_StarSystemName Then
             BTN_AddSystemToDatabase.ForeColor = Color.DarkGray
         ElseIf Value_DB_X.Text = "X" Or Value_DB_Y.Text = "Y" Or Value_DB_Z.Text = "Z" Then
