@@ -30,17 +30,17 @@ Partial Public Class Panel_Cartography
             If Check_EDSM_System(CurrentPosition) = True Then
                 Read_EDSM_Coordinates(Value_StartSystem.Text, 0)
                 SearchResult = Stars_FindID(CurrentPosition, 0)
-                If SearchResult = 0 Then
-                    BTN_MoveStartSystemToFlightPlan_WD3.Text = "u"
-                    Wait_For_EDSM.Visible = False
-                    Value_StartSystem.ForeColor = Color.Red
-                    ' Paints the red text before the UI thread sleeps for two seconds. The colour
-                    ' is then restored and nothing is added.
-                    Application.DoEvents()
-                    Thread.Sleep(2000)
-                    Value_StartSystem.ForeColor = Color.LimeGreen
-                    Exit Sub
-                End If
+            End If
+            If SearchResult = 0 Then
+                BTN_MoveStartSystemToFlightPlan_WD3.Text = "u"
+                Wait_For_EDSM.Visible = False
+                Value_StartSystem.ForeColor = Color.Red
+                ' Paints the red text before the UI thread sleeps for two seconds. The colour
+                ' is then restored and nothing is added.
+                Application.DoEvents()
+                Thread.Sleep(2000)
+                Value_StartSystem.ForeColor = Color.LimeGreen
+                Exit Sub
             End If
         End If
 
