@@ -36,7 +36,7 @@ Partial Public Class Panel_Cartography
                     Dim TMP_ExploreName As String = Replace(Replace(IMF.SafeFileName, "riches-", ""), "neutron-", "")
                     Dim IDX1 As Integer = InStr(TMP_ExploreName, "-", CompareMethod.Text)
                     Dim IDX2 As Integer = InStr(Microsoft.VisualBasic.Right(TMP_ExploreName, Len(TMP_ExploreName) - IDX1), "-", CompareMethod.Text)
-                    ReadFlightPlan = UCase(Microsoft.VisualBasic.Left(TMP_ExploreName, IDX1 + IDX2 - 1))
+                    ReadFlightPlan = UCase(Microsoft.VisualBasic.Left(TMP_ExploreName, Math.Max(IDX1 + IDX2 - 1, 0)))
                 End If
             End If
 
@@ -70,7 +70,7 @@ Partial Public Class Panel_Cartography
 
             ' A "Body Name" header marks a body-level route; every row then needs at least seven
             ' comma fields (saCSV(1) to saCSV(6)).
-            If Ar_TMP(1).ToString.Contains("Body Name") Then
+            If Ar_TMP(1) IsNot Nothing AndAlso Ar_TMP(1).ToString.Contains("Body Name") Then
                 HasUnMapped = True
             End If
 
@@ -199,6 +199,15 @@ Partial Public Class Panel_Cartography
             Else
                 Value_ExplorationName.Text = CL_ExplorationName
                 Value_ExplorationName.ForeColor = Color.White
+            End If
+
+            If TMP_FlightPlan.Count = 0 Then
+                Wait_For_EDSM.Visible = False
+                ProgressBar1.Visible = False
+                Check_ExplorationName()
+                Check_Exploration()
+                Check_NFPlotter()
+                Exit Sub
             End If
 
             ' The first and last resolved stars become the start and end systems.
