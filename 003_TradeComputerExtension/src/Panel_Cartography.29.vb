@@ -264,7 +264,7 @@ Partial Public Class Panel_Cartography
         For i As Integer = 0 To Systems.Count - 1
 
             ' Progress is i / (Count - 1) as a percentage; with 5 systems, i = 2 gives 50.
-            ProgressBar1.Value = CInt(i / (Systems.Count - 1) * 100)
+            ProgressBar1.Value = If(Systems.Count > 1, CInt(i / (Systems.Count - 1) * 100), 100)
             Application.DoEvents()
 
             ' Zero means the system is not in the local star list; only then is EDSM asked, and
@@ -277,7 +277,13 @@ Partial Public Class Panel_Cartography
 
                     Read_EDSM_Coordinates(Systems(i), Systems.Count - i)
                     SysID = Stars_FindID(Systems(i), 0)
-                    If SysID = 0 Then Exit Sub
+                    If SysID = 0 Then
+
+                        ProgressBar1.Visible = False
+                        Wait_For_EDSM.Visible = False
+                        Exit Sub
+
+                    End If
 
                 End If
 
