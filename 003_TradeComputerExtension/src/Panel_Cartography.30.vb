@@ -124,6 +124,7 @@ Partial Public Class Panel_Cartography
                 ' prefix is still present, HPIT is set and the item is re-read in upper case, so
                 ' both prefixes are removed whatever their casing.
                 Dim item_raw As String = Replace(Replace(Ar_Modules(i - 1)("Item"), "Hpt_", ""), "Int_", "")
+                HPIT = False
                 If item_raw.Contains("hpt_") Or item_raw.Contains("int_") Then
                     HPIT = True
                     item_raw = Replace(Replace(UCase(Ar_Modules(i - 1)("Item")), "HPT_", ""), "INT_", "")
@@ -233,7 +234,7 @@ Partial Public Class Panel_Cartography
                 ' Select proper image based on the module info
                 If item_raw.Contains("LASER") Or item_raw.Contains("Laser") Then MD_PIC_Type_V.Image = My.Resources.Resources.Module_Thermal
                 If item_raw.Contains("CANNON") Or item_raw.Contains("PLASMA") Or item_raw.Contains("GUN") Or item_raw.Contains("Cannon") Or item_raw.Contains("Plasma") Or item_raw.Contains("Gun") Then MD_PIC_Type_V.Image = My.Resources.Resources.Module_Kinetic
-                If item_raw.Contains("MISSLE") Or item_raw.Contains("MINE") Or item_raw.Contains("TORPEDO") Or item_raw.Contains("SINK") Or item_raw.Contains("Missle") Or item_raw.Contains("Mine") Or item_raw.Contains("Torpedo") Or item_raw.Contains("Sink") Then MD_PIC_Type_V.Image = My.Resources.Resources.Module_Explosive
+                If item_raw.Contains("MISSILE") Or item_raw.Contains("MINE") Or item_raw.Contains("TORPEDO") Or item_raw.Contains("SINK") Or item_raw.Contains("Missile") Or item_raw.Contains("Mine") Or item_raw.Contains("Torpedo") Or item_raw.Contains("Sink") Then MD_PIC_Type_V.Image = My.Resources.Resources.Module_Explosive
 
                 ' The casing searched for follows HPIT, so the suffix must be in that casing. An
                 ' upper-cased item must carry "_SIZE" and any other must carry "_Size".
@@ -360,7 +361,7 @@ Partial Public Class Panel_Cartography
                     FindMD_EELevel(0).ForeColor = Color.LightSkyBlue
                     FindMD_EELevel(0).Visible = True
 
-                    If Not IsNothing(EE_Modifiers) Then
+                    If Not IsNothing(EE_Modifiers) AndAlso EE_Modifiers.count > 0 Then
                         ' Only the first eight modifiers have display rows. Any entry from index 8
                         ' onward is read but not shown.
                         For m As Integer = 0 To EE_Modifiers.count - 1
@@ -563,8 +564,8 @@ Partial Public Class Panel_Cartography
 
                         Next
                         ' After filling, the rows past the modifier count are hidden so nothing
-                        ' from a previous module shows through. A list with zero or with eight or
-                        ' more entries matches none of these blocks, so no rows are hidden here.
+                        ' from a previous module shows through. A list with eight or more entries
+                        ' matches none of these blocks, so no rows are hidden here.
                         If EE_Modifiers.count = 1 Then
                             FindMD_Mod2Value(0).Visible = False
                             FindMD_Mod2Name(0).Visible = False
