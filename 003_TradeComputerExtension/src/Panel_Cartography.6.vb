@@ -298,6 +298,7 @@ NoFunctionNeeded:
 
                 SuperNode.Nodes.Add(tv_stand)
                 Precomp = SuperNode.Nodes.Item(Guard).Text
+                Guard = Guard + 1
             End If
         Next
 
