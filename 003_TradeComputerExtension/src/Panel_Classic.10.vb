@@ -402,18 +402,17 @@ Partial Public Class Panel_Classic
                             ' Acts only when Current.Planetary and Show_Minimap are both True.
                             If Current.Planetary Then
                                 If Show_Minimap Then
-                                    ' While Panel_Minimap is visible, this form drops to Opacity 0
-                                    ' and BTN_EDMC with its two lines shows the MINIMAP caption.
-                                    ' Visible stays True, so the Me.Visible checks on other
-                                    ' hotkeys still pass. MiniMapHidden records which branch ran
-                                    ' last.
-                                    If Panel_Minimap.Visible Then
+                                    ' While Panel_Minimap is visible above Opacity 0, it drops to
+                                    ' Opacity 0 and BTN_EDMC with its two lines shows the MINIMAP
+                                    ' caption. Its Visible stays True, so its state is judged by
+                                    ' Opacity. MiniMapHidden records which branch ran last.
+                                    If Panel_Minimap.Visible And Panel_Minimap.Opacity > 0 Then
                                         BTN_EDMC.Text = CheckLang("MINIMAP")
                                         BTN_EDMC.Visible = True
                                         BTN_EDMC_TopLine.Visible = True
                                         BTN_EDMC_BotLine.Visible = True
 
-                                        Me.Opacity = 0
+                                        Panel_Minimap.Opacity = 0
                                         MiniMapHidden = True
 
                                         ChkEliteProcess()
