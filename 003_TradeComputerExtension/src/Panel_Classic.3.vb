@@ -305,7 +305,7 @@ Partial Public Class Panel_Classic
             Else
                 ' Outside any market, planet or stored location, the system is shown as if no
                 ' location were set.
-                If Current.MarketPresent = False And Current.Planetary = False And POS_Loc_Mode = False And POSData.Location.Content = "" Then
+                If Current.MarketPresent = False And Current.Planetary = False And POS_Loc_Mode = False Then
                     DistanceBrush = New SolidBrush(POSData.StarSystem.FontColor)
                     Dim sSize As SizeF = SetStringSize(POSData.StarSystem.Content & " " & CL_StarSystem, POSData.StarSystem.FontSize, 1)
                     iGFX.DrawString(POSData.StarSystem.Content & " " & CL_StarSystem, aFont, DistanceBrush, (iBMP.Width / 2) - (sSize.Width / 2), (iBMP.Height / 2) - (sSize.Height / 2))
