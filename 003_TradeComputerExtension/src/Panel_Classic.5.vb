@@ -142,7 +142,7 @@ Partial Public Class Panel_Classic
         ' The faction takes the bottom-center slot only when there is no trade good to show there.
         If POSData.Faction.Content <> "" And POSData.TradeGood.Content = "" Then
             aBrush = New SolidBrush(POSData.Faction.FontColor)
-            aSize = SetStringSize(POSData.Faction.Content, POSData.FactionState.FontSize, 1.2)
+            aSize = SetStringSize(POSData.Faction.Content, POSData.Faction.FontSize, 1.2)
             gr.DrawString(POSData.Faction.Content, aFont, aBrush, (bitMap.Width / 2) - (aSize.Width / 2), bitMap.Height - (aSize.Height))
         End If
 
