@@ -122,7 +122,7 @@ Module MD_SQLite_Import
                                             DataArray(CurrentRecord, SqliteData) = SQ_Red.GetDouble(SqliteData)
                                         Catch ex As Exception
                                             DSData = SQ_Red.GetString(SqliteData)
-                                            DataArray(CurrentRecord, SqliteData) = Convert.ToDouble(DSData.Replace(".", ","))
+                                            DataArray(CurrentRecord, SqliteData) = Convert.ToDouble(DSData.Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
                                         End Try
                                     Else
                                         DataArray(CurrentRecord, SqliteData) = SQ_Red.GetValue(SqliteData)
@@ -145,7 +145,7 @@ Module MD_SQLite_Import
                                                 DataArray(CurrentRecord, SqliteData) = SQ_Red.GetDouble(SqliteData)
                                             Catch ex As Exception
                                                 DSData = SQ_Red.GetString(SqliteData)
-                                                DataArray(CurrentRecord, SqliteData) = Convert.ToDouble(DSData.Replace(".", ","))
+                                                DataArray(CurrentRecord, SqliteData) = Convert.ToDouble(DSData.Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
                                             End Try
                                         Else
                                             DataArray(CurrentRecord, SqliteData) = SQ_Red.GetValue(SqliteData)

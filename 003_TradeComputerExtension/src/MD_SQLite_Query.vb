@@ -82,7 +82,7 @@ Module MD_SQLite_Query
                                             MD_VELRELIN_Vars.Ar_Query(output_row_column, output_col_column) = reader.GetDouble(output_col_column)
                                         Catch ex As Exception
                                             Dim TestSTR As String = reader.GetString(output_col_column)
-                                            MD_VELRELIN_Vars.Ar_Query(output_row_column, output_col_column) = Convert.ToDouble(TestSTR.Replace(".", ","))
+                                            MD_VELRELIN_Vars.Ar_Query(output_row_column, output_col_column) = Convert.ToDouble(TestSTR.Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
                                         End Try
                                     Else
                                         MD_VELRELIN_Vars.Ar_Query(output_row_column, output_col_column) = reader.GetValue(output_col_column)
