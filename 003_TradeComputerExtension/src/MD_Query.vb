@@ -454,7 +454,7 @@ Partial Module MD_Query
         ' Each active filter either extends the query or starts it. The parameter lines below must
         ' follow the same filter flags so that every placeholder receives a value.
         If Filter_Name_Active = True Then
-            filter_name = Replace(Filter_Name_Value, "*", "[*]")
+            filter_name = Filter_Name_Value
             query = "SELECT StarID FROM public_CartoStars WHERE StarName LIKE @StarName"
         End If
         If Filter_StarClass_Active = True Then
@@ -520,7 +520,7 @@ Partial Module MD_Query
         End Using
 
         ' The query is reset so the second pass is built from scratch. filter_name is also taken
-        ' again, this time without the "*" replacement.
+        ' again.
         query = ""
         prevStarID = 0
         If Filter_Name_Active = True Then
