@@ -268,7 +268,7 @@ Partial Module MD_SQLite_Database_Access
                                         Try
 
                                             zz = DBread4.GetString(c)
-                                            Ar_TDMStars(r + 1, c + 1) = Convert.ToDouble(zz.Replace(".", ","))
+                                            Ar_TDMStars(r + 1, c + 1) = Convert.ToDouble(zz.Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
                                         Catch ex2 As Exception
                                             Ar_TDMStars(r + 1, c + 1) = 0
 
