@@ -2,8 +2,8 @@ Partial Public Class Panel_Cargo
     Inherits System.Windows.Forms.Form
 
     Private Sub Panel_Paint(sender As Object, e As PaintEventArgs) Handles BTN_Materials.Paint, BTN_Commodities.Paint
-        ' Draws the border around whatever area is being repainted, using the theme colour.
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+        ' Draws the border around the tab button, using the theme colour.
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
     End Sub
 
     Private Sub Panel_Main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -251,7 +251,7 @@ Partial Public Class Panel_Cargo
         ED_Activate()
 
         If Not PanelAnimationOff Then
-            BGW_Panel_close.RunWorkerAsync()
+            If Not BGW_Panel_close.IsBusy Then BGW_Panel_close.RunWorkerAsync()
         Else
             Hide_Panel()
             Me.Top = SetTop
@@ -294,12 +294,12 @@ Partial Public Class Panel_Cargo
     End Sub
 
     ''' <summary>
-    ''' Runs on the UI thread once per step. A stored Top of 30 or more slides the form up; a
-    ''' smaller one slides it down. Each step moves MaxHeight/cnt, e.g. 300/10 = 30 px. The last
-    ''' step snaps to SetTop so rounding cannot leave it short.
+    ''' Runs on the UI thread once per step. A stored Top in the lower half of the screen slides the
+    ''' form up; one in the upper half slides it down. Each step moves MaxHeight/cnt, e.g. 300/10 =
+    ''' 30 px. The last step snaps to SetTop so rounding cannot leave it short.
     ''' </summary>
     Public Sub BGW_Panel_open_SizeChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs)
-        If Ar_DBPanel(3, 4) >= 30 Then
+        If SetTop > ScreenSize.Y + ScreenSize.Height / 2 Then
             Me.Top = Me.Top - 1 / cnt * MaxHeight
             Application.DoEvents()
             If e.ProgressPercentage = cnt Then
