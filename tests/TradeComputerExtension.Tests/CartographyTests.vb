@@ -1,0 +1,82 @@
+' The Cartography panel's system map, through its own routines: Create_StarSystemData builds the star
+' and barycentre tables from the stars the journal's scans stored (Ar_CartoStars: column 1 the system,
+' 2 the name, 6 the radius, 16 the BodyID, 17 the barycentre chain of the scan's Parents), and
+' Show_StarSystemData draws the stars and the brackets that join the members of each barycentre.
+<Collection("Main program state")>
+Public Class CartographyTests
+
+    ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "cartotest_" & Guid.NewGuid().ToString("N"))
+
+    Sub New()
+        Directory.CreateDirectory(Root)
+        MD_VELRELIN_Vars.AppPath = Root
+        MD_VELRELIN_Vars.Ar_DBPanel = New Object(20, 7) {}
+        MD_VELRELIN_Vars.Ar_DBPanel(5, 5) = 100
+        MD_VELRELIN_Vars.AzCartoBodies = 0
+        MD_VELRELIN_Vars.Ar_CartoBodies = New Object(0, 40) {}
+        MD_VELRELIN_Vars.AzDBStars = 1
+        MD_VELRELIN_Vars.Ar_DBStars = New Object(1, 19) {}
+        MD_VELRELIN_Vars.Ar_DBStars(1, 1) = 1
+        MD_VELRELIN_Vars.Ar_DBStars(1, 2) = "TEST SYSTEM"
+    End Sub
+
+    ' The stars of system 1, each as a scan stores it: name, BodyID, barycentre chain.
+    Sub ScannedStars(ParamArray stars As Object())
+        MD_VELRELIN_Vars.AzCartoStars = stars.Length \ 3
+        MD_VELRELIN_Vars.Ar_CartoStars = New Object(stars.Length \ 3, 24) {}
+        For s = 1 To stars.Length \ 3
+            MD_VELRELIN_Vars.Ar_CartoStars(s, 1) = 1
+            MD_VELRELIN_Vars.Ar_CartoStars(s, 2) = stars(3 * s - 3)
+            MD_VELRELIN_Vars.Ar_CartoStars(s, 4) = "K"
+            MD_VELRELIN_Vars.Ar_CartoStars(s, 6) = 450000000D
+            MD_VELRELIN_Vars.Ar_CartoStars(s, 12) = ""
+            MD_VELRELIN_Vars.Ar_CartoStars(s, 16) = stars(3 * s - 2)
+            MD_VELRELIN_Vars.Ar_CartoStars(s, 17) = stars(3 * s - 1)
+        Next
+    End Sub
+
+    ' Two close pairs (B and C, D and E) circle each other (barycentre 1), and a fifth star A circles
+    ' that pair of pairs (barycentre 0), numbered as the game numbers a system's bodies. The map
+    ' draws a bracket for each pair, one for the pair of pairs, named after its barycentre, and the
+    ' outer one from it to A.
+    <Fact>
+    Sub SystemMap_APairOfPairsBesideAFifthStarGetsItsBracket()
+        ScannedStars("TEST B", 3, "2,1,0", "TEST C", 4, "2,1,0", "TEST D", 6, "5,1,0", "TEST E", 7, "5,1,0", "TEST A", 8, "0")
+
+        Using panel As New Panel_Cartography()
+            panel.EX_SystemViewID = 1
+            panel.Create_StarSystemData()
+            panel.Show_StarSystemData()
+
+            Dim bar = Function(id As Integer) panel.Controls.Find("BCY" & id, True)
+            Assert.Equal({1, 1, 1, 1}, {bar(2).Length, bar(5).Length, bar(1).Length, bar(0).Length})
+            ' The bracket of the pair of pairs runs from the middle of one pair's bracket to the other's.
+            Assert.Equal(bar(2)(0).Top + bar(2)(0).Height \ 2, bar(1)(0).Top)
+            Assert.Equal(bar(5)(0).Top + bar(5)(0).Height \ 2, bar(1)(0).Top + bar(1)(0).Height)
+        End Using
+    End Sub
+
+    ' A planet's surface pressure as the scan stores it, in pascals (column 14): the planet panel shows
+    ' it in standard atmospheres of 101,325 Pa, so an earth-like 101,325 Pa reads 1.000.
+    <Fact>
+    Sub PlanetInfo_ShowsThePressureInStandardAtmospheres()
+        MD_VELRELIN_Vars.AzCartoBodies = 1
+        MD_VELRELIN_Vars.Ar_CartoBodies = New Object(1, 40) {}
+        For c = 1 To 40
+            MD_VELRELIN_Vars.Ar_CartoBodies(1, c) = 0
+        Next
+        For Each c In {6, 7, 8, 9, 19, 20, 22, 33}
+            MD_VELRELIN_Vars.Ar_CartoBodies(1, c) = ""
+        Next
+        MD_VELRELIN_Vars.Ar_CartoBodies(1, 1) = 1
+        MD_VELRELIN_Vars.Ar_CartoBodies(1, 3) = "TEST SYSTEM 3"
+        MD_VELRELIN_Vars.Ar_CartoBodies(1, 14) = 101325D
+
+        Using panel As New Panel_Cartography()
+            panel.Info_Body(1)
+
+            Assert.Equal("1.000 " & MD_VELRELIN_Functions.CheckLang("ATMOS"), panel.Controls.Find("INFOB_Value_PlanetPressure", True)(0).Text)
+        End Using
+    End Sub
+
+End Class
