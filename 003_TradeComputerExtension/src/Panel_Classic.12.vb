@@ -135,13 +135,13 @@ Partial Public Class Panel_Classic
         ' control whose Name string matches, so renaming a control stops its border from being
         ' drawn.
         If HUD_Size = -1 AndAlso Ctrl.Name = "HUD_Small" Then
-            ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+            ControlPaint.DrawBorder(e.Graphics, Ctrl.ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
         End If
         If HUD_Size = 0 AndAlso Ctrl.Name = "HUD_Medium" Then
-            ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+            ControlPaint.DrawBorder(e.Graphics, Ctrl.ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
         End If
         If HUD_Size = 1 AndAlso Ctrl.Name = "HUD_Large" Then
-            ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+            ControlPaint.DrawBorder(e.Graphics, Ctrl.ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
         End If
     End Sub
 

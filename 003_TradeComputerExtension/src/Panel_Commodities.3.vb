@@ -62,7 +62,7 @@ Partial Public Class Panel_Commodities
 
     'PANEL BORDERS-----------------------------------------------------------------------------------------------------------------------------------
     Private Sub Background_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles Commodities_Background.Paint, PIC_Station.Paint        'Border for picturebox
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
     End Sub
 
     'CLOSED PANEL SOUND ----------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------

@@ -37,7 +37,7 @@ Public Class Panel_Cont
 
 
     Private Sub Panel_Cont_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, Solid)
+        ControlPaint.DrawBorder(e.Graphics, Me.ClientRectangle, VELRELIN_Color, Solid)
     End Sub
 
     Private Sub Panel_info_MouseDown(sender As Object, e As MouseEventArgs) Handles Panel_info.MouseDown

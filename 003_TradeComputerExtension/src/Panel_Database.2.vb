@@ -219,10 +219,10 @@ Partial Public Class Panel_Database
 
     ''' <summary>
     ''' One handler serves all ten listed controls and draws a solid VELRELIN_Color border around the
-    ''' area being painted.
+    ''' painted control.
     ''' </summary>
     Private Sub Options_Border_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Options_Border.Paint, PictureDatabase.Paint, BTN_StarSystems.Paint, BTN_TradeMarkets.Paint, BTN_Locations.Paint, BTN_Commodities.Paint, FRM_StarSystems.Paint, FRM_Markets.Paint, FRM_Locations.Paint, FRM_Commodities.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
     End Sub
 
     'Set Database Entry

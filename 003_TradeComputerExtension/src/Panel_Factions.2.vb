@@ -241,7 +241,7 @@ Partial Public Class Panel_Factions
     End Sub
 
     Private Sub Panel_Paint(sender As Object, e As PaintEventArgs) Handles BTN_AllFactions.Paint, BTN_Current.Paint, BTN_Factions.Paint, BTN_History.Paint, BTN_Notes.Paint, Options_Border.Paint, BTN_Faction.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
     End Sub
 
     Private Sub Panel_info_MouseDown(sender As Object, e As MouseEventArgs) Handles Panel_Info.MouseDown

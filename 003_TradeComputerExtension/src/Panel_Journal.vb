@@ -3,7 +3,7 @@ Public Class Panel_Journal
     ''' One handler draws the VELRELIN_Color border on both the form and the cancel label.
     ''' </summary>
     Private Sub Panel_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint, BTN_SystemView.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, MD_VELRELIN_Vars.VELRELIN_Color, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, MD_VELRELIN_Vars.VELRELIN_Color, ButtonBorderStyle.Solid)
     End Sub
 
     Private Sub Panel_Main_Load(sender As Object, e As EventArgs) Handles Me.Load

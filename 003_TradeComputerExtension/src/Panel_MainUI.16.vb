@@ -343,15 +343,15 @@ Partial Public Class Panel_MainUI
         Dim ButtonSender As Control = DirectCast(sender, Control)
 
         If HUD_Size = -1 AndAlso ButtonSender.Name = "HUD_Small" Then
-            ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+            ControlPaint.DrawBorder(e.Graphics, ButtonSender.ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
         End If
 
         If HUD_Size = 0 AndAlso ButtonSender.Name = "HUD_Medium" Then
-            ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+            ControlPaint.DrawBorder(e.Graphics, ButtonSender.ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
         End If
 
         If HUD_Size = 1 AndAlso ButtonSender.Name = "HUD_Large" Then
-            ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+            ControlPaint.DrawBorder(e.Graphics, ButtonSender.ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
         End If
 
     End Sub

@@ -286,7 +286,7 @@ Partial Public Class Panel_Map
     End Sub
 
     Private Sub Value_ZoomLevel_Paint(sender As Object, e As PaintEventArgs) Handles Value_ZoomLevel.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
     End Sub
 
     ''' <summary>

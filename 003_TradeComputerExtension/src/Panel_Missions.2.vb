@@ -4,7 +4,7 @@ Partial Public Class Panel_Missions
     'Private Declarations
 
     Private Sub Panel_Paint(sender As Object, e As PaintEventArgs) Handles Mission_Panel.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, MD_VELRELIN_Vars.VELRELIN_Color, ButtonBorderStyle.Solid) 'CUSTOM BORDER
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, MD_VELRELIN_Vars.VELRELIN_Color, ButtonBorderStyle.Solid) 'CUSTOM BORDER
     End Sub
 
     Private Sub Panel_Main_Load(sender As Object, e As EventArgs) Handles MyBase.Load

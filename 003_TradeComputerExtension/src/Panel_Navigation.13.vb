@@ -840,14 +840,14 @@ Partial Public Class Panel_Navigation
     End Sub
 
     ''' <summary>
-    ''' Draws a solid border in VELRELIN_Color over the area being repainted, on every paint of each
+    ''' Draws a solid border in VELRELIN_Color around the whole button, on every paint of each
     ''' details button.
     ''' </summary>
     Private Sub BTN_MDD_Exports_Paint(sender As Object, e As PaintEventArgs) Handles MDD_BTN_Imports.Paint _
         , MDD_BTN_Notes.Paint, MDD_BTN_Outfitting.Paint, MDD_BTN_Shipyard.Paint _
         , MDD_BTN_Exports.Paint
 
-        System.Windows.Forms.ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle _
+        System.Windows.Forms.ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle _
             , VELRELIN_Color, ButtonBorderStyle.Solid)
 
     End Sub

@@ -392,7 +392,7 @@ Partial Public Class Panel_Navigation
 
         ' The border uses VELRELIN_Color, the same colour given to the Hide button and the title bar.
         ' Changing that value recolours all of them together.
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
 
     End Sub
 

@@ -127,7 +127,7 @@ Public Class Panel_Notes
         ' ############################################################################################################################################
     End Sub
     Private Sub Options_Border_Paint(sender As Object, e As PaintEventArgs) Handles Options_Border.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
     End Sub
     Private Sub Panel_Notes_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         ' ############################################################################################################################################

@@ -7,11 +7,11 @@ Partial Public Class Panel_Options
 
     ''' <summary>
     ''' Draws a solid border in the current VELRELIN_Color around the options frame. The rectangle comes
-    ''' from the paint arguments, so the border follows whatever area is being repainted.
+    ''' from the frame itself, so a partial repaint still draws the border on its edge.
     ''' </summary>
     Private Sub Panel_Paint(sender As Object, e As PaintEventArgs) Handles Options_Border.Paint
 
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
 
     End Sub
 
@@ -21,7 +21,7 @@ Partial Public Class Panel_Options
     ''' </summary>
     Private Sub ColorRed_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) _
         Handles Value_ColorScanned_R.Paint, Value_ColorVisited_R.Paint, Value_ColorExplored_R.Paint, Value_PColor_R.Paint, Value_SColor_R.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, Color.Red, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, Color.Red, ButtonBorderStyle.Solid)
 
     End Sub
     ''' <summary>
@@ -29,7 +29,7 @@ Partial Public Class Panel_Options
     ''' </summary>
     Private Sub ColorGreen_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) _
         Handles Value_ColorScanned_G.Paint, Value_ColorVisited_G.Paint, Value_ColorExplored_G.Paint, Value_PColor_G.Paint, Value_SColor_G.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, Color.Green, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, Color.Green, ButtonBorderStyle.Solid)
 
     End Sub
     ''' <summary>
@@ -37,7 +37,7 @@ Partial Public Class Panel_Options
     ''' </summary>
     Private Sub ColorBlue_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) _
         Handles Value_ColorScanned_B.Paint, Value_ColorVisited_B.Paint, Value_ColorExplored_B.Paint, Value_PColor_B.Paint, Value_SColor_B.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, Color.Blue, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, Color.Blue, ButtonBorderStyle.Solid)
 
     End Sub
 

@@ -7,6 +7,6 @@ Partial Class Panel_Personal
     ''' MD_VELRELIN_Vars.VELRELIN_Color appears on the next repaint.
     ''' </summary>
     Private Sub Panel_Paint(sender As Object, e As PaintEventArgs) Handles Personal_Border.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, MD_VELRELIN_Vars.VELRELIN_Color, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, MD_VELRELIN_Vars.VELRELIN_Color, ButtonBorderStyle.Solid)
     End Sub
 End Class

@@ -163,9 +163,9 @@ Partial Public Class Panel_Route_Finder
 
     ''' <summary>
     ''' This handler is shared by several controls. Each one gets a one-pixel solid VELRELIN_Color border
-    ''' around the area being repainted.
+    ''' around its own edge.
     ''' </summary>
     Private Sub Options_Border_Paint(sender As Object, e As PaintEventArgs) Handles BTN_Preview.Paint, BTN_SearchRoute.Paint, BTN_Start.Paint, Finder_Border.Paint, BTN_Filter.Paint, PictureRoute.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
     End Sub
 End Class

@@ -288,11 +288,11 @@ Partial Public Class Panel_Route_Planner
     End Sub
 
     ''' <summary>
-    ''' One-pixel VELRELIN_Color frame around the area being repainted.
+    ''' One-pixel VELRELIN_Color frame around each painted control.
     ''' </summary>
     Private Sub Options_Border_Paint(sender As Object, e As PaintEventArgs) Handles BTN_AddStation.Paint, BTN_CancelStation.Paint, BTN_Clear.Paint, BTN_Delete.Paint, BTN_Filter.Paint, BTN_Load.Paint, BTN_NavPath.Paint, BTN_Preview.Paint,
         BTN_Save.Paint, BTN_Start.Paint, Options_Border.Paint, PictureRoute.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
     End Sub
 
 #Region " Drag & Drop Window / Save Position / Close CONTROL + TC-TC+ "

@@ -8,7 +8,7 @@ Partial Public Class Panel_Scan
     Inherits System.Windows.Forms.Form
 
     Private Sub Panel_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Carto_BG.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
     End Sub
 
     Private Sub Panel_Main_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load

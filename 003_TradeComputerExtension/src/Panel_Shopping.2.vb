@@ -72,7 +72,7 @@ Partial Public Class Panel_Shopping
     End Sub
 
     Private Sub Shopping_Border_Paint(sender As Object, e As PaintEventArgs) Handles Shopping_Border.Paint, SHOP_Icon1.Paint, SHOP_Icon9.Paint, SHOP_Icon8.Paint, SHOP_Icon7.Paint, SHOP_Icon6.Paint, SHOP_Icon5.Paint, SHOP_Icon4.Paint, SHOP_Icon3.Paint, SHOP_Icon2.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
     End Sub
 
     Private Sub Panel_Shopping_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged

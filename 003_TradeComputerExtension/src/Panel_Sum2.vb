@@ -185,7 +185,7 @@ Public Class Panel_Sum2
     ''' </summary>
     Private Sub FRM_Summary_Paint(sender As Object, e As PaintEventArgs) Handles BTN_Summary.Paint
 
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
 
     End Sub
     ''' <summary>

@@ -6,7 +6,7 @@ Partial Public Class Panel_Summary
     Inherits System.Windows.Forms.Form
 
     Private Sub FRM_Summary_Paint(sender As Object, e As PaintEventArgs) Handles Summary_BG.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
     End Sub
 
     Private Sub Panel_Main_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -8,7 +8,7 @@ Partial Public Class Panel_SummaryInfo
     Private Sub FRM_Summary_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
         ' This draws on the form's own surface, so any child control placed over the edge hides
         ' that part of the border.
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, Me.ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
     End Sub
 
     ''' <summary>
@@ -16,7 +16,7 @@ Partial Public Class Panel_SummaryInfo
     ''' the same frame only if it is declared WithEvents and added to that list.
     ''' </summary>
     Private Sub CatPic_Paint(sender As Object, e As PaintEventArgs) Handles Value_BestSellPic.Paint, Value_BestBuyPic.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color_Dark, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, VELRELIN_Color_Dark, ButtonBorderStyle.Solid)
     End Sub
 
 End Class

@@ -166,7 +166,7 @@ Partial Public Class Panel_Trade_Overview
     End Sub
 
     Private Sub Panel_Paint(sender As Object, e As PaintEventArgs) Handles Options_Border.Paint, BTN_SelectItem.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
 
     End Sub
 

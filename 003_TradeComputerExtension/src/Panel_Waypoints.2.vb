@@ -79,7 +79,7 @@ Partial Public Class Panel_Waypoints
         DoubleBuffered = True
     End Sub
     Private Sub Panel_Paint(sender As Object, e As PaintEventArgs) Handles BTN_Bookmarks.Paint, BTN_FlightPlan.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, CType(sender, Control).ClientRectangle, VELRELIN_Color, ButtonBorderStyle.Solid)
     End Sub
 
     Private Sub Me_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
