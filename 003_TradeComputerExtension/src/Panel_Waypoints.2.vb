@@ -199,7 +199,7 @@ Partial Public Class Panel_Waypoints
         If PanelAnimationOff = False Then
             ' RunWorkerAsync throws if the worker is still busy, so a second hide must not start
             ' while a close slide is running.
-            BGW_Panel_close.RunWorkerAsync()
+            If Not BGW_Panel_close.IsBusy Then BGW_Panel_close.RunWorkerAsync()
         Else
             Hide_Panel()
             Top = SetTop
@@ -253,10 +253,9 @@ Partial Public Class Panel_Waypoints
         End If
     End Sub
     Public Sub BGW_Panel_open_SizeChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs)
-        ' Column 4 holds a Y position, as at the save on drag. The row read is panel entry 3, not
-        ' this panel's own entry 7. At 30 or more the panel rises into place when opening; below
-        ' 30 it drops.
-        If Ar_DBPanel(3, 4) >= 30 Then
+        ' Same half-screen test as the parking: a resting place in the lower half was parked below
+        ' the screen, so the panel rises into place when opening; in the upper half it drops.
+        If SetTop > ScreenSize.Y + ScreenSize.Height / 2 Then
             ' Each step moves MaxHeight / cnt; for example, 300 / 10 gives 30 px. The Double
             ' result is rounded when stored in Top, so the last step snaps to SetTop to cancel the
             ' drift.
