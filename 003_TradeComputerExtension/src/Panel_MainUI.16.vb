@@ -185,8 +185,8 @@ Partial Public Class Panel_MainUI
             Panel_Database.Selected_DeleteEntry = False
             Panel_Database.BTN_Locations.BackColor = VELRELIN_Color
             Panel_Database.BTN_Locations.ForeColor = Color.Black
-            Panel_Database.BTN_New.BackColor = VELRELIN_Color
-            Panel_Database.BTN_New.ForeColor = Color.Black
+            Panel_Database.BTN_Delete.BackColor = VELRELIN_Color
+            Panel_Database.BTN_Delete.ForeColor = Color.Black
             Panel_Database.SubLine.Visible = True
             Panel_Database.BTN_New.Visible = True
             Panel_Database.BTN_Modify.Visible = True
