@@ -14,7 +14,7 @@ Partial Public Class Panel_Cartography
         'Planet Picture
         Dim Planetpic As Bitmap
         Dim EarthVolume As Decimal = 1086500000000D ' km³
-        Dim MBARFactor As Decimal = 101125D
+        Dim MBARFactor As Decimal = 101325D
         Const MetersInAstronomicalUnits As Long = 149597870700 'approx 149 billion m
         Const EarthGravity As Double = 9.79
         Dim FilePath As String = CartoPicsPath & Ar_DBStars(Ar_CartoBodies(BodyID, 1), 2) & "\" & Ar_CartoBodies(BodyID, 3) & ".png"
