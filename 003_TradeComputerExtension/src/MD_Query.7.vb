@@ -206,7 +206,6 @@ Partial Module MD_Query
         ' Single quotes are doubled because these values are pasted into the SQL as string
         ' literals.
         If SName.Contains("'") Then SName = Replace(SName, "'", "''")
-        If SName.Contains("*") Then SName = Replace(SName, "*", "[*]")
         If CName.Contains("'") Then CName = Replace(CName, "'", "''")
         If SText.Contains("'") Then SText = Replace(SText, "'", "''")
 
@@ -478,7 +477,6 @@ Partial Module MD_Query
         ' Quotes are doubled so the names can be embedded as SQL literals.
         If FleetName(ProcID).Contains("'") Then FleetName(ProcID) = Replace(FleetName(ProcID), "'", "''")
         If LocSystem(ProcID).Contains("'") Then LocSystem(ProcID) = Replace(LocSystem(ProcID), "'", "''")
-        If LocSystem(ProcID).Contains("*") Then LocSystem(ProcID) = Replace(LocSystem(ProcID), "*", "[*]")
 
         ' The LIKE patterns contain no added % signs, so this is a whole-name match, and SQLite's
         ' LIKE treats ASCII letters as case-insensitive. Any % or _ already in a name still acts

@@ -22,7 +22,6 @@ Partial Module MD_Query
 
         ConnectionString = "Data Source=" & AppPath & "\DB\VELRELIN_Stars.db;"
         CleanName = Name
-        If CleanName.Contains("*") Then CleanName = Replace(CleanName, "*", "[*]")
         If AddressID = 0 Then
             SQLQuery = "SELECT * FROM public_Stars WHERE StarName LIKE @Name"
         Else
@@ -355,7 +354,6 @@ Partial Module MD_Query
         'Finds StarID in VELRELIN_Stars.BD and returns ID
 
         Dim r As Integer = 0
-        If name.Contains("*") Then name = Replace(name, "*", "[*]")
 
         Dim ConnectionString As String = "Data Source=" & AppPath & "\DB\VELRELIN_Stars.db;"
         ' Without % wildcards this is a whole-name match, ignoring ASCII case.
@@ -393,7 +391,6 @@ Partial Module MD_Query
         Dim ConnectionString As String = "Data Source=" & AppPath & "\DB\VELRELIN_RMarkets.db;"
         Dim SQLQuery As String
 
-        If sName.Contains("*") Then sName = Replace(sName, "*", "[*]")
 
         Using DB_Connection = New SQLiteConnection(ConnectionString)
 
@@ -432,7 +429,6 @@ Partial Module MD_Query
 
         ConnectionString = "Data Source=" & AppPath & "\DB\VELRELIN_Locations.db;"
 
-        If sName.Contains("*") Then sName = Replace(sName, "*", "[*]")
 
         Using DB_Connection = New SQLiteConnection(ConnectionString)
 
@@ -505,7 +501,6 @@ Partial Module MD_Query
         'Get last visit of a star system (latest timestamp entry in Log for this system)
         Dim r As Integer = 0
         Dim ConnectionString As String = "Data Source=" & Player.Folder & "\DB\VELRELIN_Logbook.db;"
-        If sName.Contains("*") Then sName = Replace(sName, "*", "[*]")
         ' The result is the largest Date value stored for the system, converted to Int32.
         Dim SQLQuery As String = "SELECT MAX(Date) FROM public_log WHERE StarName LIKE @StarName"
 
@@ -562,10 +557,6 @@ Partial Module MD_Query
 
     End Function
 
-    ''' <summary>
-    ''' sName is ByRef, so the "*" to "[*]" rewrite below is also written back into the caller's
-    ''' variable.
-    ''' </summary>
     Public Function Get_ScanObjects(ByRef sName As String) As List(Of String)
 
         Dim r As New List(Of String)
@@ -580,7 +571,6 @@ Partial Module MD_Query
 
         ConnectionString = "Data Source=" & Player.Folder & "\DB\VELRELIN_Explorations.db;"
 
-        If sName.Contains("*") Then sName = Replace(sName, "*", "[*]")
 
         SQLQuery = "SELECT * FROM public_Routes WHERE StarSystem LIKE @StarSystem AND BodiesToScan NOT NULL"
 
