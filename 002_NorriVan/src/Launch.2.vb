@@ -665,14 +665,14 @@ Partial Module Launch
                             dbReader.Read()
                             For z = 0 To nF - 1
                                 ' Columns 2 to 4 are stored as Double. Text values are parsed
-                                ' after replacing "." with ",", and anything unparsable becomes 0.
+                                ' with either decimal mark, and anything unparsable becomes 0.
                                 If z >= 2 And z <= 4 Then
                                     Try
                                         Arr(i, z) = dbReader.GetDouble(z)
                                     Catch ex As Exception
                                         Try
                                             v = dbReader.GetString(z)
-                                            Arr(i, z) = Convert.ToDouble(v.Replace(".", ","))
+                                            Arr(i, z) = Convert.ToDouble(v.Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
                                         Catch ex2 As Exception
                                             Arr(i, z) = 0
                                         End Try
@@ -762,7 +762,7 @@ Partial Module Launch
                                         Else
                                             v = dbReader.GetString(z)
                                         End If
-                                        Arr(i, z) = Convert.ToDouble(v.Replace(".", ","))
+                                        Arr(i, z) = Convert.ToDouble(v.Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
                                     End Try
                                 Else
                                     Arr(i, z) = dbReader.GetValue(z)
@@ -1145,7 +1145,7 @@ Partial Module Launch
                 If IsDBNull(Arr(i, 12)) Then Arr(i, 12) = ""
                 If IsDBNull(Arr(i, 13)) Then Arr(i, 13) = ""
                 If IsDBNull(Arr(i, 14)) Then Arr(i, 14) = 0
-                If IsDBNull(Arr(i, 15)) Then Arr(i, 15) = ""
+                If IsDBNull(Arr(i, 15)) Then Arr(i, 15) = 0
                 If IsDBNull(Arr(i, 16)) Then Arr(i, 16) = 0
                 If IsDBNull(Arr(i, 17)) Then Arr(i, 17) = 0
                 If IsDBNull(Arr(i, 18)) Then Arr(i, 18) = 0
@@ -1297,7 +1297,7 @@ Partial Module Launch
                 If IsDBNull(Arr(i, 8)) Then Arr(i, 8) = 0
                 If IsDBNull(Arr(i, 9)) Then Arr(i, 9) = 0
                 If IsDBNull(Arr(i, 10)) Then Arr(i, 10) = 0
-                If IsDBNull(Arr(i, 11)) Then Arr(i, 11) = ""
+                If IsDBNull(Arr(i, 11)) Then Arr(i, 11) = 0
                 If IsDBNull(Arr(i, 12)) Then Arr(i, 12) = 0
                 If IsDBNull(Arr(i, 13)) Then Arr(i, 13) = 0
                 If IsDBNull(Arr(i, 14)) Then Arr(i, 14) = 0
