@@ -109,15 +109,15 @@ Partial Public Class Panel_Cartography
             If Check_EDSM_System(CurrentPosition) = True Then
                 Read_EDSM_Coordinates(Value_EndSystem.Text, 0)
                 SearchResult = Stars_FindID(CurrentPosition, 0)
-                If SearchResult = 0 Then
-                    BTN_MoveEndSystemToFlightPlan_WD3.Text = "u"
-                    Wait_For_EDSM.Visible = False
-                    Value_EndSystem.ForeColor = Color.Red
-                    Application.DoEvents()
-                    Thread.Sleep(2000)
-                    Value_EndSystem.ForeColor = Color.LimeGreen
-                    Exit Sub
-                End If
+            End If
+            If SearchResult = 0 Then
+                BTN_MoveEndSystemToFlightPlan_WD3.Text = "u"
+                Wait_For_EDSM.Visible = False
+                Value_EndSystem.ForeColor = Color.Red
+                Application.DoEvents()
+                Thread.Sleep(2000)
+                Value_EndSystem.ForeColor = Color.LimeGreen
+                Exit Sub
             End If
         End If
 
@@ -166,15 +166,15 @@ Partial Public Class Panel_Cartography
             If Check_EDSM_System(CurrentPosition) = True Then
                 Read_EDSM_Coordinates(Value_SystemWaypoint.Text, 0)
                 SearchResult = Stars_FindID(CurrentPosition, 0)
-                If SearchResult = 0 Then
-                    BTN_MoveWaypointToFlightPlan_WD3.Text = "u"
-                    Wait_For_EDSM.Visible = False
-                    Value_SystemWaypoint.ForeColor = Color.Red
-                    Application.DoEvents()
-                    Thread.Sleep(2000)
-                    Value_SystemWaypoint.ForeColor = Color.LimeGreen
-                    Exit Sub
-                End If
+            End If
+            If SearchResult = 0 Then
+                BTN_MoveWaypointToFlightPlan_WD3.Text = "u"
+                Wait_For_EDSM.Visible = False
+                Value_SystemWaypoint.ForeColor = Color.Red
+                Application.DoEvents()
+                Thread.Sleep(2000)
+                Value_SystemWaypoint.ForeColor = Color.LimeGreen
+                Exit Sub
             End If
         End If
 
