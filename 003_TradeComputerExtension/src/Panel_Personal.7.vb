@@ -126,6 +126,7 @@ Partial Public Class Panel_Personal
                 ' "Hpt_" and "Int_" spellings. If a lowercase prefix is left, the whole item is
                 ' upper-cased and stripped again. For example "hpt_pulselaser_fixed_small" becomes
                 ' "PULSELASER_FIXED_SMALL".
+                ModNDSource = False
                 If Module_Med.Contains("hpt_") Or Module_Med.Contains("int_") Then
                     ModNDSource = True
                     Module_Med = Replace(Replace(UCase(Ar_Modules(i - 1)("Item")), "HPT_", ""), "INT_", "")
@@ -259,7 +260,7 @@ Partial Public Class Panel_Personal
                     FMDPICTypePic.Image = My.Resources.Module_Kinetic
                 End If
 
-                If Module_Med.Contains("MISSLE") Or Module_Med.Contains("MINE") Or Module_Med.Contains("TORPEDO") Or Module_Med.Contains("SINK") Or Module_Med.Contains("Missle") Or Module_Med.Contains("Mine") Or Module_Med.Contains("Torpedo") Or Module_Med.Contains("Sink") Then
+                If Module_Med.Contains("MISSILE") Or Module_Med.Contains("MINE") Or Module_Med.Contains("TORPEDO") Or Module_Med.Contains("SINK") Or Module_Med.Contains("Missile") Or Module_Med.Contains("Mine") Or Module_Med.Contains("Torpedo") Or Module_Med.Contains("Sink") Then
                     FMDPICTypePic.Image = My.Resources.Module_Explosive
                 End If
 
@@ -416,7 +417,7 @@ Partial Public Class Panel_Personal
                     FMDEELevel(0).ForeColor = Color.LightSkyBlue
                     FMDEELevel(0).Visible = True
 
-                    If Not IsNothing(ModModifiers) Then
+                    If Not IsNothing(ModModifiers) AndAlso ModModifiers.count > 0 Then
 
                         ' Modifier IC fills row IC + 1. There are only eight rows, so modifiers
                         ' past the eighth are read but not displayed.
@@ -759,7 +760,7 @@ Partial Public Class Panel_Personal
 
                     Else
 
-                        ' The module is engineered but has no modifier list. The engineer details
+                        ' The module is engineered but has no modifiers. The engineer details
                         ' stay visible and all modifier rows are hidden.
                         FMDMod1Value(0).Visible = False
                         FMDMod1Name(0).Visible = False
