@@ -276,8 +276,8 @@ Partial Public Class Panel_Classic
                 Call Get_EDMC_Outfitting()
                 Call Chk_EDMC_Outfit()
             End If
-            ' Shipyard parsing runs on a thread-pool thread and is not awaited.
-            If EDMC.File_MarketShipyardFound Then Call New Action(AddressOf Get_EDMC_Shipyard).BeginInvoke(Nothing, Nothing)
+            ' Shipyard parsing runs on this thread and finishes before the data is stored.
+            If EDMC.File_MarketShipyardFound Then Call Get_EDMC_Shipyard()
             If EDMC.File_HangarFound Then Call Get_EDMC_Hangar()
             If EDMC.File_PlayerFound Then Call Get_EDMC_Player()
             If EDMC.File_ShipInfoFound Then Call Get_EDMC_Shipoutfit()
