@@ -48,12 +48,16 @@ Partial Public Class Panel_Commodities
         End If
 
         Call Play_Click()
-        ' The row number plus the scroll offset is the index into the market arrays. Row 3 with
-        ' the bar at 5 selects entry 8.
+        ' The row number plus the scroll offset is the index into the market arrays, counted from
+        ' the category's start while a single category is shown. Row 3 with the bar at 5 selects
+        ' entry 8.
         PR_SelectID = conID + SB_Commodities.Value
+        If Not BTN_SelectCategory.Text = CL_AllCategories Then
+            PR_SelectID += SetCatID - 1
+        End If
 
-        ' The goods ID is read from whichever array matches the expanded state.
-        If DisplayAllGoods = True Then
+        ' The goods ID is read from whichever array matches the expanded state or category view.
+        If DisplayAllGoods = True OrElse Not BTN_SelectCategory.Text = CL_AllCategories Then
             ' Clicking the commodity that is already selected sets GID to 0, which GoodInfo treats
             ' as nothing selected and clears the panel.
             If Ar_MarketGoods(PR_SelectID, 2) = GID Then
@@ -232,7 +236,11 @@ Partial Public Class Panel_Commodities
     Private Sub SB_Commodities_Scroll(sender As System.Object, e As System.Windows.Forms.ScrollEventArgs) _
         Handles SB_Commodities.Scroll
 
-        Show_PriceList()
+        If BTN_SelectCategory.Text = CL_AllCategories Then
+            Show_PriceList()
+        Else
+            Show_Cat_Only(DisplayCatID)
+        End If
     End Sub
 
     Private Sub BTN_ExpandList_Click(sender As System.Object, e As System.EventArgs) _
@@ -375,10 +383,10 @@ Partial Public Class Panel_Commodities
                 ' and a new category starts at its top.
                 SB_Commodities.Value = 0
 
-                ' Twenty rows are on screen, so the bar can scroll by the surplus. 27 goods give a
-                ' maximum of 7, and the last position shows goods 8 to 27.
-                If Anz_CatGoods > 20 Then
-                    SB_Commodities.Maximum = Anz_CatGoods - 20
+                ' Twenty rows are on screen and the header takes one row, so the bar can scroll by
+                ' the surplus. 27 goods give a maximum of 8, and the last position shows goods 8 to 27.
+                If Anz_CatGoods >= 20 Then
+                    SB_Commodities.Maximum = Anz_CatGoods - 19
                 Else
                     SB_Commodities.Maximum = 0
                 End If
