@@ -586,8 +586,8 @@ Public Class Panel_Cont
                 ' run, so the textbox stays hidden and Save is shown.
                 Debug_Errorlog(ex.ToString, "")
             End Try
-            ValueX.Text = Ar_DBPanel(1, 3)
-            ValueY.Text = Ar_DBPanel(1, 4)
+            ValueX.Text = Ar_DBPanel(CTRPN, 3)
+            ValueY.Text = Ar_DBPanel(CTRPN, 4)
 
             Refresh()
             ' Save is shown only after a value has been committed.
