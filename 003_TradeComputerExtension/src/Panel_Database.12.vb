@@ -182,7 +182,7 @@ Partial Public Class Panel_Database
         L1_Calc_TradeStation_Profits()
 
         '[visual refersh] - refresh map view
-        If Current.StarID = MarketData(3) Then Create_LocationObjects()
+        If Current.StarID = Ccounter Then Create_LocationObjects()
         ' When the cleared station is the current one, the current market is unregistered. Then a
         ' logbook record is added if AzLogbook is 0, or modified otherwise.
         If Current.MarketID = MarketData(1) Then
