@@ -282,10 +282,10 @@ Partial Public Class Panel_Database
         Dim BodyR As Double
         Dim HoldLat As Double
         ' Latitude depends on the radius already shown in the radius field. An empty or unreadable
-        ' field gives 0, and dividing by 0 makes Asin return NaN.
+        ' field gives 0, in which case the current latitude is used instead of dividing by 0.
         BodyR = TryCDec(Value_LocationRadius.Text, 0)
         '-Update Entry
-        If Current.Latitude = 0 Then
+        If Current.Latitude = 0 And BodyR <> 0 Then
             ' For example, RelPosZ 3000 with radius 6000 gives Asin(0.5), which is 30 degrees. A
             ' ratio above 1 or below -1 gives NaN.
             HoldLat = Asin(Current.RelPosZ / BodyR) * 180 / PI
