@@ -144,7 +144,7 @@ Partial Public Class Panel_Database
             WareData(4) = TryCDec(Replace(Replace(Replace(Value_CommodityAverage.Text, ",", ""), ".", ""), " CR", ""), 0)
             WareData(5) = ""
             WareData(6) = ""
-            WareData(7) = CDec(Value_CommodityFrontierID.Text)
+            If Value_CommodityFrontierID.Text = "" Then : WareData(7) = 0 : Else : WareData(7) = CDec(Value_CommodityFrontierID.Text) : End If
         Else
 
             WareData(4) = TryCDec(Replace(Replace(Replace(Value_CommodityAverage.Text, ",", ""), ".", ""), " CR", ""), 0)
