@@ -208,7 +208,7 @@ Partial Public Class Panel_Database
                        Len(Me.TB_Data.Text) > 0 Then
 
                         dv_stand = Database_Commodity.DefaultView
-                        dv_stand.RowFilter = "ComName LIKE '*" & (Replace(TB_Data.Text, "'", "''")) & "*'"
+                        dv_stand.RowFilter = "ComName LIKE '*" & (Replace(Replace(TB_Data.Text, "'", "''"), "*", "[*]")) & "*'"
                         dv_stand.Sort = "ComName ASC"
 
                         If dv_stand.Count > 0 Then
