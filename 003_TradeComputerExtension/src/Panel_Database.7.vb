@@ -62,9 +62,9 @@ Partial Public Class Panel_Database
         End If
         PIC_SystemEconomy.Image = New Bitmap(economyPicture)
         Value_SystemAllegiance.Text = CheckLang(Ar_DBStars(ID, 14))
-        ' economyPicture is reused here for the allegiance icon, and the result is assigned
-        ' without making a new Bitmap.
-        If Ar_DBStars(ID, 14) = "" Then economyPicture = My.Resources.Unknown
+        ' economyPicture is reused here for the allegiance icon, starting from the unknown icon
+        ' for an empty or unlisted value, and the result is assigned without making a new Bitmap.
+        economyPicture = My.Resources.Unknown
         If Ar_DBStars(ID, 14) = "NONE" Then economyPicture = GFX_AllegianceTypes(0)
         If Ar_DBStars(ID, 14) = "ANARCHY" Then economyPicture = GFX_AllegianceTypes(1)
         If Ar_DBStars(ID, 14) = "EMPIRE" Then economyPicture = GFX_AllegianceTypes(2)
