@@ -99,8 +99,10 @@ Partial Public Class Panel_Database
         ' Runs after slot 1 is set above. GetStarData fills only slots 2 to 17.
         FRM_StarSystem_GetStarData()
 
+        Dim CoordsChanged As Boolean = (StarData(3) <> Ar_DBStars(StarData(1), 3) Or StarData(4) <> Ar_DBStars(StarData(1), 4) Or StarData(5) <> Ar_DBStars(StarData(1), 5))
+
         For I = 1 To UBound(Ar_DBStars, 2)
-            Ar_DBStars(AzDBStars, I) = StarData(I)
+            Ar_DBStars(StarData(1), I) = StarData(I)
         Next I
 
         ' The content row for this id is cleared from column 0 on every save, new or modified.
@@ -126,8 +128,8 @@ Partial Public Class Panel_Database
         If Selected_ModifyEntry = True Then
             Call Stars_ModEntry(StarData(1)) : Call DB_StarSystems_ModEntry()
             ' Distance and bubbles are recomputed only when X, Y or Z differ from the values held
-            ' in Ar_DBStars for this id.
-            If StarData(3) <> Ar_DBStars(StarData(1), 3) Or StarData(4) <> Ar_DBStars(StarData(1), 4) Or StarData(5) <> Ar_DBStars(StarData(1), 5) Then
+            ' in Ar_DBStars for this id before this save.
+            If CoordsChanged Then
                 ' Only this system's distance to the current system is refreshed here.
                 Ar_StarDistance(StarData(1), 0) = GetStarDistance(Current.StarID, CLng(StarData(1)))
                 Call L0_Calc_StarSystem_Bubble()
