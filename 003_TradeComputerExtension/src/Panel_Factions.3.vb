@@ -58,6 +58,8 @@ Partial Public Class Panel_Factions
                     SB_StarSystems.Enabled = True
                 End If
                 If AzFactionSystems > 0 Then
+                    Color_SRT_SS_Buttons()
+                    Sort_FactionSystems()
                     ' FactionSubID is 1-based, hence the "- 1" when indexing Ar_FactionSystems;
                     ' with no matching star it stays on the first system.
                     FactionSubID(FactionID) = 1
@@ -70,8 +72,6 @@ Partial Public Class Panel_Factions
                             Exit For
                         End If
                     Next
-                    Color_SRT_SS_Buttons()
-                    Sort_FactionSystems()
                     Show_FactionSystems()
                     ' Column 2 holds the star ID, matched against Current.StarID and used as the
                     ' Ar_DBStars row; column 3 is the name sent to the query and shown in the
