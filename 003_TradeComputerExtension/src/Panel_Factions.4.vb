@@ -268,6 +268,10 @@ Partial Public Class Panel_Factions
 			'### StarSystem is a trade partner
 			TargetStarID = Current.StarID
 		Else
+			If FactionSubID(FactionID) = 0 Then
+				SSD_BTN_SSNSave.Text = CL_SC
+				Exit Sub
+			End If
 			TargetStarID = Ar_FactionSystems(FactionSubID(FactionID) - 1, 2)
 		End If
 
