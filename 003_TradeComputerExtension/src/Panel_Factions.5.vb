@@ -278,6 +278,7 @@ Partial Public Class Panel_Factions
         ' Single quotes are doubled because FacName is placed inside the quoted literal of the
         ' RowFilter below.
         If FacName.Contains("'") Then FacName = Replace(FacName, "'", "''")
+        FacName = Replace(Replace(Replace(FacName, "[", "[[]"), "*", "[*]"), "%", "[%]")
 
         '* Get amount of factions in the DB
         Using VELRELIN_Conn As New SQLiteConnection(Db)
@@ -346,6 +347,24 @@ Partial Public Class Panel_Factions
         Return RS_Facs
 
     End Function
+
+    '* Sort faction systems and keep the selected system selected
+    Private Sub Sort_FactionSystems_KeepSelection()
+
+        Dim Sel_Pos As Integer = CInt(FactionSubID(FactionID))
+        Dim Sel_Star As String = Nothing
+
+        If Sel_Pos >= 1 AndAlso Sel_Pos <= AzFactionSystems Then Sel_Star = CStr(Ar_FactionSystems(Sel_Pos - 1, 2))
+        Sort_FactionSystems()
+        If Sel_Star Is Nothing Then Exit Sub
+        For i As Integer = 0 To AzFactionSystems - 1
+            If CStr(Ar_FactionSystems(i, 2)) = Sel_Star Then
+                FactionSubID(FactionID) = i + 1
+                Exit For
+            End If
+        Next
+
+    End Sub
 
     Private Sub Rank10_Click(sender As Object, e As EventArgs) Handles Rank10.Click, Rank9.Click, Rank8.Click, Rank7.Click, Rank6.Click, Rank5.Click, Rank4.Click, Rank3.Click, Rank2.Click, Rank1.Click, SS_Influence10.Click, Update10.Click, Pop10.Click, SS_State10.Click, SS_Influence9.Click, SS_Influence8.Click, SS_Influence7.Click, SS_Influence6.Click, SS_Influence5.Click, SS_Influence4.Click, SS_Influence3.Click, SS_Influence2.Click, SS_Influence1.Click, Update9.Click, Update8.Click, Update7.Click, Update6.Click, Update5.Click, Update4.Click, Update3.Click, Update2.Click, Update1.Click, Pop9.Click, Pop8.Click, Pop7.Click, Pop6.Click, Pop5.Click, Pop4.Click, Pop3.Click, Pop2.Click, Pop1.Click, SS_State9.Click, SS_State8.Click, SS_State7.Click, SS_State6.Click, SS_State5.Click, SS_State4.Click, SS_State3.Click, SS_State2.Click, SS_State1.Click, Star10.Click, Star9.Click, Star8.Click, Star7.Click, Star6.Click, Star5.Click, Star4.Click, Star3.Click, Star2.Click, Star1.Click
 
@@ -601,7 +620,7 @@ Partial Public Class Panel_Factions
         Sort_SS_Name = True
         Sort_SS_Influence = False
         Color_SRT_SS_Buttons()
-        Sort_FactionSystems()
+        Sort_FactionSystems_KeepSelection()
         Show_FactionSystems()
 
     End Sub
@@ -622,7 +641,7 @@ Partial Public Class Panel_Factions
         Sort_SS_Name = False
         Sort_SS_Influence = True
         Color_SRT_SS_Buttons()
-        Sort_FactionSystems()
+        Sort_FactionSystems_KeepSelection()
         Show_FactionSystems()
 
     End Sub
