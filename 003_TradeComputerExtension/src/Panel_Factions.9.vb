@@ -342,7 +342,7 @@ Partial Public Class Panel_Factions
                         Dim CL_Controls() As Control = Me.Controls.Find("Faction" & (BTN_AddRow + 1), True)
                         SS_LB_Data.Top = FRM_Factions.Top + CL_Controls(0).Top
                         SS_LB_Data.Left = FRM_Factions.Left + CL_Controls(0).Left
-                        SS_LB_Data.Height = Faction10.Top + Faction10.Height - SS_LB_Data.Top
+                        SS_LB_Data.Height = Faction10.Top + Faction10.Height - CL_Controls(0).Top
                     Else
                         Dim CL_Controls() As Control = Me.Controls.Find("Faction" & (BTN_AddRow - 1), True)
                         SS_LB_Data.Top = FRM_Factions.Top + Faction1.Top
