@@ -254,6 +254,7 @@ Partial Public Class Panel_MainUI
                     End If
                     If Ar_DBRegMarkets(ShipDestination.Destination.StationID, 35) = 1 Then ' Technology Broker
                         DESgraph.DrawImage(My.Resources.Resources.Service_TBroker, New Rectangle(ServX, ServY, (20 * Ar_DBPanel(1, 5)) / 100, (20 * Ar_DBPanel(1, 5)) / 100)) ' Technology Broker
+                        ServX += (25 * Ar_DBPanel(1, 5)) / 100
                     End If
 
                     tmpBrush = New SolidBrush(VELRELIN_Color)
@@ -651,6 +652,7 @@ Partial Public Class Panel_MainUI
                     End If
                     If Ar_SystemContent(tmpStars, 23) > 0 Then 'Technology Broker
                         DESgraph.DrawImage(My.Resources.Resources.Service_TBroker, New Rectangle(ServX, ServY, (20 * Ar_DBPanel(1, 5)) / 100, (20 * Ar_DBPanel(1, 5)) / 100)) ' Technology Broker
+                        ServX += (25 * Ar_DBPanel(1, 5)) / 100
                     End If
 
                     tmpBrush = New SolidBrush(VELRELIN_Color)
