@@ -133,7 +133,7 @@ Partial Public Class Panel_MainUI
                 End If
 
                 If EDMC.File_MarketShipyardFound Then
-                    Call New Action(AddressOf Get_EDMC_Shipyard).BeginInvoke(Nothing, Nothing)
+                    Get_EDMC_Shipyard()
                 End If
                 If EDMC.File_HangarFound Then Get_EDMC_Hangar()
                 If EDMC.File_PlayerFound Then Get_EDMC_Player()
