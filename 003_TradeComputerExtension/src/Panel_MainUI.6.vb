@@ -236,10 +236,12 @@ Partial Public Class Panel_MainUI
 
                 '   Draw
                 strBrush = New SolidBrush(POSData.StarSystem.FontColor)
+                size_y = SetStringSize(POSData.StarSystem.Content, POSData.StarSystem.FontSize, Factor)
                 POSData_Canvass.DrawString(POSData.StarSystem.Content, aFont, strBrush, 0, 0)
                 strBrush = New SolidBrush(Color.White)
                 POSData_Canvass.DrawString(": ", bodyFont, strBrush, size_y.Width, -2)
                 strBrush = New SolidBrush(POSData.Location.FontColor)
+                size_x2 = SetStringSize(POSData.Location.Content, POSData.Location.FontSize, Factor)
                 ' The location text starts after the star text plus the separator, so x =
                 ' size_y.Width + size_x1.Width.
                 POSData_Canvass.DrawString(POSData.Location.Content, aFont, strBrush, size_y.Width + size_x1.Width, 0)
