@@ -1165,13 +1165,14 @@ Partial Public Class Panel_MainUI
 
                         aG.DrawImage(My.Resources.Service_TBroker, New Rectangle(Service_LocationX, Service_LocationY, 20 * Ar_DBPanel(1, 5) / 100, 20 * Ar_DBPanel(1, 5) / 100))
 
+                        Service_LocationX += 25 * Ar_DBPanel(1, 5) / 100
+
                     End If
 
                     b = New SolidBrush(VELRELIN_Color)
 
                     ' Both sides round the same way because Line3Region.Left and 4 are integers. X
-                    ' still at its start means no icon that advances X was drawn. The last icon in
-                    ' each list does not advance X.
+                    ' still at its start means no icon was drawn.
                     If Service_LocationX = Line3Region.Left + CInt(Lbl_D.Width) + 4 Then
 
                         aG.DrawString(CL_None, aFont, b, Service_LocationX, Service_LocationY)
@@ -1596,6 +1597,8 @@ Partial Public Class Panel_MainUI
                         If Ar_SystemContent(Current.StarID, 23) > 0 Then
 
                             aG.DrawImage(My.Resources.Service_TBroker, New Rectangle(Service_LocationX, Service_LocationY, 20 * Ar_DBPanel(1, 5) / 100, 20 * Ar_DBPanel(1, 5) / 100))
+
+                            Service_LocationX += 25 * Ar_DBPanel(1, 5) / 100
 
                         End If
 
