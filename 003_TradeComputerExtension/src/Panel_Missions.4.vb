@@ -216,12 +216,12 @@ Partial Public Class Panel_Missions
 
                 ' Only the largest non-zero unit and those below it are shown. For example, 1 day
                 ' 3 h 5 min reads "01:03:05", 3 h 5 min reads "03:05" and 5 min reads "0:05". A
-                ' negative hour part, meaning more than an hour past expiry, shows CL_Unknown.
+                ' negative time, meaning the mission is past expiry, shows CL_Unknown.
                 If temp_tms.Days > 0 Then
                     hObject4(0).Text = TMP_days & ":" & TMP_Hours & ":" & TMP_Min & " " & CL_Left
                 ElseIf temp_tms.Hours > 0 Then
                     hObject4(0).Text = TMP_Hours & ":" & TMP_Min & " " & CL_Left
-                ElseIf temp_tms.Hours < 0 Then
+                ElseIf temp_tms < TimeSpan.Zero Then
                     hObject4(0).Text = CL_Unknown
                 Else
                     hObject4(0).Text = "0:" & TMP_Min & " " & CL_Left
