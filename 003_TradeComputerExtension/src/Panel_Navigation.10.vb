@@ -150,7 +150,7 @@ Partial Public Class Panel_Navigation
         If Nav_StarSystems = True Then
             ' Row IDs are 1-based, so RowID - 1 indexes the filtered table. A row beyond the
             ' filtered count stores nothing.
-            If SS_RowID - 1 > AzFTRStarSystems Then Exit Sub
+            If SS_RowID - 1 > AzFTRStarSystems Then SSD_Pic_Standby.Visible = False : SSD_BTN_SetBookmark.Visible = True : Exit Sub
             BookmarkData(2) = Ar_DBStars(Ar_FTRStarSystems(SS_RowID - 1, 1), 2)
             BookmarkData(3) = 1
             BookmarkData(4) = Ar_DBStars(Ar_FTRStarSystems(SS_RowID - 1, 1), 2)
@@ -158,7 +158,7 @@ Partial Public Class Panel_Navigation
             BookmarkData(6) = 0
         End If
         If Nav_Region = True Then
-            If RG_RowID - 1 > AzFTRRegion Then Exit Sub
+            If RG_RowID - 1 > AzFTRRegion Then SSD_Pic_Standby.Visible = False : SSD_BTN_SetBookmark.Visible = True : Exit Sub
             BookmarkData(2) = Ar_DBStars(Ar_FTRRegion(RG_RowID - 1, 1), 2)
             BookmarkData(3) = 1
             BookmarkData(4) = Ar_DBStars(Ar_FTRRegion(RG_RowID - 1, 1), 2)
@@ -166,7 +166,7 @@ Partial Public Class Panel_Navigation
             BookmarkData(6) = 0
         End If
         If Nav_Log = True Then
-            If FL_RowID - 1 > AzFTRLogbook Then Exit Sub
+            If FL_RowID - 1 > AzFTRLogbook Then SSD_Pic_Standby.Visible = False : SSD_BTN_SetBookmark.Visible = True : Exit Sub
             BookmarkData(2) = Ar_DBStars(Ar_FTRLogbook(FL_RowID - 1, 4), 2)
             BookmarkData(3) = 1
             BookmarkData(4) = Ar_DBStars(Ar_FTRLogbook(FL_RowID - 1, 4), 2)
@@ -180,7 +180,7 @@ Partial Public Class Panel_Navigation
         Doppelt = False
         ' A bookmark counts as a duplicate when both its target name (4) and its type (3) match an
         ' existing entry.
-        For IX = 0 To AzBookmarks - 1
+        For IX = 1 To AzDBBookmarks
             If BookmarkData(4) = Ar_DBBookmarks(IX, 4) And BookmarkData(3) = Ar_DBBookmarks(IX, 3) Then Doppelt = True
         Next
         If Doppelt = True Then
