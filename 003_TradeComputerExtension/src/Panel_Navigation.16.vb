@@ -54,7 +54,7 @@ Partial Public Class Panel_Navigation
         End If
 
         tsql = ""
-        If NAV_Filter.SLF_LocNameActive = True Then tsql = tsql & "LocName LIKE '*" & Replace(NAV_Filter.SLF_LocNameValue, "'", "''") & "*'"
+        If NAV_Filter.SLF_LocNameActive = True Then tsql = tsql & "LocName LIKE '*" & Replace(Replace(NAV_Filter.SLF_LocNameValue, "'", "''"), "*", "[*]") & "*'"
         If NAV_Filter.SLF_StarNameActive = True Then
             If tsql <> "" Then tsql = tsql & " AND "
             ' In DataColumn expressions, brackets make a literal '*' match itself instead of
@@ -63,7 +63,7 @@ Partial Public Class Panel_Navigation
         End If
         If NAV_Filter.SLF_PlanetNameActive = True Then
             If tsql <> "" Then tsql = tsql & " AND "
-            tsql = tsql & "Planetary LIKE '*" & Replace(NAV_Filter.SLF_PlanetNameValue, "'", "''") & "*'"
+            tsql = tsql & "Planetary LIKE '*" & Replace(Replace(NAV_Filter.SLF_PlanetNameValue, "'", "''"), "*", "[*]") & "*'"
         End If
         If NAV_Filter.SLF_TypeActive = True Then
             If tsql <> "" Then tsql = tsql & " AND "
@@ -75,7 +75,7 @@ Partial Public Class Panel_Navigation
         End If
         If NAV_Filter.SLF_NoteActive = True Then
             If tsql <> "" Then tsql = tsql & " AND "
-            tsql = tsql & "Note LIKE '*" & Replace(NAV_Filter.SLF_NoteValue, "'", "''") & "*'"
+            tsql = tsql & "Note LIKE '*" & Replace(Replace(NAV_Filter.SLF_NoteValue, "'", "''"), "*", "[*]") & "*'"
         End If
         If NAV_Filter.SLF_HasNotesActive = True Then
             If tsql <> "" Then tsql = tsql & " AND "
@@ -118,6 +118,14 @@ Partial Public Class Panel_Navigation
         End If
         If Sort_SL_LocName = True Then
             tsort = "LocName"
+            If Sort_SL_Dir = 0 Then
+                tsort = tsort & " ASC"
+            Else
+                tsort = tsort & " DESC"
+            End If
+        End If
+        If Sort_SL_System = True Then
+            tsort = "StarName"
             If Sort_SL_Dir = 0 Then
                 tsort = tsort & " ASC"
             Else
@@ -190,8 +198,8 @@ Partial Public Class Panel_Navigation
             Ar_FTRLocations(q, 9) = TryCDec(Row(9).ToString, 0)
             q = q + 1
         Next
-        ' An empty result clears the selection so no stale index points past the array.
-        If AzFTRLocations = 0 Then SL_RowID = 0
+        ' A selection past the end of the new list is cleared so no stale index points past the array.
+        If SL_RowID > AzFTRLocations Then SL_RowID = 0
 
         ' Up to 11 rows fit without scrolling. For example, 20 locations give Maximum 9.
         If AzFTRLocations < 12 Then
@@ -208,7 +216,7 @@ Partial Public Class Panel_Navigation
         SL_Highlight.Visible = False
 
         ' The previous selection is found again by LocID. If it is not in the new list, SL_RowID
-        ' keeps its old value unless the list is empty.
+        ' keeps its old value unless that value lies past the end of the list.
         For q = 0 To AzFTRLocations - 1
             If Before_Row_ID = Ar_FTRLocations(q, 1) Then
                 SL_RowID = q + 1
@@ -351,8 +359,7 @@ Partial Public Class Panel_Navigation
             Sort_SL_Dir = 0
         End If
         Sort_SL_LocName = False
-        ' No sort string is built for this flag, so rows keep bubble order. Only the button
-        ' highlight changes.
+        ' This flag sorts the rows by star name.
         Sort_SL_System = True
         Sort_SL_Type = False
         Sort_SL_DistanceLS = False
