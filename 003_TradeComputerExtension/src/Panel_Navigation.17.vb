@@ -316,7 +316,7 @@ Partial Public Class Panel_Navigation
 
         Dim Dupe = False
         ' A duplicate is a type 2 bookmark with the same system and location.
-        For b = 0 To AzDBBookmarks - 1
+        For b = 1 To AzDBBookmarks
             If BookmarkData(4) = Ar_DBBookmarks(b, 4) And BookmarkData(5) = Ar_DBBookmarks(b, 5) And BookmarkData(3) = Ar_DBBookmarks(b, 3) Then
                 Dupe = True
             End If
