@@ -163,7 +163,7 @@ Partial Public Class Panel_Navigation
             ' The time filter keeps only entries whose day number equals CheckDate, which means
             ' today's entries.
             FL_Filter4 = "Date = " & CheckDate
-            If FL_Filter1 <> "" Or FL_Filter2 <> "" Then FL_Filter4 = " AND " & FL_Filter4
+            If FL_Filter1 <> "" Or FL_Filter2 <> "" Or FL_Filter3 <> "" Then FL_Filter4 = " AND " & FL_Filter4
         Else
             FL_Filter4 = ""
         End If
@@ -184,10 +184,10 @@ Partial Public Class Panel_Navigation
 
         If FL_FTR_Note_Level <> 0 Then
             Dim FilterName = FL_FTR_Notes.Text
-            ' Only quotes are escaped in the note text, so a '*' typed here still acts as a
-            ' wildcard.
+            ' Quotes are doubled in the note text, and a '*' typed here is wrapped as [*] so it
+            ' matches literally.
             If FL_FTR_Notes.Text.Contains("'") Then FilterName = FL_FTR_Notes.Text.Replace("'", "''")
-            FL_Filter6 = "Note LIKE " & "'*" & FilterName & "*'"
+            FL_Filter6 = "Note LIKE " & "'*" & Replace(FilterName, "*", "[*]") & "*'"
             If FL_Filter1 <> "" Or FL_Filter2 <> "" Or FL_Filter3 <> "" Or FL_Filter5 <> "" Or FL_Filter4 <> "" Then FL_Filter6 = " AND " & FL_Filter6
         Else
             FL_Filter6 = ""
