@@ -82,7 +82,7 @@ Partial Public Class Panel_Navigation
                             lv_SS_PICBox.Image = GFX_AllegianceTypes(2)
                         End If
                         If Ar_DBStars(Ar_FTRRegion(ii - 1, 1), 14) = "INDEPENDENT" Then
-                            lv_SS_PICBox.Image = ICO_AllegianceTypes(4)
+                            lv_SS_PICBox.Image = GFX_AllegianceTypes(4)
                         End If
                         If Ar_DBStars(Ar_FTRRegion(ii - 1, 1), 14) = "NONE" Then
                             lv_SS_PICBox.Image = GFX_AllegianceTypes(0)
