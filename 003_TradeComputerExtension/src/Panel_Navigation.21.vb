@@ -74,7 +74,7 @@ Partial Public Class Panel_Navigation
             SystemGrid.Columns.Add("Broker", GetType(Integer))
             SystemGrid.Columns.Add("Explored", GetType(Integer))
             SystemGrid.Columns.Add("Landable", GetType(Integer))
-            SystemGrid.Columns.Add("Visits")
+            SystemGrid.Columns.Add("Visits", GetType(Integer))
             SystemGrid.Columns.Add("Locations", GetType(Integer))
 
             For signalcount As Integer = 0 To Ar_RegionBubble.Count - 1
