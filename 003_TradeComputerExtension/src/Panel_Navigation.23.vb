@@ -360,8 +360,8 @@ Partial Public Class Panel_Navigation
                 Panel_Summary.UpdateSummaryData()
             End If
             ' Each waypoint holds its own star class, so each one is re-read from column 8. With
-            ' one or no waypoint, nothing is refreshed.
-            If Waypoints.Count > 1 Then
+            ' no waypoint, nothing is refreshed.
+            If Waypoints.Count > 0 Then
                 For i As Integer = 0 To Waypoints.Count - 1
                     ' The star class is looked up by each waypoint's own system, so waypoints on
                     ' other systems keep their value.
