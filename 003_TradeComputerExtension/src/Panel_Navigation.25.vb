@@ -354,8 +354,8 @@ Partial Public Class Panel_Navigation
             BTN_SSF_JumpInc_WD3.Text = "u"
 
             ' This is the same caption rule as the star system view, applied to the region
-            ' multiplier.
-            If (NAV_Filter.RGF_JumpRangeOnlyValue + 1) * CurrentShip.JumpRange > Player.Trade_Range Then
+            ' multiplier and checked against the region range.
+            If (NAV_Filter.RGF_JumpRangeOnlyValue + 1) * CurrentShip.JumpRange > Player.Region_Range Then
                 BTN_SSF_JumpInc_WD3.Text = "w"
             End If
             If (NAV_Filter.RGF_JumpRangeOnlyValue - 1) < 1 Then
