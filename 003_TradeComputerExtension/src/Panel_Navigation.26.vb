@@ -390,6 +390,7 @@ Partial Public Class Panel_Navigation
         ' PreferredHeight fits all five states, so the list needs no scrolling.
         LB_FilterSystem.Height = LB_FilterSystem.PreferredHeight
 
+        RemoveHandler LB_FilterSystem.SelectedIndexChanged, AddressOf LB_FilterSystem_SelectedIndexChanged
         If Nav_StarSystems Then
             ' Setting Text preselects the matching item when the filter is already active.
             If NAV_Filter.SSF_SystemStateActive Then
@@ -400,6 +401,7 @@ Partial Public Class Panel_Navigation
                 LB_FilterSystem.Text = NAV_Filter.RGF_SystemStateValue
             End If
         End If
+        AddHandler LB_FilterSystem.SelectedIndexChanged, AddressOf LB_FilterSystem_SelectedIndexChanged
 
         Show_SSF_Listbox(sender)
     End Sub
