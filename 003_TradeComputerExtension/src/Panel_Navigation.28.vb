@@ -136,7 +136,8 @@ Partial Public Class Panel_Navigation
             NAV_Filter.TMF_HasHangarActive = True Or NAV_Filter.TMF_HasRareActive = True Or NAV_Filter.TMF_HasNotesActive = True Or
             NAV_Filter.TMF_JumpRangeOnlyActive = True Or NAV_Filter.TMF_VisitedOnlyActive = True Or
             NAV_Filter.TMF_StationTypeActive = True Or NAV_Filter.TMF_ServicesActive = True Or
-            NAV_Filter.TMF_StarNameActive = True Or NAV_Filter.TMF_MarketNoteActive = True Or NAV_Filter.TMF_MarketNameActive Then
+            NAV_Filter.TMF_StarNameActive = True Or NAV_Filter.TMF_MarketNoteActive = True Or NAV_Filter.TMF_MarketNameActive Or
+            NAV_Filter.TMF_LUpdateActive = True Then
             BTN_FilterMarkets.Image = My.Resources.searchiconred
         Else
             BTN_FilterMarkets.Image = My.Resources.searchicon
