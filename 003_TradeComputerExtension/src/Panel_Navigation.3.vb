@@ -135,7 +135,7 @@ Partial Public Class Panel_Navigation
 
                 Show_StarSystems()
 
-                If AzFTRStarSystems <> 0 And SS_RowID > 0 Then
+                If AzFTRStarSystems <> 0 And SS_RowID > 0 And SS_RowID <= AzFTRStarSystems Then
                     Show_SS_Details(Ar_FTRStarSystems(SS_RowID - 1, 1))
                 Else
                     ' The detail frames are hidden only when the filtered list is empty.
@@ -180,7 +180,7 @@ Partial Public Class Panel_Navigation
                         ' An empty list gives market ID 0.
                         MD_MarketID = CLng(Ar_FTRMarkets(0, 1))
                     Else
-                        MD_MarketID = CLng(Ar_FTRMarkets(MD_RowID, 1))
+                        MD_MarketID = CLng(Ar_FTRMarkets(MD_RowID - 1, 1))
                     End If
                 Else
                     MD_MarketID = 0
@@ -287,7 +287,7 @@ Partial Public Class Panel_Navigation
                 TXT_Summary.Text = CheckLang("REGION SUMMARY")
 
                 'Default sorting criteria
-                If Sort_RG_Distance = False And Sort_RG_Economy = False And Sort_RG_Explore = False And Sort_RG_FState = False And Sort_RG_Population = False And Sort_RG_Security = False And Sort_RG_StarClass = False And Sort_RG_StarName = False And Sort_RG_Visits = False Then
+                If Sort_RG_Distance = False And Sort_RG_Economy = False And Sort_RG_Explore = False And Sort_RG_FState = False And Sort_RG_Population = False And Sort_RG_Security = False And Sort_RG_StarClass = False And Sort_RG_StarName = False And Sort_RG_Visits = False And Sort_RG_Locs = False Then
                     Sort_RG_Distance = True
                     SRT_SS_Distance.BackColor = VELRELIN_Color
                     SRT_SS_Distance.ForeColor = Color.Black
@@ -524,6 +524,7 @@ Partial Public Class Panel_Navigation
         End If
 
         ' Mark current selected Market
+        MD_RowID = 0
         For I = 0 To AzFTRMarkets - 1
             ' DoEvents runs on each pass so the form keeps handling messages while a long market
             ' list is searched.
