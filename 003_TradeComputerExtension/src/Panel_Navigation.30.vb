@@ -111,17 +111,21 @@ Partial Public Class Panel_Navigation
         TB_FilterLocations.Focus()
     End Sub
     ''' <summary>
-    ''' The list is always placed beside TXT_SLF_LocName. Only its width comes from the clicked
-    ''' control. SelectedIndexChanged finds the target filter by comparing the list's position with
-    ''' the Type and Security labels, so keep the two in step.
+    ''' The list is placed at the clicked control, opening above it for the Security label. Its
+    ''' width comes from the clicked control. SelectedIndexChanged finds the target filter by
+    ''' comparing the list's position with the Type and Security labels, so keep the two in step.
     ''' </summary>
     Public Sub Show_SLF_Listbox(ByVal ctrl As Control)
         LB_FilterLocations.BringToFront()
-        LB_FilterLocations.Top = TXT_SLF_LocName.Top
-        LB_FilterLocations.Left = TXT_SLF_LocName.Left + TXT_SLF_LocName.Width + 20
+        LB_FilterLocations.Left = ctrl.Left
         LB_FilterLocations.Width = ctrl.Width
         ' This sizes the list to show all its items.
         LB_FilterLocations.Height = LB_FilterLocations.PreferredHeight
+        If ctrl Is Value_SLF_Security Then
+            LB_FilterLocations.Top = ctrl.Top - LB_FilterLocations.Height
+        Else
+            LB_FilterLocations.Top = ctrl.Top
+        End If
         LB_FilterLocations.Visible = True
         LB_FilterLocations.Focus()
     End Sub
