@@ -112,7 +112,7 @@ Partial Public Class Panel_Navigation
                 'Faction State
                 If Ar_DBStars(Ar_FTRStarSystems(i2 - 1, 1), 9) = "" Then
                     c6(0).Text = "-"
-                ElseIf Ar_DBStars(Ar_FTRStarSystems(i2 - 1, 1), 9) = "" Then
+                ElseIf Ar_DBStars(Ar_FTRStarSystems(i2 - 1, 1), 10) = "" Then
                     c6(0).Text = CL_Normal
                 Else
                     c6(0).Text = GetRealFactionState(Ar_DBStars(Ar_FTRStarSystems(i2 - 1, 1), 10), True)
@@ -240,9 +240,9 @@ Partial Public Class Panel_Navigation
                                 'Content
                                 c10(0).ForeColor = VELRELIN_Color : c10(0).BackColor = NavColorScanned
                             End If
-                            If Ar_DBStars(Ar_FTRStarSystems(i2 - 1, 1), 6) = 3 Then
-                                ' Explored rows use NavColorExplored for the background of every
-                                ' cell.
+                            If Ar_DBStars(Ar_FTRStarSystems(i2 - 1, 1), 6) >= 3 Then
+                                ' Explored and mapped rows use NavColorExplored for the background
+                                ' of every cell.
                                 c(0).BackColor = NavColorExplored
                                 If Ar_FTRStarSystems(i2 - 1, 1) = Player.Region_StarID Then c1(0).ForeColor = Color.Gold : Else c1(0).ForeColor = VELRELIN_Color
                                 c1(0).BackColor = NavColorExplored
