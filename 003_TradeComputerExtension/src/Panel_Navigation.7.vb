@@ -121,7 +121,7 @@ Partial Public Class Panel_Navigation
 
         'Scoopable
         If Ar_DBStars(StarID, 8) = 0 Then
-            SSD_Value_StarClass.Text = CL_Unknown
+            If HC = "" OrElse Not File.Exists(HC) Then SSD_Value_StarClass.Text = CL_Unknown
             SSD_Value_Scoopable.Text = CL_Unknown
         Else
             SSD_Value_StarClass.Text = Ar_DBStarTypes(Ar_DBStars(StarID, 8), 4)
@@ -178,6 +178,7 @@ Partial Public Class Panel_Navigation
 
         'Security
         Dim SecurityText As String
+        SSD_Value_SystemSec.ForeColor = Color.White
         If Ar_DBStars(StarID, 12) = "" Then
             SSD_Value_SystemSec.Text = CL_Unknown
         Else
@@ -194,7 +195,6 @@ Partial Public Class Panel_Navigation
 
         'ControllingFaction & FactionState
         If Ar_DBStars(StarID, 9) = "" Then
-            SSD_Value_SystemSec.ForeColor = Color.White
             SSD_Value_SystemFaction.Text = CL_Unknown
             SSD_Value_SystemFState.Text = CL_Unknown
         Else
