@@ -255,7 +255,7 @@ Partial Public Class Panel_Navigation
             SSD_LOC_Faction.Image = GFX_AllegianceTypes(Ar_DBRegMarkets(StationID, 6))
 
             ' The destination button is hidden when the player is already at this body.
-            If Current.BodyID = Ar_DBRegMarkets(StationID, 5) And Current.StarID = Current.StarID Then
+            If Current.BodyID = Ar_DBRegMarkets(StationID, 5) And Current.StarID = Ar_DBRegMarkets(StationID, 3) Then
 
                 SSD_BTN_SetDestination.Visible = False
             Else
@@ -314,7 +314,7 @@ Partial Public Class Panel_Navigation
             SSD_LOC_Faction.Image = New Bitmap(Image)
 
 
-            If Current.BodyID = Ar_DBStore(LocationID, 5) And Current.StarID = Current.StarID Then
+            If Current.BodyID = Ar_DBStore(LocationID, 5) And Current.StarID = Ar_DBStore(LocationID, 4) Then
                 SSD_BTN_SetDestination.Visible = False
             Else
                 SSD_BTN_SetDestination.Visible = True
