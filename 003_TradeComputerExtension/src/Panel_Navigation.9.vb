@@ -150,7 +150,7 @@ Partial Public Class Panel_Navigation
 			' Only a line feed character (10) triggers a save. Handled stops it from being
 			' inserted, and focus leaves the box.
 			If Asc(e.KeyChar) = Keys.LineFeed Then
-				Save_SSDNotes()
+				SSD_BTN_SSNSave_Click(SSD_BTN_SSNSave, EventArgs.Empty)
 				e.Handled = True
 				Panel_Info.Focus()
 			End If
