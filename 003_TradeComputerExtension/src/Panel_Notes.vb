@@ -420,6 +420,7 @@ Public Class Panel_Notes
             ' Fill_NoteListview runs on a thread-pool thread through the delegate's BeginInvoke.
             ' Every control access inside it goes through Invoke back to this thread.
             Dim FTRNotes_Action As New System.Action(AddressOf Fill_NoteListview)
+            Me.Enabled = False
             FTRNotes_Action.BeginInvoke(Nothing, Nothing)
 
             ' This loop waits and pumps messages until Fill_NoteListview clears createTV. DoEvents
@@ -429,6 +430,7 @@ Public Class Panel_Notes
             While createTV = True
                 Application.DoEvents()
             End While
+            Me.Enabled = True
             NoteListView.EndUpdate()
             ' Nodes(0) exists only when at least one row was loaded.
             If AzFTRNotes > 0 Then NoteListView.Nodes(0).Expand()
@@ -633,9 +635,8 @@ Public Class Panel_Notes
                                                End Sub))
             End If
         Else
-            ' With a search active, the fallback selects the first child, and the ID below is then
-            ' read from row 1.
-            Count = 0
+            ' With a search active, Count keeps the matched row, and stays 0 when nothing matched.
+            If nodeFound Is nodeParent Then Count = 0
             If MainBTNsID = 2 Then
                 NoteListView.Invoke(New Action(Sub()
                                                    If nodeFound.Text <> "" Then
@@ -663,10 +664,10 @@ Public Class Panel_Notes
                                          TB_Notebox.SelectionStart = Len(TB_Notebox.Text)
                                      End Sub))
 
-        If MainBTNsID = 2 Then SystemID = Ar_FTRNotes(Count + 1, 1)
-        If MainBTNsID = 3 Then StationID = Ar_FTRNotes(Count + 1, 1)
-        If MainBTNsID = 4 Then LocationID = Ar_FTRNotes(Count + 1, 1)
-        If MainBTNsID = 5 Then ExplorationID = Ar_FTRNotes(Count + 1, 1)
+        If MainBTNsID = 2 And nodeFound IsNot nodeParent Then SystemID = Ar_FTRNotes(Count + 1, 1)
+        If MainBTNsID = 3 And nodeFound IsNot nodeParent Then StationID = Ar_FTRNotes(Count + 1, 1)
+        If MainBTNsID = 4 And nodeFound IsNot nodeParent Then LocationID = Ar_FTRNotes(Count + 1, 1)
+        If MainBTNsID = 5 And nodeFound IsNot nodeParent Then ExplorationID = Ar_FTRNotes(Count + 1, 1)
 
         ' This tells Setup_Notes the tree is complete. It is set only after the IDs above are
         ' stored, so the waiting side never continues with old IDs.
