@@ -60,8 +60,8 @@ Partial Public Class Panel_Options
         If ShipDestination.Filter.Allegiance <> 0 Then
             Play_Click()
             ShipDestination.Filter.Allegiance = 0
-            ' This clears allegiance flags 1 to AzAllegiance - 1.
-            For i = 1 To (AzAllegiance - 1)
+            ' This clears allegiance flags 1 to AzAllegiance.
+            For i = 1 To AzAllegiance
                 Auto_DES_Alleg(i) = 0
             Next i
             Check_AD()
@@ -484,6 +484,7 @@ Partial Public Class Panel_Options
             Play_Click()
             ER_Delay = 5
             OPT_ERDelay.BackColor = SetOption(False)
+            Value_ERDelay.Text = ER_Delay & " " & CL_Seconds
         End If
         Save_VELRELIN_config()
     End Sub
