@@ -296,7 +296,7 @@ Partial Public Class Panel_Options
             ToolTip1.SetToolTip(BTN_TraySetup, "Stop the VELRELIN-Relay service to access tray setup")
         Else
             BTN_StartService.Text = "START SERVICE"
-            BTN_StartService.BackColor = VELRELIN_Color
+            BTN_StartService.BackColor = If(Player.Relay_Service = True, VELRELIN_Color, Color.Gray)
             ToolTip1.SetToolTip(BTN_TraySetup, "Access VELRELIN-Relay tray application setup")
         End If
 
@@ -501,6 +501,8 @@ Partial Public Class Panel_Options
             Label_RES.ForeColor = Color.Gray
             TXT_RES_Off.ForeColor = Color.Gray
             TXT_RES_On.ForeColor = Color.Gray
+            TXT_UnknownStations_Yes.ForeColor = Color.Gray
+            TXT_UnknownStations_No.ForeColor = Color.Gray
             BTN_SwitchSelector.Enabled = False
 
             GroupBox_InfoSphere.ForeColor = Color.DimGray
