@@ -9,9 +9,9 @@ Partial Public Class Panel_Options
         Ar_DBPanel(2, 3) = Left 'set X value for Panel in array
         Ar_DBPanel(2, 4) = Top 'set Y value for Panel in array
         DB_Panels_ModEntry() 'write values to database
-        ' An open Panel_Cont shows the same X and Y, so its fields are updated to match the new
-        ' position.
-        If Panel_Cont.Visible = True Then
+        ' An open Panel_Cont for this panel shows the same X and Y, so its fields are updated to
+        ' match the new position.
+        If Panel_Cont.Visible = True AndAlso Panel_Cont.Panel_info.Text = Panel_info.Text & " " & CL_Control Then
             Panel_Cont.ValueX.Text = Left
             Panel_Cont.ValueY.Text = Top
         End If
