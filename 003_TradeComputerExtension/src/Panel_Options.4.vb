@@ -200,7 +200,7 @@ Partial Public Class Panel_Options
         If BResultCPURAM <> 0 Then
             ' The CPU and RAM result is rated in thousands. For example, 7,500,000 divides to
             ' 7500, which lies between 4999 and 10000 and is rated average.
-            If BResultCPURAM / 1000 > 10000 Then RANK_BenchCPURAM.ForeColor = Color.LimeGreen : RANK_BenchCPURAM.Text = CL_High : CPUHDDScore = 1
+            If BResultCPURAM / 1000 >= 10000 Then RANK_BenchCPURAM.ForeColor = Color.LimeGreen : RANK_BenchCPURAM.Text = CL_High : CPUHDDScore = 1
             If BResultCPURAM / 1000 > 4999 And BResultCPURAM / 1000 < 10000 Then RANK_BenchCPURAM.ForeColor = Color.Yellow : RANK_BenchCPURAM.Text = CL_Avg : CPUHDDScore = 2
             If BResultCPURAM / 1000 < 5000 Then RANK_BenchCPURAM.ForeColor = Color.DarkRed : RANK_BenchCPURAM.Text = CL_Low : CPUHDDScore = 3
         End If
