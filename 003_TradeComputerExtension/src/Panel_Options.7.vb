@@ -141,8 +141,8 @@ Partial Public Class Panel_Options
       Label_ManualFocus.Text = CL_ManualFocus
     End If
     OPT_ManualFocus.BackColor = SetOption(ManualFocus)
-    OPT_ManualFocus.Visible = True
-    Label_ManualFocus.Visible = True
+    OPT_ManualFocus.Visible = UIButtonsRemoval OrElse ClassicUI
+    Label_ManualFocus.Visible = UIButtonsRemoval OrElse ClassicUI
     Save_VELRELIN_config()
   End Sub
 
@@ -237,7 +237,7 @@ Partial Public Class Panel_Options
     ' replaced, the old value cannot be recovered.
     VELRELIN_Color_old = VELRELIN_Color
     VELRELIN_Color_dark_old = VELRELIN_Color_Dark
-    ColorDialog1.ShowDialog()
+    If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
     VELRELIN_Color = ColorDialog1.Color
     ' Color channels are bytes, so each box shows a value from 0 to 255.
     Value_PColor_R.Text = VELRELIN_Color.R
