@@ -6,6 +6,7 @@ Partial Public Class Panel_Options
         ' Choice 0 covers all monitors. It counts monitors with AzMonitors instead of
         ' Screen.AllScreens.Length and takes its size from the first screen in AllScreens.
         If MD_Panel_Positions.AzMonitors < 2 Or Not MD_VELRELIN_Vars.MultiMonitor Then Exit Sub
+        Dim oldMonitorID As Integer = MD_VELRELIN_Vars.MonitorID
         MD_VELRELIN_Vars.MonitorID = 0
         MD_VELRELIN_Vars.ScreenSize = Screen.AllScreens(0).Bounds
         ' The array is built only when it does not exist yet. VB upper bounds are inclusive, so
@@ -25,6 +26,7 @@ Partial Public Class Panel_Options
         Resetup_Panels()
 
         MD_Panel_Positions.SetPanelBounds(MD_VELRELIN_Vars.MonitorID, True)
+        If MD_VELRELIN_Vars.abort Then MD_VELRELIN_Vars.MonitorID = oldMonitorID : MD_VELRELIN_Vars.abort = False : Exit Sub
         ' SetOption turns an on/off state into a button colour. After a successful choice, exactly
         ' one of the six monitor buttons shows as on.
         OPT_MonitorsAll.BackColor = MD_VELRELIN_Functions.SetOption(True)
