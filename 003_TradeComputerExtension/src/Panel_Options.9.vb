@@ -320,8 +320,8 @@ Partial Public Class Panel_Options
             PID = 14
         End If
         If PANEL = "SUMMARY" Then
-            Value_Y.Text = Panel_Summary.Top
-            Value_X.Text = Panel_Summary.Left
+            Value_Y.Text = If(NewSummaryPanel, Panel_Sum2.Top, Panel_Summary.Top)
+            Value_X.Text = If(NewSummaryPanel, Panel_Sum2.Left, Panel_Summary.Left)
             PID = 15
         End If
         If PANEL = "MINIMAP" Then                                                 'Gather-INPUT Panel Value
