@@ -106,11 +106,6 @@ Partial Public Class Panel_Personal
 
         Value_Cash.Text = Format(Player.BalanceTotal, "###,###,###,##0") & " CR."
         Value_pHour.Text = Format(Player.PHour, "###,###,###,##0") & " CR."
-        ' This changes the stored Player value itself, so a negative module balance stays positive
-        ' after the first refresh.
-        If Player.BalanceModule < 0 Then
-            Player.BalanceModule *= -1
-        End If
 
         TXT_Crew.Text = CheckLang("CREW")
 
