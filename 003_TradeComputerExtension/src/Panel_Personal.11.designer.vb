@@ -228,7 +228,7 @@ Partial Class Panel_Personal
         Me.TXT_BountiesReceived.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.TXT_BountiesReceived.Font = New System.Drawing.Font("Sintony", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TXT_BountiesReceived.ForeColor = System.Drawing.Color.Black
-        Me.TXT_BountiesReceived.Location = New System.Drawing.Point(924, 162)
+        Me.TXT_BountiesReceived.Location = New System.Drawing.Point(924, 208)
         Me.TXT_BountiesReceived.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
         Me.TXT_BountiesReceived.Name = "TXT_BountiesReceived"
         Me.TXT_BountiesReceived.Size = New System.Drawing.Size(435, 31)
@@ -241,7 +241,7 @@ Partial Class Panel_Personal
         Me.TXT_BountiesTotal.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.TXT_BountiesTotal.Font = New System.Drawing.Font("Sintony", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TXT_BountiesTotal.ForeColor = System.Drawing.Color.Black
-        Me.TXT_BountiesTotal.Location = New System.Drawing.Point(924, 208)
+        Me.TXT_BountiesTotal.Location = New System.Drawing.Point(924, 254)
         Me.TXT_BountiesTotal.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
         Me.TXT_BountiesTotal.Name = "TXT_BountiesTotal"
         Me.TXT_BountiesTotal.Size = New System.Drawing.Size(435, 31)
@@ -254,7 +254,7 @@ Partial Class Panel_Personal
         Me.TXT_HighestBounty.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.TXT_HighestBounty.Font = New System.Drawing.Font("Sintony", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TXT_HighestBounty.ForeColor = System.Drawing.Color.Black
-        Me.TXT_HighestBounty.Location = New System.Drawing.Point(924, 254)
+        Me.TXT_HighestBounty.Location = New System.Drawing.Point(924, 300)
         Me.TXT_HighestBounty.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
         Me.TXT_HighestBounty.Name = "TXT_HighestBounty"
         Me.TXT_HighestBounty.Size = New System.Drawing.Size(435, 31)
@@ -303,7 +303,7 @@ Partial Class Panel_Personal
         Me.Value_BountiesReceived.BackColor = System.Drawing.Color.Black
         Me.Value_BountiesReceived.Font = New System.Drawing.Font("Sintony", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Value_BountiesReceived.ForeColor = System.Drawing.Color.White
-        Me.Value_BountiesReceived.Location = New System.Drawing.Point(1359, 162)
+        Me.Value_BountiesReceived.Location = New System.Drawing.Point(1359, 208)
         Me.Value_BountiesReceived.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
         Me.Value_BountiesReceived.Name = "Value_BountiesReceived"
         Me.Value_BountiesReceived.Size = New System.Drawing.Size(435, 31)
@@ -315,7 +315,7 @@ Partial Class Panel_Personal
         Me.Value_BountiesTotal.BackColor = System.Drawing.Color.Black
         Me.Value_BountiesTotal.Font = New System.Drawing.Font("Sintony", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Value_BountiesTotal.ForeColor = System.Drawing.Color.White
-        Me.Value_BountiesTotal.Location = New System.Drawing.Point(1359, 208)
+        Me.Value_BountiesTotal.Location = New System.Drawing.Point(1359, 254)
         Me.Value_BountiesTotal.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
         Me.Value_BountiesTotal.Name = "Value_BountiesTotal"
         Me.Value_BountiesTotal.Size = New System.Drawing.Size(435, 31)
@@ -327,7 +327,7 @@ Partial Class Panel_Personal
         Me.Value_HighestBounty.BackColor = System.Drawing.Color.Black
         Me.Value_HighestBounty.Font = New System.Drawing.Font("Sintony", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Value_HighestBounty.ForeColor = System.Drawing.Color.White
-        Me.Value_HighestBounty.Location = New System.Drawing.Point(1359, 254)
+        Me.Value_HighestBounty.Location = New System.Drawing.Point(1359, 300)
         Me.Value_HighestBounty.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
         Me.Value_HighestBounty.Name = "Value_HighestBounty"
         Me.Value_HighestBounty.Size = New System.Drawing.Size(435, 31)
