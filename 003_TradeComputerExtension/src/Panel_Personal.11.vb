@@ -116,7 +116,8 @@ Partial Public Class Panel_Personal
         End If
 
         ' The cap keeps the blinking bar within Bar1 to Bar130, the range Show_Graph draws.
-        idx = AzHistory + 1
+        idx = AzHistory
+        If idx < 1 Then idx = 1
         If idx > 130 Then idx = 130
         Dim ctl() As Control = Me.Controls.Find(BarName & idx, True)
         ctl(0).BackColor = Color.FromArgb(rV, gV, bV)
