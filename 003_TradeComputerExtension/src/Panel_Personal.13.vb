@@ -98,6 +98,7 @@ Partial Public Class Panel_Personal
                 Dim ETC_Time = CDate(Ar_Missions(I - 1, 22))
 
                 Dim ETC As TimeSpan = ETC_Time - CurrentTime
+                If ETC < TimeSpan.Zero Then ETC = TimeSpan.Zero
                 Dim ETC_Days, ETC_Hours, ETC_Minutes As String
                 ' Fields are zero-padded to two digits. 1 day, 3 h and 5 min gives "01:03:05".
                 ' Days of 10 or more are not padded.
