@@ -94,8 +94,8 @@ Partial Public Class Panel_Personal
                 Count = GetCountMissionSession(UCase(Ar_FTRMissionsSystems(iCount, 5)) & UCase(Ar_FTRMissionsSystems(iCount, 23)))
                 SecondNode = New TreeNode(UCase(Ar_FTRMissionsSystems(iCount, 5)) & " [" & Count & "]") With {.ForeColor = Color.White}
                 ' Only consecutive rows merge into one group, because the value is checked against
-                ' the previous group only. This check uppercases column 23, but the node text
-                ' holds the raw value, so rows merge only when the stored value is already upper
+                ' the previous group only. This check uppercases column 23, and the stored
+                ' reference is upper-cased as well, so rows merge regardless of the stored
                 ' case.
                 If UCase(Ar_FTRMissionsSystems(iCount, 23)) <> ReferenceNode1 Then
                     ParentNode.Nodes(0).Nodes.Add(ThirdNode)
@@ -116,7 +116,7 @@ Partial Public Class Panel_Personal
                 SecNodeCount = ParentNode.Nodes(0).Nodes(NodeCount).GetNodeCount(False) - 1
                 ParentNode.Nodes(0).Nodes(NodeCount).Nodes(SecNodeCount).Nodes.Add(NewNode)
 
-                ReferenceNode1 = ParentNode.Nodes(0).Nodes(NodeCount).Text
+                ReferenceNode1 = UCase(ParentNode.Nodes(0).Nodes(NodeCount).Text)
                 ReferenceNode3 = ParentNode.Nodes(0).Nodes(NodeCount).Nodes(SecNodeCount).Text
 
                 SortDate = MD_VELRELIN_Functions.ConvertDate(Ar_FTRMissionsSystems(iCount, 18))
@@ -211,7 +211,7 @@ Partial Public Class Panel_Personal
                 SecNodeCount = ParentNode.Nodes(1).Nodes(NodeCount).GetNodeCount(False) - 1
                 ParentNode.Nodes(1).Nodes(NodeCount).Nodes(SecNodeCount).Nodes.Add(NewNode)
 
-                ReferenceNode1bak = ParentNode.Nodes(1).Nodes(NodeCount).Text
+                ReferenceNode1bak = UCase(ParentNode.Nodes(1).Nodes(NodeCount).Text)
                 ReferenceNode3bak = ParentNode.Nodes(1).Nodes(NodeCount).Nodes(SecNodeCount).Text
 
                 SortDate = MD_VELRELIN_Functions.ConvertDate(Ar_FTRMissionsSystems(iCount, 18))
@@ -296,7 +296,7 @@ Partial Public Class Panel_Personal
                 SecNodeCount = ParentNode.Nodes(2).Nodes(NodeCount).GetNodeCount(False) - 1
                 ParentNode.Nodes(2).Nodes(NodeCount).Nodes(SecNodeCount).Nodes.Add(NewNode)
 
-                ReferenceNode5 = ParentNode.Nodes(2).Nodes(NodeCount).Text
+                ReferenceNode5 = UCase(ParentNode.Nodes(2).Nodes(NodeCount).Text)
                 ReferenceNode5bak = ParentNode.Nodes(2).Nodes(NodeCount).Nodes(SecNodeCount).Text
 
                 SortDate = MD_VELRELIN_Functions.ConvertDate(Ar_FTRMissionsSystems(iCount, 18))
