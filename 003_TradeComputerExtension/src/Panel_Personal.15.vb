@@ -75,7 +75,7 @@ Partial Public Class Panel_Personal
             ' Entries are bucketed by their end date in column 13, not their start. The value of
             ' czrMission_Count is the index of the bucket node: 0 for this session, 1 for the last
             ' session, 2 for older ones.
-            If cczDateTimeNow > LastEDSessionStarted Then
+            If cczDateTimeNow >= LastEDSessionStarted Then
                 czrMission_Count = 0
 
                 ' A type node is added only when it differs from the previous type in the same
