@@ -67,19 +67,19 @@ Partial Public Class Panel_Personal
             ' A client node is added only when its name differs from the previous row's client in
             ' the same period. Rows must therefore arrive grouped by client within each period, or
             ' the client shows up as duplicate nodes.
-            If dateb > LastEDSessionStarted Then '--- Current Session
+            If dateb >= LastEDSessionStarted Then '--- Current Session
                 val = 0
-                If Not Ship.Text = DIV Then RootNode.Nodes(val).Nodes.Add(Ship)
+                If Not Ship.Text = DIV OrElse RootNode.Nodes(val).Nodes.Count = 0 Then RootNode.Nodes(val).Nodes.Add(Ship)
                 DIV = Ship.Text
             End If
             If dateb >= Player.LastSessionPlayed And dateb < LastEDSessionStarted Then '--- Last Session
                 val = 1
-                If Not Ship.Text = DIV2 Then RootNode.Nodes(val).Nodes.Add(Ship)
+                If Not Ship.Text = DIV2 OrElse RootNode.Nodes(val).Nodes.Count = 0 Then RootNode.Nodes(val).Nodes.Add(Ship)
                 DIV2 = Ship.Text
             End If
             If dateb < Player.LastSessionPlayed Then '--- Older
                 val = 2
-                If Not Ship.Text = DIV3 Then RootNode.Nodes(val).Nodes.Add(Ship)
+                If Not Ship.Text = DIV3 OrElse RootNode.Nodes(val).Nodes.Count = 0 Then RootNode.Nodes(val).Nodes.Add(Ship)
                 DIV3 = Ship.Text
             End If
             ' A is the last client node in the period, which is either the one just added or the
