@@ -124,7 +124,7 @@ Partial Public Class Panel_Personal
             Else
                 For x = 0 To AzMissionHistory - 1
                     Application.DoEvents()
-                    If Ar_MissionHistory(x, 1) = MissionID Then
+                    If Ar_MissionHistory(x, 1) = ID Then
                         DefNode = New TreeNode(Ar_MissionHistory(x, 2))
                         MainNode.Nodes.Add(DefNode)
                         FacNode = New TreeNode(CL_Faction & ": " & Ar_MissionHistory(x, 8))
