@@ -385,7 +385,10 @@ Partial Public Class Panel_Personal
                                                                                MissionH_Name3.Click, MissionH_SDate3.Click, MissionH_EDate3.Click, MissionH_Status3.Click,
                                                                                MissionH_Name4.Click, MissionH_SDate4.Click, MissionH_EDate4.Click, MissionH_Status4.Click,
                                                                                MissionH_Name5.Click, MissionH_SDate5.Click, MissionH_EDate5.Click, MissionH_Status5.Click,
-                                                                               MissionH_Name6.Click, MissionH_SDate6.Click, MissionH_EDate6.Click, MissionH_Status6.Click
+                                                                               MissionH_Name6.Click, MissionH_SDate6.Click, MissionH_EDate6.Click, MissionH_Status6.Click,
+                                                                               MissionH_Name7.Click, MissionH_SDate7.Click, MissionH_EDate7.Click, MissionH_Status7.Click,
+                                                                               MissionH_Name8.Click, MissionH_SDate8.Click, MissionH_EDate8.Click, MissionH_Status8.Click,
+                                                                               MissionH_Name9.Click, MissionH_SDate9.Click, MissionH_EDate9.Click, MissionH_Status9.Click
 
         ' Shared click handler for every control in the active and completed mission rows.
         Dim CTRL As Control = CType(sender, Control)
