@@ -27,6 +27,7 @@ Partial Public Class Panel_Personal
         Dim StoredBounty As Integer
         Dim Oldfaction As String = ""
         Dim OldSystem As String = ""
+        Dim OldTarget As String = ""
         Dim LastSessionfaction As TreeNode
         Dim LastSessionBountyTreeViewNode As TreeNode
         Dim SessionStartedDate As Date
@@ -68,23 +69,22 @@ Partial Public Class Panel_Personal
             ' LastEDSessionStarted is index 1, and before LastSessionPlayed is index 2.
             If BountyDate > MD_VELRELIN_Vars.LastEDSessionStarted Then
                 factionBountyIndex = 0
-                ' The current session keeps its own previous-name tracker. Last session and older
-                ' share OldSystem, so a name carried over from one can suppress a new node in the
-                ' other.
+                ' The current session keeps its own previous-name tracker. Last session uses
+                ' OldSystem and older uses OldTarget.
                 If UCase(Ar_FTRBountyTargets(Red, 4)) <> Oldfaction Then BTV_Bounty.Nodes(factionBountyIndex).Nodes.Add(node04)
-                Oldfaction = node04.Text
+                Oldfaction = UCase(node04.Text)
             End If
 
             If BountyDate >= MD_VELRELIN_Vars.Player.LastSessionPlayed And BountyDate < MD_VELRELIN_Vars.LastEDSessionStarted Then
                 factionBountyIndex = 1
                 If UCase(Ar_FTRBountyTargets(Red, 4)) <> OldSystem Then BTV_Bounty.Nodes(factionBountyIndex).Nodes.Add(node04)
-                OldSystem = node04.Text
+                OldSystem = UCase(node04.Text)
             End If
 
             If BountyDate < MD_VELRELIN_Vars.Player.LastSessionPlayed Then
                 factionBountyIndex = 2
-                If UCase(Ar_FTRBountyTargets(Red, 4)) <> OldSystem Then BTV_Bounty.Nodes(factionBountyIndex).Nodes.Add(node04)
-                OldSystem = node04.Text
+                If UCase(Ar_FTRBountyTargets(Red, 4)) <> OldTarget Then BTV_Bounty.Nodes(factionBountyIndex).Nodes.Add(node04)
+                OldTarget = UCase(node04.Text)
             End If
 
             ' Each row attaches to the last child of its period, so consecutive rows with the same
@@ -146,6 +146,7 @@ Partial Public Class Panel_Personal
         Dim StoredBounty As Integer
         Dim OldSystem As String = ""
         Dim OldBodyName As String = ""
+        Dim OldStarName As String = ""
         Dim LastSessionsystem As TreeNode
         Dim LastSessionBountyTreeViewNode As TreeNode
         Dim SessionStartedDate As Date
@@ -187,8 +188,8 @@ Partial Public Class Panel_Personal
 
             If BountyDate > MD_VELRELIN_Vars.LastEDSessionStarted Then
                 SystemBountyIndex = 0
-                ' The current session keeps its own previous-name tracker. Last session and older
-                ' share OldBodyName.
+                ' The current session keeps its own previous-name tracker. Last session uses
+                ' OldBodyName and older uses OldStarName.
                 If MD_VELRELIN_Vars.Ar_DBStars(Ar_FTRBountySystems(Red, 6), 2) <> OldSystem Then BTV_Bounty.Nodes(SystemBountyIndex).Nodes.Add(systemnode)
                 OldSystem = systemnode.Text
             End If
@@ -201,8 +202,8 @@ Partial Public Class Panel_Personal
 
             If BountyDate < MD_VELRELIN_Vars.Player.LastSessionPlayed Then
                 SystemBountyIndex = 2
-                If MD_VELRELIN_Vars.Ar_DBStars(Ar_FTRBountySystems(Red, 6), 2) <> OldBodyName Then BTV_Bounty.Nodes(SystemBountyIndex).Nodes.Add(systemnode)
-                OldBodyName = systemnode.Text
+                If MD_VELRELIN_Vars.Ar_DBStars(Ar_FTRBountySystems(Red, 6), 2) <> OldStarName Then BTV_Bounty.Nodes(SystemBountyIndex).Nodes.Add(systemnode)
+                OldStarName = systemnode.Text
             End If
 
             ' Each row attaches to the last system node of its period, so only consecutive rows
