@@ -436,7 +436,7 @@ Partial Public Class Panel_Personal
 
     ''' <summary>
     ''' Builds Ar_PlayerShips from every ship type for sale at the stations in Ar_StationBubble.
-    ''' DBHS holds rows 1 to 1000; row 0 is unused.
+    ''' DBHS holds one row per station and ship type, from row 1; row 0 is unused.
     ''' </summary>
     Public Sub Get_Hangar()
         '## --- DECLARE COUNTERS
@@ -445,7 +445,7 @@ Partial Public Class Panel_Personal
         Dim ZZ As Long = 0
 
         '## --- Big array for temp storage
-        Dim DBHS(1000, 4)
+        Dim DBHS(If(IsNothing(Ar_StationBubble), 0, Ar_StationBubble.Count * AzShips), 4)
         '##_________________
 
         '#### Get PlayerShips First
