@@ -38,6 +38,7 @@ Partial Public Class Panel_Personal
             ' separate object from the one loaded from disk. rsImage is reused by every crew block
             ' below.
             PIC_Carrier.Image = New Bitmap(rsImage)
+            rsImage.Dispose()
             Value_CarrierName.Text = Stats.CarrierName & " / " & Stats.CarrierCallsign
 
             Value_CarrierDockAccess.Text = CheckLang(Stats.CarrierDocking)
