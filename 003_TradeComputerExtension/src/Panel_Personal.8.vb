@@ -223,6 +223,7 @@ Partial Class Panel_Personal
             If i <= AzCrew Then
                 ' Portrait files are named after the crew name with its spaces removed.
                 crew = AppPath & "\CREW\" & Replace(Ar_Crew(i, 1), " ", "") & ".png"
+                ToolTip1.SetToolTip(crewbox(i - 1), "")
                 If i = Crew_SelectedID Then crewbox(i - 1).Height = PIC_CrewPhoto.Height * 0.75 : crewbox(i - 1).Width = PIC_CrewPhoto.Width * 0.75 Else crewbox(i - 1).Height = PIC_CrewPhoto.Height * 0.5 : crewbox(i - 1).Width = PIC_CrewPhoto.Width * 0.5
                 crewbox(i - 1).Top = Crew_Line.Top - crewbox(i - 1).Height
                 If IO.File.Exists(crew) Then
