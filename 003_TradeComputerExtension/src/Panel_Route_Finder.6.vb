@@ -268,8 +268,10 @@ Partial Public Class Panel_Route_Finder
                 FROM_Profit_Ctrl(0).ForeColor = VELRELIN_Color
                 To_Stock_Ctrl(0).ForeColor = VELRELIN_Color
                 From_Stock_Ctrl(0).ForeColor = VELRELIN_Color
-                To_Age_Ctrl(0).ForeColor = VELRELIN_Color
-                From_Age_Ctrl(0).ForeColor = VELRELIN_Color
+                If A > AzFTRTS_Results Then
+                    To_Age_Ctrl(0).ForeColor = VELRELIN_Color
+                    From_Age_Ctrl(0).ForeColor = VELRELIN_Color
+                End If
             End If
         Next
         ' Refresh repaints the form at once, so the new rows show without waiting for the message
