@@ -103,9 +103,9 @@ Partial Public Class Panel_Route_Finder
       If TF_Planetary.BackColor = Color.Black Then
         TF_Planetary.BackColor = VELRELIN_Color
         FPlanetary = True
-        FSpace = False
       End If
       TF_Space.BackColor = Color.Black
+      FSpace = False
     Else
       TF_Space.BackColor = VELRELIN_Color
       FSpace = True
