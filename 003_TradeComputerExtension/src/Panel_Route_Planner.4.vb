@@ -282,6 +282,7 @@ Partial Public Class Panel_Route_Planner
 
             ' Loop detection needs three or more rows; a first and last row with the same market
             ' mark the route as a loop.
+            SetLoop = False
             If AzTradeReg > 2 Then
 
                 AZMode = True
@@ -460,7 +461,7 @@ Partial Public Class Panel_Route_Planner
 
             If Btn.Name.Contains("BTN_Preview") AndAlso AzTradeReg < 2 Then Exit Sub
 
-            If Btn.Name.Contains("BTN_Start") AndAlso ((AzTradeReg < 2) Or RouteFinderManager.Enabled) Then Exit Sub
+            If Btn.Name.Contains("BTN_Start") AndAlso (AzTradeReg < 2) Then Exit Sub
 
             If Btn.Name.Contains("BTN_Save") AndAlso AzTradeReg = 0 Then Exit Sub
 
