@@ -48,8 +48,9 @@ Partial Public Class Panel_Route_Planner
                     If LoopCounter = 1 Then
                         'if current location is different from first stations calculation then determine jumps to get their
                         If Ar_TradeReg(LoopCounter, 2) <> Current.MarketID Then
-                            ' TotalDistance is only set inside the current star system. For a
-                            ' first market in another system it stays 0 when passed on.
+                            ' Inside the current star system TotalDistance is the gap between
+                            ' markets. For a first market in another system its full column 9
+                            ' value is used.
                             If Ar_TradeReg(LoopCounter, 3) = Current.StarID Then
                                 'current system
                                 If Current.MarketID > 0 Then
@@ -63,6 +64,8 @@ Partial Public Class Panel_Route_Planner
                                     ' used in full.
                                     TotalDistance = Ar_TradeReg(LoopCounter, 9)
                                 End If
+                            Else
+                                TotalDistance = Ar_TradeReg(LoopCounter, 9)
                             End If
                             TravelTime += Get_FlightTimeValue(TotalDistance, Ar_TradeReg(LoopCounter, 4), Ar_DBRegMarkets(Ar_TradeReg(LoopCounter, 2), 12))
                         End If
