@@ -159,7 +159,6 @@ Partial Public Class Panel_Scan
         Button_Dehighlight(SRT_Name)
         Button_Dehighlight(SRT_StarSystem)
         Button_Dehighlight(SRT_Type)
-        Button_Dehighlight(SRT_ScanType)
 
         ' The highlighted header colour also records which column is active.
         If SRT_ScanType.BackColor = VELRELIN_Color Then
@@ -167,6 +166,7 @@ Partial Public Class Panel_Scan
         Else
             Sort_Dir = False
         End If
+        Button_Dehighlight(SRT_ScanType)
         SRT_ScanType.BackColor = VELRELIN_Color
         SRT_ScanType.ForeColor = Color.Black
 
