@@ -914,20 +914,19 @@ Partial Public Class Panel_Shopping
             Ar_Shopping(ItemID, 8) = Ar_FTRItemLoc(ShowID + BarValue - 1, 2)
             Ar_Shopping(ItemID, 9) = 0
             Ar_Shopping(ItemID, 10) = ""
-            ' This test reads row 1 of the location list, not the clicked row, so a single check
-            ' decides whether location columns 5 and 6 are copied for any row picked. When row 1
-            ' holds 0 there, columns 11 and 12 of the stored item are emptied even if the clicked
-            ' row has values.
-            If Not Ar_FTRItemLoc(1, 5) = 0 Then
+            ' This test reads the clicked row of the location list, so that row decides whether
+            ' location columns 5 and 6 are copied. When it holds 0 there, columns 11 and 12 of the
+            ' stored item are emptied.
+            If Not Ar_FTRItemLoc(ShowID + BarValue - 1, 5) = 0 Then
                 Ar_Shopping(ItemID, 11) = Ar_FTRItemLoc(ShowID + BarValue - 1, 5)
                 Ar_Shopping(ItemID, 12) = Ar_FTRItemLoc(ShowID + BarValue - 1, 6)
             Else
                 Ar_Shopping(ItemID, 11) = 0
                 Ar_Shopping(ItemID, 12) = ""
             End If
-            ' Same rule for location columns 7 and 8: row 1 of Ar_FTRItemLoc decides, and a 0
-            ' there empties columns 13 and 14 of the stored item.
-            If Not Ar_FTRItemLoc(1, 7) = 0 Then
+            ' Same rule for location columns 7 and 8: the clicked row of Ar_FTRItemLoc decides, and
+            ' a 0 there empties columns 13 and 14 of the stored item.
+            If Not Ar_FTRItemLoc(ShowID + BarValue - 1, 7) = 0 Then
                 Ar_Shopping(ItemID, 13) = Ar_FTRItemLoc(ShowID + BarValue - 1, 7)
                 Ar_Shopping(ItemID, 14) = Ar_FTRItemLoc(ShowID + BarValue - 1, 8)
             Else
