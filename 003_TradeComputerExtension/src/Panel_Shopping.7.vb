@@ -560,9 +560,10 @@ Partial Public Class Panel_Shopping
                 'temp add 0 item
                 For Store_Index = 1 To AzStore
 
-                    ' Each matching store overwrites the same row without advancing AzItemLoc, so
-                    ' the last match is kept. Its Decimal.MaxValue score ranks it after any body.
+                    ' The first match advances AzItemLoc and each later match overwrites the same
+                    ' row, so the last match is kept. Its Decimal.MaxValue score ranks it after any body.
                     If Ar_DBStore(Store_Index, 9).ToString.Contains(Language) Or Ar_DBStore(Store_Index, 9).ToString.Contains(Language_VELRELIN) Then
+                        If LocationFound = False Then AzItemLoc += 1
                         Ar_ItemLoc(AzItemLoc, 1) = Ar_DBStore(Store_Index, 4)
                         Ar_ItemLoc(AzItemLoc, 2) = Ar_DBStore(Store_Index, 6)
                         Ar_ItemLoc(AzItemLoc, 3) = 0
