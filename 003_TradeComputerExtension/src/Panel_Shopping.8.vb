@@ -9,11 +9,11 @@ Partial Class Panel_Shopping
 
     ''' <summary>
     ''' ID is the 1-based row in the filtered list; it is swapped for the matching 1-based index in
-    ''' Ar_Shopping, found by comparing column 2 only.
+    ''' Ar_Shopping, found by comparing columns 1 and 2.
     ''' </summary>
     Sub RemoveItem(ID As Integer)
         For c = 1 To AzShopping
-            If Ar_FTRShopping(ID - 1, 2) = Ar_Shopping(c, 2) Then
+            If Ar_FTRShopping(ID - 1, 1) = Ar_Shopping(c, 1) And Ar_FTRShopping(ID - 1, 2) = Ar_Shopping(c, 2) Then
                 ID = c
                 Exit For
             End If
