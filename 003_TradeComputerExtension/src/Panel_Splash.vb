@@ -20,7 +20,7 @@ Public Class Panel_Splash
 
         ' Stopping first makes the timer fire once, as a 100 ms delay after showing.
         SlideSplash.Stop()
-        Me.Top = ScreenSize.X - 40
+        Me.Top = ScreenSize.Y - 40
         ' 20 steps of 25 ms each add 0.05 opacity and 2 px, about half a second and 40 px down.
         For i = 1 To 20
             Me.Opacity = i / 20
