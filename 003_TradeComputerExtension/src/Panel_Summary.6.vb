@@ -121,7 +121,7 @@ Partial Public Class Panel_Summary
                     Pan(0).Visible = True
                 End If
             Next
-            If (AzSummary > 5) Then
+            If (AzSummary > AzCanShow + 2) Then
                 ' Worked example: with 8 entries and all three blocks closed (AzCanShow 5),
                 ' Maximum is 8 - 5 - 2 = 1. With 6 entries and one block open, it is 6 - 4 - 2 =
                 ' 0.
