@@ -475,6 +475,7 @@ Partial Public Class Panel_Summary
             ' SumSelectID holds the ID column of the clicked entry, which is what the button acts
             ' on.
             SumSelectID = Ar_Summary(AzReq, 2)
+            SumSelectType = Ar_Summary(AzReq, 1)
             BTN_DelDes.Visible = True
         End If
     End Sub
@@ -498,6 +499,7 @@ Partial Public Class Panel_Summary
                 BTN_DelDes.Text = CL_Delete
             End If
             SumSelectID = Ar_Summary(AzReq, 2)
+            SumSelectType = Ar_Summary(AzReq, 1)
             BTN_DelDes.Visible = True
         End If
     End Sub

@@ -1,6 +1,8 @@
 Partial Public Class Panel_Summary
     Inherits Form
 
+    Private SumSelectType As Integer
+
     'LINK: MOUSE BLOCK'
     Private Sub Value_Data10Loc3_Click(sender As Object, e As EventArgs) Handles Value_LocationName3.Click, Value_LocationPic3.Click, Value_LocationType3.Click, Value_Data1Loc3.Click, Value_Data2Loc3.Click, Value_Data3Loc3.Click, Value_Data4Loc3.Click, Value_Data5Loc3.Click, Value_Data6Loc3.Click, Value_Data7Loc3.Click, Value_Data8Loc3.Click, Value_Data9Loc3.Click, Value_Data10Loc3.Click
         ' Row 3 of the visible block maps to summary entry scroll value + 3. With the scroll bar
@@ -28,7 +30,8 @@ Partial Public Class Panel_Summary
             ' This ID is what BTN_DelDes_Click acts on, so it must be set before the button is
             ' shown.
             SumSelectID = Ar_Summary(a, 2)
-            BTN_DelDes.Visible = True
+            SumSelectType = Ar_Summary(a, 1)
+            BTN_DelDes.Visible = (Ar_Summary(a, 1) < 3 Or Ar_Summary(a, 1) = 4)
         End If
     End Sub
 
@@ -51,7 +54,8 @@ Partial Public Class Panel_Summary
                 BTN_DelDes.Text = CL_Delete
             End If
             SumSelectID = Ar_Summary(a, 2)
-            BTN_DelDes.Visible = True
+            SumSelectType = Ar_Summary(a, 1)
+            BTN_DelDes.Visible = (Ar_Summary(a, 1) < 3 Or Ar_Summary(a, 1) = 4)
         End If
     End Sub
 
@@ -74,7 +78,8 @@ Partial Public Class Panel_Summary
                 BTN_DelDes.Text = CL_Delete
             End If
             SumSelectID = Ar_Summary(a, 2)
-            BTN_DelDes.Visible = True
+            SumSelectType = Ar_Summary(a, 1)
+            BTN_DelDes.Visible = (Ar_Summary(a, 1) < 3 Or Ar_Summary(a, 1) = 4)
         End If
     End Sub
 
@@ -221,8 +226,8 @@ Partial Public Class Panel_Summary
         End If
         If BTN_DelDes.Text = CL_Destination Then
             ShipDestination.Mode.Manual = True
-            If SumSelectID <> 0 Then
-                ' A nonzero ID is passed as the registered-market argument, and the market's
+            If SumSelectType = 1 Then
+                ' A market row's ID is passed as the registered-market argument, and the market's
                 ' column 3 is passed as the first argument.
                 ShipDestination.Set_Destination_Manual(Ar_DBRegMarkets(SumSelectID, 3), SumSelectID, 0, 0)
             Else
