@@ -292,7 +292,7 @@ Partial Public Class Panel_SummaryInfo
             Value_SystemFactionState.Text = CL_Unknown '"UNKNOWN"  
         Else
             Value_SystemFaction.Text = fact
-            If Current.SystemFactionState = "NONE" Then
+            If UCase(Ar_DBStars(ID, 10)) = "NONE" Then
                 Value_SystemFactionState.Text = CL_None '"NONE"  
             Else
                 Value_SystemFactionState.Text = zFactSTate
