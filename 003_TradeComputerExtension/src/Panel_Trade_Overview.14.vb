@@ -381,7 +381,7 @@ Partial Public Class Panel_Trade_Overview
                 TA_POS_MarketID = Current.MarketID
                 TA_DES_MarketID = TMP_MarketID
             Else
-                If RouteReady Or TS_Preview Then
+                If RouteReady Then
                     TA_POS_MarketID = Ar_TradeReg(PreviewID, 2)
                     ' At the last route stop, the destination wraps to stop 1, so the route is
                     ' treated as a loop. With UBound 4 and PreviewID 4, the target is
