@@ -17,7 +17,7 @@ Partial Public Class Panel_Trade_Overview
         Dim S As String = "TA_Stock"
         Dim P As String = "TA_Price"
         Dim B As String = "TA_Balance"
-        Dim F As Integer = DES_SB_Export.Value
+        Dim F As Integer = TA_ScrollBar.Value
         Dim Icon As Bitmap
         ' With offset F = 3, loop values 4..13 fill controls 1..10 from Ar_TA rows 3..12.
         For i = 1 + F To 10 + F
