@@ -194,9 +194,9 @@ Partial Public Class Panel_Trade_Overview
             i += 1
         Next
 
-        ' For example, 25 rows give a Maximum of 14. With 11 rows or fewer the bar cannot move.
-        If AzFC > 11 Then
-            FC_ScrollBar.Maximum = AzFC - 11
+        ' For example, 25 rows give a Maximum of 15. With 10 rows or fewer the bar cannot move.
+        If AzFC > 10 Then
+            FC_ScrollBar.Maximum = AzFC - 10
         Else
             FC_ScrollBar.Maximum = 0
         End If
