@@ -85,10 +85,10 @@ Partial Public Class Panel_Trade_Overview
             p += 1
         Next
 
-        ' The scroll maximum is the row count less 10. With 25 rows Maximum is 15. With 10 or
+        ' The scroll maximum is the row count less 9. With 25 rows Maximum is 16. With 9 or
         ' fewer rows it is 0 and the list cannot scroll.
-        If AzFM > 10 Then
-            FM_ScrollBar.Maximum = AzFM - 10
+        If AzFM > 9 Then
+            FM_ScrollBar.Maximum = AzFM - 9
         Else
             FM_ScrollBar.Maximum = 0
         End If
