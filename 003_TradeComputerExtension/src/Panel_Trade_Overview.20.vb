@@ -81,12 +81,12 @@ Partial Public Class Panel_Trade_Overview
         Dim Abs2 As Integer = CInt(Row + Abs - 1)
         If TS_Preview = False Then
             If FM_Rares = True Then
-                If Ar_FM(Abs2, 5) = -1 Then
+                If Ar_FM(Abs2, 2) = -1 Then
                     ShipDestination.Destination.StationID = Ar_FM(Abs2, 5)
                     ShipDestination.Destination.StarID = Ar_DBRegMarkets(ShipDestination.Destination.StationID, 3)
                 Else
-                    ' In rares mode, when column 5 is not -1 it holds a star ID, so no station is
-                    ' set.
+                    ' In rares mode, a stock of -2 marks a row of the unregistered markets, whose
+                    ' column 5 holds a star ID, so no station is set.
                     ShipDestination.Destination.StationID = 0
                     ShipDestination.Destination.StarID = Ar_FM(Abs2, 5)
                 End If
