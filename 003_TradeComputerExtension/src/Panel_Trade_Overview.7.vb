@@ -330,7 +330,7 @@ Partial Public Class Panel_Trade_Overview
 			POS_Value_State.Text = MD_VELRELIN_Vars.CL_NoData
 			POS_Value_Government.Text = MD_VELRELIN_Vars.CL_NoData
 			POS_Value_LastUpdate.Text = MD_VELRELIN_Vars.CL_NoData
-			POS_Pic_Illegal.Visible = True
+			POS_Pic_Illegal.Visible = False
 		End If
 	End Sub
 End Class
