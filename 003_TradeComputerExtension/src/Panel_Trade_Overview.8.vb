@@ -66,7 +66,7 @@ Partial Public Class Panel_Trade_Overview
                 ' price but no stock are left out.
                 If Ar_DBRegMarkets(Current_MarketID, 7) <> 0 Then
                     ' Goods
-                    ReDim ArTMP(AzGoods - 1, 4)
+                    ReDim ArTMP(AzGoods + 1, 4)
                     For i = 1 To AzGoods
                         If ArData_Buy(i, Current_MarketID) <> 0 And ArData_Stock(i, Current_MarketID) <> 0 Then        ' Prüfen op Produktionsgüter
                             ArTMP(Counter, 1) = Ar_DBGoods(i, 1)                                                             ' ID
