@@ -184,7 +184,7 @@ Partial Public Class Panel_Waypoints
             ' between rows while it is visible moves the highlight but does not refresh the
             ' summary.
             If Panel_SummaryInfo.Visible = False Then
-                If Me.Left - Panel_SummaryInfo.Width < ScreenSize.Y Then
+                If Me.Left - Panel_SummaryInfo.Width < ScreenSize.X Then
                     Panel_SummaryInfo.Left = Me.Left + Me.Width + 5
                 Else
                     Panel_SummaryInfo.Left = Me.Left - Panel_SummaryInfo.Width - 5
@@ -439,7 +439,6 @@ Partial Public Class Panel_Waypoints
                     ctrl(0).ForeColor = VELRELIN_Color
                     ctrl2(0).ForeColor = VELRELIN_Color
                     ctrl3(0).ForeColor = VELRELIN_Color
-                    ctrl5(0).Visible = True
                     Panel_ToolTip.SetToolTip(ctrl(0), "")
                     Panel_ToolTip.SetToolTip(ctrl2(0), "")
                     Panel_ToolTip.SetToolTip(ctrl3(0), "")
