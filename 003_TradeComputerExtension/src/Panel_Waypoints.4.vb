@@ -169,9 +169,9 @@ Partial Public Class Panel_Waypoints
                 Panel_SummaryInfo.Left = Me.Left - Panel_SummaryInfo.Width - 5
             End If
 
-            If Ar_Bookmarks(Num + R - 1, 7) = 1 Then Panel_SummaryInfo.Show_SystemSummary(Ar_Bookmarks(Num + R - 1, 2), False)
-            If Ar_Bookmarks(Num + R - 1, 7) = 2 Then Panel_SummaryInfo.Show_Location(Ar_Bookmarks(Num + R - 1, 3))
-            If Ar_Bookmarks(Num + R - 1, 7) = 3 Then Panel_SummaryInfo.Show_Market(Ar_Bookmarks(Num + R - 1, 4), True)
+            If Ar_Bookmarks(Num + R - 1, 3) = 1 Then Panel_SummaryInfo.Show_SystemSummary(Stars_FindID(Ar_Bookmarks(Num + R - 1, 4), 0), False)
+            If Ar_Bookmarks(Num + R - 1, 3) = 2 Then Panel_SummaryInfo.Show_Location(Query_Get_LocationID(Ar_Bookmarks(Num + R - 1, 4), Ar_Bookmarks(Num + R - 1, 5)))
+            If Ar_Bookmarks(Num + R - 1, 3) = 3 Then Panel_SummaryInfo.Show_Market(Query_Get_MarketID(Ar_Bookmarks(Num + R - 1, 4), Ar_Bookmarks(Num + R - 1, 5)), True)
 
             ' This keeps the summary panel on screen, with a 5 px margin at the bottom.
             If Panel_SummaryInfo.Top + Panel_SummaryInfo.Height > ScreenSize.Height Then
@@ -182,9 +182,9 @@ Partial Public Class Panel_Waypoints
             ' DoEvents lets the panel paint before its section frame is made visible.
             Application.DoEvents()
 
-            If Ar_Bookmarks(Num + R - 1, 7) = 1 Then Panel_SummaryInfo.FRM_StarSummary.Visible = True
-            If Ar_Bookmarks(Num + R - 1, 7) = 2 Then Panel_SummaryInfo.FRM_Locations.Visible = True
-            If Ar_Bookmarks(Num + R - 1, 7) = 3 Then Panel_SummaryInfo.FRM_Markets.Visible = True
+            If Ar_Bookmarks(Num + R - 1, 3) = 1 Then Panel_SummaryInfo.FRM_StarSummary.Visible = True
+            If Ar_Bookmarks(Num + R - 1, 3) = 2 Then Panel_SummaryInfo.FRM_Locations.Visible = True
+            If Ar_Bookmarks(Num + R - 1, 3) = 3 Then Panel_SummaryInfo.FRM_Markets.Visible = True
 
             Me.Refresh()
 
