@@ -158,7 +158,7 @@ Module Scan_Elite
                         ' This is the longer form, Journal.YYYY-MM-DDTHHMMSS.NN.log. The part
                         ' number sits at characters 27-28. Val on characters 9-20 stops at the
                         ' first "-", so Pri holds only the year here.
-                        Dim aktFT As String = Replace(Replace(aktFile, "Journal.", ""), ".01.log", "")
+                        Dim aktFT As String = Mid(aktFile, 9, 17)
                         Dim jn As String = Left(aktFT, 10)
                         aktFT = Replace(aktFT, jn & "T", "")
                         Dim jt As String = Left(aktFT, 2) & ":" & Mid(aktFT, 3, 2) & ":" & Right(aktFT, 2)
@@ -233,16 +233,17 @@ Module Scan_Elite
                 If MsgBox(unprocessedJournals - 1 & " UNPROCESSED JOURNALS DETECTED!" & vbCrLf & vbCrLf & "START PROCESSING NOW?" _
                        , (MsgBoxStyle.YesNo + MsgBoxStyle.MsgBoxSetForeground), "REQUEST") = MsgBoxResult.Yes Then
                     Panel_Journal.Show()
+                    Dim firstUnprocessed As Long = azJournalFiles - unprocessedJournals
                     For cnt3 As Long = 1 To unprocessedJournals
                         Panel_Journal.TXT_Journals.Text = "JOURNALS: (" & unprocessedJournals - (cnt3) & " left)"
                         Panel_Journal.LB_Files.Items.Clear()
                         Panel_Journal.LB_Events.Items.Clear()
                         For cnt4 As Long = cnt3 To unprocessedJournals
-                            Panel_Journal.LB_Files.Items.Add(jFiles2(cnt4 - 1, 3))
+                            Panel_Journal.LB_Files.Items.Add(jFiles2(firstUnprocessed + cnt4 - 1, 3))
                         Next
                         Panel_Journal.LB_Events.SelectedItem = 0
-                        If vergleichsFT <= jFiles2(cnt3, 4) Then
-                            EDJournal_auslesen(SGPath & "\" & jFiles2(cnt3 - 1, 3))
+                        If vergleichsFT <= jFiles2(firstUnprocessed + cnt3 - 1, 4) Then
+                            EDJournal_auslesen(SGPath & "\" & jFiles2(firstUnprocessed + cnt3 - 1, 3))
                             AzJournal_Processed = 0
                             Events_bestimmen()
 
@@ -647,6 +648,7 @@ Module Scan_Elite
                     .StarSystemID = Stars_FindID(.StarSystemName, .SystemAdress)
 
                     'find the StarClassID
+                    aStarClassID = 0
                     For f2 As Integer = 1 To UBound(Ar_DBStarTypes)
                         If .StarClass = Ar_DBStarTypes(f2, 2) Then
                             aStarClassID = Ar_DBStarTypes(f2, 1)
@@ -814,10 +816,10 @@ Module Scan_Elite
                 For cnt1 As Integer = 0 To FSSSignals.Count - 1
                     Dim iElement As CartoInfoClass = FSSSignals(cnt1)
                     writetext.WriteLine("")
-                    writetext.WriteLine("      BodyName" & cnt1 & "=""" & iElement.BodyName & """")
-                    writetext.WriteLine("      BodyClass" & cnt1 & "=""" & iElement.BodyClass & """")
-                    writetext.WriteLine("      Signals" & cnt1 & "=""" & iElement.Signals & """")
-                    writetext.WriteLine("      StarID" & cnt1 & "=""" & iElement.Terraformable & """")
+                    writetext.WriteLine("      BodyName" & cnt1 & "=""" & System.Security.SecurityElement.Escape(CStr(iElement.BodyName)) & """")
+                    writetext.WriteLine("      BodyClass" & cnt1 & "=""" & System.Security.SecurityElement.Escape(CStr(iElement.BodyClass)) & """")
+                    writetext.WriteLine("      Signals" & cnt1 & "=""" & System.Security.SecurityElement.Escape(CStr(iElement.Signals)) & """")
+                    writetext.WriteLine("      StarID" & cnt1 & "=""" & System.Security.SecurityElement.Escape(CStr(iElement.Terraformable)) & """")
                 Next
                 writetext.WriteLine("")
                 writetext.WriteLine("   >")
