@@ -293,7 +293,7 @@ Public Class ShipDestinationClass
         If PanelState.Map_Loaded = True Then
             Panel_Map.TargetID = -1
             For i As Integer = 0 To AzObjects - 1
-                If Ar_Objects(i, 2) = ShipDestination.Destination.LocationID And Ar_Objects(i, 2) <> 1 Then
+                If Ar_Objects(i, 2) = ShipDestination.Destination.LocationID And Ar_Objects(i, 1) <> 1 Then
                     ' The map's TargetID is zero-based, hence the + 1 in the icon name. With no
                     ' match it stays -1, and Find returns an empty array, which the Count check
                     ' handles.
