@@ -213,7 +213,7 @@ Partial Public Class VELRELIN_Launcher_UI
             MD_SQLite_Import.SQLite_Import_Count(TempDir & "\DB\Resources.db", "Rares", False)
             ENT_Wares.Text = Format(MD_VELRELIN_Vars.DataCount + Total, "###,###,###,##0")
             If MD_VELRELIN_Vars.AzRares = 136 Then
-                Selected_Wares = False
+                Selected_Wares = True
             Else
                 Selected_Wares = False
             End If
