@@ -342,9 +342,9 @@ ExitSub:
                     j = j + 1 '   Sequence number
                     For k As Long = 1 To UBound(Ar_IMPPersonal, 2)
 
-                        ' Kept rows are written at their source index i, not at j, so filtered
-                        ' rows leave empty rows in between. j only counts the kept ones.
-                        ArUpdate(i, k) = Ar_IMPPersonal(i, k)
+                        ' Kept rows are written at index j, so they are packed from row 1
+                        ' and j counts the kept ones.
+                        ArUpdate(j, k) = Ar_IMPPersonal(i, k)
 
                     Next
                 End If
