@@ -471,7 +471,7 @@ Partial Public Class VELRELIN_Launcher_UI
 
                 For z As Integer = 1 To az_target
 
-                    If Replace(SourceEntry(x - 1), TempDir, "") = Replace(Logentry(z - 1), AppPath & "\TDM\DB\", "") Then
+                    If Replace(SourceEntry(x - 1), TempDir & "\", "") = Replace(Logentry(z - 1), AppPath & "\TDM\DB\", "") Then
 
                         IO.File.Copy(SourceEntry(x - 1) & "\DB\VELRELIN_Logbook.db", Logentry(z - 1) & "\DB\VELRELIN_Logbook.db", True)
                         If (PosCommander = -1 And Replace(Logentry(z - 1), AppPath & "\TDM\DB\", "").Contains(PNAME)) Then
