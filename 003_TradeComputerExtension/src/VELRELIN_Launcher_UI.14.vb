@@ -287,7 +287,7 @@ Partial Public Class VELRELIN_Launcher_UI
                         ' displayed count is a running total. For example, two folders with 100
                         ' missions and 50 history rows each end at 300.
                         Recs += 1
-                        If Transfer_Halted = True Then : Status_Missions = 1 : Return : End If
+                        If Transfer_Halted = True Then : Status_Missions = 1 : GoTo Halted : End If
                         ENT_Missions.Text = Format(Recs, "###,###,###,##0") : Application.DoEvents()
 
                         ' The column range for missions follows the array's width. Mission history
@@ -303,7 +303,7 @@ Partial Public Class VELRELIN_Launcher_UI
                     For Line = 0 To AzMissionHistory - 1
 
                         Recs += 1
-                        If Transfer_Halted = True Then : Status_Missions = 1 : Return : End If
+                        If Transfer_Halted = True Then : Status_Missions = 1 : GoTo Halted : End If
                         ENT_Missions.Text = Format(Recs, "###,###,###,##0") : Application.DoEvents()
 
                         For Column = 1 To 28
@@ -323,7 +323,8 @@ Partial Public Class VELRELIN_Launcher_UI
         Next
 
         ' Each pass of the loop imports the same table names from another folder. These calls load
-        ' the current player's tables again once the scan is done.
+        ' the current player's tables again once the scan is done or stopped.
+Halted:
         MD_SQLite_Import.SQLite_Import(Player.Folder & "\DB\VELRELIN_Missions.db", "Missions")
         MD_SQLite_Import.SQLite_Import(Player.Folder & "\DB\VELRELIN_Missions.db", "MissionHistory")
 
@@ -381,7 +382,7 @@ Partial Public Class VELRELIN_Launcher_UI
                     For Line = 1 To AzBounty
 
                         Recs += 1
-                        If Transfer_Halted = True Then : Status_History = 1 : Return : End If
+                        If Transfer_Halted = True Then : Status_History = 1 : GoTo Halted : End If
                         ENT_History.Text = Format(Recs, "###,###,###,##0") : Application.DoEvents()
 
                         For Column = 1 To 6
@@ -398,7 +399,7 @@ Partial Public Class VELRELIN_Launcher_UI
                     For Line = 1 To AzHistoryBounty
 
                         Recs += 1
-                        If Transfer_Halted = True Then : Status_History = 1 : Return : End If
+                        If Transfer_Halted = True Then : Status_History = 1 : GoTo Halted : End If
                         ENT_History.Text = Format(Recs, "###,###,###,##0") : Application.DoEvents()
 
                         For Column = 1 To 7
@@ -417,7 +418,7 @@ Partial Public Class VELRELIN_Launcher_UI
                     For Line = 1 To AzHistory
 
                         Recs += 1
-                        If Transfer_Halted = True Then : Status_History = 1 : Return : End If
+                        If Transfer_Halted = True Then : Status_History = 1 : GoTo Halted : End If
                         ENT_History.Text = Format(Recs, "###,###,###,##0") : Application.DoEvents()
 
                         For Column = 1 To 18
@@ -431,7 +432,7 @@ Partial Public Class VELRELIN_Launcher_UI
                     For Line = 1 To AzHistoryCom
 
                         Recs += 1
-                        If Transfer_Halted = True Then : Status_History = 1 : Return : End If
+                        If Transfer_Halted = True Then : Status_History = 1 : GoTo Halted : End If
                         ENT_History.Text = Format(Recs, "###,###,###,##0") : Application.DoEvents()
 
                         For Column = 1 To 2
@@ -450,6 +451,7 @@ Partial Public Class VELRELIN_Launcher_UI
 
         Next
 
+Halted:
         MD_SQLite_Import.SQLite_Import(Player.Folder & "\DB\VELRELIN_History.db", "Bounty")
         MD_SQLite_Import.SQLite_Import(Player.Folder & "\DB\VELRELIN_History.db", "History_Bounty")
         MD_SQLite_Import.SQLite_Import(Player.Folder & "\DB\VELRELIN_History.db", "History_Cash")
