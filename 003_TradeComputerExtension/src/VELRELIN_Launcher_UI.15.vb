@@ -325,7 +325,7 @@ Partial Public Class VELRELIN_Launcher_UI
 
                         Repair_DB = False
 
-                        If Status_Bookmarks >= 0 Or Status_Cartography >= 0 Or Status_Factions >= 0 Or Status_History >= 0 Or Status_Locations >= 0 Or Status_Logbook >= 0 Or Status_Markets >= 0 Or Status_Missions >= 0 Or Status_Panel >= 0 Or Status_Personal >= 0 Or Status_Stars >= 0 Or Status_UMarkets >= 0 Or Status_Wares >= 0 Or Status_Explorations >= 0 Then
+                        If Status_Bookmarks >= 0 And Status_Cartography >= 0 And Status_Factions >= 0 And Status_History >= 0 And Status_Locations >= 0 And Status_Logbook >= 0 And Status_Markets >= 0 And Status_Missions >= 0 And Status_Panel >= 0 And Status_Personal >= 0 And Status_Stars >= 0 And Status_UMarkets >= 0 And Status_Wares >= 0 And Status_Explorations >= 0 Then
                             WARN_Database.Visible = False
                         End If
 
@@ -493,14 +493,14 @@ Partial Public Class VELRELIN_Launcher_UI
 
                     For ix = 1 To AzDBStars
 
-                        ' IDs must be strictly ascending, because the loop only ends when DNo
-                        ' reaches the row's ID. ItemPosition counts the placeholders already
+                        ' Placeholders are added only while DNo is below the row's ID, so a
+                        ' duplicate or descending ID adds none. ItemPosition counts the placeholders already
                         ' added, so DNo is the next missing ID. Example: IDs 1, 2, 5, 6 get
                         ' placeholders 3 and 4 at ix = 3; at ix = 4, DNo = 4 + 2 = 6 matches and
                         ' nothing is added.
                         If Ar_DBStars(ix, 1) <> ix Then
                             DNo = ix + ItemPosition
-                            Do Until Ar_DBStars(ix, 1) = DNo
+                            Do While DNo < Ar_DBStars(ix, 1)
                                 StarData(1) = DNo
                                 ' "#EMPTY" marks a placeholder row; the rebuild branch also skips
                                 ' default rows with this name.
