@@ -175,6 +175,9 @@ Partial Public Class VELRELIN_Launcher_UI
                             LocationData(14) = ""
                             LocationData(15) = 0
                             Ar_DBStore(AzCount, 3) = 0
+                            For AzCount_Col As Integer = 2 To 15
+                                Ar_DBStore(AzCount, AzCount_Col) = LocationData(AzCount_Col)
+                            Next
                             DB_Locations_ModEntry()
                             Status_Locations = 1
                             Exit For
