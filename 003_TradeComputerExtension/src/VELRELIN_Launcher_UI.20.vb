@@ -10,7 +10,7 @@ Partial Public Class VELRELIN_Launcher_UI
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
-        ' Holds at most 500001 lines, indices 0 to 500000, one raw JSON line per station.
+        ' Starts with 500001 lines, indices 0 to 500000, and grows as needed; one raw JSON line per station.
         Dim EDSM_DB(500000) As String
         Dim Counter As Integer = 0
         TextString = "READING STATION DATABASE"
@@ -19,6 +19,9 @@ Partial Public Class VELRELIN_Launcher_UI
         Using reader As System.IO.StreamReader = New System.IO.StreamReader(AppPath & "\DUMP\Stations.jsonl")
             Do While reader.EndOfStream = False
                 Dim line As String = reader.ReadLine()
+                If Counter >= EDSM_DB.GetUpperBound(0) Then
+                    ReDim Preserve EDSM_DB(Counter * 2)
+                End If
                 EDSM_DB(Counter) = line
                 Counter += 1
                 ' Lets the form repaint while a large file is read on the UI thread.
