@@ -272,11 +272,11 @@ Partial Public Class VELRELIN_Launcher_UI
                                     ' for every new system.
                                     ReDimEx(Ar_DBStars, AzDBStars + 2500, UBound(StarData))
 
-                                    If UBound(Ar_NHRF_Add) < AzNHRF_Add Then
+                                End If
 
-                                        ReDimEx(Ar_NHRF_Add, AzNHRF_Add + 2500, UBound(StarData))
+                                If UBound(Ar_NHRF_Add) < AzNHRF_Add Then
 
-                                    End If
+                                    ReDimEx(Ar_NHRF_Add, AzNHRF_Add + 2500, UBound(StarData))
 
                                 End If
 
