@@ -377,8 +377,8 @@ Partial Public Class VELRELIN_Launcher_UI
                     TXT_RelayService_Off.ForeColor = Color.White
                 End If
                 '-------------------------------------------------------------------------------------------------------------------
-                'Control: max sphere radius 400 LY
-                If Player.InformationSphere_Radius > 400 Then Player.InformationSphere_Radius = 400
+                'Control: max sphere radius 500 LY
+                If Player.InformationSphere_Radius > 500 Then Player.InformationSphere_Radius = 500
                 'Control: min sphere radius 50 LY
                 If Player.InformationSphere_Radius < 50 Then Player.InformationSphere_Radius = 50
                 'Control: max trade radius 200 LY
