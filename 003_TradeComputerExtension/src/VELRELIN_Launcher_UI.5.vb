@@ -169,9 +169,9 @@ Partial Public Class VELRELIN_Launcher_UI
             Exit Sub
         End If
 
-        ' The clamp compares slider steps, not light years. Sphere steps are 50 LY and trade steps
-        ' 25 LY, so a trade value of 4 (100 LY) holds the sphere at 4 or more (200 LY or more).
-        If TrackBar_SphereRadius.Value < TrackBar_TradeRadius.Value Then TrackBar_SphereRadius.Value = TrackBar_TradeRadius.Value
+        ' The clamp compares light years through the step sizes. Sphere steps are 50 LY and trade steps
+        ' 25 LY, so a trade value of 4 (100 LY) holds the sphere at 2 or more (100 LY or more).
+        If TrackBar_SphereRadius.Value * 2 < TrackBar_TradeRadius.Value Then TrackBar_SphereRadius.Value = (TrackBar_TradeRadius.Value + 1) \ 2
         ' Relay_TempRadius holds the edited sphere radius. This handler neither writes
         ' Player.InformationSphere_Radius nor saves.
         Relay_TempRadius = TrackBar_SphereRadius.Value * 50
