@@ -467,8 +467,9 @@ Partial Public Class VELRELIN_Launcher_UI
                     TXT_EDDB_Process.Text = LastActivity
                     Application.DoEvents()
                 Loop
-                ' After an update, the relay info stops and the panel is reset. With update
-                ' management on, the status shows STANDBY and the button keeps STOP SERVICE.
+                ' After an update, the relay info stops and the panel texts are reset. With update
+                ' management on, the status shows STANDBY. The caller runs the remaining stages, so
+                ' the button keeps STOP SERVICE and the panel stays shown.
                 NorriVanInfo_Stop()
                 AzProcessed = 0
                 StandbyGif.Visible = False
@@ -477,7 +478,7 @@ Partial Public Class VELRELIN_Launcher_UI
                     BTN_StartService.Text = "STOP SERVICE"
                     EDDB_Status = "STANDBY"
                 Else
-                    BTN_StartService.Text = "START SERVICE"
+                    BTN_StartService.Text = "STOP SERVICE"
                 End If
                 EXT_NorriVan.EDDB_Updating = False
                 TXT_Status.Text = CheckLang(EDDB_Status)
@@ -486,7 +487,7 @@ Partial Public Class VELRELIN_Launcher_UI
                 TXT_Percent.Text = ""
                 TXT_TimeRun.Text = ""
                 TXT_TimeLeft.Text = ""
-                Panel_ProgressBar.Visible = False
+                Panel_ProgressBar.Visible = True
                 Save_Player_Data()
                 Check_Launch()
                 Exit Sub
@@ -567,7 +568,7 @@ Partial Public Class VELRELIN_Launcher_UI
                     BTN_StartService.Text = "STOP SERVICE"
                     EDDB_Status = "STANDBY"
                 Else
-                    BTN_StartService.Text = "START SERVICE"
+                    BTN_StartService.Text = "STOP SERVICE"
                 End If
                 EXT_NorriVan.EDDB_Updating = False
                 TXT_Status.Text = CheckLang(EDDB_Status)
@@ -576,7 +577,7 @@ Partial Public Class VELRELIN_Launcher_UI
                 TXT_Percent.Text = ""
                 TXT_TimeRun.Text = ""
                 TXT_TimeLeft.Text = ""
-                Panel_ProgressBar.Visible = False
+                Panel_ProgressBar.Visible = True
                 Save_Player_Data()
                 Check_Launch()
                 Exit Sub
