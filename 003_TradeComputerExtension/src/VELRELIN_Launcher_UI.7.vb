@@ -518,7 +518,7 @@ Partial Public Class VELRELIN_Launcher_UI
         End If
         If ENT_Explorations.Text <> "" Then CHK_Explorations.Visible = True
 
-        If aSumSel = 16 Then
+        If aSumSel = 14 Then
             CHK_All.BackColor = VELRELIN_Color
         Else
             CHK_All.BackColor = Color.Black
