@@ -67,7 +67,7 @@ Partial Public Class VELRELIN_Launcher_UI
                 ' Otherwise the button falls back to TRANSFER and a new folder must be picked.
                 If Selected_Stars Or Selected_Markets Or Selected_UMarkets Or Selected_Locations Or Selected_Missions _
                     Or Selected_Logbook Or Selected_Personal Or Selected_Bookmarks Or Selected_Wares Or Selected_History _
-                    Or Selected_Routes Or Selected_Panel Or Selected_CartoPics Or Selected_Backups Or Selected_Carto Or Selected_Explorations Then
+                    Or Selected_Routes Or Selected_Panel Or Selected_CartoPics Or Selected_Backups Or Selected_Carto Or Selected_Explorations Or Selected_Factions Then
                     BTN_Transfer.BackColor = Color.Black
                     BTN_Transfer.ForeColor = Color.Yellow
                     BTN_Transfer.Text = "START TRANSFER"
