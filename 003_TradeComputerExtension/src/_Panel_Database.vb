@@ -96,7 +96,7 @@ Partial Public Class Panel_Database
                     Create_Database_Commodity_Table()
                     FRM_Commodity_New()
                 Else
-                    Selected_NewEntry = False
+                    Selected_NewEntry = False : ManualEdit = True
                     If Selected_Temp = "Mod" Then
                         Selected_ModifyEntry = True : Selected_DeleteEntry = False
                         Button_Dehighlight(BTN_New)
