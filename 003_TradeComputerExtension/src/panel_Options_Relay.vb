@@ -78,7 +78,7 @@ Partial Public Class Panel_Options
     End Sub
 
     Private Sub CB_TradeEff_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CB_TradeEff.SelectedIndexChanged
-        If Player.Relay_Activated = True Or Player.Relay_UpdateManagement = False Then Exit Sub
+        If Player.Relay_UpdateManagement = False Then Exit Sub
         If Player.Relay_Service = False Or Player.Relay_Update_Sphere = False Then Exit Sub
 
         Dim Range As Double
@@ -385,7 +385,7 @@ TradeRange:
 
     Private Sub BTN_TraySetup_Click(sender As Object, e As EventArgs) Handles BTN_TraySetup.Click
 
-        If BTN_StartService.Text = "STOP SERVICE" Then Exit Sub
+        If BTN_StartService.Text = CL_StopService Then Exit Sub
 
         Play_Click()
 
