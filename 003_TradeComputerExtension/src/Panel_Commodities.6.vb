@@ -79,7 +79,11 @@ Partial Public Class Panel_Commodities
         Station_Highlight.Visible = False
 
         GoodInfo()
-        Show_PriceList()
+        If BTN_SelectCategory.Text = CL_AllCategories Then
+            Show_PriceList()
+        Else
+            Show_Cat_Only(DisplayCatID)
+        End If
 
         Call Calc_Markets()
         Call Show_Markets()
