@@ -1,0 +1,87 @@
+' The database panel's forms, on databases made from the program's templates: a star system picked
+' for modifying and saved, and a rare commodity's form read for saving with its optional game ID left empty.
+<Collection("Main program state")>
+Public Class DatabasePanelTests
+
+    ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "dbpaneltest_" & Guid.NewGuid().ToString("N"))
+
+    Sub New()
+        My.Computer.FileSystem.CopyDirectory(Path.Combine(StartRulesTests.BuildDir(), "TDM"), Path.Combine(Root, "TDM"))
+        Directory.CreateDirectory(Path.Combine(Root, "DB"))
+        MD_VELRELIN_Vars.AppPath = Root
+        MD_VELRELIN_Vars.Player.Folder = Root
+        MD_VELRELIN_Vars.VELRELIN_LanguageID = 0
+        MD_VELRELIN_Vars.VELRELIN_Color = Drawing.Color.Orange
+        MD_VELRELIN_Vars.VELRELIN_Color_Dark = Drawing.Color.DarkOrange
+        MD_VELRELIN_Vars.DatabaseOpen.Stars = False
+        Ablauf_Startprozedur.Check_Databases()
+    End Sub
+
+    ' Alpha, Beta and Gamma stored in the star database and read in as the program starts.
+    Sub ThreeStoredSystems()
+        Dim names = {"ALPHA", "BETA", "GAMMA"}
+        For s = 1 To 3
+            MD_VELRELIN_Vars.StarData = New Object(19) {}
+            MD_VELRELIN_Vars.StarData(1) = s
+            MD_VELRELIN_Vars.StarData(2) = names(s - 1)
+            MD_VELRELIN_Vars.StarData(3) = s * 10.0
+            MD_VELRELIN_Vars.StarData(4) = 0.0
+            MD_VELRELIN_Vars.StarData(5) = 0.0
+            MD_VELRELIN_Vars.StarData(9) = names(s - 1) & " FACTION"
+            MD_VELRELIN_Vars.StarData(18) = 1000 + s
+            MD_SQLite_Database_Access.DB_StarSystems_AddEntry()
+        Next
+        MD_SQLite_Database_Access.DB_StarSystems_IMPORT()
+        Assert.Equal(3, MD_VELRELIN_Vars.AzDBStars)
+        MD_VELRELIN_Vars.Ar_SystemContent = New Object(MD_VELRELIN_Vars.AzDBStars + 500, 23) {}
+    End Sub
+
+    ' Modify, pick Beta from the name list, change its faction and save: Beta's record takes the
+    ' new faction, and Gamma, the last record, keeps its own.
+    <Fact>
+    Sub ModifiedStarSystem_IsSavedIntoItsOwnRecord()
+        ThreeStoredSystems()
+        Using panel As New Panel_Database
+            panel.Selected_StarSystems = True
+            panel.BTN_Modify_Clicked()
+            panel.LB_Data.Items.Add("BETA")
+            panel.LB_Data.SelectedIndex = 0
+            Assert.Equal("BETA FACTION", panel.Value_SystemFaction.Text)
+
+            panel.Value_SystemFaction.Text = "NEW FACTION"
+            panel.FRM_StarSystem_SaveStarData()
+        End Using
+
+        Assert.Equal({"BETA", "NEW FACTION"}, {CStr(MD_VELRELIN_Vars.Ar_DBStars(2, 2)), CStr(MD_VELRELIN_Vars.Ar_DBStars(2, 9))})
+        Assert.Equal({"GAMMA", "GAMMA FACTION"}, {CStr(MD_VELRELIN_Vars.Ar_DBStars(3, 2)), CStr(MD_VELRELIN_Vars.Ar_DBStars(3, 9))})
+    End Sub
+
+    ' Modify a rare commodity (Modify, then the Rare choice), pick it from the name list and clear
+    ' its optional game ID: the save's reading of the form goes through and takes the game ID as 0.
+    <Fact>
+    Sub RareCommodity_IsSavedWithAnEmptyGameID()
+        MD_Import_DBs.IMP_DBGoods()
+        MD_Import_DBs.IMP_DBCategory()
+        MD_Import_DBs.IMP_LOG_Rares()
+        MD_Import_DBs.IMP_LANG_Rares()
+        MD_Language.CL_Preprocess()
+        Dim rare As String = CStr(MD_VELRELIN_Vars.Ar_DBRares(1, 2)).ToUpperInvariant()
+        Using panel As New Panel_Database
+            ' What the Commodities section button leaves: its form with the plain button labels.
+            panel.Selected_Commodities = True
+            panel.BTN_New.Text = MD_VELRELIN_Vars.CL_NewEntry
+            panel.BTN_Modify.Text = MD_VELRELIN_Vars.CL_ModEntry
+            panel.BTN_Modify_Clicked()
+            panel.BTN_Modify_Clicked()
+            panel.LB_Data.Items.Add(rare)
+            panel.LB_Data.SelectedIndex = 0
+            Assert.Equal(rare, panel.Value_CommodityName.Text)
+
+            panel.Value_CommodityFrontierID.Text = ""
+            panel.FRM_Commodity_GetWareData()
+        End Using
+
+        Assert.Equal(0D, CDec(MD_VELRELIN_Vars.WareData(7)))
+    End Sub
+
+End Class
