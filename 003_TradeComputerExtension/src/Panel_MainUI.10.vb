@@ -72,6 +72,7 @@ Partial Public Class Panel_MainUI
                 PlaceText_2.DrawRectangle(Pens.Black, 0, 0, SubImage.Width, SubImage.Height)
 
                 aBrush = New SolidBrush(DESData.StarSystem.FontColor)
+                Textsize = SetStringSize(DESData.StarSystem.Content, DESData.StarSystem.FontSize, FontFactor)
                 PlaceText_2.DrawString(DESData.StarSystem.Content, aFont, aBrush, 0.0F, 0.0F)
 
                 aBrush = New SolidBrush(Color.White)
@@ -79,6 +80,7 @@ Partial Public Class Panel_MainUI
 
 
                 aBrush = New SolidBrush(DESData.Location.FontColor)
+                TextSize2 = SetStringSize(DESData.Location.Content, DESData.Location.FontSize, FontFactor)
                 PlaceText_2.DrawString(DESData.Location.Content, aFont, aBrush, Textsize.Width + TextSize3.Width, 0)
 
 

@@ -92,10 +92,12 @@ Partial Public Class Panel_MainUI
                 gr2.DrawRectangle(Pens.Black, 0, 0, img2.Width, img2.Height)
 
                 brushColor = New SolidBrush(POSData.StarSystem.FontColor)
+                tSize = SetStringSize(POSData.StarSystem.Content, POSData.StarSystem.FontSize, fSize)
                 gr2.DrawString(POSData.StarSystem.Content, aFont, brushColor, 0, 0)
                 brushColor = New SolidBrush(Color.White)
                 gr2.DrawString(": ", aFont2, brushColor, tSize.Width, -2)
                 brushColor = New SolidBrush(POSData.Location.FontColor)
+                tSize2 = SetStringSize(POSData.Location.Content, POSData.Location.FontSize, fSize)
                 gr2.DrawString(POSData.Location.Content, aFont, brushColor, tSize.Width + tSizer.Width, 0)
                 ' Centres the strip in the panel. For example, a 280 px strip in a 300 px panel is
                 ' drawn at x = 10.

@@ -302,6 +302,7 @@ Partial Public Class Panel_MainUI
                 tmpGraph.DrawRectangle(Pens.Black, 0, 0, tmpGif.Width, tmpGif.Height)
 
                 Dim aBrush As SolidBrush = New SolidBrush(DESData.StarSystem.FontColor)
+                SysSize = SetStringSize(DESData.StarSystem.Content, DESData.StarSystem.FontSize, FontMultiply)
                 tmpGraph.DrawString(DESData.StarSystem.Content, aFont, aBrush, 0, 0)
 
                 aBrush = New SolidBrush(Color.White)
@@ -309,6 +310,7 @@ Partial Public Class Panel_MainUI
                 tmpGraph.DrawString(": ", SysFont, aBrush, SysSize.Width, -2)
 
                 aBrush = New SolidBrush(DESData.Location.FontColor)
+                LocSize = SetStringSize(DESData.Location.Content, DESData.Location.FontSize, FontMultiply)
                 tmpGraph.DrawString(DESData.Location.Content, aFont, aBrush, SysSize.Width + aSeparation.Width, 0)
 
                 DESGraph.DrawImage(tmpGif, New Rectangle(CInt(Panel_DestinationDisplay.Width / 2 - tmpGif.Width / 2), CInt(Panel_DestinationDisplay.Height / 2 - tmpGif.Height / 2), tmpGif.Width, tmpGif.Height))
