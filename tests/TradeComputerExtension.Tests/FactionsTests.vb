@@ -44,4 +44,94 @@ Public Class FactionsTests
         End Using
     End Sub
 
+    ' LAVE RADIO in three systems as jumps stored them: ALPHA (star 1, where the commander is, 20 %),
+    ' BETA (star 2, 60 %) and GAMMA (star 3, 40 %), each with one other faction of its own.
+    Function PanelOnThreeSystems() As Panel_Factions
+        For Each f In {({"LAVE RADIO", 1, "ALPHA", 0.2D}), ({"ALPHA GUARD", 1, "ALPHA", 0.8D}),
+                       ({"LAVE RADIO", 2, "BETA", 0.6D}), ({"BETA GUARD", 2, "BETA", 0.4D}),
+                       ({"LAVE RADIO", 3, "GAMMA", 0.4D}), ({"GAMMA GUARD", 3, "GAMMA", 0.6D})}
+            MD_VELRELIN_Vars.FactionData = {Nothing, f(0), f(1), f(2), "NONE", "DEMOCRACY", f(3), "INDEPENDENT", 516073L, "10:00:00", 0}
+            MD_SQLite_Database_Access.DB_Factions_AddEntry()
+        Next
+        MD_VELRELIN_Vars.Ar_DBStars = New Object(3, 19) {}
+        For s = 1 To 3
+            MD_VELRELIN_Vars.Ar_DBStars(s, 1) = s
+            MD_VELRELIN_Vars.Ar_DBStars(s, 2) = {"", "ALPHA", "BETA", "GAMMA"}(s)
+            MD_VELRELIN_Vars.Ar_DBStars(s, 7) = "NOTES OF " & MD_VELRELIN_Vars.Ar_DBStars(s, 2)
+            MD_VELRELIN_Vars.Ar_DBStars(s, 15) = ""
+        Next
+        MD_VELRELIN_Vars.AzDBStars = 3
+        MD_VELRELIN_Vars.Ar_DBFactionStates = New Object(0, 2) {}
+        MD_VELRELIN_Vars.VELRELIN_Color = Drawing.Color.Orange
+        MD_VELRELIN_Vars.VELRELIN_Color_Dark = Drawing.Color.SaddleBrown
+        MD_VELRELIN_Vars.Current.StarID = 1
+        MD_VELRELIN_Vars.Ar_TrackFaction(1) = "LAVE RADIO"
+        MD_VELRELIN_Vars.AzTrackFaction = 1
+        Dim panel As New Panel_Factions()
+        panel.BTN_Faction.Text = "LAVE RADIO"
+        Return panel
+    End Function
+
+    ' A click on one of the panel's own controls, as the user makes it.
+    Shared Sub Click(panel As Panel_Factions, handler As String, Optional control As String = Nothing)
+        Dim sender As Object = If(control Is Nothing, Nothing, panel.Controls.Find(control, True)(0))
+        GetType(Panel_Factions).GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(panel, {sender, EventArgs.Empty})
+    End Sub
+
+    ' The system row drawn in the selection colour (the list holds under ten rows, so none is
+    ' scrolled away).
+    Shared Function HighlightedSystem(panel As Panel_Factions) As String
+        Return Enumerable.Range(1, panel.AzFactionSystems).Select(Function(i) panel.Controls.Find("Star" & i, True)(0)).
+            Where(Function(c) c.BackColor = MD_VELRELIN_Vars.VELRELIN_Color).Select(Function(c) c.Text).Single()
+    End Function
+
+    ' With the systems sorted by influence (BETA, GAMMA, ALPHA), opening the faction still selects
+    ' the commander's system and shows its factions and notes.
+    <Fact>
+    Sub OpeningTheFactionOnTheInfluenceSort_ShowsTheCommandersSystem()
+        Using panel = PanelOnThreeSystems()
+            Click(panel, "SRT_SS_Influence_Click")
+            Click(panel, "BTN_Faction_Click")
+
+            Assert.Equal({"BETA", "GAMMA", "ALPHA"}, {panel.Star1.Text, panel.Star2.Text, panel.Star3.Text})
+            Assert.Equal("ALPHA", HighlightedSystem(panel))
+            Assert.Equal("NOTES OF ALPHA", panel.SSD_Notebox.Text)
+            Assert.Equal({"ALPHA GUARD", "LAVE RADIO"}, {panel.Faction1.Text, panel.Faction2.Text}.OrderBy(Function(n) n))
+        End Using
+    End Sub
+
+    ' A system picked in the list stays the selected one when the list is sorted again, so the
+    ' notes saved next go to the system whose notes are shown.
+    <Fact>
+    Sub SortingTheSystems_KeepsThePickedSystemSelected()
+        Using panel = PanelOnThreeSystems()
+            Click(panel, "BTN_Faction_Click")
+            Click(panel, "Rank10_Click", "Star3")
+            Assert.Equal("GAMMA", HighlightedSystem(panel))
+
+            Click(panel, "SRT_SS_Influence_Click")
+
+            Assert.Equal({"BETA", "GAMMA", "ALPHA"}, {panel.Star1.Text, panel.Star2.Text, panel.Star3.Text})
+            Assert.Equal("GAMMA", HighlightedSystem(panel))
+            Assert.Equal("NOTES OF GAMMA", panel.SSD_Notebox.Text)
+        End Using
+    End Sub
+
+    ' A new faction's name is looked up from its second letter on; names the game gives with a
+    ' bracket, a star or a percent sign are listed, not refused.
+    <Fact>
+    Sub NewFactionName_WithBracketsOrWildcards_ListsTheKnownNames()
+        For Each f In {"PILOTS [PS4] UNION", "A*STAR CORP", "100% PURE", "PILOTS OF LAVE"}
+            MD_VELRELIN_Vars.FactionData = {Nothing, f, 1, "ALPHA", "NONE", "DEMOCRACY", 0.25D, "INDEPENDENT", 516073L, "10:00:00", 0}
+            MD_SQLite_Database_Access.DB_Factions_AddEntry()
+        Next
+        Using panel As New Panel_Factions()
+            Dim listed = Function(typed As String) DirectCast(panel.AllFactionList(typed), Object()).Cast(Of String)().ToArray()
+            Assert.Equal({"PILOTS [PS4] UNION"}, listed("PILOTS ["))
+            Assert.Equal({"A*STAR CORP"}, listed("A*S"))
+            Assert.Equal({"100% PURE"}, listed("100% P"))
+            Assert.Equal({"PILOTS OF LAVE", "PILOTS [PS4] UNION"}, listed("PILOTS"))
+        End Using
+    End Sub
+
 End Class
