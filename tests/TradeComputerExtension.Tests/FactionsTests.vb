@@ -134,4 +134,21 @@ Public Class FactionsTests
         End Using
     End Sub
 
+    ' A newly tracked faction no jump has stored yet: its list is empty and no system is selected,
+    ' so notes typed and saved there are not stored on any system, and saving does not throw.
+    <Fact>
+    Sub SavingNotes_ForATrackedFactionWithNoSystems_StoresNothing()
+        Using panel = PanelOnThreeSystems()
+            MD_VELRELIN_Vars.Ar_TrackFaction(1) = "NEW ALLIANCE"
+            panel.BTN_Faction.Text = "NEW ALLIANCE"
+            Click(panel, "BTN_Faction_Click")
+            Assert.Equal(0, panel.AzFactionSystems)
+
+            panel.SSD_Notebox.Text = "TYPED WITH NO SYSTEM"
+            panel.Save_Notes()
+
+            Assert.Equal({"NOTES OF ALPHA", "NOTES OF BETA", "NOTES OF GAMMA"}, {1, 2, 3}.Select(Function(s) CStr(MD_VELRELIN_Vars.Ar_DBStars(s, 7))))
+        End Using
+    End Sub
+
 End Class
