@@ -151,7 +151,7 @@ Partial Public Class Panel_Navigation
         TXT_SSF_PopulatedOnly.Text = CheckLang("ONLY POPULATED STAR SYSTEMS")
         TXT_SSF_ScoopableOnly.Text = CheckLang("ONLY SCOOPABLE PRIMARY STARS")
         TXT_SSF_JumpRange.Text = CheckLang("CURRENT JUMP RANGE")
-        TXT_SLF_TradeRange.Text = CheckLang("CURRENT") & " " & CL_TradeRange
+        TXT_SSF_TradeRange.Text = CheckLang("CURRENT") & " " & CL_TradeRange
         TXT_SSF_HasUnregistered.Text = CheckLang("HAS UNREGISTERED MARKETS")
         TXT_SSF_HasRegistered.Text = CheckLang("HAS REGISTERED MARKETS")
         BTN_SS_ClearFilter.Text = CheckLang("CLEAR ALL FILTER")
@@ -270,7 +270,7 @@ Partial Public Class Panel_Navigation
         TXT_SLF_Security.Text = CL_Security
         TXT_SLF_LocNote.Text = CheckLang("LOCATION NOTE")
         TXT_SLF_JumpRange.Text = TXT_TMF_JumpRange.Text
-        TXT_SSF_TradeRange.Text = TXT_SSF_TradeRange.Text
+        TXT_SLF_TradeRange.Text = TXT_SSF_TradeRange.Text
         TXT_SLF_JumpRangeOnly.Text = TXT_TMF_JumpRangeOnly.Text
         TXT_SLF_HasNotes.Text = TXT_SSF_HasNotes.Text
         TXT_SLF_PlanetaryOnly.Text = CheckLang("ONLY PLANETARY-BASED")
