@@ -505,6 +505,7 @@ Partial Public Class Panel_Navigation
         LB_FilterSystem.Items.Add(CL_Unknown)
         LB_FilterSystem.Sorted = True
 
+        RemoveHandler LB_FilterSystem.SelectedIndexChanged, AddressOf LB_FilterSystem_SelectedIndexChanged
         If Nav_StarSystems Then
             If NAV_Filter.SSF_StarClassActive Then
                 LB_FilterSystem.Text = NAV_Filter.SSF_StarClassValue
@@ -514,6 +515,7 @@ Partial Public Class Panel_Navigation
                 LB_FilterSystem.Text = NAV_Filter.RGF_StarClassValue
             End If
         End If
+        AddHandler LB_FilterSystem.SelectedIndexChanged, AddressOf LB_FilterSystem_SelectedIndexChanged
 
         ' Show_SSF_Listbox positions the list, so the height is set afterwards. This stretches the
         ' list from its new Top to the bottom of the filter panel.

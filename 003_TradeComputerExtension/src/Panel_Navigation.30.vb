@@ -333,7 +333,9 @@ Partial Public Class Panel_Navigation
         If NAV_Filter.SLF_TypeActive = True Then
             Dim TmpType As Integer = CInt(NAV_Filter.SLF_TypeValue)
             ' When a type filter is active, that type is preselected in the list.
+            RemoveHandler LB_FilterLocations.SelectedIndexChanged, AddressOf LB_FilterLocations_SelectedIndexChanged
             LB_FilterLocations.Text = LocationTypes(TmpType)
+            AddHandler LB_FilterLocations.SelectedIndexChanged, AddressOf LB_FilterLocations_SelectedIndexChanged
         End If
 
         Show_SLF_Listbox(CType(sender, Control))
@@ -368,7 +370,9 @@ Partial Public Class Panel_Navigation
         If NAV_Filter.SLF_SecurityActive = True Then
             ' The stored key is translated back to its localized text so that the list item
             ' matches.
+            RemoveHandler LB_FilterLocations.SelectedIndexChanged, AddressOf LB_FilterLocations_SelectedIndexChanged
             LB_FilterLocations.Text = CheckLang(NAV_Filter.SLF_SecurityValue)
+            AddHandler LB_FilterLocations.SelectedIndexChanged, AddressOf LB_FilterLocations_SelectedIndexChanged
         End If
 
         Show_SLF_Listbox(CType(sender, Control))
