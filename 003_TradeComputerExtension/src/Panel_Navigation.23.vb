@@ -146,7 +146,7 @@ Partial Public Class Panel_Navigation
                             NavLocs(0).ForeColor = VELRELIN_Color
                             NavLocs(0).BackColor = NavColorScanned
                         End If
-                        If Ar_DBStars(Ar_FTRRegion(CurrentLine - 1, 1), 6) = 3 Then
+                        If Ar_DBStars(Ar_FTRRegion(CurrentLine - 1, 1), 6) >= 3 Then
                             NavBack(0).BackColor = NavColorExplored
                             NavName(0).ForeColor = VELRELIN_Color
                             NavName(0).BackColor = NavColorExplored
