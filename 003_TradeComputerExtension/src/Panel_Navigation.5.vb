@@ -76,7 +76,7 @@ Partial Public Class Panel_Navigation
                 If Ar_DBStars(Ar_FTRStarSystems(i2 - 1, 1), 14) = "ALLIANCE" Then Pic_Star.Image = GFX_AllegianceTypes(3)
                 If Ar_DBStars(Ar_FTRStarSystems(i2 - 1, 1), 14) = "FEDERATION" Then Pic_Star.Image = GFX_AllegianceTypes(5)
                 If Ar_DBStars(Ar_FTRStarSystems(i2 - 1, 1), 14) = "EMPIRE" Then Pic_Star.Image = GFX_AllegianceTypes(2)
-                If Ar_DBStars(Ar_FTRStarSystems(i2 - 1, 1), 14) = "INDEPENDENT" Then Pic_Star.Image = ICO_AllegianceTypes(4)
+                If Ar_DBStars(Ar_FTRStarSystems(i2 - 1, 1), 14) = "INDEPENDENT" Then Pic_Star.Image = GFX_AllegianceTypes(4)
                 If Ar_DBStars(Ar_FTRStarSystems(i2 - 1, 1), 14) = "NONE" Then Pic_Star.Image = GFX_AllegianceTypes(0)
                 If Ar_DBStars(Ar_FTRStarSystems(i2 - 1, 1), 14) = "ENGINEER" Then Pic_Star.Image = GFX_AllegianceTypes(6)
                 If Ar_DBStars(Ar_FTRStarSystems(i2 - 1, 1), 14) = "PILOTS FEDERATION" Then Pic_Star.Image = GFX_AllegianceTypes(7)
