@@ -648,16 +648,16 @@ Partial Public Class Panel_Navigation
 
         Play_Click()
 
-        ' The row slot is added to the scroll offset, less one. Example: slot 3 with the scrollbar
-        ' at 5 gives 7.
-        MD_RowID = Az + MD_Scrollbar.Value - 1
+        ' The row slot is added to the scroll offset, giving the 1-based row. Example: slot 3 with
+        ' the scrollbar at 5 gives 8.
+        MD_RowID = Az + MD_Scrollbar.Value
 
         If FRM_FilterMarkets.Visible = True Then FRM_FilterMarkets.Visible = False
 
         Show_Markets()
         ' Details are shown only when the filtered list has entries. With AzFTRMarkets = 0 only
         ' the redraw happens.
-        If AzFTRMarkets <> 0 Then Show_MD_Details(Ar_FTRMarkets(MD_RowID, 1))
+        If AzFTRMarkets <> 0 Then Show_MD_Details(Ar_FTRMarkets(MD_RowID - 1, 1))
         TXT_DisplayMode.Focus()
 
     End Sub
