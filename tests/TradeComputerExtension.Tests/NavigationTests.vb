@@ -1,0 +1,94 @@
+' The Navigation panel's lists, through its own filter routines: Filter_Logbook over the logbook rows
+' (Ar_DBLogbook: 1 the entry, 2 its day number on the program's shifted calendar, 3 the time, 4 the
+' system, 5 the location, 6 the distance, 7 the note) and Filter_Locations over the stored locations
+' of the location bubble (Ar_DBStore: 3 the type, 4 the system, 7 the distance, 8 the name, 9 the note).
+<Collection("Main program state")>
+Public Class NavigationTests
+
+    ' Today's day number as Filter_Logbook computes it.
+    Shared ReadOnly Today As Long = CLng(Math.Truncate(Date.UtcNow.AddYears(1286).ToOADate()))
+
+    Sub New()
+        MD_VELRELIN_Vars.FL_FTR_System_Level = 0
+        MD_VELRELIN_Vars.FL_FTR_Location_Level = 0
+        MD_VELRELIN_Vars.FL_FTR_Date_Level = 0
+        MD_VELRELIN_Vars.FL_FTR_Time_Level = 0
+        MD_VELRELIN_Vars.FL_FTR_Distance_Level = 0
+        MD_VELRELIN_Vars.FL_FTR_Note_Level = 0
+        MD_VELRELIN_Vars.NAV_Filter = New NAVFilter
+    End Sub
+
+    Shared Function Logged(ParamArray rows As Object()()) As Integer
+        MD_VELRELIN_Vars.AzLogbook = rows.Length
+        MD_VELRELIN_Vars.Ar_DBLogbook = New Object(rows.Length, 7) {}
+        For r = 1 To rows.Length
+            For c = 1 To 7
+                MD_VELRELIN_Vars.Ar_DBLogbook(r, c) = rows(r - 1)(c - 1)
+            Next
+        Next
+        Return rows.Length
+    End Function
+
+    ' The week's filter with today's filter keeps today's entries; a note search with a '*' in it
+    ' finds the note that holds one.
+    <Fact>
+    Sub Logbook_DateAndTodayFiltersTogether_AndANoteSearchWithAnAsterisk()
+        Logged({1, Today - 3, "10:00:00", "SOL", "", 0D, "cargo 2*3 t"},
+               {2, Today, "11:00:00", "LAVE", "", 4.5D, "sold 6 t"},
+               {3, Today, "12:00:00", "DISO", "", 3.1D, ""})
+        Using panel As New Panel_Navigation()
+            MD_VELRELIN_Vars.FL_FTR_Date_Level = 1
+            MD_VELRELIN_Vars.FL_FTR_Time_Level = 1
+            panel.Filter_Logbook()
+            Assert.Equal(2, MD_VELRELIN_Vars.AzFTRLogbook)
+            Assert.Equal({"DISO", "LAVE"}, {MD_VELRELIN_Vars.Ar_FTRLogbook(1, 4), MD_VELRELIN_Vars.Ar_FTRLogbook(2, 4)})
+
+            MD_VELRELIN_Vars.FL_FTR_Date_Level = 0
+            MD_VELRELIN_Vars.FL_FTR_Time_Level = 0
+            MD_VELRELIN_Vars.FL_FTR_Note_Level = 1
+            panel.Controls.Find("FL_FTR_Notes", True)(0).Text = "2*3"
+            panel.Filter_Logbook()
+            Assert.Equal(1, MD_VELRELIN_Vars.AzFTRLogbook)
+            Assert.Equal("SOL", MD_VELRELIN_Vars.Ar_FTRLogbook(1, 4))
+        End Using
+    End Sub
+
+    ' A name or note search with a '*' in it finds the location whose name or note holds one.
+    <Fact>
+    Sub Locations_NameAndNoteSearchesWithAnAsterisk()
+        MD_VELRELIN_Vars.AzDBStars = 2
+        MD_VELRELIN_Vars.Ar_DBStars = New Object(2, 19) {}
+        MD_VELRELIN_Vars.Ar_DBStars(1, 2) = "SOL"
+        MD_VELRELIN_Vars.Ar_DBStars(2, 2) = "LAVE"
+        MD_VELRELIN_Vars.Ar_DBStars(1, 12) = "HIGH"
+        MD_VELRELIN_Vars.Ar_DBStars(2, 12) = "LOW"
+        MD_VELRELIN_Vars.Ar_StarDistance = New Object() {0D, 0D, 10D}
+        Dim stored = {({"CAMP A*1", "first camp"}), ({"CAMP B", "wreck *here*"}), ({"CAMP C", ""})}
+        MD_VELRELIN_Vars.AzStore = stored.Length
+        MD_VELRELIN_Vars.Ar_DBStore = New Object(stored.Length, 15) {}
+        For i = 1 To stored.Length
+            Dim row = New Object() {Nothing, i, 0, 1, 1 + i Mod 2, 0, "", 100D * i, stored(i - 1)(0), stored(i - 1)(1), 0, 0, 0, 0, "", 1}
+            For c = 1 To 15
+                MD_VELRELIN_Vars.Ar_DBStore(i, c) = row(c)
+            Next
+        Next
+        MD_VELRELIN_Vars.Ar_LocationBubble = {1, 2, 3}
+        MD_VELRELIN_Vars.SL_RowID = 0
+
+        Using panel As New Panel_Navigation()
+            MD_VELRELIN_Vars.NAV_Filter.SLF_LocNameActive = True
+            MD_VELRELIN_Vars.NAV_Filter.SLF_LocNameValue = "A*1"
+            panel.Filter_Locations()
+            Assert.Equal(1, MD_VELRELIN_Vars.AzFTRLocations)
+            Assert.Equal("CAMP A*1", MD_VELRELIN_Vars.Ar_FTRLocations(0, 2))
+
+            MD_VELRELIN_Vars.NAV_Filter.SLF_LocNameActive = False
+            MD_VELRELIN_Vars.NAV_Filter.SLF_NoteActive = True
+            MD_VELRELIN_Vars.NAV_Filter.SLF_NoteValue = "*here*"
+            panel.Filter_Locations()
+            Assert.Equal(1, MD_VELRELIN_Vars.AzFTRLocations)
+            Assert.Equal("CAMP B", MD_VELRELIN_Vars.Ar_FTRLocations(0, 2))
+        End Using
+    End Sub
+
+End Class
