@@ -476,7 +476,7 @@ Partial Public Class Panel_Summary
             ' on.
             SumSelectID = Ar_Summary(AzReq, 2)
             SumSelectType = Ar_Summary(AzReq, 1)
-            BTN_DelDes.Visible = True
+            BTN_DelDes.Visible = (Ar_Summary(AzReq, 1) < 3 Or Ar_Summary(AzReq, 1) = 4)
         End If
     End Sub
 
@@ -500,7 +500,7 @@ Partial Public Class Panel_Summary
             End If
             SumSelectID = Ar_Summary(AzReq, 2)
             SumSelectType = Ar_Summary(AzReq, 1)
-            BTN_DelDes.Visible = True
+            BTN_DelDes.Visible = (Ar_Summary(AzReq, 1) < 3 Or Ar_Summary(AzReq, 1) = 4)
         End If
     End Sub
 
