@@ -297,7 +297,7 @@ Partial Public Class Panel_Options
     Play_Click()
     VELRELIN_Color_old = VELRELIN_Color
     VELRELIN_Color_dark_old = VELRELIN_Color_Dark
-    ColorDialog2.ShowDialog()
+    If ColorDialog2.ShowDialog() <> DialogResult.OK Then Exit Sub
     VELRELIN_Color_Dark = ColorDialog2.Color
     Value_SColor_R.Text = VELRELIN_Color_Dark.R
     Value_SColor_G.Text = VELRELIN_Color_Dark.G
@@ -366,8 +366,8 @@ Partial Public Class Panel_Options
 
   Private Sub BTN_ColorVisited_Click(sender As Object, e As EventArgs) Handles BTN_ColorVisited.Click
     Play_Click()
-    ColorDialog3.ShowDialog()
-    ' The dialog's colour is taken as-is once the dialog closes.
+    If ColorDialog3.ShowDialog() <> DialogResult.OK Then Exit Sub
+    ' The dialog's colour is taken as-is once the dialog closes with OK.
     NavColorVisited = ColorDialog3.Color
     Value_ColorVisited_R.Text = NavColorVisited.R
     Value_ColorVisited_G.Text = NavColorVisited.G
@@ -420,7 +420,7 @@ Partial Public Class Panel_Options
 
   Private Sub BTN_ColorScanned_Click(sender As Object, e As EventArgs) Handles BTN_ColorScanned.Click
     Play_Click()
-    ColorDialog4.ShowDialog()
+    If ColorDialog4.ShowDialog() <> DialogResult.OK Then Exit Sub
     NavColorScanned = ColorDialog4.Color
     Value_ColorScanned_R.Text = NavColorScanned.R
     Value_ColorScanned_G.Text = NavColorScanned.G
@@ -473,7 +473,7 @@ Partial Public Class Panel_Options
 
   Private Sub BTN_ColorExplored_Click(sender As Object, e As EventArgs) Handles BTN_ColorExplored.Click
     Play_Click()
-    ColorDialog5.ShowDialog()
+    If ColorDialog5.ShowDialog() <> DialogResult.OK Then Exit Sub
     NavColorExplored = ColorDialog5.Color
     Value_ColorExplored_R.Text = NavColorExplored.R
     Value_ColorExplored_G.Text = NavColorExplored.G
