@@ -291,11 +291,11 @@ Partial Public Class Panel_Options
         ' that stays on screen. The text offers STOP only while the service is running in
         ' automatic mode.
         If Player.Relay_Activated = True And Player.Relay_UpdateManagement = True Then
-            BTN_StartService.Text = "STOP SERVICE"
+            BTN_StartService.Text = CL_StopService
             BTN_StartService.BackColor = VELRELIN_Color
             ToolTip1.SetToolTip(BTN_TraySetup, "Stop the VELRELIN-Relay service to access tray setup")
         Else
-            BTN_StartService.Text = "START SERVICE"
+            BTN_StartService.Text = CL_StartService
             BTN_StartService.BackColor = If(Player.Relay_Service = True, VELRELIN_Color, Color.Gray)
             ToolTip1.SetToolTip(BTN_TraySetup, "Access VELRELIN-Relay tray application setup")
         End If
