@@ -73,10 +73,9 @@ Partial Public Class Panel_Personal
 
             Count = 0
 
-            ' Column 19 (end) decides the bucket: after LastEDSessionStarted is the current
+            ' Column 19 (end) decides the bucket: from LastEDSessionStarted on is the current
             ' session, from LastSessionPlayed up to but not including LastEDSessionStarted is the
-            ' last session, and before LastSessionPlayed is the older group. An end exactly equal
-            ' to LastEDSessionStarted matches neither of the first two tests.
+            ' last session, and before LastSessionPlayed is the older group.
             SortDate = MD_VELRELIN_Functions.ConvertDate(Ar_FTRMissionsSystems(iCount, 19))
             CurrentTime = CInt(Fix(SortDate.ToOADate()))
 
@@ -90,7 +89,7 @@ Partial Public Class Panel_Personal
             ' shifted start and end dates before the later tests run. Those tests then see the
             ' shifted value, not the raw end date, so reordering the blocks or reusing SortDate
             ' changes which buckets a row lands in.
-            If SortDate > MD_VELRELIN_Vars.LastEDSessionStarted Then
+            If SortDate >= MD_VELRELIN_Vars.LastEDSessionStarted Then
                 Count = GetCountMissionSession(UCase(Ar_FTRMissionsSystems(iCount, 5)) & UCase(Ar_FTRMissionsSystems(iCount, 23)))
                 SecondNode = New TreeNode(UCase(Ar_FTRMissionsSystems(iCount, 5)) & " [" & Count & "]") With {.ForeColor = Color.White}
                 ' Only consecutive rows merge into one group, because the value is checked against

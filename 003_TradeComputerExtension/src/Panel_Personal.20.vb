@@ -65,9 +65,9 @@ Partial Public Class Panel_Personal
             factionnode = New TreeNode(Ar_FTRBountyTargets(Red, 2))
             node04 = New TreeNode(Ar_FTRBountyTargets(Red, 4))
 
-            ' Periods are: after LastEDSessionStarted is index 0, from LastSessionPlayed up to
+            ' Periods are: from LastEDSessionStarted on is index 0, from LastSessionPlayed up to
             ' LastEDSessionStarted is index 1, and before LastSessionPlayed is index 2.
-            If BountyDate > MD_VELRELIN_Vars.LastEDSessionStarted Then
+            If BountyDate >= MD_VELRELIN_Vars.LastEDSessionStarted Then
                 factionBountyIndex = 0
                 ' The current session keeps its own previous-name tracker. Last session uses
                 ' OldSystem and older uses OldTarget.
@@ -186,7 +186,7 @@ Partial Public Class Panel_Personal
             systemnode = New TreeNode(MD_VELRELIN_Vars.Ar_DBStars(Ar_FTRBountySystems(Red, 6), 2))
             node04 = New TreeNode(Ar_FTRBountySystems(Red, 4))
 
-            If BountyDate > MD_VELRELIN_Vars.LastEDSessionStarted Then
+            If BountyDate >= MD_VELRELIN_Vars.LastEDSessionStarted Then
                 SystemBountyIndex = 0
                 ' The current session keeps its own previous-name tracker. Last session uses
                 ' OldBodyName and older uses OldStarName.
