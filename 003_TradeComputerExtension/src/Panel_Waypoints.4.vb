@@ -163,7 +163,7 @@ Partial Public Class Panel_Waypoints
             R = SB_Bookmarks.Value
 
             Panel_SummaryInfo.Top = Me.Top + FRM_Bookmarks.Top
-            If Me.Left - Panel_SummaryInfo.Width < ScreenSize.Y Then
+            If Me.Left - Panel_SummaryInfo.Width < ScreenSize.X Then
                 Panel_SummaryInfo.Left = Me.Left + Me.Width + 5
             Else
                 Panel_SummaryInfo.Left = Me.Left - Panel_SummaryInfo.Width - 5
