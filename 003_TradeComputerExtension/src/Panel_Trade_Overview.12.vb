@@ -48,7 +48,7 @@ Partial Public Class Panel_Trade_Overview
             If Destination_MarketID <> 0 Then
                 If Ar_DBRegMarkets(Destination_MarketID, 7) <> 0 Then
                     'count the goods available
-                    SendArray = New Object(0 To AzGoods - 1, 0 To 4) {}
+                    SendArray = New Object(0 To AzGoods + 1, 0 To 4) {}
                     For i = 1 To AzGoods
                         ' A good is listed only when it has both a nonzero buy price and nonzero
                         ' stock.
