@@ -304,4 +304,40 @@ Public Class JournalEventsTests
         Assert.Equal(notes, CStr(MD_Query.Get_ExplorationData("TRIP")(1, 18)))
     End Sub
 
+    ' At the start, the journals begun at or after the last processed time are replayed once the
+    ' commander agrees, from the oldest of them to the newest, here the second part of a session
+    ' named in the dated form; the journal processed before is not read again.
+    <Fact>
+    Sub UnprocessedJournals_AreReplayedUpToTheNewestWhenTheCommanderAgrees()
+        Dim folder = Path.Combine(Root, "Journals")
+        Directory.CreateDirectory(folder)
+        Dim leave = Function(time As String) "{ ""timestamp"":""" & time & """, ""event"":""LeaveBody"", ""StarSystem"":""Sol"", ""SystemAddress"":10477373803, ""Body"":""Earth"", ""BodyID"":3 }"
+        File.WriteAllLines(Path.Combine(folder, "Journal.2026-12-10T100000.01.log"), {leave("2026-12-10T10:01:00Z")})
+        File.WriteAllLines(Path.Combine(folder, "Journal.2026-12-13T100000.01.log"), {leave("2026-12-13T10:01:00Z")})
+        File.WriteAllLines(Path.Combine(folder, "Journal.2026-12-13T100000.02.log"), {leave("2026-12-13T12:01:00Z")})
+        MD_VELRELIN_Vars.SGPath = folder
+        MD_VELRELIN_Vars.VELRELIN_start = True
+        MD_VELRELIN_Vars.abort = False
+        MD_VELRELIN_Vars.LastTimeStampProcessed = New Date(2026, 12, 12, 0, 0, 0)
+        ' player.data, saved after each journal, is left out here: a save in progress skips the others.
+        MD_VELRELIN_Vars.IsSavingFile = True
+
+        ' The question is answered Yes as soon as it shows.
+        Dim t As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim question = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.Text = "REQUEST")
+                               If question IsNot Nothing Then
+                                   t.Stop()
+                                   question.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Yes").PerformClick()
+                               End If
+                           End Sub
+        t.Start()
+        Scan_Elite.UP_Journals_detect()
+        t.Stop()
+        MD_VELRELIN_Vars.IsSavingFile = False
+        MD_VELRELIN_Vars.VELRELIN_start = False
+
+        Assert.Equal(New Date(2026, 12, 13, 12, 1, 0), MD_VELRELIN_Vars.LastTimeStampProcessed)
+    End Sub
+
 End Class
