@@ -469,7 +469,8 @@ Partial Public Class VELRELIN_Launcher_UI
                 Loop
                 ' After an update, the relay info stops and the panel texts are reset. With update
                 ' management on, the status shows STANDBY. The caller runs the remaining stages, so
-                ' the button keeps STOP SERVICE and the panel stays shown.
+                ' the button keeps STOP SERVICE, the run stays marked as updating (the stages build
+                ' their reference data only then) and the panel stays shown.
                 NorriVanInfo_Stop()
                 AzProcessed = 0
                 StandbyGif.Visible = False
@@ -480,7 +481,6 @@ Partial Public Class VELRELIN_Launcher_UI
                 Else
                     BTN_StartService.Text = "STOP SERVICE"
                 End If
-                EXT_NorriVan.EDDB_Updating = False
                 TXT_Status.Text = CheckLang(EDDB_Status)
                 TXT_EDDB_Process.Visible = False
 
@@ -570,7 +570,6 @@ Partial Public Class VELRELIN_Launcher_UI
                 Else
                     BTN_StartService.Text = "STOP SERVICE"
                 End If
-                EXT_NorriVan.EDDB_Updating = False
                 TXT_Status.Text = CheckLang(EDDB_Status)
                 TXT_EDDB_Process.Visible = False
 
