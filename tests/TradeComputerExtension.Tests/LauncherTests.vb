@@ -246,6 +246,33 @@ Public Class LauncherTests
         Assert.Contains(game2, File.ReadAllText(Path.Combine(App, "VELRELIN.config")))
     End Sub
 
+    ' TRANSFER of an old folder with two commanders: each commander's logbook goes to the folder of the
+    ' same name, the current commander's included, through the launcher's own transfer step.
+    <Fact>
+    Sub Transfer_CopiesEachCommandersLogbookToItsOwnFolder()
+        Dim old = Path.Combine(Root, "old")
+        For Each cmdr In {"ALPHA", "BRAVO"}
+            Directory.CreateDirectory(Path.Combine(App, "CMDR", cmdr, "DB"))
+            File.Copy(Path.Combine(App, "TDM/VELRELIN_Logbook.tdm"), Path.Combine(App, "CMDR", cmdr, "DB/VELRELIN_Logbook.db"))
+            Directory.CreateDirectory(Path.Combine(old, "CMDR", cmdr, "DB"))
+            File.Copy(Path.Combine(App, "TDM/VELRELIN_Logbook.tdm"), Path.Combine(old, "CMDR", cmdr, "DB/VELRELIN_Logbook.db"))
+            Sqlite(Path.Combine(old, "CMDR", cmdr, "DB/VELRELIN_Logbook.db"), "INSERT INTO public_Log VALUES (1, 46300, '10:00:00', 'SOL', 'GALILEO', 0, 'LOG OF " & cmdr & "')")
+        Next
+        MD_VELRELIN_Vars.AppPath = App
+        MD_VELRELIN_Vars.Player.Name = "BRAVO"
+        MD_VELRELIN_Vars.Player.Folder = Path.Combine(App, "CMDR", "BRAVO")
+        MD_VELRELIN_Vars.TempDir = old
+        MD_VELRELIN_Vars.RemoteDBVersion = 1971
+        MD_VELRELIN_Vars.Transfer_Halted = False
+        Using launcher As New VELRELIN_Launcher_UI
+            launcher.Prepare_TDM_Folder()
+            launcher.Transfer_Logbook()
+        End Using
+        For Each cmdr In {"ALPHA", "BRAVO"}
+            Assert.Equal("LOG OF " & cmdr, Sqlite(Path.Combine(App, "TDM/DB/CMDR", cmdr, "DB/VELRELIN_Logbook.db"), "SELECT Note FROM public_Log"))
+        Next
+    End Sub
+
     ' A key chosen on the KEYBOARD page for SHOW/HIDE OPTIONS PANEL is saved to VELRELIN.config and shown
     ' again after a restart.
     <Fact>
