@@ -150,7 +150,7 @@ Partial Public Class Panel_Navigation
                     Panel_Distance(0).Visible = True
 
                     'Row Colors
-                    If a = MD_RowID + 1 Then
+                    If a = MD_RowID Then
                         Panel_FTR_Back(0).ForeColor = Color.Black
                         Panel_FTR_Back(0).BackColor = VELRELIN_Color
                         Panel_Name(0).ForeColor = Color.Black

@@ -34,12 +34,12 @@ Partial Public Class Panel_Navigation
         ' Capture the selected market's ID now, because the ReDim below throws away the old
         ' Ar_FTRMarkets and the selection is found again by ID.
         If MD_RowID <> 0 And AzFTRMarkets >= MD_RowID Then
-            OLD_MarketID = Ar_FTRMarkets(MD_RowID, 1)
+            OLD_MarketID = Ar_FTRMarkets(MD_RowID - 1, 1)
         End If
 
         'Highlight - Where am I
         Dim DIS_Highlight As Integer = MD_RowID - MD_Scrollbar.Value
-        If DIS_Highlight < 0 Then DIS_Highlight = 0
+        If DIS_Highlight < 1 Then DIS_Highlight = 1
 
         Dim dt_stands As DataTable 'In-memory table for Trade Stations
 
@@ -351,7 +351,7 @@ Partial Public Class Panel_Navigation
         'If not in window, display first.
         For i1 As Long = 0 To AzFTRMarkets - 1
             If OLD_MarketID = Ar_FTRMarkets(i1, 1) Or (ShipDestination.Enabled And ShipDestination.Destination.StationID = Ar_FTRMarkets(i1, 1)) Then
-                MD_RowID = i1
+                MD_RowID = i1 + 1
 
                 If (MD_RowID - DIS_Highlight) > MD_Scrollbar.Maximum Then
                     MD_Scrollbar.Value = MD_Scrollbar.Maximum
