@@ -126,7 +126,7 @@ Partial Public Class Panel_Navigation
         Dim SQL_Filter As String = ""
 
         If NAV_Filter.TMF_MarketNameActive Then
-            SQL_Filter &= "MarketName LIKE '*" & Replace(NAV_Filter.TMF_MarketNameValue, "'", "''") & "*'"
+            SQL_Filter &= "MarketName LIKE '*" & Replace(Replace(NAV_Filter.TMF_MarketNameValue, "'", "''"), "*", "[*]") & "*'"
         End If
         If NAV_Filter.TMF_StarNameActive Then
             If SQL_Filter <> "" Then SQL_Filter &= " AND "
@@ -148,7 +148,7 @@ Partial Public Class Panel_Navigation
         End If
         If NAV_Filter.TMF_FactionActive Then
             If SQL_Filter <> "" Then SQL_Filter &= " AND "
-            SQL_Filter &= "FactionName LIKE '*" & Replace(NAV_Filter.TMF_FactionValue, "'", "''") & "*'"
+            SQL_Filter &= "FactionName LIKE '*" & Replace(Replace(NAV_Filter.TMF_FactionValue, "'", "''"), "*", "[*]") & "*'"
         End If
         If NAV_Filter.TMF_FactionStateActive Then
             If SQL_Filter <> "" Then SQL_Filter &= " AND "
@@ -200,7 +200,7 @@ Partial Public Class Panel_Navigation
         End If
         If NAV_Filter.TMF_MarketNoteActive Then
             If SQL_Filter <> "" Then SQL_Filter &= " AND "
-            SQL_Filter &= "Notes LIKE '*" & Replace(NAV_Filter.TMF_MarketNoteValue, "'", "''") & "*'"
+            SQL_Filter &= "Notes LIKE '*" & Replace(Replace(NAV_Filter.TMF_MarketNoteValue, "'", "''"), "*", "[*]") & "*'"
         End If
         If NAV_Filter.TMF_HasHangarActive Then
             If SQL_Filter <> "" Then SQL_Filter &= " AND "

@@ -147,7 +147,7 @@ Partial Public Class Panel_Navigation
                     Filter = Filter & " AND "
                 End If
 
-                Filter = Filter & "Faction LIKE '*" & Replace(NAV_Filter.RGF_FactionValue, "'", "''") & "*'"
+                Filter = Filter & "Faction LIKE '*" & Replace(Replace(NAV_Filter.RGF_FactionValue, "'", "''"), "*", "[*]") & "*'"
 
             End If
 
@@ -243,7 +243,7 @@ Partial Public Class Panel_Navigation
                     Filter = Filter & " AND "
                 End If
 
-                Filter = Filter & "Note LIKE '*" & Replace(NAV_Filter.RGF_StarNoteValue, "'", "''") & "*'"
+                Filter = Filter & "Note LIKE '*" & Replace(Replace(NAV_Filter.RGF_StarNoteValue, "'", "''"), "*", "[*]") & "*'"
 
             End If
 

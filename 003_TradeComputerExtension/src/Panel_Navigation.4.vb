@@ -81,7 +81,7 @@ Partial Public Class Panel_Navigation
 
             If NAV_Filter.SSF_FactionActive = True Then
                 If f <> "" Then f = f & " AND "
-                f = f & "Faction LIKE '*" & Replace(NAV_Filter.SSF_FactionValue, "'", "''") & "*'"
+                f = f & "Faction LIKE '*" & Replace(Replace(NAV_Filter.SSF_FactionValue, "'", "''"), "*", "[*]") & "*'"
             End If
 
             If NAV_Filter.SSF_FactionStateActive = True Then
@@ -147,7 +147,7 @@ Partial Public Class Panel_Navigation
 
             If NAV_Filter.SSF_StarNoteActive = True Then
                 If f <> "" Then f = f & " AND "
-                f = f & "Note LIKE '*" & Replace(NAV_Filter.SSF_StarNoteValue, "'", "''") & "*'"
+                f = f & "Note LIKE '*" & Replace(Replace(NAV_Filter.SSF_StarNoteValue, "'", "''"), "*", "[*]") & "*'"
             End If
 
             If NAV_Filter.SSF_HasExploredActive = True Then
