@@ -33,6 +33,7 @@ Partial Public Class Panel_Navigation
         ' Nav_StarSystems picks the filter set: SSF for the local search, RGF for the regional
         ' search. Setting Text selects the list entry whose text matches the stored value, so a
         ' value not in the list selects nothing.
+        RemoveHandler LB_FilterSystem.SelectedIndexChanged, AddressOf LB_FilterSystem_SelectedIndexChanged
         If Nav_StarSystems = True Then
             If NAV_Filter.SSF_FactionStateActive = True Then
                 LB_FilterSystem.Text = NAV_Filter.SSF_FactionStateValue
@@ -42,6 +43,7 @@ Partial Public Class Panel_Navigation
                 LB_FilterSystem.Text = NAV_Filter.RGF_FactionStateValue
             End If
         End If
+        AddHandler LB_FilterSystem.SelectedIndexChanged, AddressOf LB_FilterSystem_SelectedIndexChanged
 
         Show_SSF_Listbox(sender)
         ' The list opens upward, with its bottom edge aligned to the bottom of the clicked label.
@@ -89,6 +91,7 @@ Partial Public Class Panel_Navigation
 
         LB_FilterSystem.Height = LB_FilterSystem.PreferredHeight
 
+        RemoveHandler LB_FilterSystem.SelectedIndexChanged, AddressOf LB_FilterSystem_SelectedIndexChanged
         If Nav_StarSystems = True Then
             If NAV_Filter.SSF_EconomyActive = True Then
                 LB_FilterSystem.Text = NAV_Filter.SSF_EconomyValue
@@ -98,6 +101,7 @@ Partial Public Class Panel_Navigation
                 LB_FilterSystem.Text = NAV_Filter.RGF_EconomyValue
             End If
         End If
+        AddHandler LB_FilterSystem.SelectedIndexChanged, AddressOf LB_FilterSystem_SelectedIndexChanged
         Show_SSF_Listbox(sender)
         ' The bottom of the list is aligned with the bottom of the economy label. Top is set after
         ' Show_SSF_Listbox, so this placement is the one that stays.
@@ -142,6 +146,7 @@ Partial Public Class Panel_Navigation
 
         LB_FilterSystem.Height = LB_FilterSystem.PreferredHeight
 
+        RemoveHandler LB_FilterSystem.SelectedIndexChanged, AddressOf LB_FilterSystem_SelectedIndexChanged
         If Nav_StarSystems = True Then
             If NAV_Filter.SSF_GovernmentActive = True Then
                 LB_FilterSystem.Text = NAV_Filter.SSF_GovernmentValue
@@ -151,6 +156,7 @@ Partial Public Class Panel_Navigation
                 LB_FilterSystem.Text = NAV_Filter.RGF_GovernmentValue
             End If
         End If
+        AddHandler LB_FilterSystem.SelectedIndexChanged, AddressOf LB_FilterSystem_SelectedIndexChanged
 
         Show_SSF_Listbox(sender)
 
@@ -186,6 +192,7 @@ Partial Public Class Panel_Navigation
 
         LB_FilterSystem.Height = LB_FilterSystem.PreferredHeight
 
+        RemoveHandler LB_FilterSystem.SelectedIndexChanged, AddressOf LB_FilterSystem_SelectedIndexChanged
         If Nav_StarSystems = True Then
             If NAV_Filter.SSF_SecurityActive = True Then
                 ' The stored security value goes through CheckLang before matching, because only
@@ -197,6 +204,7 @@ Partial Public Class Panel_Navigation
                 LB_FilterSystem.Text = CheckLang(NAV_Filter.RGF_SecurityValue)
             End If
         End If
+        AddHandler LB_FilterSystem.SelectedIndexChanged, AddressOf LB_FilterSystem_SelectedIndexChanged
 
         Show_SSF_Listbox(sender)
 
@@ -229,6 +237,7 @@ Partial Public Class Panel_Navigation
 
         LB_FilterSystem.Height = LB_FilterSystem.PreferredHeight
 
+        RemoveHandler LB_FilterSystem.SelectedIndexChanged, AddressOf LB_FilterSystem_SelectedIndexChanged
         If Nav_StarSystems = True Then
             If NAV_Filter.SSF_AllegianceActive = True Then
                 LB_FilterSystem.Text = NAV_Filter.SSF_AllegianceValue
@@ -238,6 +247,7 @@ Partial Public Class Panel_Navigation
                 LB_FilterSystem.Text = NAV_Filter.RGF_AllegianceValue
             End If
         End If
+        AddHandler LB_FilterSystem.SelectedIndexChanged, AddressOf LB_FilterSystem_SelectedIndexChanged
 
         Show_SSF_Listbox(sender)
 
@@ -278,6 +288,7 @@ Partial Public Class Panel_Navigation
 
         LB_FilterSystem.Height = LB_FilterSystem.PreferredHeight
 
+        RemoveHandler LB_FilterSystem.SelectedIndexChanged, AddressOf LB_FilterSystem_SelectedIndexChanged
         If Nav_StarSystems = True Then
             If NAV_Filter.SSF_InnerSystemLocsActive = True Then
                 LB_FilterSystem.Text = NAV_Filter.SSF_InnerSystemLocsValue
@@ -287,6 +298,7 @@ Partial Public Class Panel_Navigation
                 LB_FilterSystem.Text = NAV_Filter.RGF_InnerSystemLocsValue
             End If
         End If
+        AddHandler LB_FilterSystem.SelectedIndexChanged, AddressOf LB_FilterSystem_SelectedIndexChanged
 
         Show_SSF_Listbox(sender)
         ' This uses the same upward placement and top-edge clamp as the faction-state list.
@@ -331,6 +343,7 @@ Partial Public Class Panel_Navigation
 
         LB_FilterSystem.Height = LB_FilterSystem.PreferredHeight
 
+        RemoveHandler LB_FilterSystem.SelectedIndexChanged, AddressOf LB_FilterSystem_SelectedIndexChanged
         If Nav_StarSystems = True Then
             If NAV_Filter.SSF_ServicesActive = True Then
                 LB_FilterSystem.Text = NAV_Filter.SSF_ServicesValue
@@ -340,6 +353,7 @@ Partial Public Class Panel_Navigation
                 LB_FilterSystem.Text = NAV_Filter.RGF_ServicesValue
             End If
         End If
+        AddHandler LB_FilterSystem.SelectedIndexChanged, AddressOf LB_FilterSystem_SelectedIndexChanged
         Show_SSF_Listbox(sender)
         ' The bottom of the list is aligned with the bottom of the services label.
         LB_FilterSystem.Top = Value_SSF_Services.Top + Value_SSF_Services.Height - LB_FilterSystem.Height

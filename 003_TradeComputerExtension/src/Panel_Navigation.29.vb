@@ -58,7 +58,9 @@ Partial Public Class Panel_Navigation
         ' Setting Sorted after the items are added still sorts them. The stored value is then
         ' selected by matching item text, so it must equal one of the listed strings.
         LB_FilterMarkets.Sorted = True
+        RemoveHandler LB_FilterMarkets.SelectedIndexChanged, AddressOf LB_FilterMarket_SelectedIndexChanged
         If NAV_Filter.TMF_StationTypeActive Then LB_FilterMarkets.Text = NAV_Filter.TMF_StationTypeValue
+        AddHandler LB_FilterMarkets.SelectedIndexChanged, AddressOf LB_FilterMarket_SelectedIndexChanged
         Show_TMF_Listbox(sender)
         ' Set after Show_TMF_Listbox so the list reaches from its top edge to the bottom of the
         ' filter panel.
@@ -155,7 +157,9 @@ Partial Public Class Panel_Navigation
         ' The list is sorted, so the order of the Add calls above does not matter.
         LB_FilterMarkets.Sorted = True
         LB_FilterMarkets.Height = LB_FilterMarkets.PreferredHeight
+        RemoveHandler LB_FilterMarkets.SelectedIndexChanged, AddressOf LB_FilterMarket_SelectedIndexChanged
         If NAV_Filter.TMF_FactionStateActive = True Then LB_FilterMarkets.Text = NAV_Filter.TMF_FactionStateValue
+        AddHandler LB_FilterMarkets.SelectedIndexChanged, AddressOf LB_FilterMarket_SelectedIndexChanged
         Show_TMF_Listbox(sender)
         ' Bottom-aligns the list with the faction state label so it opens upward. This runs after
         ' Show_TMF_Listbox, so this placement is the one that stays.
@@ -185,7 +189,9 @@ Partial Public Class Panel_Navigation
             LB_FilterMarkets.Items.Add(Ar_DBEconomy(x, 2))
         Next
         LB_FilterMarkets.Height = LB_FilterMarkets.PreferredHeight
+        RemoveHandler LB_FilterMarkets.SelectedIndexChanged, AddressOf LB_FilterMarket_SelectedIndexChanged
         If NAV_Filter.TMF_EconomyActive Then LB_FilterMarkets.Text = NAV_Filter.TMF_EconomyValue
+        AddHandler LB_FilterMarkets.SelectedIndexChanged, AddressOf LB_FilterMarket_SelectedIndexChanged
         Show_TMF_Listbox(sender)
         ' Same upward alignment as the faction state list, against the economy label.
         LB_FilterMarkets.Top = Value_TMF_Economy.Top + Value_TMF_Economy.Height - LB_FilterMarkets.Height
@@ -226,7 +232,9 @@ Partial Public Class Panel_Navigation
             LB_FilterMarkets.Items.Add(Ar_DBAllegiance(x, 2))
         Next
         LB_FilterMarkets.Height = LB_FilterMarkets.PreferredHeight
+        RemoveHandler LB_FilterMarkets.SelectedIndexChanged, AddressOf LB_FilterMarket_SelectedIndexChanged
         If NAV_Filter.TMF_AllegianceActive Then LB_FilterMarkets.Text = NAV_Filter.TMF_AllegianceValue
+        AddHandler LB_FilterMarkets.SelectedIndexChanged, AddressOf LB_FilterMarket_SelectedIndexChanged
         Show_TMF_Listbox(sender)
     End Sub
 
@@ -257,7 +265,9 @@ Partial Public Class Panel_Navigation
         LB_FilterMarkets.Items.Add(CL_MatBroker & " - " & CL_Manufactured)
         LB_FilterMarkets.Items.Add(CL_MatBroker & " - " & CL_Data)
         LB_FilterMarkets.Height = LB_FilterMarkets.PreferredHeight
+        RemoveHandler LB_FilterMarkets.SelectedIndexChanged, AddressOf LB_FilterMarket_SelectedIndexChanged
         If NAV_Filter.TMF_ServicesActive = True Then LB_FilterMarkets.Text = NAV_Filter.TMF_ServicesValue
+        AddHandler LB_FilterMarkets.SelectedIndexChanged, AddressOf LB_FilterMarket_SelectedIndexChanged
         Show_TMF_Listbox(sender)
     End Sub
 
