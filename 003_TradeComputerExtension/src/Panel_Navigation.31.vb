@@ -47,7 +47,7 @@ Partial Public Class Panel_Navigation
         StarSystemTable.Columns.Add("Broker", GetType(Integer))
         StarSystemTable.Columns.Add("Explored", GetType(Integer))
         StarSystemTable.Columns.Add("Landable", GetType(Integer))
-        StarSystemTable.Columns.Add("Visits")
+        StarSystemTable.Columns.Add("Visits", GetType(Integer))
         StarSystemTable.Columns.Add("TotalLocs", GetType(Integer))
         StarSystemTable.Columns.Add("MatsTrader", GetType(Integer))
         StarSystemTable.Columns.Add("TechTrader", GetType(Integer))
