@@ -369,9 +369,9 @@ Partial Public Class Panel_Options
 
         End If
 
-        ' Clamp to 50–400 LY and 25–200 LY, which is 1 to 8 slider steps for each. Show_RelayUI
+        ' Clamp to 50–500 LY and 25–200 LY, which is 1 to 10 and 1 to 8 slider steps. Show_RelayUI
         ' writes these values straight into the trackbars.
-        If Player.InformationSphere_Radius > 400 Then Player.InformationSphere_Radius = 400
+        If Player.InformationSphere_Radius > 500 Then Player.InformationSphere_Radius = 500
         If Player.InformationSphere_Radius < 50 Then Player.InformationSphere_Radius = 50
         If Player.Trade_Range > 200 Then Player.Trade_Range = 200
         If Player.Trade_Range < 25 Then Player.Trade_Range = 25

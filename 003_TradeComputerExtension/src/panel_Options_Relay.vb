@@ -162,10 +162,10 @@ Partial Public Class Panel_Options
             Exit Sub
         End If
 
-        ' Sphere ticks are 50 LY and trade ticks 25 LY, so keeping sphere ticks at or above trade
-        ' ticks keeps the sphere at least twice the trade range. Example: trade at tick 6 (150 LY)
-        ' with the sphere dragged to 4 snaps the sphere to 6 (300 LY).
-        If TrackBar_SphereRadius.Value < TrackBar_TradeRadius.Value Then TrackBar_SphereRadius.Value = TrackBar_TradeRadius.Value
+        ' Sphere ticks are 50 LY and trade ticks 25 LY, so the sphere is kept at or above the trade
+        ' range in light years. Example: trade at tick 6 (150 LY) with the sphere dragged to 2
+        ' snaps the sphere to 3 (150 LY).
+        If TrackBar_SphereRadius.Value * 2 < TrackBar_TradeRadius.Value Then TrackBar_SphereRadius.Value = (TrackBar_TradeRadius.Value + 1) \ 2
         Relay_TempRadius = TrackBar_SphereRadius.Value * 50
 
         Value_SphereRange.Text = Relay_TempRadius & " LY"
