@@ -241,10 +241,10 @@ Partial Public Class Panel_Personal
             Node6 = New TreeNode(CStr(Ar_FTRBountyFactions(i, 2))) ''New SubCategory
             Node5 = New TreeNode(CStr(Ar_FTRBountyFactions(i, 4))) ''New List Item
 
-            ' Kills are bucketed by redeem date. After LastEDSessionStarted they go to the session
+            ' Kills are bucketed by redeem date. From LastEDSessionStarted on they go to the session
             ' node. From LastSessionPlayed up to that point they go to the last session node.
             ' Before LastSessionPlayed they go to older.
-            If Tmp_NodeDate > LastEDSessionStarted Then
+            If Tmp_NodeDate >= LastEDSessionStarted Then
                 Tmp_NodeID = 0
                 ' Because rows arrive sorted by faction, a faction node is added only when its
                 ' name differs from the previous one in the same bucket. Each bucket tracks its
