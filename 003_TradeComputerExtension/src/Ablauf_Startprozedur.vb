@@ -242,9 +242,9 @@ Module Ablauf_Startprozedur
 
         Next
 
-        ' Allegiance bits 1 to AzAllegiance-1 map to the same indexes. Auto_DES_Alleg was sized
-        ' with upper bound AzAllegiance, one more than this loop reaches.
-        For i = 1 To AzAllegiance - 1
+        ' Allegiance bits 1 to AzAllegiance map to the same indexes, as the options panel sets
+        ' them. Auto_DES_Alleg was sized with upper bound AzAllegiance.
+        For i = 1 To AzAllegiance
 
             If ShipDestination.Filter.Allegiance = 0 Then
 
