@@ -78,7 +78,7 @@ Partial Public Class Panel_Database
                 ReDimEx(Ar_LANG_Rares, AzRares, UBound(Ar_LANG_Rares, 2))
 
                 A = 1
-                While A <= UBound(Ar_DBRares, 2)
+                While A <= UBound(WareData)
                     Ar_DBRares(AzRares, A) = WareData(A)
                     A = A + 1
                 End While
@@ -123,7 +123,7 @@ Partial Public Class Panel_Database
                 ' The loop starts at 2 so the ID in column 1 of the existing row is left
                 ' untouched.
                 A = 2
-                While A <= UBound(Ar_DBRares, 2)
+                While A <= UBound(WareData)
                     Ar_DBRares(WareData(1) - 1000, A) = WareData(A)
                     A = A + 1
                 End While
