@@ -10,7 +10,7 @@ Module MD_Market_Data
         Dim I_Im As Long = 0
         A = ID
         If A = 0 Then Exit Sub
-        Dim ArExp(0 To AzGoods - 1, 0 To 5)
+        Dim ArExp(0 To AzGoods + 1, 0 To 5)
         Dim ArImp(0 To AzGoods - 1, 0 To 3)
 
         For B = 1 To AzGoods
