@@ -575,6 +575,7 @@ Partial Module MD_Journal
                     ' minus one below. If the current system is absent, the previous FactionSubID
                     ' is kept.
                     Panel_Factions.QRY_FactionSystems(Ar_TrackFaction(Panel_Factions.FactionID))
+                    Panel_Factions.Sort_FactionSystems()
                     Panel_Factions.Show_FactionSystems()
 
                     For ctr As Integer = 0 To Panel_Factions.AzFactionSystems - 1
