@@ -57,7 +57,7 @@ Public Class DatabasePanelTests
     End Sub
 
     ' Modify a rare commodity (Modify, then the Rare choice), pick it from the name list and clear
-    ' its optional game ID: the save's reading of the form goes through and takes the game ID as 0.
+    ' its optional game ID: the save goes through, takes the game ID as 0 and keeps the market.
     <Fact>
     Sub RareCommodity_IsSavedWithAnEmptyGameID()
         MD_Import_DBs.IMP_DBGoods()
@@ -66,6 +66,7 @@ Public Class DatabasePanelTests
         MD_Import_DBs.IMP_LANG_Rares()
         MD_Language.CL_Preprocess()
         Dim rare As String = CStr(MD_VELRELIN_Vars.Ar_DBRares(1, 2)).ToUpperInvariant()
+        Dim market As String = CStr(MD_VELRELIN_Vars.Ar_DBRares(1, 8))
         Using panel As New Panel_Database
             ' What the Commodities section button leaves: its form with the plain button labels.
             panel.Selected_Commodities = True
@@ -78,10 +79,10 @@ Public Class DatabasePanelTests
             Assert.Equal(rare, panel.Value_CommodityName.Text)
 
             panel.Value_CommodityFrontierID.Text = ""
-            panel.FRM_Commodity_GetWareData()
+            panel.FRM_Commodity_SaveWareData()
         End Using
 
-        Assert.Equal(0D, CDec(MD_VELRELIN_Vars.WareData(7)))
+        Assert.Equal({"0", market}, {CStr(MD_VELRELIN_Vars.Ar_DBRares(1, 7)), CStr(MD_VELRELIN_Vars.Ar_DBRares(1, 8))})
     End Sub
 
 End Class
