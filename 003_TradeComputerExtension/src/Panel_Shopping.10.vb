@@ -881,9 +881,9 @@ Partial Public Class Panel_Shopping
         ' identify the Shopping List ID
         For ItemCount = 1 To AzShopping
             ' Ar_FTRShopping rows are 0-based (hence RowID - 1), while Ar_Shopping rows run from 1
-            ' to AzShopping. Column 2 is the value that links the two, and if it repeats the first
-            ' match wins. If nothing matches, ItemID keeps its default of 0.
-            If Ar_FTRShopping(RowID - 1, 2) = Ar_Shopping(ItemCount, 2) Then
+            ' to AzShopping. Columns 1 and 2 (category and item id) link the two. If nothing
+            ' matches, ItemID keeps its default of 0.
+            If Ar_FTRShopping(RowID - 1, 1) = Ar_Shopping(ItemCount, 1) And Ar_FTRShopping(RowID - 1, 2) = Ar_Shopping(ItemCount, 2) Then
                 ItemID = ItemCount
                 Exit For
             End If

@@ -41,11 +41,11 @@ Partial Public Class Panel_Shopping
         Dim A_Z As Integer
 
         ' From the locations window, FindID indexes Ar_FTRShopping from zero, hence FindRef - 1.
-        ' It is mapped to the Ar_Shopping row with the same item id. With no match, FindRef stays
-        ' FindID.
+        ' It is mapped to the Ar_Shopping row with the same category and item id. With no match,
+        ' FindRef stays FindID.
         If FRM_Locations.Visible = True Then
             For Shop_Index As Integer = 1 To AzShopping
-                If Ar_FTRShopping(FindRef - 1, 2) = Ar_Shopping(Shop_Index, 2) Then
+                If Ar_FTRShopping(FindRef - 1, 1) = Ar_Shopping(Shop_Index, 1) And Ar_FTRShopping(FindRef - 1, 2) = Ar_Shopping(Shop_Index, 2) Then
                     FindRef = Shop_Index
                     Exit For
                 End If
