@@ -116,18 +116,21 @@ Partial Public Class Panel_Scan
 
         'Build Data Table || SPEED OPTI ||
 
-        Scan_Table = New DataTable
+        ' Built once: Load runs after Update_Scans may already have filled it.
+        If IsNothing(Scan_Table) Then
+            Scan_Table = New DataTable
 
-        ' The column order must match the positional values in the Rows.Add calls and the Row.Item
-        ' indices in Update_Scans.
-        Scan_Table.Columns.Add("Index", GetType(Integer))
-        Scan_Table.Columns.Add("ScanType", GetType(String))
-        Scan_Table.Columns.Add("ObjectType", GetType(String))
-        Scan_Table.Columns.Add("StarSystem", GetType(String))
-        Scan_Table.Columns.Add("Landable", GetType(Boolean))
-        Scan_Table.Columns.Add("Time", GetType(String))
-        Scan_Table.Columns.Add("ObjectName", GetType(String))
-        Scan_Table.Columns.Add("ObjectClass", GetType(String))
+            ' The column order must match the positional values in the Rows.Add calls and the Row.Item
+            ' indices in Update_Scans.
+            Scan_Table.Columns.Add("Index", GetType(Integer))
+            Scan_Table.Columns.Add("ScanType", GetType(String))
+            Scan_Table.Columns.Add("ObjectType", GetType(String))
+            Scan_Table.Columns.Add("StarSystem", GetType(String))
+            Scan_Table.Columns.Add("Landable", GetType(Boolean))
+            Scan_Table.Columns.Add("Time", GetType(String))
+            Scan_Table.Columns.Add("ObjectName", GetType(String))
+            Scan_Table.Columns.Add("ObjectClass", GetType(String))
+        End If
 
         '--- Tooltip
         Panel_ToolTip.AutomaticDelay = 100
@@ -252,12 +255,16 @@ Partial Public Class Panel_Scan
 
         Dim Str_Order As String = ""
         Dim tmp_Scans As DataTable
+        Dim Sel_Row As DataRow = Nothing
 
         ' Update_Scans can run before the form has loaded, so the table and labels are built on
         ' demand.
         If PanelState.Scan_Loaded = False Then
             Init_Panel()
         End If
+
+        ' The selection is kept as its row, since new rows and a new sort move its position.
+        If ScanSelectedID > 0 And ScanSelectedID <= Scan_Table.DefaultView.Count Then Sel_Row = Scan_Table.DefaultView(ScanSelectedID - 1).Row
 
         If Not IsNothing(StarScans) Then
 
@@ -275,13 +282,12 @@ Partial Public Class Panel_Scan
                     ' In auto scan mode only stars with this field equal to 0 change the
                     ' selection; otherwise every new star does.
                     If Ar_CartoStars(ShotIndex, 3) = 0 Then
-                        ' Right after Rows.Add, Rows.Count is the 1-based position of the new row,
-                        ' so the newest qualifying scan becomes the selection.
-                        ScanSelectedID = Scan_Table.Rows.Count
+                        ' The row just added, the newest qualifying scan, becomes the selection.
+                        Sel_Row = Scan_Table.Rows(Scan_Table.Rows.Count - 1)
                         ShotID = StarScans.Item(i)
                     End If
                 Else
-                    ScanSelectedID = Scan_Table.Rows.Count
+                    Sel_Row = Scan_Table.Rows(Scan_Table.Rows.Count - 1)
                     ShotID = StarScans.Item(i)
                 End If
 
@@ -317,7 +323,7 @@ Partial Public Class Panel_Scan
 
         ' Five rows are visible, so the scroll maximum is the row count minus 5. With 9 rows the
         ' maximum is 4, and the last window shows entries 5 to 9.
-        If Scan_Table.Rows.Count > 6 Then
+        If Scan_Table.Rows.Count > 5 Then
             SB_Objects.Maximum = Scan_Table.Rows.Count - 5
         Else
             SB_Objects.Maximum = 0
@@ -385,6 +391,10 @@ Partial Public Class Panel_Scan
 
         With Scan_Table.DefaultView
             .Sort = Str_Order
+            ' ScanSelectedID is the selected row's 1-based position in the sorted view.
+            For v As Integer = 0 To .Count - 1
+                If .Item(v).Row Is Sel_Row Then ScanSelectedID = v + 1
+            Next
             ' ToTable copies the view in sorted order. The array below must be filled from this
             ' copy, not from Scan_Table.
             tmp_Scans = .ToTable
