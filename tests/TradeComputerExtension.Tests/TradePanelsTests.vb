@@ -1,6 +1,7 @@
 ' The trade panels' rules, through the program's own routines on databases made from its templates:
 ' the cargo valued from the game's names, the route search over markets read from the game's
-' Market.json, the travel-time string, and the distance of a waypoint leg read from NavRoute.json.
+' Market.json and the finder's market filter, the travel-time string, the distance of a waypoint
+' leg read from NavRoute.json, and the scan protocol's list of scans.
 <Collection("Main program state")>
 Public Class TradePanelsTests
 
@@ -223,6 +224,77 @@ Public Class TradePanelsTests
         Assert.Equal(2, MD_VELRELIN_Vars.Waypoints.Count)
         Assert.Equal(2, MD_VELRELIN_Vars.AzDBStars)
         Assert.Equal(5.0, MD_VELRELIN_Functions.GetStarDistance(MD_VELRELIN_Vars.Waypoints(0).StarSystemID, MD_VELRELIN_Vars.Waypoints(1).StarSystemID))
+    End Sub
+
+    ' The route finder's market filter with space stations and planetary markets both on: Space
+    ' clicked off leaves planetary markets only, in the flag the search reads and in the saved
+    ' settings.
+    <Fact>
+    Sub RouteFinder_SpaceClickedOffWhilePlanetaryIsOn_LeavesSpaceStationsOut()
+        TwoMarketsTenLightYearsApart(Item(128049154, 40000, 39000, 500), Item(128049154, 0, 42000, 0))
+        MD_VELRELIN_Vars.FPlanetary = True
+        MD_VELRELIN_Vars.FSpace = True
+        ' The panel's colour marks a filter that is on (the program sets it from its settings).
+        Dim colour = MD_VELRELIN_Vars.VELRELIN_Color
+        MD_VELRELIN_Vars.VELRELIN_Color = System.Drawing.Color.Orange
+        Try
+            Using finder As New Panel_Route_Finder
+                finder.ShowFilter()
+                FlightPlanTests.Click(finder, "TF_Space")
+            End Using
+        Finally
+            MD_VELRELIN_Vars.VELRELIN_Color = colour
+        End Try
+
+        Assert.Equal({True, False}, {MD_VELRELIN_Vars.FPlanetary, MD_VELRELIN_Vars.FSpace})
+        Assert.Contains("Space=""False""", File.ReadAllText(Path.Combine(Root, "VELRELIN.config")))
+    End Sub
+
+    ' The scan protocol as the journal fills it: each new star scan is handed to Update_Scans, the
+    ' first ones before the panel was ever shown (so Update_Scans builds the panel itself), and the
+    ' panel's Load (Init_Panel) comes later. Stars C, A, B, D, E, F of system 1 are scanned in this
+    ' order; the newest scan is the selection.
+    <Fact>
+    Sub ScanProtocol_KeepsTheScansAndTheSelectedScanThroughLoadAndSort()
+        MD_VELRELIN_Vars.AzDBStars = 1
+        MD_VELRELIN_Vars.Ar_DBStars = New Object(1, 19) {}
+        MD_VELRELIN_Vars.Ar_DBStars(1, 1) = 1
+        MD_VELRELIN_Vars.Ar_DBStars(1, 2) = "SOL"
+        Dim names = {"SOL C", "SOL A", "SOL B", "SOL D", "SOL E", "SOL F"}
+        MD_VELRELIN_Vars.Ar_CartoStars = New Object(6, 24) {}
+        For s = 1 To 6
+            For c = 3 To 24
+                MD_VELRELIN_Vars.Ar_CartoStars(s, c) = 0
+            Next
+            MD_VELRELIN_Vars.Ar_CartoStars(s, 1) = 1
+            MD_VELRELIN_Vars.Ar_CartoStars(s, 2) = names(s - 1)
+            MD_VELRELIN_Vars.Ar_CartoStars(s, 4) = ""
+        Next
+        MD_VELRELIN_Vars.Current.AutoScan = False
+        MD_VELRELIN_Vars.PanelState.Scan_Loaded = False
+        Dim scanned = Sub(first As Integer, last As Integer, panel As Panel_Scan)
+                          For s = first To last
+                              MD_VELRELIN_Vars.StarScans.Add(s)
+                              MD_VELRELIN_Vars.StarScanType.Add("Detailed")
+                          Next
+                          panel.Update_Scans()
+                      End Sub
+
+        Using panel As New Panel_Scan()
+            scanned(1, 2, panel)
+            panel.Init_Panel()
+            scanned(3, 3, panel)
+            Assert.Equal(3, panel.Scan_Table.Rows.Count)
+
+            ' Sorted by name: A, B, C. The selected scan is still B, the newest.
+            FlightPlanTests.Click(panel, "SRT_Name")
+            Dim selected = Enumerable.Range(1, 5).Where(Function(r) panel.Controls.Find("Name" & r, True)(0).ForeColor = System.Drawing.Color.Black).Select(Function(r) panel.Controls.Find("Name" & r, True)(0).Text)
+            Assert.Equal({"SOL B"}, selected.ToArray())
+
+            ' Six scans in a window of five rows: the scroll bar reaches the sixth.
+            scanned(4, 6, panel)
+            Assert.Equal(1, panel.Controls.Find("SB_Objects", True).Cast(Of ScrollBar)().Single().Maximum)
+        End Using
     End Sub
 
 End Class
