@@ -265,7 +265,7 @@ Partial Module MD_Parallel
                         ' relative position 5, ix2 is 105 and the length is 4, which takes
                         ' characters 100-103.
                         ix1 = InStr(strStation, SId, CompareMethod.Binary) + Len(SId) + 3
-                        ix2 = InStr(Mid(strStation, ix1), "]") + CInt(ix1)
+                        ix2 = InStr(Mid(strStation, ix1), "]") + ix1
                         sys = Mid(strStation, ix1, ix2 - ix1 - 1)
 
                         ' An empty list clears the outfitting flag even when has_outfitting is
@@ -301,7 +301,7 @@ Partial Module MD_Parallel
                     ix1 = InStr(strStation, EcName, CompareMethod.Binary) + Len(EcName) + 3
                     ' Here ix2 is the absolute position of "]", so the length ix2 - ix1 excludes
                     ' the bracket.
-                    ix2 = InStr(Mid(strStation, ix1), "]") - 1 + CInt(ix1)
+                    ix2 = InStr(Mid(strStation, ix1), "]") - 1 + ix1
                     sys = Replace(Mid(strStation, ix1, ix2 - ix1), CStr(""""c), "")
                     Dim macro As String
                     Dim sub_ As String
@@ -364,7 +364,7 @@ Partial Module MD_Parallel
                     Dim cmd_Name As String = "prohibitedCommodities"
                     Dim cmds As String = ""
                     ix1 = InStr(strStation, cmd_Name, CompareMethod.Binary) + Len(cmd_Name) + 3
-                    ix2 = InStr(Mid(strStation, ix1), "]") - 1 + CInt(ix1)
+                    ix2 = InStr(Mid(strStation, ix1), "]") - 1 + ix1
 
 
                     ' An empty list "[]" gives ix2 = ix1, so an empty string is stored.

@@ -163,7 +163,7 @@ Partial Module MD_Parallel
         ' others stop at BR * pBlock. pCores passed to PP_Relay_Prices must equal UsedCPUCores, or
         ' rows after BR * pCores are not processed.
         If UsedCPUCores = pBlock Then
-            AzArr = CInt(EXT_NorriVan.AzArr)
+            AzArr = EXT_NorriVan.AzArr
         Else
             AzArr = EXT_NorriVan.BR * pBlock
         End If
@@ -232,7 +232,7 @@ Partial Module MD_Parallel
         Dim AzArr As Integer
 
         If UsedCPUCores = pBlock Then
-            AzArr = CInt(EXT_NorriVan.AzArr)
+            AzArr = EXT_NorriVan.AzArr
         Else
             AzArr = EXT_NorriVan.BR * pBlock
         End If
@@ -281,7 +281,7 @@ Partial Module MD_Parallel
         Dim AzArr As Integer
 
         If UsedCPUCores = pBlock Then
-            AzArr = CInt(EXT_NorriVan.AzArr)
+            AzArr = EXT_NorriVan.AzArr
         Else
             AzArr = EXT_NorriVan.BR * pBlock
         End If
@@ -331,7 +331,7 @@ Partial Module MD_Parallel
         Dim AzArr As Integer
 
         If UsedCPUCores = pBlock Then
-            AzArr = CInt(EXT_NorriVan.AzArr)
+            AzArr = EXT_NorriVan.AzArr
         Else
             AzArr = EXT_NorriVan.BR * pBlock
         End If
@@ -379,7 +379,7 @@ Partial Module MD_Parallel
         Dim AzArr As Integer
 
         If UsedCPUCores = pBlock Then
-            AzArr = CInt(EXT_NorriVan.AzArr)
+            AzArr = EXT_NorriVan.AzArr
         Else
             AzArr = EXT_NorriVan.BR * pBlock
         End If
@@ -427,7 +427,7 @@ Partial Module MD_Parallel
         Dim AzArr As Integer
 
         If UsedCPUCores = pBlock Then
-            AzArr = CInt(EXT_NorriVan.AzArr)
+            AzArr = EXT_NorriVan.AzArr
         Else
             AzArr = EXT_NorriVan.BR * pBlock
         End If
@@ -475,7 +475,7 @@ Partial Module MD_Parallel
         Dim AzArr As Integer
 
         If UsedCPUCores = pBlock Then
-            AzArr = CInt(EXT_NorriVan.AzArr)
+            AzArr = EXT_NorriVan.AzArr
         Else
             AzArr = EXT_NorriVan.BR * pBlock
         End If

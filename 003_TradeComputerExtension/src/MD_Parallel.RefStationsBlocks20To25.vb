@@ -37,7 +37,7 @@ Partial Module MD_Parallel
         Try
             ' The slice starts at BR * (block - 1). For example, with BR = 1000 block 20 reads
             ' rows 19000 to 19999, unless it is the last block.
-            Dim loopTo1 As Integer = CInt(BR * (block - 1))
+            Dim loopTo1 As Integer = BR * (block - 1)
             For intOut = loopTo1 To loopTo
                 started = Now
                 ' The record's id is the row index into Ar_REF_Stations, so that table must be
@@ -101,7 +101,7 @@ Partial Module MD_Parallel
             loopTo = BR * block - 1
         End If
         Try
-            Dim loopTo1 As Integer = CInt(BR * (block - 1))
+            Dim loopTo1 As Integer = BR * (block - 1)
             For intOut = loopTo1 To loopTo
                 started = Now
                 i_out = GetSystem(props_id, i_out, Ar_REF_Stationdata(intOut), "")
@@ -154,7 +154,7 @@ Partial Module MD_Parallel
             loopTo = BR * block - 1
         End If
         Try
-            Dim loopTo1 As Integer = CInt(BR * (block - 1))
+            Dim loopTo1 As Integer = BR * (block - 1)
             For intOut = loopTo1 To loopTo
                 started = Now
                 i_out = GetSystem(props_id, i_out, Ar_REF_Stationdata(intOut), "")
@@ -207,7 +207,7 @@ Partial Module MD_Parallel
             loopTo = BR * block - 1
         End If
         Try
-            Dim loopTo1 As Integer = CInt(BR * (block - 1))
+            Dim loopTo1 As Integer = BR * (block - 1)
             For intOut = loopTo1 To loopTo
                 started = Now
                 i_out = GetSystem(props_id, i_out, Ar_REF_Stationdata(intOut), "")
@@ -260,7 +260,7 @@ Partial Module MD_Parallel
             loopTo = BR * block - 1
         End If
         Try
-            Dim loopTo1 As Integer = CInt(BR * (block - 1))
+            Dim loopTo1 As Integer = BR * (block - 1)
             For intOut = loopTo1 To loopTo
                 started = Now
                 i_out = GetSystem(props_id, i_out, Ar_REF_Stationdata(intOut), "")
@@ -315,7 +315,7 @@ Partial Module MD_Parallel
             loopTo = BR * block - 1
         End If
         Try
-            Dim loopTo1 As Integer = CInt(BR * (block - 1))
+            Dim loopTo1 As Integer = BR * (block - 1)
             For intOut = loopTo1 To loopTo
                 started = Now
                 i_out = GetSystem(props_id, i_out, Ar_REF_Stationdata(intOut), "")

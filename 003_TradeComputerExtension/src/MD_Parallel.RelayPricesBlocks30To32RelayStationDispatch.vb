@@ -39,7 +39,7 @@ Partial Module MD_Parallel
                 ' A1_y is the whole-day part of the shifted OLE date and A1_z is its time of day.
                 ' For example, 45000.75 gives day 45000 and "18:00:00".
                 Dim A1_y = CInt(Fix(A1_x.ToOADate))
-                Dim A1_z As String = DateTime.FromOADate(CDbl(A1_x.ToOADate) - CDbl(A1_y)).ToString("HH:mm:ss")
+                Dim A1_z As String = DateTime.FromOADate(A1_x.ToOADate - CDbl(A1_y)).ToString("HH:mm:ss")
 
                 Dim CompA1 = CInt(Ar_RelayRegMarkets(iChunks, 10))
                 ' The comparison is by whole day only, so a later time on the same day is not
@@ -89,7 +89,7 @@ Partial Module MD_Parallel
                 Dim A1_Date As DateTime = CDate(DateTime.FromOADate(Convert.ToDouble(TryCDec(x(2), 0D))))
                 Dim A1_x As DateTime = A1_Date.AddYears(1286)
                 Dim A1_y = CInt(Fix(A1_x.ToOADate))
-                Dim A1_z As String = DateTime.FromOADate(CDbl(A1_x.ToOADate) - CDbl(A1_y)).ToString("HH:mm:ss")
+                Dim A1_z As String = DateTime.FromOADate(A1_x.ToOADate - CDbl(A1_y)).ToString("HH:mm:ss")
 
                 Dim CompA1 = CInt(Ar_RelayRegMarkets(iChunks, 10))
                 If A1_y > CompA1 Or RenewData Then
@@ -135,7 +135,7 @@ Partial Module MD_Parallel
                 Dim A1_Date As DateTime = CDate(DateTime.FromOADate(Convert.ToDouble(TryCDec(x(2), 0D))))
                 Dim A1_x As DateTime = A1_Date.AddYears(1286)
                 Dim A1_y = CInt(Fix(A1_x.ToOADate))
-                Dim A1_z As String = DateTime.FromOADate(CDbl(A1_x.ToOADate) - CDbl(A1_y)).ToString("HH:mm:ss")
+                Dim A1_z As String = DateTime.FromOADate(A1_x.ToOADate - CDbl(A1_y)).ToString("HH:mm:ss")
 
                 Dim CompA1 = CInt(Ar_RelayRegMarkets(iChunks, 10))
                 If A1_y > CompA1 Or RenewData Then

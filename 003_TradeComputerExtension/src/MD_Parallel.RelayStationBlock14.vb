@@ -49,12 +49,12 @@ Partial Module MD_Parallel
                     Mdata(CoreNum, 28) = TempVal1
                     '===============================
                     I = 0
-                    I = GetSystem("allegiance", CInt(I), X)
+                    I = GetSystem("allegiance", I, X)
                     Mdata(CoreNum, 6) = I
                     '===============================
                     If Mdata(CoreNum, 12) = 0 Then
                         I = 0
-                        I = GetSystem("type", CInt(I), X)
+                        I = GetSystem("type", I, X)
                         Mdata(CoreNum, 12) = I
                     End If
                     '===============================

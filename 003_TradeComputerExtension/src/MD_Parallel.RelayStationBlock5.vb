@@ -41,7 +41,7 @@ Partial Module MD_Parallel
                 Dim SysVal As Integer = 0
 
                 ' does EDSM offer a new update ?
-                SysVal = CInt(GetSystem("updated_at", CInt(0), sr, ""))
+                SysVal = CInt(GetSystem("updated_at", 0, sr, ""))
                 ' Skip the station when the cached timestamp is at least as new as the service's,
                 ' unless RenewData forces a refresh.
                 If LocVal >= SysVal And Not RenewData Then
@@ -63,7 +63,7 @@ Partial Module MD_Parallel
 
                     Mdata(_thread, 28) = GetSystem("government""", "", sr, "") ' government
 
-                    Mdata(_thread, 6) = CInt(GetSystem("allegiance", CInt(0), sr, "")) ' allegiance
+                    Mdata(_thread, 6) = CInt(GetSystem("allegiance", 0, sr, "")) ' allegiance
                     If Mdata(_thread, 12) = 0 Then
                         Mdata(_thread, 12) = CInt(GetSystem("type", 0, sr, "")) ' State
                     End If

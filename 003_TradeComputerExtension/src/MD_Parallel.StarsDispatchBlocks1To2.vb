@@ -217,38 +217,38 @@ Partial Module MD_Parallel
 
                     'Population
                     vPop = ""
-                    vPop = GetSystem(CStr("population"), vPop, Ar_REF_Stardata(lup))
+                    vPop = GetSystem("population", vPop, Ar_REF_Stardata(lup))
                     ' Population is stored as returned; the text fields below are upper-cased.
                     SSdata(Thread, 15) = vPop
 
                     'Government
                     vGov = ""
-                    vGov = GetSystem(CStr("government"), vGov, Ar_REF_Stardata(lup))
+                    vGov = GetSystem("government", vGov, Ar_REF_Stardata(lup))
                     SSdata(Thread, 11) = UCase(vGov)
 
                     'Allegiance
                     vAll = ""
-                    vAll = GetSystem(CStr("allegiance"), vAll, Ar_REF_Stardata(lup))
+                    vAll = GetSystem("allegiance", vAll, Ar_REF_Stardata(lup))
                     SSdata(Thread, 14) = UCase(vAll)
 
                     'Controlling Faction
                     vCon = ""
-                    vCon = GetSystem(CStr("controllingFaction"), vCon, Ar_REF_Stardata(lup))
+                    vCon = GetSystem("controllingFaction", vCon, Ar_REF_Stardata(lup))
                     SSdata(Thread, 9) = UCase(vCon)
 
                     'State
                     vSta = ""
-                    vSta = GetSystem(CStr("state"), vSta, Ar_REF_Stardata(lup))
+                    vSta = GetSystem("state", vSta, Ar_REF_Stardata(lup))
                     SSdata(Thread, 10) = UCase(vSta)
 
                     'Security
                     vSec = ""
-                    vSec = GetSystem(CStr("security"), vSec, Ar_REF_Stardata(lup))
+                    vSec = GetSystem("security", vSec, Ar_REF_Stardata(lup))
                     SSdata(Thread, 12) = UCase(vSec)
 
                     'Economy
                     vEco = ""
-                    vEco = GetSystem(CStr("economy"), vEco, Ar_REF_Stardata(lup))
+                    vEco = GetSystem("economy", vEco, Ar_REF_Stardata(lup))
                     SSdata(Thread, 13) = UCase(vEco)
 
                     'Powers
@@ -256,7 +256,7 @@ Partial Module MD_Parallel
                     ' The power name is matched case-insensitively against column 2 of Ar_Powers,
                     ' and column 1 is stored. If nothing matches, column 17 keeps its old value.
                     ' An empty name stores 0.
-                    vPow = UCase(GetSystem(CStr("power"), vPow, Ar_REF_Stardata(lup)))
+                    vPow = UCase(GetSystem("power", vPow, Ar_REF_Stardata(lup)))
                     If vPow <> "" Then
                         For i As Integer = 1 To AzPowers
                             If vPow = UCase(Ar_Powers(i, 2)) Then
@@ -342,42 +342,42 @@ Partial Module MD_Parallel
 
                     'Population
                     vPop = ""
-                    vPop = GetSystem(CStr("population"), vPop, Ar_REF_Stardata(lup))
+                    vPop = GetSystem("population", vPop, Ar_REF_Stardata(lup))
                     SSdata(Thread, 15) = vPop
 
                     'Government
                     vGov = ""
-                    vGov = GetSystem(CStr("government"), vGov, Ar_REF_Stardata(lup))
+                    vGov = GetSystem("government", vGov, Ar_REF_Stardata(lup))
                     SSdata(Thread, 11) = UCase(vGov)
 
                     'Allegiance
                     vAll = ""
-                    vAll = GetSystem(CStr("allegiance"), vAll, Ar_REF_Stardata(lup))
+                    vAll = GetSystem("allegiance", vAll, Ar_REF_Stardata(lup))
                     SSdata(Thread, 14) = UCase(vAll)
 
                     'Controlling Faction
                     vCon = ""
-                    vCon = GetSystem(CStr("controllingFaction"), vCon, Ar_REF_Stardata(lup))
+                    vCon = GetSystem("controllingFaction", vCon, Ar_REF_Stardata(lup))
                     SSdata(Thread, 9) = UCase(vCon)
 
                     'State
                     vSta = ""
-                    vSta = GetSystem(CStr("state"), vSta, Ar_REF_Stardata(lup))
+                    vSta = GetSystem("state", vSta, Ar_REF_Stardata(lup))
                     SSdata(Thread, 10) = UCase(vSta)
 
                     'Security
                     vSec = ""
-                    vSec = GetSystem(CStr("security"), vSec, Ar_REF_Stardata(lup))
+                    vSec = GetSystem("security", vSec, Ar_REF_Stardata(lup))
                     SSdata(Thread, 12) = UCase(vSec)
 
                     'Economy
                     vEco = ""
-                    vEco = GetSystem(CStr("economy"), vEco, Ar_REF_Stardata(lup))
+                    vEco = GetSystem("economy", vEco, Ar_REF_Stardata(lup))
                     SSdata(Thread, 13) = UCase(vEco)
 
                     'Powers
                     vPow = ""
-                    vPow = UCase(GetSystem(CStr("power"), vPow, Ar_REF_Stardata(lup)))
+                    vPow = UCase(GetSystem("power", vPow, Ar_REF_Stardata(lup)))
                     If vPow <> "" Then
                         For i As Integer = 1 To AzPowers
                             If vPow = UCase(Ar_Powers(i, 2)) Then

@@ -343,7 +343,7 @@ Partial Module MD_Parallel
             If EDDB_Breaker = True Then Exit For
             ' The comma and the following edsm_id key anchor the match, so StarID 12 does not
             ' match a record whose id is 123.
-            If Ar_REF_Stardata(nr).ToString.Contains(CStr(tExpressionID & ":" & CStr(Current.StarID) & "," & Chr(34) & "edsm_id")) Then
+            If Ar_REF_Stardata(nr).ToString.Contains(tExpressionID & ":" & CStr(Current.StarID) & "," & Chr(34) & "edsm_id") Then
                 ' The flag is set before the fields are read so other blocks stop scanning at
                 ' once.
                 EDDB_Breaker = True
@@ -370,7 +370,7 @@ Partial Module MD_Parallel
         Dim Az_First As Integer = BR * (i - 1)
         For nr = Az_First To Az_Last
             If EDDB_Breaker = True Then Exit For
-            If Ar_REF_Stardata(nr).ToString.Contains(CStr(tExpressionID & ":" & CStr(Current.StarID) & "," & Chr(34) & "edsm_id")) Then
+            If Ar_REF_Stardata(nr).ToString.Contains(tExpressionID & ":" & CStr(Current.StarID) & "," & Chr(34) & "edsm_id") Then
                 EDDB_Breaker = True
                 Current.StarName = UCase(GetSystemEDSM(tExpressionName, Current.StarName, CStr(Ar_REF_Stardata(nr))))
                 Current.StarPosX = CDec(TryCDec(GetSystemEDSM(tExpressionX, Current.StarPosX, CStr(Ar_REF_Stardata(nr)))))

@@ -173,19 +173,19 @@ Module MD_Parallel
                         ' An empty list gives 0 for both economies, a single entry gives 0 for the
                         ' second, and entries past the second are dropped.
                         If words(0) = "" Then
-                            econ1 = CStr("0")
-                            econ2 = CStr("0")
+                            econ1 = "0"
+                            econ2 = "0"
                         Else
                             econ1 = words(0)
                             If words.Length > 1 Then
                                 econ2 = words(1)
                             Else
-                                econ2 = CStr("0")
+                                econ2 = "0"
                             End If
                         End If
                     Else
-                        econ1 = CStr("0")
-                        econ2 = CStr("0")
+                        econ1 = "0"
+                        econ2 = "0"
                     End If
                     EXT_NorriVan.Mdata(c, 7) = CInt(econ1)
                     EXT_NorriVan.Mdata(c, 8) = CInt(econ2)
