@@ -37,8 +37,7 @@ Partial Module MD_Parallel
         Try
             ' The slice starts at BR * (block - 1). For example, with BR = 1000 block 20 reads
             ' rows 19000 to 19999, unless it is the last block.
-            Dim loopTo1 As Integer = BR * (block - 1)
-            For intOut = loopTo1 To loopTo
+            For intOut = BR * (block - 1) To loopTo
                 started = Now
                 ' The record's id is the row index into Ar_REF_Stations, so that table must be
                 ' sized for the largest station id, not for the number of records.
@@ -101,8 +100,7 @@ Partial Module MD_Parallel
             loopTo = BR * block - 1
         End If
         Try
-            Dim loopTo1 As Integer = BR * (block - 1)
-            For intOut = loopTo1 To loopTo
+            For intOut = BR * (block - 1) To loopTo
                 started = Now
                 i_out = GetSystem(props_id, i_out, Ar_REF_Stationdata(intOut), "")
                 decSystemID = TryCDec(GetSystem(props_system_id, decSystemID, Ar_REF_Stationdata(intOut), ""), CDec(0))
@@ -154,8 +152,7 @@ Partial Module MD_Parallel
             loopTo = BR * block - 1
         End If
         Try
-            Dim loopTo1 As Integer = BR * (block - 1)
-            For intOut = loopTo1 To loopTo
+            For intOut = BR * (block - 1) To loopTo
                 started = Now
                 i_out = GetSystem(props_id, i_out, Ar_REF_Stationdata(intOut), "")
                 decSystemID = TryCDec(GetSystem(props_system_id, decSystemID, Ar_REF_Stationdata(intOut), ""), CDec(0))
@@ -207,8 +204,7 @@ Partial Module MD_Parallel
             loopTo = BR * block - 1
         End If
         Try
-            Dim loopTo1 As Integer = BR * (block - 1)
-            For intOut = loopTo1 To loopTo
+            For intOut = BR * (block - 1) To loopTo
                 started = Now
                 i_out = GetSystem(props_id, i_out, Ar_REF_Stationdata(intOut), "")
                 decSystemID = TryCDec(GetSystem(props_system_id, decSystemID, Ar_REF_Stationdata(intOut), ""), CDec(0))
@@ -260,8 +256,7 @@ Partial Module MD_Parallel
             loopTo = BR * block - 1
         End If
         Try
-            Dim loopTo1 As Integer = BR * (block - 1)
-            For intOut = loopTo1 To loopTo
+            For intOut = BR * (block - 1) To loopTo
                 started = Now
                 i_out = GetSystem(props_id, i_out, Ar_REF_Stationdata(intOut), "")
                 decSystemID = TryCDec(GetSystem(props_system_id, decSystemID, Ar_REF_Stationdata(intOut), ""), CDec(0))
@@ -315,8 +310,7 @@ Partial Module MD_Parallel
             loopTo = BR * block - 1
         End If
         Try
-            Dim loopTo1 As Integer = BR * (block - 1)
-            For intOut = loopTo1 To loopTo
+            For intOut = BR * (block - 1) To loopTo
                 started = Now
                 i_out = GetSystem(props_id, i_out, Ar_REF_Stationdata(intOut), "")
                 decSystemID = TryCDec(GetSystem(props_system_id, decSystemID, Ar_REF_Stationdata(intOut), ""), CDec(0))
