@@ -35,18 +35,18 @@ Partial Module MD_Parallel
                 ' 9999.
                 Dim NewEDDB_TimeDate As DateTime = UDDateTime.AddYears(1286)
                 ' Takes the whole-day part of the OA date. For example, 45000.75 gives day 45000.
-                Dim UpCellStr As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
+                Dim NewDay As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
                 ' The fractional part alone converts to a time on 1899-12-30, so 0.75 gives
                 ' "18:00:00". The ':' in the format is replaced by the current culture's time
                 ' separator.
-                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - UpCellStr).ToString("HH:mm:ss")
-                Dim CurCellStr As Integer = Ar_DBRegMarkets(i, 10)
+                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - NewDay).ToString("HH:mm:ss")
+                Dim StoredDay As Integer = Ar_DBRegMarkets(i, 10)
                 ' Only whole days are compared, so a newer record from the same day does not
                 ' replace the stored one unless RenewData forces a full refresh.
-                If UpCellStr > CurCellStr Or RenewData = True Then
+                If NewDay > StoredDay Or RenewData = True Then
                     ' Day, time and station reference are written together, so all three come from
                     ' the same record.
-                    Ar_DBRegMarkets(i, 10) = UpCellStr
+                    Ar_DBRegMarkets(i, 10) = NewDay
                     Ar_DBRegMarkets(i, 11) = UpdateTime
                     Ar_DBRegMarkets(i, 40) = Arr(1)
                 End If
@@ -85,11 +85,11 @@ Partial Module MD_Parallel
                 'Write listings file format {market:0/station:1/EDDB_Update:2[decimal]}
                 Dim UDDateTime As DateTime = DateTime.FromOADate(Convert.ToDouble(TryCDec(Arr(2), 0)))
                 Dim NewEDDB_TimeDate As DateTime = UDDateTime.AddYears(1286)
-                Dim UpCellStr As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
-                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - UpCellStr).ToString("HH:mm:ss")
-                Dim CurCellStr As Integer = Ar_DBRegMarkets(i, 10)
-                If UpCellStr > CurCellStr Or RenewData = True Then
-                    Ar_DBRegMarkets(i, 10) = UpCellStr
+                Dim NewDay As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
+                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - NewDay).ToString("HH:mm:ss")
+                Dim StoredDay As Integer = Ar_DBRegMarkets(i, 10)
+                If NewDay > StoredDay Or RenewData = True Then
+                    Ar_DBRegMarkets(i, 10) = NewDay
                     Ar_DBRegMarkets(i, 11) = UpdateTime
                     Ar_DBRegMarkets(i, 40) = Arr(1)
                 End If
@@ -123,11 +123,11 @@ Partial Module MD_Parallel
                 'Write listings file format {market:0/station:1/EDDB_Update:2[decimal]}
                 Dim UDDateTime As DateTime = DateTime.FromOADate(Convert.ToDouble(TryCDec(Arr(2), 0)))
                 Dim NewEDDB_TimeDate As DateTime = UDDateTime.AddYears(1286)
-                Dim UpCellStr As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
-                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - UpCellStr).ToString("HH:mm:ss")
-                Dim CurCellStr As Integer = Ar_DBRegMarkets(i, 10)
-                If UpCellStr > CurCellStr Or RenewData = True Then
-                    Ar_DBRegMarkets(i, 10) = UpCellStr
+                Dim NewDay As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
+                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - NewDay).ToString("HH:mm:ss")
+                Dim StoredDay As Integer = Ar_DBRegMarkets(i, 10)
+                If NewDay > StoredDay Or RenewData = True Then
+                    Ar_DBRegMarkets(i, 10) = NewDay
                     Ar_DBRegMarkets(i, 11) = UpdateTime
                     Ar_DBRegMarkets(i, 40) = Arr(1)
                 End If
@@ -161,11 +161,11 @@ Partial Module MD_Parallel
                 'Write listings file format {market:0/station:1/EDDB_Update:2[decimal]}
                 Dim UDDateTime As DateTime = DateTime.FromOADate(Convert.ToDouble(TryCDec(Arr(2), 0)))
                 Dim NewEDDB_TimeDate As DateTime = UDDateTime.AddYears(1286)
-                Dim UpCellStr As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
-                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - UpCellStr).ToString("HH:mm:ss")
-                Dim CurCellStr As Integer = Ar_DBRegMarkets(i, 10)
-                If UpCellStr > CurCellStr Or RenewData = True Then
-                    Ar_DBRegMarkets(i, 10) = UpCellStr
+                Dim NewDay As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
+                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - NewDay).ToString("HH:mm:ss")
+                Dim StoredDay As Integer = Ar_DBRegMarkets(i, 10)
+                If NewDay > StoredDay Or RenewData = True Then
+                    Ar_DBRegMarkets(i, 10) = NewDay
                     Ar_DBRegMarkets(i, 11) = UpdateTime
                     Ar_DBRegMarkets(i, 40) = Arr(1)
                 End If
@@ -199,11 +199,11 @@ Partial Module MD_Parallel
                 'Write listings file format {market:0/station:1/EDDB_Update:2[decimal]}
                 Dim UDDateTime As DateTime = DateTime.FromOADate(Convert.ToDouble(TryCDec(Arr(2), 0)))
                 Dim NewEDDB_TimeDate As DateTime = UDDateTime.AddYears(1286)
-                Dim UpCellStr As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
-                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - UpCellStr).ToString("HH:mm:ss")
-                Dim CurCellStr As Integer = Ar_DBRegMarkets(i, 10)
-                If UpCellStr > CurCellStr Or RenewData = True Then
-                    Ar_DBRegMarkets(i, 10) = UpCellStr
+                Dim NewDay As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
+                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - NewDay).ToString("HH:mm:ss")
+                Dim StoredDay As Integer = Ar_DBRegMarkets(i, 10)
+                If NewDay > StoredDay Or RenewData = True Then
+                    Ar_DBRegMarkets(i, 10) = NewDay
                     Ar_DBRegMarkets(i, 11) = UpdateTime
                     Ar_DBRegMarkets(i, 40) = Arr(1)
                 End If
@@ -237,11 +237,11 @@ Partial Module MD_Parallel
                 'Write listings file format {market:0/station:1/EDDB_Update:2[decimal]}
                 Dim UDDateTime As DateTime = DateTime.FromOADate(Convert.ToDouble(TryCDec(Arr(2), 0)))
                 Dim NewEDDB_TimeDate As DateTime = UDDateTime.AddYears(1286)
-                Dim UpCellStr As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
-                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - UpCellStr).ToString("HH:mm:ss")
-                Dim CurCellStr As Integer = Ar_DBRegMarkets(i, 10)
-                If UpCellStr > CurCellStr Or RenewData = True Then
-                    Ar_DBRegMarkets(i, 10) = UpCellStr
+                Dim NewDay As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
+                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - NewDay).ToString("HH:mm:ss")
+                Dim StoredDay As Integer = Ar_DBRegMarkets(i, 10)
+                If NewDay > StoredDay Or RenewData = True Then
+                    Ar_DBRegMarkets(i, 10) = NewDay
                     Ar_DBRegMarkets(i, 11) = UpdateTime
                     Ar_DBRegMarkets(i, 40) = Arr(1)
                 End If
@@ -275,11 +275,11 @@ Partial Module MD_Parallel
                 'Write listings file format {market:0/station:1/EDDB_Update:2[decimal]}
                 Dim UDDateTime As DateTime = DateTime.FromOADate(Convert.ToDouble(TryCDec(Arr(2), 0)))
                 Dim NewEDDB_TimeDate As DateTime = UDDateTime.AddYears(1286)
-                Dim UpCellStr As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
-                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - UpCellStr).ToString("HH:mm:ss")
-                Dim CurCellStr As Integer = Ar_DBRegMarkets(i, 10)
-                If UpCellStr > CurCellStr Or RenewData = True Then
-                    Ar_DBRegMarkets(i, 10) = UpCellStr
+                Dim NewDay As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
+                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - NewDay).ToString("HH:mm:ss")
+                Dim StoredDay As Integer = Ar_DBRegMarkets(i, 10)
+                If NewDay > StoredDay Or RenewData = True Then
+                    Ar_DBRegMarkets(i, 10) = NewDay
                     Ar_DBRegMarkets(i, 11) = UpdateTime
                     Ar_DBRegMarkets(i, 40) = Arr(1)
                 End If
@@ -313,11 +313,11 @@ Partial Module MD_Parallel
                 'Write listings file format {market:0/station:1/EDDB_Update:2[decimal]}
                 Dim UDDateTime As DateTime = DateTime.FromOADate(Convert.ToDouble(TryCDec(Arr(2), 0)))
                 Dim NewEDDB_TimeDate As DateTime = UDDateTime.AddYears(1286)
-                Dim UpCellStr As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
-                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - UpCellStr).ToString("HH:mm:ss")
-                Dim CurCellStr As Integer = Ar_DBRegMarkets(i, 10)
-                If UpCellStr > CurCellStr Or RenewData = True Then
-                    Ar_DBRegMarkets(i, 10) = UpCellStr
+                Dim NewDay As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
+                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - NewDay).ToString("HH:mm:ss")
+                Dim StoredDay As Integer = Ar_DBRegMarkets(i, 10)
+                If NewDay > StoredDay Or RenewData = True Then
+                    Ar_DBRegMarkets(i, 10) = NewDay
                     Ar_DBRegMarkets(i, 11) = UpdateTime
                     Ar_DBRegMarkets(i, 40) = Arr(1)
                 End If
@@ -351,11 +351,11 @@ Partial Module MD_Parallel
                 'Write listings file format {market:0/station:1/EDDB_Update:2[decimal]}
                 Dim UDDateTime As DateTime = DateTime.FromOADate(Convert.ToDouble(TryCDec(Arr(2), 0)))
                 Dim NewEDDB_TimeDate As DateTime = UDDateTime.AddYears(1286)
-                Dim UpCellStr As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
-                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - UpCellStr).ToString("HH:mm:ss")
-                Dim CurCellStr As Integer = Ar_DBRegMarkets(i, 10)
-                If UpCellStr > CurCellStr Or RenewData = True Then
-                    Ar_DBRegMarkets(i, 10) = UpCellStr
+                Dim NewDay As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
+                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - NewDay).ToString("HH:mm:ss")
+                Dim StoredDay As Integer = Ar_DBRegMarkets(i, 10)
+                If NewDay > StoredDay Or RenewData = True Then
+                    Ar_DBRegMarkets(i, 10) = NewDay
                     Ar_DBRegMarkets(i, 11) = UpdateTime
                     Ar_DBRegMarkets(i, 40) = Arr(1)
                 End If
@@ -389,11 +389,11 @@ Partial Module MD_Parallel
                 'Write listings file format {market:0/station:1/EDDB_Update:2[decimal]}
                 Dim UDDateTime As DateTime = DateTime.FromOADate(Convert.ToDouble(TryCDec(Arr(2), 0)))
                 Dim NewEDDB_TimeDate As DateTime = UDDateTime.AddYears(1286)
-                Dim UpCellStr As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
-                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - UpCellStr).ToString("HH:mm:ss")
-                Dim CurCellStr As Integer = Ar_DBRegMarkets(i, 10)
-                If UpCellStr > CurCellStr Or RenewData = True Then
-                    Ar_DBRegMarkets(i, 10) = UpCellStr
+                Dim NewDay As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
+                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - NewDay).ToString("HH:mm:ss")
+                Dim StoredDay As Integer = Ar_DBRegMarkets(i, 10)
+                If NewDay > StoredDay Or RenewData = True Then
+                    Ar_DBRegMarkets(i, 10) = NewDay
                     Ar_DBRegMarkets(i, 11) = UpdateTime
                     Ar_DBRegMarkets(i, 40) = Arr(1)
                 End If
@@ -427,11 +427,11 @@ Partial Module MD_Parallel
                 'Write listings file format {market:0/station:1/EDDB_Update:2[decimal]}
                 Dim UDDateTime As DateTime = DateTime.FromOADate(Convert.ToDouble(TryCDec(Arr(2), 0)))
                 Dim NewEDDB_TimeDate As DateTime = UDDateTime.AddYears(1286)
-                Dim UpCellStr As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
-                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - UpCellStr).ToString("HH:mm:ss")
-                Dim CurCellStr As Integer = Ar_DBRegMarkets(i, 10)
-                If UpCellStr > CurCellStr Or RenewData = True Then
-                    Ar_DBRegMarkets(i, 10) = UpCellStr
+                Dim NewDay As Integer = CInt(Fix(NewEDDB_TimeDate.ToOADate()))
+                Dim UpdateTime As String = DateTime.FromOADate(NewEDDB_TimeDate.ToOADate - NewDay).ToString("HH:mm:ss")
+                Dim StoredDay As Integer = Ar_DBRegMarkets(i, 10)
+                If NewDay > StoredDay Or RenewData = True Then
+                    Ar_DBRegMarkets(i, 10) = NewDay
                     Ar_DBRegMarkets(i, 11) = UpdateTime
                     Ar_DBRegMarkets(i, 40) = Arr(1)
                 End If

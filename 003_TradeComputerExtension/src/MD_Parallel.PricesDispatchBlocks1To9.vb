@@ -79,8 +79,8 @@ Partial Module MD_Parallel
 
         ' Only the last block runs to AzArr, picking up the rows left over by the even split.
         ' Example: AzArr = 1003, BR = 250 and 4 cores give 1-250, 251-500, 501-750 and 751-1003.
-        Dim BlockStart As Integer = If(MD_VELRELIN_Vars.UsedCPUCores = BlockNo, EXT_NorriVan.AzArr, EXT_NorriVan.BR * BlockNo)
-        For i As Integer = (EXT_NorriVan.BR * (BlockNo - 1) + 1) To BlockStart Step +1
+        Dim BlockEnd As Integer = If(MD_VELRELIN_Vars.UsedCPUCores = BlockNo, EXT_NorriVan.AzArr, EXT_NorriVan.BR * BlockNo)
+        For i As Integer = (EXT_NorriVan.BR * (BlockNo - 1) + 1) To BlockEnd Step +1
 
             Dim ProcStartTime As Date = Now
 
@@ -141,8 +141,8 @@ Partial Module MD_Parallel
     Public Sub C32_Prices_Block2()
         Dim BlockNo As Integer = 2 : MD_VELRELIN_Vars.PP_Prices_BlockReady(BlockNo) = False
 
-        Dim BlockStart As Integer = If(MD_VELRELIN_Vars.UsedCPUCores = BlockNo, EXT_NorriVan.AzArr, EXT_NorriVan.BR * BlockNo)
-        For i As Integer = (EXT_NorriVan.BR * (BlockNo - 1) + 1) To BlockStart Step +1
+        Dim BlockEnd As Integer = If(MD_VELRELIN_Vars.UsedCPUCores = BlockNo, EXT_NorriVan.AzArr, EXT_NorriVan.BR * BlockNo)
+        For i As Integer = (EXT_NorriVan.BR * (BlockNo - 1) + 1) To BlockEnd Step +1
 
             Dim ProcStartTime As Date = Now
 
@@ -183,8 +183,8 @@ Partial Module MD_Parallel
     Public Sub C32_Prices_Block3()
         Dim BlockNo As Integer = 3 : MD_VELRELIN_Vars.PP_Prices_BlockReady(BlockNo) = False
 
-        Dim BlockStart As Integer = If(MD_VELRELIN_Vars.UsedCPUCores = BlockNo, EXT_NorriVan.AzArr, EXT_NorriVan.BR * BlockNo)
-        For i As Integer = (EXT_NorriVan.BR * (BlockNo - 1) + 1) To BlockStart Step +1
+        Dim BlockEnd As Integer = If(MD_VELRELIN_Vars.UsedCPUCores = BlockNo, EXT_NorriVan.AzArr, EXT_NorriVan.BR * BlockNo)
+        For i As Integer = (EXT_NorriVan.BR * (BlockNo - 1) + 1) To BlockEnd Step +1
 
             Dim ProcStartTime As Date = Now
 
@@ -224,8 +224,8 @@ Partial Module MD_Parallel
     Public Sub C32_Prices_Block4()
         Dim BlockNo As Integer = 4 : MD_VELRELIN_Vars.PP_Prices_BlockReady(BlockNo) = False
 
-        Dim BlockStart As Integer = If(MD_VELRELIN_Vars.UsedCPUCores = BlockNo, EXT_NorriVan.AzArr, EXT_NorriVan.BR * BlockNo)
-        For i As Integer = (EXT_NorriVan.BR * (BlockNo - 1) + 1) To BlockStart Step +1
+        Dim BlockEnd As Integer = If(MD_VELRELIN_Vars.UsedCPUCores = BlockNo, EXT_NorriVan.AzArr, EXT_NorriVan.BR * BlockNo)
+        For i As Integer = (EXT_NorriVan.BR * (BlockNo - 1) + 1) To BlockEnd Step +1
 
             Dim ProcStartTime As Date = Now
 
@@ -265,8 +265,8 @@ Partial Module MD_Parallel
     Public Sub C32_Prices_Block5()
         Dim BlockNo As Integer = 5 : MD_VELRELIN_Vars.PP_Prices_BlockReady(BlockNo) = False
 
-        Dim BlockStart As Integer = If(MD_VELRELIN_Vars.UsedCPUCores = BlockNo, EXT_NorriVan.AzArr, EXT_NorriVan.BR * BlockNo)
-        For i As Integer = (EXT_NorriVan.BR * (BlockNo - 1) + 1) To BlockStart Step +1
+        Dim BlockEnd As Integer = If(MD_VELRELIN_Vars.UsedCPUCores = BlockNo, EXT_NorriVan.AzArr, EXT_NorriVan.BR * BlockNo)
+        For i As Integer = (EXT_NorriVan.BR * (BlockNo - 1) + 1) To BlockEnd Step +1
 
             Dim ProcStartTime As Date = Now
 
@@ -306,8 +306,8 @@ Partial Module MD_Parallel
     Public Sub C32_Prices_Block6()
         Dim BlockNo As Integer = 6 : MD_VELRELIN_Vars.PP_Prices_BlockReady(BlockNo) = False
 
-        Dim BlockStart As Integer = If(MD_VELRELIN_Vars.UsedCPUCores = BlockNo, EXT_NorriVan.AzArr, EXT_NorriVan.BR * BlockNo)
-        For i As Integer = (EXT_NorriVan.BR * (BlockNo - 1) + 1) To BlockStart Step +1
+        Dim BlockEnd As Integer = If(MD_VELRELIN_Vars.UsedCPUCores = BlockNo, EXT_NorriVan.AzArr, EXT_NorriVan.BR * BlockNo)
+        For i As Integer = (EXT_NorriVan.BR * (BlockNo - 1) + 1) To BlockEnd Step +1
 
             Dim ProcStartTime As Date = Now
 
@@ -347,8 +347,8 @@ Partial Module MD_Parallel
     Public Sub C32_Prices_Block7()
         Dim BlockNo As Integer = 7 : MD_VELRELIN_Vars.PP_Prices_BlockReady(BlockNo) = False
 
-        Dim BlockStart As Integer = If(MD_VELRELIN_Vars.UsedCPUCores = BlockNo, EXT_NorriVan.AzArr, EXT_NorriVan.BR * BlockNo)
-        For i As Integer = (EXT_NorriVan.BR * (BlockNo - 1) + 1) To BlockStart Step +1
+        Dim BlockEnd As Integer = If(MD_VELRELIN_Vars.UsedCPUCores = BlockNo, EXT_NorriVan.AzArr, EXT_NorriVan.BR * BlockNo)
+        For i As Integer = (EXT_NorriVan.BR * (BlockNo - 1) + 1) To BlockEnd Step +1
 
             Dim ProcStartTime As Date = Now
 
@@ -388,8 +388,8 @@ Partial Module MD_Parallel
     Public Sub C32_Prices_Block8()
         Dim BlockNo As Integer = 8 : MD_VELRELIN_Vars.PP_Prices_BlockReady(BlockNo) = False
 
-        Dim BlockStart As Integer = If(MD_VELRELIN_Vars.UsedCPUCores = BlockNo, EXT_NorriVan.AzArr, EXT_NorriVan.BR * BlockNo)
-        For i As Integer = (EXT_NorriVan.BR * (BlockNo - 1) + 1) To BlockStart Step +1
+        Dim BlockEnd As Integer = If(MD_VELRELIN_Vars.UsedCPUCores = BlockNo, EXT_NorriVan.AzArr, EXT_NorriVan.BR * BlockNo)
+        For i As Integer = (EXT_NorriVan.BR * (BlockNo - 1) + 1) To BlockEnd Step +1
 
             Dim ProcStartTime As Date = Now
 
@@ -429,8 +429,8 @@ Partial Module MD_Parallel
     Public Sub C32_Prices_Block9()
         Dim BlockNo As Integer = 9 : MD_VELRELIN_Vars.PP_Prices_BlockReady(BlockNo) = False
 
-        Dim BlockStart As Integer = If(MD_VELRELIN_Vars.UsedCPUCores = BlockNo, EXT_NorriVan.AzArr, EXT_NorriVan.BR * BlockNo)
-        For i As Integer = (EXT_NorriVan.BR * (BlockNo - 1) + 1) To BlockStart Step +1
+        Dim BlockEnd As Integer = If(MD_VELRELIN_Vars.UsedCPUCores = BlockNo, EXT_NorriVan.AzArr, EXT_NorriVan.BR * BlockNo)
+        For i As Integer = (EXT_NorriVan.BR * (BlockNo - 1) + 1) To BlockEnd Step +1
 
             Dim ProcStartTime As Date = Now
 

@@ -25,19 +25,19 @@ Partial Module MD_Parallel
         Dim Eey_Name As String = "name"
         Dim R_Name As String = ""
 
-        Dim BR As Integer
+        Dim LastRecord As Integer
         ' The last block runs to the array's upper bound. This way records left over when the
         ' count does not divide evenly by EXT_NorriVan.BR are still read.
         If UsedCPUCores = BlockID Then
-            BR = UBound(Ar_REF_Stationdata)
+            LastRecord = UBound(Ar_REF_Stationdata)
         Else
-            BR = (EXT_NorriVan.BR * BlockID - 1)
+            LastRecord = (EXT_NorriVan.BR * BlockID - 1)
         End If
 
         Try
             ' Slices start at EXT_NorriVan.BR * (BlockID - 1). With BR = 1000, block 14 starts at
             ' record 13000.
-            For i = (EXT_NorriVan.BR * (BlockID - 1)) To BR
+            For i = (EXT_NorriVan.BR * (BlockID - 1)) To LastRecord
                 StartDate = Now
 
                 Dim DTg As Integer
@@ -103,15 +103,15 @@ Partial Module MD_Parallel
         Dim Eey_Name As String = "name"
         Dim R_Name As String = ""
 
-        Dim BR As Integer
+        Dim LastRecord As Integer
         If UsedCPUCores = BlockID Then
-            BR = UBound(Ar_REF_Stationdata)
+            LastRecord = UBound(Ar_REF_Stationdata)
         Else
-            BR = (EXT_NorriVan.BR * BlockID - 1)
+            LastRecord = (EXT_NorriVan.BR * BlockID - 1)
         End If
 
         Try
-            For i = (EXT_NorriVan.BR * (BlockID - 1)) To BR
+            For i = (EXT_NorriVan.BR * (BlockID - 1)) To LastRecord
                 StartDate = Now
 
                 Dim DTg As Integer
@@ -159,15 +159,15 @@ Partial Module MD_Parallel
         Dim Eey_Name As String = "name"
         Dim R_Name As String = ""
 
-        Dim BR As Integer
+        Dim LastRecord As Integer
         If UsedCPUCores = BlockID Then
-            BR = UBound(Ar_REF_Stationdata)
+            LastRecord = UBound(Ar_REF_Stationdata)
         Else
-            BR = (EXT_NorriVan.BR * BlockID - 1)
+            LastRecord = (EXT_NorriVan.BR * BlockID - 1)
         End If
 
         Try
-            For i = (EXT_NorriVan.BR * (BlockID - 1)) To BR
+            For i = (EXT_NorriVan.BR * (BlockID - 1)) To LastRecord
                 StartDate = Now
 
                 Dim DTg As Integer
@@ -215,15 +215,15 @@ Partial Module MD_Parallel
         Dim Eey_Name As String = "name"
         Dim R_Name As String = ""
 
-        Dim BR As Integer
+        Dim LastRecord As Integer
         If UsedCPUCores = BlockID Then
-            BR = UBound(Ar_REF_Stationdata)
+            LastRecord = UBound(Ar_REF_Stationdata)
         Else
-            BR = (EXT_NorriVan.BR * BlockID - 1)
+            LastRecord = (EXT_NorriVan.BR * BlockID - 1)
         End If
 
         Try
-            For i = (EXT_NorriVan.BR * (BlockID - 1)) To BR
+            For i = (EXT_NorriVan.BR * (BlockID - 1)) To LastRecord
                 StartDate = Now
 
                 Dim DTg As Integer
@@ -271,15 +271,15 @@ Partial Module MD_Parallel
         Dim Eey_Name As String = "name"
         Dim R_Name As String = ""
 
-        Dim BR As Integer
+        Dim LastRecord As Integer
         If UsedCPUCores = BlockID Then
-            BR = UBound(Ar_REF_Stationdata)
+            LastRecord = UBound(Ar_REF_Stationdata)
         Else
-            BR = (EXT_NorriVan.BR * BlockID - 1)
+            LastRecord = (EXT_NorriVan.BR * BlockID - 1)
         End If
 
         Try
-            For i = (EXT_NorriVan.BR * (BlockID - 1)) To BR
+            For i = (EXT_NorriVan.BR * (BlockID - 1)) To LastRecord
                 StartDate = Now
 
                 Dim DTg As Integer
@@ -328,15 +328,15 @@ Partial Module MD_Parallel
         Dim Eey_Name As String = "name"
         Dim R_Name As String = ""
 
-        Dim BR As Integer
+        Dim LastRecord As Integer
         If UsedCPUCores = BlockID Then
-            BR = UBound(Ar_REF_Stationdata)
+            LastRecord = UBound(Ar_REF_Stationdata)
         Else
-            BR = (EXT_NorriVan.BR * BlockID - 1)
+            LastRecord = (EXT_NorriVan.BR * BlockID - 1)
         End If
 
         Try
-            For i = (EXT_NorriVan.BR * (BlockID - 1)) To BR
+            For i = (EXT_NorriVan.BR * (BlockID - 1)) To LastRecord
                 StartDate = Now
 
                 Dim DTg As Integer

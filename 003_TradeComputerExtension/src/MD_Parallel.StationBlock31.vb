@@ -26,17 +26,17 @@ Partial Module MD_Parallel
         Dim ResStr As String
         Dim ResArr As String()
 
-        Dim StartTimeCode As Integer
+        Dim LastRow As Integer
 
         ' Block Pn covers rows BR*(Pn-1)+1 to BR*Pn, and the last block used runs on to AzArr so
         ' leftover rows are included. With BR = 100, block 31 covers rows 3001 to 3100.
         If UsedCPUCores = Pn Then
-            StartTimeCode = EXT_NorriVan.AzArr
+            LastRow = EXT_NorriVan.AzArr
         Else
-            StartTimeCode = EXT_NorriVan.BR * Pn
+            LastRow = EXT_NorriVan.BR * Pn
         End If
-        Dim StopTimeCode32 As Integer = EXT_NorriVan.BR * (Pn - 1) + 1
-        For i = StopTimeCode32 To StartTimeCode
+        Dim FirstRow As Integer = EXT_NorriVan.BR * (Pn - 1) + 1
+        For i = FirstRow To LastRow
             StartZ = Now()
             Dim nData As String = StationStr(i - 1)
             If Not IsNothing(nData) Then
