@@ -140,7 +140,7 @@ Partial Module Paralell
                     SSUpdate(D + 1) = True
 
                     'Population
-                    SSdata(1, 16) = CInt(DBDate)
+                    SSdata(1, 16) = DBDate
                     Dim Population As String = GetSystem("population", "", Ar_REF_Stardata(D), False, "")
                     ' Population is stored as returned. The text fields below are stored in upper
                     ' case.
@@ -240,7 +240,7 @@ Partial Module Paralell
                     SSUpdate(D + 1) = True
 
                     'Population
-                    SSdata(2, 16) = CInt(DBDate)
+                    SSdata(2, 16) = DBDate
                     Dim Population As String = GetSystem("population", "", Ar_REF_Stardata(D), False, "")
                     SSdata(2, 15) = Population
 
@@ -327,7 +327,7 @@ Partial Module Paralell
                     SSUpdate(D + 1) = True
 
                     'Population
-                    SSdata(3, 16) = CInt(DBDate)
+                    SSdata(3, 16) = DBDate
                     Dim Population As String = GetSystem("population", "", Ar_REF_Stardata(D), False, "")
                     SSdata(3, 15) = Population
 

@@ -31,15 +31,15 @@ Partial Module Paralell
                     Mdata(OB, 6) = CInt(GetSystem("allegiance", 0, jsons, False, ""))
                     ' A stored nonzero type is kept; only a zero type is filled from JSON.
                     If Mdata(OB, 12) = 0 Then Mdata(OB, 12) = CInt(GetSystem("type", 0, jsons, False, ""))
-                    If CBool(Replace(GetSystem("has_blackmarket", CBool(False), jsons, False, ""), """", "")) Then Mdata(OB, 18) = 1 Else Mdata(OB, 18) = 0
-                    If CBool(Replace(GetSystem("has_refuel", CBool(False), jsons, False, ""), """", "")) Then Mdata(OB, 13) = 1 Else Mdata(OB, 13) = 0
-                    If CBool(Replace(GetSystem("has_rearm", CBool(False), jsons, False, ""), """", "")) Then Mdata(OB, 15) = 1 Else Mdata(OB, 15) = 0
-                    If CBool(Replace(GetSystem("has_repair", CBool(False), jsons, False, ""), """", "")) Then Mdata(OB, 14) = 1 Else Mdata(OB, 14) = 0
-                    If CBool(Replace(GetSystem("has_material_trader", CBool(False), jsons, False, ""), """", "")) Then Mdata(OB, 36) = 1 Else Mdata(OB, 36) = 0
-                    If CBool(Replace(GetSystem("has_technology_broker", CBool(False), jsons, False, ""), """", "")) Then Mdata(OB, 35) = 1 Else Mdata(OB, 35) = 0
-                    If CBool(Replace(GetSystem("has_interstellar_factors", CBool(False), jsons, False, ""), """", "")) Then Mdata(OB, 31) = 1 Else Mdata(OB, 31) = 0
+                    If CBool(Replace(GetSystem("has_blackmarket", False, jsons, False, ""), """", "")) Then Mdata(OB, 18) = 1 Else Mdata(OB, 18) = 0
+                    If CBool(Replace(GetSystem("has_refuel", False, jsons, False, ""), """", "")) Then Mdata(OB, 13) = 1 Else Mdata(OB, 13) = 0
+                    If CBool(Replace(GetSystem("has_rearm", False, jsons, False, ""), """", "")) Then Mdata(OB, 15) = 1 Else Mdata(OB, 15) = 0
+                    If CBool(Replace(GetSystem("has_repair", False, jsons, False, ""), """", "")) Then Mdata(OB, 14) = 1 Else Mdata(OB, 14) = 0
+                    If CBool(Replace(GetSystem("has_material_trader", False, jsons, False, ""), """", "")) Then Mdata(OB, 36) = 1 Else Mdata(OB, 36) = 0
+                    If CBool(Replace(GetSystem("has_technology_broker", False, jsons, False, ""), """", "")) Then Mdata(OB, 35) = 1 Else Mdata(OB, 35) = 0
+                    If CBool(Replace(GetSystem("has_interstellar_factors", False, jsons, False, ""), """", "")) Then Mdata(OB, 31) = 1 Else Mdata(OB, 31) = 0
                     Dim t1 As String = "selling_modules"
-                    If CBool(Replace(GetSystem("has_outfitting", CBool(False), jsons, False, ""), """", "")) Then
+                    If CBool(Replace(GetSystem("has_outfitting", False, jsons, False, ""), """", "")) Then
                         Mdata(OB, 16) = 1
                         ' The +3 skips the closing quote, colon and opening bracket after the key.
                         ' sp2 ends one past "]", hence the extra -1 in the length.
@@ -51,7 +51,7 @@ Partial Module Paralell
                         Mdata(OB, 16) = 0 : Mdata(OB, 39) = ""
                     End If
                     Dim t2 As String = "selling_ships"
-                    If CBool(Replace(GetSystem("has_shipyard", CBool(False), jsons, False, ""), """", "")) Then
+                    If CBool(Replace(GetSystem("has_shipyard", False, jsons, False, ""), """", "")) Then
                         Mdata(OB, 17) = 1
                         Mdata(OB, 21) = CLng(GetSystem(t2, CLng(0), jsons, False, ""))
                     Else

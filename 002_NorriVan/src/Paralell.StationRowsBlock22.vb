@@ -210,7 +210,7 @@ Partial Module Paralell
                     Faction = ""
                     StatesKey = "states"
                     Dim States As String = ""
-                    Faction = CStr(GetSystem(FactionKey, Faction, StationData, False, ""))
+                    Faction = GetSystem(FactionKey, Faction, StationData, False, "")
                     ' States are read only when a controlling faction is present; otherwise both
                     ' fields are cleared.
                     If Faction <> "" Then

@@ -76,7 +76,7 @@ Module Paralell
                     If Files.Mdata(BlockID, 12) = 0 Then
                         Dim xx As Integer = 0
                         xx = GetSystem("type", 0, pdata)
-                        Files.Mdata(BlockID, 12) = CInt(xx)
+                        Files.Mdata(BlockID, 12) = xx
                     End If
 
                     Dim x4 As Boolean = False
