@@ -100,8 +100,8 @@ Partial Public Class Panel_Classic
             aBrush = New SolidBrush(POSData.BuyPrice.FontColor)
             ' CInt raises an exception on text that is not numeric. "12345" is shown as "12,345
             ' CR."
-            aSize = SetStringSize(CL_BuyShort + " " + CStr(Format(CInt(POSData.BuyPrice.Content), "#,##0")) + " CR.", POSData.BuyPrice.FontSize, 1.2)
-            gr.DrawString(CL_BuyShort + " " + CStr(Format(CInt(POSData.BuyPrice.Content), "#,##0")) + " CR.", aFont, aBrush, 2, bitMap.Height - aSize.Height)
+            aSize = SetStringSize(CL_BuyShort + " " + Format(CInt(POSData.BuyPrice.Content), "#,##0") + " CR.", POSData.BuyPrice.FontSize, 1.2)
+            gr.DrawString(CL_BuyShort + " " + Format(CInt(POSData.BuyPrice.Content), "#,##0") + " CR.", aFont, aBrush, 2, bitMap.Height - aSize.Height)
         End If
 
         ' Visits shares the bottom-left slot with the buy price and is drawn only when there is no
@@ -114,8 +114,8 @@ Partial Public Class Panel_Classic
 
         If POSData.SellPrice.Content <> "" Then
             aBrush = New SolidBrush(POSData.SellPrice.FontColor)
-            aSize = SetStringSize(CL_SellShort + " " + CStr(Format(CInt(POSData.SellPrice.Content), "#,##0")) + " CR.", POSData.SellPrice.FontSize, 1.2)
-            gr.DrawString(CL_SellShort + " " + CStr(Format(CInt(POSData.SellPrice.Content), "#,##0")) + " CR.", aFont, aBrush, bitMap.Width - aSize.Width, bitMap.Height - aSize.Height)
+            aSize = SetStringSize(CL_SellShort + " " + Format(CInt(POSData.SellPrice.Content), "#,##0") + " CR.", POSData.SellPrice.FontSize, 1.2)
+            gr.DrawString(CL_SellShort + " " + Format(CInt(POSData.SellPrice.Content), "#,##0") + " CR.", aFont, aBrush, bitMap.Width - aSize.Width, bitMap.Height - aSize.Height)
         End If
 
         ' This shares the bottom-right corner with the sell price and is drawn after it, so it
