@@ -241,9 +241,8 @@ Partial Module Paralell
             Application.DoEvents()
             If AbortUpdate = True Then Exit For
             Tempos3 = Now
-            Dim t3 = Tempos3.Subtract(Tempos2)
             ' Time and count include skipped and empty stations as well.
-            Threading.Interlocked.Add(ProcTicks, t3.Ticks)
+            Threading.Interlocked.Add(ProcTicks, Tempos3.Subtract(Tempos2).Ticks)
             Threading.Interlocked.Increment(AzProcessed)
         Next
         PP_Stations_BlockReady(XCore) = True

@@ -106,8 +106,7 @@ Partial Module Paralell
                     Dim Z1 As String = GetSystem("controllingFaction", "", Data)
                     If Z1 <> "" Then
                         Mdata(my_Core_Number, 26) = Z1
-                        Dim Z2 = GetSystem("states", "", Data)
-                        Mdata(my_Core_Number, 27) = UCase(Z2)
+                        Mdata(my_Core_Number, 27) = UCase(GetSystem("states", "", Data))
                     Else
                         Mdata(my_Core_Number, 26) = ""
                         Mdata(my_Core_Number, 27) = ""

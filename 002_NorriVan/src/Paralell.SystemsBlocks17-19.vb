@@ -36,8 +36,7 @@ Partial Module Paralell
             Dim SysName As String = ""
             SysName = GetSystem(SearchName, SysName, result.ToString)
 
-            Dim t As String = "id64"
-            Dim id64 As Long = 0 : id64 = GetSystem(t, id64, result.ToString)
+            Dim id64 As Long = 0 : id64 = GetSystem("id64", id64, result.ToString)
 
             ' The closing quote ties the match to the end of the key name.
             SearchName = "x"""
@@ -185,8 +184,7 @@ Partial Module Paralell
             Dim SearchName As String = "name"":"
             Dim SysName As String = ""
             SysName = GetSystem(SearchName, SysName, result.ToString)
-            Dim t As String = "id64"
-            Dim id64 As Long = 0 : id64 = GetSystem(t, id64, result.ToString)
+            Dim id64 As Long = 0 : id64 = GetSystem("id64", id64, result.ToString)
             SearchName = "x"""
 
             Dim x As Single = 0
@@ -302,8 +300,7 @@ Partial Module Paralell
             Dim SearchName As String = "name"":"
             Dim SysName As String = ""
             SysName = GetSystem(SearchName, SysName, result.ToString)
-            Dim t As String = "id64"
-            Dim id64 As Long = 0 : id64 = GetSystem(t, id64, result.ToString)
+            Dim id64 As Long = 0 : id64 = GetSystem("id64", id64, result.ToString)
             SearchName = "x"""
 
             Dim x As Single = 0
