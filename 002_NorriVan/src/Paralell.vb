@@ -404,14 +404,14 @@ Partial Module Paralell
                             ' called. Now is passed in as the fallback value.
                             Dim UT = Replace(GetSystem("updateTime", Now, Market.ToString, False, ""), """", "")
                             Dim UTD As Date = ConvertDate(UT)
-                            Dim ProdictString As String = GetSystem("commodities", "", Market.ToString, True, "],")
+                            Dim ProductString As String = GetSystem("commodities", "", Market.ToString, True, "],")
                             ' Splitting on "}" gives roughly one piece per commodity object.
                             ' Pieces without a positive commodityId, such as the tail after the
                             ' last object, are dropped by the PID check.
-                            Dim ProdictArray = ProdictString.Split("}"c)
-                            If IsNothing(ProdictArray) = False Then
+                            Dim ProductArray = ProductString.Split("}"c)
+                            If IsNothing(ProductArray) = False Then
                                 Dim ProductList As String = ""
-                                For Each Product As Object In ProdictArray
+                                For Each Product As Object In ProductArray
                                     Dim PID As Long = CLng(GetSystem("commodityId", 0L, CStr(Product), False, ""))
                                     Dim BuyP As Integer = CInt(GetSystem("buyPrice", 0, CStr(Product), False, ""))
                                     Dim SellP As Integer = CInt(GetSystem("sellPrice", 0, CStr(Product) & ",", False, ""))
@@ -457,11 +457,11 @@ Partial Module Paralell
                                 ID64 = CLng(GetSystem("""id", ID64, ED2.ToString, False, ""))
                                 Dim UT = Replace(GetSystem("updateTime", Now, Market.ToString, False, ""), """", "")
                                 Dim UTD As Date = ConvertDate(UT)
-                                Dim ProdictString As String = GetSystem("commodities", "", Market.ToString, True, "],")
-                                Dim ProdictArray = ProdictString.Split("}"c)
-                                If IsNothing(ProdictArray) = False Then
+                                Dim ProductString As String = GetSystem("commodities", "", Market.ToString, True, "],")
+                                Dim ProductArray = ProductString.Split("}"c)
+                                If IsNothing(ProductArray) = False Then
                                     Dim ProductList As String = ""
-                                    For Each Product As Object In ProdictArray
+                                    For Each Product As Object In ProductArray
                                         Dim PID As Long = CLng(GetSystem("commodityId", 0L, CStr(Product), False, ""))
                                         Dim BuyP As Integer = CInt(GetSystem("buyPrice", 0, CStr(Product), False, ""))
                                         Dim SellP As Integer = CInt(GetSystem("sellPrice", 0, CStr(Product) & ",", False, ""))
