@@ -501,7 +501,7 @@ Partial Public Class Panel_Shopping
                 If (Ar_CartoBodies(Body_Index, 19).ToString.Contains(Language) Or Ar_CartoBodies(Body_Index, 19).ToString.Contains(Language_VELRELIN)) And Ar_StarDistance(Ar_CartoBodies(Body_Index, 1)) <= Player.Trade_Range Then
 
                     'get the lines if so
-                    Star_List = Ar_CartoBodies(Body_Index, 19).ToString.Split(CType(vbCrLf, String).ToCharArray, StringSplitOptions.RemoveEmptyEntries)
+                    Star_List = Ar_CartoBodies(Body_Index, 19).ToString.Split(vbCrLf.ToCharArray, StringSplitOptions.RemoveEmptyEntries)
 
                     'find the material's share
                     For Index_Mat = 0 To Star_List.Count - 1

@@ -306,7 +306,7 @@ Partial Public Class Panel_Shopping
         ' containers, and the (0) index throws if no such icon exists.
         Ar_conIcon = Me.Controls.Find("SHOP_Icon" & ShowID, True)
 
-        LocIcon = CType(Ar_conIcon(0), Control)
+        LocIcon = Ar_conIcon(0)
 
         ' The highlight sits 2 pixels above and to the left of the row's icon, so comparing its
         ' Top with Icon.Top - 2 tells whether it is on this row. Leaving a label of the
@@ -410,7 +410,7 @@ Partial Public Class Panel_Shopping
 
         Ar_conIcon = Me.Controls.Find("SHOP_Icon" & ShowID, True)
 
-        LocIcon = CType(Ar_conIcon(0), Control)
+        LocIcon = Ar_conIcon(0)
 
         If Not SHOP_Highlight.Top = LocIcon.Top - 2 Then
             ' The list sound plays only when the highlight moves to another row, not on every move
@@ -1012,7 +1012,7 @@ Partial Public Class Panel_Shopping
 
         Ar_conIcon = Me.Controls.Find("SLOC_Icon" & ShowID, True)
 
-        SLOCIcon = CType(Ar_conIcon(0), Control)
+        SLOCIcon = Ar_conIcon(0)
 
         ' Same rule as for the shopping rows: the location highlight is hidden only when it is not
         ' on this row.
