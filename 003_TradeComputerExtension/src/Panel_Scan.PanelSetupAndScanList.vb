@@ -275,7 +275,7 @@ Partial Public Class Panel_Scan
                 If Not IsNothing(Scan_Table) Then
                     ' Stars are always stored as not landable. The time is the UTC moment the row
                     ' is added.
-                    Scan_Table.Rows.Add(ShotIndex, CheckLang(StarScanType.Item(i)), CL_Star, Ar_DBStars(Ar_CartoStars(ShotIndex, 1), 2), CType(False, Boolean), DateTime.UtcNow.ToString("HH:mm:ss"), Ar_CartoStars(ShotIndex, 2), Ar_CartoStars(ShotIndex, 4))
+                    Scan_Table.Rows.Add(ShotIndex, CheckLang(StarScanType.Item(i)), CL_Star, Ar_DBStars(Ar_CartoStars(ShotIndex, 1), 2), False, DateTime.UtcNow.ToString("HH:mm:ss"), Ar_CartoStars(ShotIndex, 2), Ar_CartoStars(ShotIndex, 4))
                 End If
 
                 If Current.AutoScan Then
