@@ -233,8 +233,7 @@ Partial Public Class Panel_Navigation
 
 	Private Sub FLD_Notes_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles FLD_LogNotes.KeyPress
 		' Only a line feed (10) saves. A carriage return (13) is left to the text box.
-		Dim Asciinum = Asc(e.KeyChar)
-		If Asciinum = 10 Then
+		If Asc(e.KeyChar) = 10 Then
 			Save_FLNotes()
 			e.Handled = True
 			Panel_Info.Focus()

@@ -6,8 +6,7 @@ Partial Public Class Panel_Navigation
         If MD_MarketID = Nothing Then Exit Sub
         ' The active exports tab keeps its selected colours when the pointer leaves.
         If FRM_MDD_Exports.Visible = True Then Exit Sub
-        Dim EX As Control = CType(sender, Control)
-        Button_Dehighlight(EX)
+        Button_Dehighlight(CType(sender, Control))
     End Sub
     Private Sub MDD_BTN_Exports_Click(sender As Object, e As EventArgs) Handles MDD_BTN_Exports.Click
         If MD_MarketID = Nothing Then Exit Sub
