@@ -27,25 +27,25 @@ Partial Public Class Panel_Navigation
 
         RG_RowID = ID
 
-        Dim Counterr As Long = SB_StarSystems.Value
-        Dim ScrollLines As Long = Counterr + 1
-        Dim ScrollTo As Long = Counterr + 11
+        Dim ScrollOffset As Long = SB_StarSystems.Value
+        Dim ScrollLines As Long = ScrollOffset + 1
+        Dim ScrollTo As Long = ScrollOffset + 11
         Dim CurrentLine As Long
 
         For CurrentLine = ScrollLines To ScrollTo
             ' Every SS_ control numbered 1 to 11 must exist, because the (0) index below takes the
             ' first match Find returns.
-            Dim NavBack() As Control = Me.Controls.Find(SS_Back & (CurrentLine - Counterr), True)
-            Dim NavName() As Control = Me.Controls.Find(SS_StarName & (CurrentLine - Counterr), True)
-            Dim NavExplore() As Control = Me.Controls.Find(SS_Explore & (CurrentLine - Counterr), True)
-            Dim NavClass() As Control = Me.Controls.Find(SS_StarClass & (CurrentLine - Counterr), True)
-            Dim NavPop() As Control = Me.Controls.Find(SS_Population & (CurrentLine - Counterr), True)
-            Dim NavSecurity() As Control = Me.Controls.Find(SS_Security & (CurrentLine - Counterr), True)
-            Dim NavFState() As Control = Me.Controls.Find(SS_FState & (CurrentLine - Counterr), True)
-            Dim NavEconomy() As Control = Me.Controls.Find(SS_Economy & (CurrentLine - Counterr), True)
-            Dim NavVisits() As Control = Me.Controls.Find(SS_Visits & (CurrentLine - Counterr), True)
-            Dim NavDistance() As Control = Me.Controls.Find(SS_Distance & (CurrentLine - Counterr), True)
-            Dim NavLocs() As Control = Me.Controls.Find(SS_Locs & (CurrentLine - Counterr), True)
+            Dim NavBack() As Control = Me.Controls.Find(SS_Back & (CurrentLine - ScrollOffset), True)
+            Dim NavName() As Control = Me.Controls.Find(SS_StarName & (CurrentLine - ScrollOffset), True)
+            Dim NavExplore() As Control = Me.Controls.Find(SS_Explore & (CurrentLine - ScrollOffset), True)
+            Dim NavClass() As Control = Me.Controls.Find(SS_StarClass & (CurrentLine - ScrollOffset), True)
+            Dim NavPop() As Control = Me.Controls.Find(SS_Population & (CurrentLine - ScrollOffset), True)
+            Dim NavSecurity() As Control = Me.Controls.Find(SS_Security & (CurrentLine - ScrollOffset), True)
+            Dim NavFState() As Control = Me.Controls.Find(SS_FState & (CurrentLine - ScrollOffset), True)
+            Dim NavEconomy() As Control = Me.Controls.Find(SS_Economy & (CurrentLine - ScrollOffset), True)
+            Dim NavVisits() As Control = Me.Controls.Find(SS_Visits & (CurrentLine - ScrollOffset), True)
+            Dim NavDistance() As Control = Me.Controls.Find(SS_Distance & (CurrentLine - ScrollOffset), True)
+            Dim NavLocs() As Control = Me.Controls.Find(SS_Locs & (CurrentLine - ScrollOffset), True)
             ' CurrentLine starts at the scroll value plus one, so an ID of 0 highlights no row.
             If CurrentLine = RG_RowID Then
                 NavBack(0).BackColor = VELRELIN_Color
