@@ -158,7 +158,7 @@ Partial Public Class Panel_Navigation
         Show_Locations()
     End Sub
 
-    Private Sub SL_Credits10_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles FRM_Locations.MouseWheel
+    Private Sub FRM_Locations_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles FRM_Locations.MouseWheel
         If SL_Scrollbar.Enabled = False Then Exit Sub
         ' One wheel notch is 120, so a downward notch (Delta -120) gives i = 1. The bar still
         ' moves only one step per event.

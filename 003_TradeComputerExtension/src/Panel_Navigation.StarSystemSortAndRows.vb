@@ -515,7 +515,7 @@ Partial Public Class Panel_Navigation
     ''' Changing Value in code does not raise the Scroll event, so this handler redraws the list
     ''' itself.
     ''' </summary>
-    Private Sub SS_Markets10_MouseWheel(sender As Object, e As MouseEventArgs) Handles FRM_StarSystems.MouseWheel
+    Private Sub FRM_StarSystems_MouseWheel(sender As Object, e As MouseEventArgs) Handles FRM_StarSystems.MouseWheel
         If BTN_TradeRange.Text <> CL_PleaseWait Then
             ' A disabled scrollbar means the list fits, so the wheel does nothing.
             If SB_StarSystems.Enabled = False Then Exit Sub
