@@ -152,18 +152,18 @@ Partial Public Class Panel_Route_Finder
         For Each FilteredRows In rrt_result.Rows
             Application.DoEvents()
             counter += 1
-            Ar_FTRTS_Results(counter, 1) = CStr(FilteredRows(4).ToString)
-            Ar_FTRTS_Results(counter, 2) = CStr(FilteredRows(11).ToString)
-            Ar_FTRTS_Results(counter, 3) = CStr(FilteredRows(1).ToString)
-            Ar_FTRTS_Results(counter, 4) = CStr(FilteredRows(8).ToString)
-            Ar_FTRTS_Results(counter, 5) = CStr(FilteredRows(2).ToString)
-            Ar_FTRTS_Results(counter, 6) = CStr(FilteredRows(9).ToString)
+            Ar_FTRTS_Results(counter, 1) = FilteredRows(4).ToString
+            Ar_FTRTS_Results(counter, 2) = FilteredRows(11).ToString
+            Ar_FTRTS_Results(counter, 3) = FilteredRows(1).ToString
+            Ar_FTRTS_Results(counter, 4) = FilteredRows(8).ToString
+            Ar_FTRTS_Results(counter, 5) = FilteredRows(2).ToString
+            Ar_FTRTS_Results(counter, 6) = FilteredRows(9).ToString
             ' CInt, CDec, CDbl and CLng throw on empty or non-numeric text, so these columns must
             ' always hold numbers.
             Ar_FTRTS_Results(counter, 7) = CInt(FilteredRows(3).ToString)
             Ar_FTRTS_Results(counter, 8) = CInt(FilteredRows(10).ToString)
-            Ar_FTRTS_Results(counter, 9) = CStr(FilteredRows(5).ToString)
-            Ar_FTRTS_Results(counter, 10) = CStr(FilteredRows(12).ToString)
+            Ar_FTRTS_Results(counter, 9) = FilteredRows(5).ToString
+            Ar_FTRTS_Results(counter, 10) = FilteredRows(12).ToString
             Ar_FTRTS_Results(counter, 11) = CDec(FilteredRows(6).ToString)
             Ar_FTRTS_Results(counter, 12) = CDec(FilteredRows(13).ToString)
             Ar_FTRTS_Results(counter, 13) = CDbl(FilteredRows(14).ToString)
