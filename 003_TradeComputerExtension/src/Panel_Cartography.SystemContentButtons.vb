@@ -56,7 +56,7 @@ Partial Public Class Panel_Cartography
                 x_Dist(0).Text = Format(EX_SystemContent(b - 1, 6), "#,##0") & " " & CL_ls
                 x_Val(0).Text = Format(EX_SystemContent(b - 1, 5), "#,##0") & " CR."
 
-                S_Planet.Image = New Bitmap(CType(Bm_Ptype, Image))
+                S_Planet.Image = New Bitmap(Bm_Ptype)
 
                 S_Planet.Visible = True
                 x_b(0).Visible = True
