@@ -292,8 +292,7 @@ Partial Public Class Panel_Cartography
         ' A DarkGray label acts as a disabled button.
         If BTN_CreateExploration.ForeColor = Color.DarkGray Then Exit Sub
         Dim tmpDate As DateTime = DateTime.UtcNow.AddYears(1286)
-        Dim tmpD As DateTime = DateTime.UtcNow()
-        Dim TT As String = tmpD.ToString("HH:mm:ss")
+        Dim TT As String = DateTime.UtcNow().ToString("HH:mm:ss")
         Dim DB_UnixTime As Long = CLng(Fix(tmpDate.ToOADate))
 
         ExploreData(1) = Value_ExplorationName.Text

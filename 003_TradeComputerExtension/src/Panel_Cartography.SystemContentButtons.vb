@@ -225,9 +225,7 @@ Partial Public Class Panel_Cartography
 
         Fill_EXV_TreeView()
         ' Finds the same entry again in the rebuilt tree by its text and its parent's text.
-        Dim x_Nd As TreeNode = SearchExplorationNode(Nd, ExplorationView, NP)
-
-        ExplorationView.SelectedNode = x_Nd
+        ExplorationView.SelectedNode = SearchExplorationNode(Nd, ExplorationView, NP)
 
         ExplorationView.TopNode = ExplorationView.SelectedNode
         ExplorationView.SelectedNode.Expand()
@@ -378,9 +376,8 @@ Partial Public Class Panel_Cartography
                 ' Today's date is shifted by 1286 years and stored as a whole OLE Automation day
                 ' count, with the UTC time kept as a separate text.
                 Dim MaxDate As Date = DateTime.UtcNow.AddYears(1286)
-                Dim UTC = DateTime.UtcNow
 
-                Dim Datenow = UTC.ToString("HH:mm:ss")
+                Dim Datenow = DateTime.UtcNow.ToString("HH:mm:ss")
                 Dim DateNow2 = CLng(Fix(MaxDate.ToOADate))
 
                 If ExplorationView.SelectedNode.Level = 1 Then Player.ExplorationName = ExplorationView.SelectedNode.Text

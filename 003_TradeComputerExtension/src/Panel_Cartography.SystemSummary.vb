@@ -134,9 +134,7 @@ Partial Public Class Panel_Cartography
 
             ' The day is a whole number, so FromOADate gives midnight and column 6's time is not
             ' used here.
-            Dim ld_now As DateTime = DateTime.UtcNow
-
-            lc_totaltime = ld_now.AddYears(1286) - DateTime.FromOADate(CDbl(ln_totalvisits))
+            lc_totaltime = DateTime.UtcNow.AddYears(1286) - DateTime.FromOADate(CDbl(ln_totalvisits))
 
         End If
 
