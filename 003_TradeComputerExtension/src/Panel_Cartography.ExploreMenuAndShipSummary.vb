@@ -96,7 +96,7 @@ Partial Public Class Panel_Cartography
 
             Else
 
-                SB_Waypoints.Maximum = TMP_FlightPlan.Count - WM_SETREDRAW
+                SB_Waypoints.Maximum = TMP_FlightPlan.Count - 11
                 SB_Waypoints.Value = 0
                 SB_Waypoints.Visible = True
 
@@ -303,7 +303,7 @@ Partial Public Class Panel_Cartography
 
                 Else
 
-                    SB_Waypoints.Maximum = TMP_FlightPlan.Count - WM_SETREDRAW
+                    SB_Waypoints.Maximum = TMP_FlightPlan.Count - 11
                     SB_Waypoints.Visible = True
 
                 End If

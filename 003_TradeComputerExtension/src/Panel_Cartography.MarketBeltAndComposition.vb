@@ -197,7 +197,7 @@ Partial Public Class Panel_Cartography
                     ArrayName(0).BackColor = VELRELIN_Color_Dark
                     ArrayName(0).ForeColor = VELRELIN_Color
                     ArrayName(0).Visible = True
-                    ArrayDistance(0).Text = Format(BodyTable.Rows(n)(WM_SETREDRAW), "#,##0") & " " & CL_ls
+                    ArrayDistance(0).Text = Format(BodyTable.Rows(n)(11), "#,##0") & " " & CL_ls
                     ArrayDistance(0).BackColor = VELRELIN_Color_Dark
                     ArrayDistance(0).ForeColor = VELRELIN_Color
                     ArrayDistance(0).Visible = True

@@ -357,7 +357,7 @@ Partial Class Panel_Cartography
         Me.MD_Type2.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.MD_Type2.Font = New System.Drawing.Font("Sintony", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MD_Type2.ForeColor = System.Drawing.Color.Gold
-        Me.MD_Type2.Location = New System.Drawing.Point(WM_SETREDRAW, 415)
+        Me.MD_Type2.Location = New System.Drawing.Point(11, 415)
         Me.MD_Type2.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.MD_Type2.Name = "MD_Type2"
         Me.MD_Type2.Size = New System.Drawing.Size(142, 60)
@@ -780,7 +780,7 @@ Partial Class Panel_Cartography
         Me.MD_Type1.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.MD_Type1.Font = New System.Drawing.Font("Sintony", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MD_Type1.ForeColor = System.Drawing.Color.Gold
-        Me.MD_Type1.Location = New System.Drawing.Point(WM_SETREDRAW, 349)
+        Me.MD_Type1.Location = New System.Drawing.Point(11, 349)
         Me.MD_Type1.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.MD_Type1.Name = "MD_Type1"
         Me.MD_Type1.Size = New System.Drawing.Size(142, 60)

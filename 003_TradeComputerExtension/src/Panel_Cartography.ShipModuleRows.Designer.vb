@@ -54,7 +54,7 @@ Partial Class Panel_Cartography
         Me.BTN_AllModules.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.BTN_AllModules.Font = New System.Drawing.Font("Sintony", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.BTN_AllModules.ForeColor = System.Drawing.Color.Black
-        Me.BTN_AllModules.Location = New System.Drawing.Point(WM_SETREDRAW, 313)
+        Me.BTN_AllModules.Location = New System.Drawing.Point(11, 313)
         Me.BTN_AllModules.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.BTN_AllModules.Name = "BTN_AllModules"
         Me.BTN_AllModules.Size = New System.Drawing.Size(242, 28)
@@ -206,7 +206,7 @@ Partial Class Panel_Cartography
         Me.Label343.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.Label343.Font = New System.Drawing.Font("Sintony", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label343.ForeColor = System.Drawing.Color.Black
-        Me.Label343.Location = New System.Drawing.Point(WM_SETREDRAW, 341)
+        Me.Label343.Location = New System.Drawing.Point(11, 341)
         Me.Label343.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label343.Name = "Label343"
         Me.Label343.Size = New System.Drawing.Size(1211, 2)
@@ -565,7 +565,7 @@ Partial Class Panel_Cartography
         Me.MD_Type4.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.MD_Type4.Font = New System.Drawing.Font("Sintony", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MD_Type4.ForeColor = System.Drawing.Color.Gold
-        Me.MD_Type4.Location = New System.Drawing.Point(WM_SETREDRAW, 547)
+        Me.MD_Type4.Location = New System.Drawing.Point(11, 547)
         Me.MD_Type4.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.MD_Type4.Name = "MD_Type4"
         Me.MD_Type4.Size = New System.Drawing.Size(142, 60)
@@ -980,7 +980,7 @@ Partial Class Panel_Cartography
         Me.MD_Type3.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.MD_Type3.Font = New System.Drawing.Font("Sintony", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MD_Type3.ForeColor = System.Drawing.Color.Gold
-        Me.MD_Type3.Location = New System.Drawing.Point(WM_SETREDRAW, 481)
+        Me.MD_Type3.Location = New System.Drawing.Point(11, 481)
         Me.MD_Type3.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.MD_Type3.Name = "MD_Type3"
         Me.MD_Type3.Size = New System.Drawing.Size(142, 60)
