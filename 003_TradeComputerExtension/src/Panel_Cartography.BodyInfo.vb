@@ -18,10 +18,10 @@ Partial Public Class Panel_Cartography
     Sub Info_Body(ByVal id As Integer)
         ' Volume in cubic kilometres is divided by this so it reads as a multiple of Earth;
         ' 4.18879... is 4π/3.
-        Dim divtx As Decimal = 1086500000000D
-        Dim infobvolPML As Decimal
+        Dim EarthVolume As Decimal = 1086500000000D
+        Dim PlanetVolume As Decimal
         ' The raw pressure in column 14 is divided by this to give the ATMOS figure.
-        Dim divpre As Decimal = 101325
+        Dim PascalPerAtmosphere As Decimal = 101325
         Dim n As String
 
         'BODY INFO
@@ -65,9 +65,9 @@ Partial Public Class Panel_Cartography
                 ' Replacements run before UCase, so words are stripped only when their case
                 ' matches exactly; the result must equal a language entry, with " RICH" turned
                 ' into "-RICH".
-                Dim test1 As String = UCase(Replace(Replace(Replace(Replace(Ar_CartoBodies(id, 8), " ATMOSPHERE", ""), " RICH", "-RICH"), "THICK ", ""), "THIN ", ""))
+                Dim BaseAtmosphere As String = UCase(Replace(Replace(Replace(Replace(Ar_CartoBodies(id, 8), " ATMOSPHERE", ""), " RICH", "-RICH"), "THICK ", ""), "THIN ", ""))
 
-                If test1 = UCase(Ar_LANG_Atmosphere(z, 2)) Then
+                If BaseAtmosphere = UCase(Ar_LANG_Atmosphere(z, 2)) Then
 
                     If UCase(Ar_CartoBodies(id, 8)).ToString.Contains("THICK") Then n = CheckLang("THICK") + " "
                     ' This is checked after THICK, so THIN wins if both words appear.
@@ -107,9 +107,9 @@ Partial Public Class Panel_Cartography
             For z = 1 To AzVolcanism
 
                 ' Unlike atmosphere, the text is upper-cased first, so matching ignores case.
-                Dim test2 As String = Replace(Replace(Replace(UCase(Ar_CartoBodies(id, 9)), "MINOR ", ""), "MAJOR ", ""), " VOLCANISM", "")
+                Dim BaseVolcanism As String = Replace(Replace(Replace(UCase(Ar_CartoBodies(id, 9)), "MINOR ", ""), "MAJOR ", ""), " VOLCANISM", "")
 
-                If test2 = UCase(Ar_LANG_Volcanism(z, 2)) Then
+                If BaseVolcanism = UCase(Ar_LANG_Volcanism(z, 2)) Then
 
                     If UCase(Ar_CartoBodies(id, 9)).ToString.Contains("MINOR") Then n = CheckLang("MINOR") + " "
                     If UCase(Ar_CartoBodies(id, 9)).ToString.Contains("MAJOR") Then n = CheckLang("MAJOR") + " "
@@ -141,9 +141,9 @@ Partial Public Class Panel_Cartography
         INFOB_Value_PlanetRadius.Text = Format((Ar_CartoBodies(id, 12) / 1000), "#,##0.000") + " KM"
 
         'Volume
-        infobvolPML = (Math.Round((4.1887902047863905 * (CDbl(Ar_CartoBodies(id, 12) / 1000) ^ 3) / Convert.ToDouble(divtx)), 3))
+        PlanetVolume = (Math.Round((4.1887902047863905 * (CDbl(Ar_CartoBodies(id, 12) / 1000) ^ 3) / Convert.ToDouble(EarthVolume)), 3))
         ' Example: radius 6,371,000 gives 6,371 km, about 1.0832e12 km³, shown as 0.997 x Earth.
-        INFOB_Value_PlanetVolume.Text = Format(infobvolPML, "#,##0.000") + " x " + CL_Earth
+        INFOB_Value_PlanetVolume.Text = Format(PlanetVolume, "#,##0.000") + " x " + CL_Earth
 
         'Mass
         INFOB_Value_PlanetMass.Text = Format(Math.Round(Ar_CartoBodies(id, 11), 3), "#,##0.000") + " x " + CL_Earth
@@ -173,7 +173,7 @@ Partial Public Class Panel_Cartography
 
         Else
 
-            INFOB_Value_PlanetPressure.Text = Format(Ar_CartoBodies(id, 14) / divpre, "#,##0.000") + " " + CheckLang("ATMOS")
+            INFOB_Value_PlanetPressure.Text = Format(Ar_CartoBodies(id, 14) / PascalPerAtmosphere, "#,##0.000") + " " + CheckLang("ATMOS")
 
         End If
 

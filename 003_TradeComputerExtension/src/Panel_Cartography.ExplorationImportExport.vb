@@ -220,20 +220,20 @@ Partial Public Class Panel_Cartography
             BTN_MoveEndSystemToFlightPlan_WD3.Text = "w"
 
             If Not (ReadFlightPlan = "") Then
-                Dim tmpXX As List(Of String) = Get_PreDefRouteNames()
+                Dim RouteNames As List(Of String) = Get_PreDefRouteNames()
                 ' Stored entries of a route with the same name are deleted first, so a re-import
                 ' replaces the route instead of duplicating it.
-                For Y As Integer = 0 To tmpXX.Count - 1
-                    If ReadFlightPlan = tmpXX(Y) Then
+                For Y As Integer = 0 To RouteNames.Count - 1
+                    If ReadFlightPlan = RouteNames(Y) Then
                         DB_ExplorationFlightPlan_DelEntries(ReadFlightPlan)
                         Exit For
                     End If
                 Next
                 DB_ExplorationFlightPlan_AddEntries(Ar_Buffer, BufferID)
-                tmpXX = Get_PreDefRouteNames()
-                If IsNothing(tmpXX) Then Exit Sub
+                RouteNames = Get_PreDefRouteNames()
+                If IsNothing(RouteNames) Then Exit Sub
                 LB_Routes.Items.Clear()
-                LB_Routes.Items.AddRange(tmpXX.ToArray)
+                LB_Routes.Items.AddRange(RouteNames.ToArray)
             End If
 
             Check_ExplorationName()

@@ -167,8 +167,8 @@ Partial Public Class Panel_Cartography
     'BELT INFO
     Sub Info_Belt(ID As Integer)
         Dim bodies As String = ""
-        Dim Pufix1 As String = "BeltName"
-        Dim Pufix2 As String = "DistanceLS"
+        Dim NamePrefix As String = "BeltName"
+        Dim DistancePrefix As String = "DistanceLS"
 
         'BODIES
         For i = 0 To BodyTable.Rows.Count - 1
@@ -189,8 +189,8 @@ Partial Public Class Panel_Cartography
         For i = 1 To arr.Length
             ' Slots are controls named BeltName1, DistanceLS1 and so on; Find returns every match,
             ' and only the first is used.
-            Dim ArrayName As Control() = Panel_BeltInfo.Controls.Find(Pufix1 & i, True)
-            Dim ArrayDistance As Control() = Panel_BeltInfo.Controls.Find(Pufix2 & i, True)
+            Dim ArrayName As Control() = Panel_BeltInfo.Controls.Find(NamePrefix & i, True)
+            Dim ArrayDistance As Control() = Panel_BeltInfo.Controls.Find(DistancePrefix & i, True)
             For n = 0 To BodyTable.Rows.Count - 1
                 If BodyTable.Rows(n)(2) = arr(i - 1) Then
                     ArrayName(0).Text = BodyTable.Rows(n)(1)
@@ -208,8 +208,8 @@ Partial Public Class Panel_Cartography
         ' Slots after the last body, up to 19, are hidden so a previous belt's bodies don't
         ' remain.
         For i = arr.Length + 1 To 19
-            Dim ArrayName As Control() = Me.Controls.Find(Pufix1 & i, True)
-            Dim ArrayDistance As Control() = Me.Controls.Find(Pufix2 & i, True)
+            Dim ArrayName As Control() = Me.Controls.Find(NamePrefix & i, True)
+            Dim ArrayDistance As Control() = Me.Controls.Find(DistancePrefix & i, True)
 
             ArrayName(0).Visible = False
             ArrayDistance(0).Visible = False

@@ -116,15 +116,15 @@ Partial Public Class Panel_Cartography
 
         ' The folder and file names are upper-cased, so "Sol" maps to CartoPicsPath &
         ' "SOL\SOL_SystemMap.png".
-        Dim patha As String = CartoPicsPath & UCase(CameraObject) & "\" & UCase(CameraObject) & "_SystemMap.png"
+        Dim MapPath As String = CartoPicsPath & UCase(CameraObject) & "\" & UCase(CameraObject) & "_SystemMap.png"
 
         ' A missing map file does nothing.
-        If IO.File.Exists(patha) Then
+        If IO.File.Exists(MapPath) Then
             Open_Click()
             ' The overlay exactly covers the background and is brought to the front.
             FullPanelPic.Location = Carto_BG.Location
             FullPanelPic.Size = Carto_BG.Size
-            Dim x As Bitmap = Image.FromFile((patha).Replace("\"c, IO.Path.DirectorySeparatorChar))
+            Dim x As Bitmap = Image.FromFile((MapPath).Replace("\"c, IO.Path.DirectorySeparatorChar))
             ' The view shows a copy of the loaded bitmap, not the loaded one itself.
             FullPanelPic.Image = New Bitmap(x)
             FullPanelPic.BringToFront()

@@ -14,7 +14,7 @@ Partial Public Class Panel_Cartography
         'Planet Picture
         Dim Planetpic As Bitmap
         Dim EarthVolume As Decimal = 1086500000000D ' km³
-        Dim MBARFactor As Decimal = 101325D
+        Dim PascalPerAtmosphere As Decimal = 101325D
         Const MetersInAstronomicalUnits As Long = 149597870700 'approx 149 billion m
         Const EarthGravity As Double = 9.79
         Dim FilePath As String = CartoPicsPath & Ar_DBStars(Ar_CartoBodies(BodyID, 1), 2) & "\" & Ar_CartoBodies(BodyID, 3) & ".png"
@@ -145,7 +145,7 @@ Partial Public Class Panel_Cartography
             Value_PlanetPressure.Text = CL_None
         Else
             ' 101,125 in field 14 shows as 1.000 atmospheres. Zero shows None instead of 0.000.
-            Value_PlanetPressure.Text = Format(Ar_CartoBodies(BodyID, 14) / MBARFactor, "#,##0.000") & " " & CheckLang("ATMOS")
+            Value_PlanetPressure.Text = Format(Ar_CartoBodies(BodyID, 14) / PascalPerAtmosphere, "#,##0.000") & " " & CheckLang("ATMOS")
         End If
         ' Field 16 is in seconds. Above 15,695,000 s (about 182 days) the period is shown in
         ' years, e.g. 31,536,000 s gives 1.000 years. A value of 0 means no orbit.

@@ -21,7 +21,7 @@ Partial Public Class Panel_Cartography
         ' Slots 1 to 4 hold one background colour per module category. Slot 0 is never assigned
         ' and stays Color.Empty.
         Dim colorvalue(4) As Color
-        Dim HPIT As Boolean = False
+        Dim ItemUpperCased As Boolean = False
         ' The scroll value is the number of modules skipped before the first row.
         Dim StartModule As Integer = SB_Modules.Value
 
@@ -121,12 +121,12 @@ Partial Public Class Panel_Cartography
                 Slot = Ar_Modules(i - 1)("Slot")
 
                 ' Strips the "Hpt_" and "Int_" prefixes in this exact casing. If a lowercase
-                ' prefix is still present, HPIT is set and the item is re-read in upper case, so
+                ' prefix is still present, ItemUpperCased is set and the item is re-read in upper case, so
                 ' both prefixes are removed whatever their casing.
                 Dim item_raw As String = Replace(Replace(Ar_Modules(i - 1)("Item"), "Hpt_", ""), "Int_", "")
-                HPIT = False
+                ItemUpperCased = False
                 If item_raw.Contains("hpt_") Or item_raw.Contains("int_") Then
-                    HPIT = True
+                    ItemUpperCased = True
                     item_raw = Replace(Replace(UCase(Ar_Modules(i - 1)("Item")), "HPT_", ""), "INT_", "")
                 End If
 
@@ -236,11 +236,11 @@ Partial Public Class Panel_Cartography
                 If item_raw.Contains("CANNON") Or item_raw.Contains("PLASMA") Or item_raw.Contains("GUN") Or item_raw.Contains("Cannon") Or item_raw.Contains("Plasma") Or item_raw.Contains("Gun") Then MD_PIC_Type_V.Image = My.Resources.Resources.Module_Kinetic
                 If item_raw.Contains("MISSILE") Or item_raw.Contains("MINE") Or item_raw.Contains("TORPEDO") Or item_raw.Contains("SINK") Or item_raw.Contains("Missile") Or item_raw.Contains("Mine") Or item_raw.Contains("Torpedo") Or item_raw.Contains("Sink") Then MD_PIC_Type_V.Image = My.Resources.Resources.Module_Explosive
 
-                ' The casing searched for follows HPIT, so the suffix must be in that casing. An
+                ' The casing searched for follows ItemUpperCased, so the suffix must be in that casing. An
                 ' upper-cased item must carry "_SIZE" and any other must carry "_Size".
                 If item_raw.Contains("_SIZE") Or item_raw.Contains("_Size") Then
                     Dim rPos As Integer
-                    If HPIT Then
+                    If ItemUpperCased Then
                         rPos = InStr(item_raw, "_SIZE")
                     Else
                         rPos = InStr(item_raw, "_Size")
@@ -260,9 +260,9 @@ Partial Public Class Panel_Cartography
                     End If
                 End If
 
-                ' Names flagged by HPIT are shown as the upper-cased raw text. All others go
+                ' Names flagged by ItemUpperCased are shown as the upper-cased raw text. All others go
                 ' through CorrectModString.
-                If HPIT Then
+                If ItemUpperCased Then
                     FindMD_Name(0).Text = modifier & item_raw
                 Else
                     FindMD_Name(0).Text = modifier & MD_VELRELIN_Functions.CorrectModString(item_raw)
@@ -408,7 +408,7 @@ Partial Public Class Panel_Cartography
                                 End If
                                 FindMD_Mod1Value(0).Visible = True
                                 ' Labels pass through CorrectModString before display, in the same
-                                ' way as non-HPIT item names.
+                                ' way as item names that are not upper-cased.
                                 FindMD_Mod1Name(0).Text = MD_VELRELIN_Functions.CorrectModString(EE_Modifiers_label)
                                 FindMD_Mod1Name(0).ForeColor = Color.Aquamarine
                                 FindMD_Mod1Name(0).Visible = True
