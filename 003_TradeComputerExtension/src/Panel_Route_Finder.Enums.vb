@@ -7,10 +7,10 @@ Partial Public Class Panel_Route_Finder
     ''' update and 12 the market type ID into Ar_DBType.
     ''' </summary>
     Private Enum DBReg
-        Edmc = 4
-        BubbleRegion = 9
-        FD_Galaxy = 10
-        Type = 12
+        StarSystem = 4
+        StarDistance = 9
+        LastUpdate = 10
+        MarketType = 12
     End Enum
 
     ''' <summary>
@@ -18,7 +18,7 @@ Partial Public Class Panel_Route_Finder
     ''' landing pad size and 4 the category ("PLANETARY", ...).
     ''' </summary>
     Private Enum DBType
-        EDMC = 4
+        Category = 4
     End Enum
 
 End Class

@@ -101,13 +101,13 @@ Partial Public Class Panel_Route_Finder
                     ' Columns 0-6 hold the from market and columns 7-13 the matching to fields,
                     ' offset by 7. Columns 18-19 are filled here but never copied into the result
                     ' array below.
-                    RF_ResultTable.Rows.Add(Ar_MarketList(RCnt, 1), Ar_MarketList(RCnt, 2), Ar_DBRegMarkets(Ar_MarketList(RCnt, 1), DBReg.Edmc),
-                                        Ar_DBRegMarkets(Ar_MarketList(RCnt, 1), DBReg.BubbleRegion), Ar_DBType(Ar_DBRegMarkets(Ar_MarketList(RCnt, 1), DBReg.Type), DBType.EDMC),
-                                        Ar_MarketList(RCnt, 6), Ar_MarketList(RCnt, 7), Ar_MarketList(RCnt, 3), Ar_MarketList(RCnt, 4), Ar_DBRegMarkets(Ar_MarketList(RCnt, 3), DBReg.Edmc),
-                                        Ar_DBRegMarkets(Ar_MarketList(RCnt, 3), DBReg.BubbleRegion), Ar_DBType(Ar_DBRegMarkets(Ar_MarketList(RCnt, 3), DBReg.Type), DBType.EDMC),
+                    RF_ResultTable.Rows.Add(Ar_MarketList(RCnt, 1), Ar_MarketList(RCnt, 2), Ar_DBRegMarkets(Ar_MarketList(RCnt, 1), DBReg.StarSystem),
+                                        Ar_DBRegMarkets(Ar_MarketList(RCnt, 1), DBReg.StarDistance), Ar_DBType(Ar_DBRegMarkets(Ar_MarketList(RCnt, 1), DBReg.MarketType), DBType.Category),
+                                        Ar_MarketList(RCnt, 6), Ar_MarketList(RCnt, 7), Ar_MarketList(RCnt, 3), Ar_MarketList(RCnt, 4), Ar_DBRegMarkets(Ar_MarketList(RCnt, 3), DBReg.StarSystem),
+                                        Ar_DBRegMarkets(Ar_MarketList(RCnt, 3), DBReg.StarDistance), Ar_DBType(Ar_DBRegMarkets(Ar_MarketList(RCnt, 3), DBReg.MarketType), DBType.Category),
                                         Ar_MarketList(RCnt, 10), Ar_MarketList(RCnt, 11), Ar_MarketList(RCnt, 8), Ar_MarketList(RCnt, 12),
                                         ArData_Stock(Ar_MarketList(RCnt, 5), Ar_MarketList(RCnt, 1)), ArData_Stock(Ar_MarketList(RCnt, 9), Ar_MarketList(RCnt, 3)),
-                                        Ar_DBRegMarkets(Ar_MarketList(RCnt, 1), DBReg.FD_Galaxy), Ar_DBRegMarkets(Ar_MarketList(RCnt, 3), DBReg.FD_Galaxy))
+                                        Ar_DBRegMarkets(Ar_MarketList(RCnt, 1), DBReg.LastUpdate), Ar_DBRegMarkets(Ar_MarketList(RCnt, 3), DBReg.LastUpdate))
                     Application.DoEvents()
                 Next
             End If

@@ -17,7 +17,7 @@ Partial Public Class Panel_Route_Finder
     Dim Controlist As New List(Of Control)
     Dim NameList As New List(Of String)
     ' Scroll offset: with value 5, absolute rows 6 to 13 are painted into slots 1 to 8.
-    Dim Z_TRbr As Long = TR_Scrollbar.Value
+    Dim ScrollOffset As Long = TR_Scrollbar.Value
     Dim Z As Long
     
     ' Every name needs controls suffixed 1 to 8 directly inside FRM_Results; Find does not search
@@ -36,14 +36,14 @@ Partial Public Class Panel_Route_Finder
     ' and the search flag set; nothing here hides it again.
     If AzMarketList = 0 Then If RSearch = True Then Back1.Text = CheckLang("NO ROUTE FOUND WITH THE GIVEN FILTER SETTING") : Back1.Visible = True
 
-    For Z = 1 + Z_TRbr To 8 + Z_TRbr
+    For Z = 1 + ScrollOffset To 8 + ScrollOffset
       ' Repaint objects
       Dim e As Integer
       Controlist.Clear()
       For e = 0 To NameList.Count - 1
-        ' The suffix is the visible slot (Z - Z_TRbr), while Z stays absolute for the selection
+        ' The suffix is the visible slot (Z - ScrollOffset), while Z stays absolute for the selection
         ' test below.
-        Dim ar_Ctrlist() As Control = FRM_Results.Controls.Find(NameList.Item(e) & (Z - Z_TRbr), False)
+        Dim ar_Ctrlist() As Control = FRM_Results.Controls.Find(NameList.Item(e) & (Z - ScrollOffset), False)
         Controlist.Add(ar_Ctrlist(0))
       Next
 
