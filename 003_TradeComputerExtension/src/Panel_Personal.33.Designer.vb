@@ -1,4 +1,0 @@
-Partial Class Panel_Personal
-    Inherits System.Windows.Forms.Form
-
-End Class
