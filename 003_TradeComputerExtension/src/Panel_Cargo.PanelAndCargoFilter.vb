@@ -515,7 +515,7 @@ Partial Public Class Panel_Cargo
         For Each DR As DataRow In DTT_Cargo.Rows
             Ar_FTRCargo(Row, 1) = CInt(DR(0).ToString)
             Ar_FTRCargo(Row, 2) = CInt(DR(1).ToString)
-            Ar_FTRCargo(Row, 3) = CStr(DR(2).ToString)
+            Ar_FTRCargo(Row, 3) = DR(2).ToString
             Ar_FTRCargo(Row, 4) = CDec(DR(3).ToString)
             Ar_FTRCargo(Row, 5) = CInt(DR(4).ToString)
             Ar_FTRCargo(Row, 6) = CDec(DR(5).ToString)

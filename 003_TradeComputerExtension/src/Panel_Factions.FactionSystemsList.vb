@@ -351,7 +351,7 @@ Partial Public Class Panel_Factions
     '* Sort faction systems and keep the selected system selected
     Private Sub Sort_FactionSystems_KeepSelection()
 
-        Dim Sel_Pos As Integer = CInt(FactionSubID(FactionID))
+        Dim Sel_Pos As Integer = FactionSubID(FactionID)
         Dim Sel_Star As String = Nothing
 
         If Sel_Pos >= 1 AndAlso Sel_Pos <= AzFactionSystems Then Sel_Star = CStr(Ar_FactionSystems(Sel_Pos - 1, 2))

@@ -345,7 +345,7 @@ Partial Public Class Panel_Factions
                     ' The tiny addend pushes exact midpoints up past Math.Round's default
                     ' round-half-to-even. For example, 0.1225 shows as 12.3 instead of 12.2.
                     Inf_Years = Math.Round(((Ar_FactionList(i - 1, 6) * 100) + 0.000001), 1)
-                    Ar_IF(0).Text = Format(CDec(Inf_Years), "#0.0") & " %"
+                    Ar_IF(0).Text = Format(Inf_Years, "#0.0") & " %"
                     Ar_IF(0).Visible = True
                     Ar_ST(0).Text = CheckLang(CStr(Ar_FactionList(i - 1, 4)))
                     Ar_ST(0).Visible = True
