@@ -193,8 +193,7 @@ Partial Public Class Panel_Factions
             Q = "SELECT COUNT(DISTINCT FactionName) FROM public_Factions"
 
             Using Faction_Comm = New SQLiteCommand(Q, Faction_DB)
-                Dim C = Faction_Comm.ExecuteScalar
-                AzFactionsInDB = Convert.ToInt32(C)
+                AzFactionsInDB = Convert.ToInt32(Faction_Comm.ExecuteScalar)
             End Using
         End Using
 

@@ -212,11 +212,10 @@ Partial Public Class Panel_Factions
             SQL_Query = "SELECT COUNT(*) FROM public_Factions WHERE StarName = @StarName"
             Using command As New SQLiteCommand(SQL_Query, VELRELIN_Conn)
                 command.Parameters.AddWithValue("@StarName", Str_Stringname)
-                Dim Ret3 = command.ExecuteScalar()
                 ' This overwrites the shared AzFactionList. Because Sort_FactionSystems calls this
                 ' once per system, AzFactionList and Ar_FactionList afterwards hold the list of
                 ' the last system processed.
-                AzFactionList = Convert.ToInt32(Ret3)
+                AzFactionList = Convert.ToInt32(command.ExecuteScalar())
             End Using
 
         End Using
@@ -286,8 +285,7 @@ Partial Public Class Panel_Factions
             VELRELIN_Conn.Open()
             SQL_Query = "SELECT COUNT(DISTINCT FactionName) FROM public_Factions"
             Using command As New SQLiteCommand(SQL_Query, VELRELIN_Conn)
-                Dim Ret2 = command.ExecuteScalar()
-                Az = Convert.ToInt32(Ret2)
+                Az = Convert.ToInt32(command.ExecuteScalar())
             End Using
 
         End Using

@@ -164,9 +164,7 @@ Partial Public Class Panel_Factions
             SQLcommand = "SELECT COUNT(*) FROM public_Factions WHERE StarName = @StarName"
             Using Count As New SQLiteCommand(SQLcommand, connection)
                 Count.Parameters.AddWithValue("@StarName", Sname)
-                Dim Reader = Count.ExecuteScalar()
-                Dim Result = Convert.ToInt32(Reader)
-                AzFactionList = Result
+                AzFactionList = Convert.ToInt32(Count.ExecuteScalar())
             End Using
         End Using
         SQLcommand = "SELECT * FROM public_Factions WHERE StarName = @StarName"
@@ -253,8 +251,7 @@ Partial Public Class Panel_Factions
         ' after this call.
         AzFactionList = DV.Count
         ReDim Ar_FactionList(AzFactionList - 1, 10)
-        Dim SDT As DataTable = DV.ToTable
-        For Each RW_DT As DataRow In SDT.Rows
+        For Each RW_DT As DataRow In DV.ToTable.Rows
             Ar_FactionList(x, 1) = RW_DT(0)
             Ar_FactionList(x, 2) = RW_DT(1)
             Ar_FactionList(x, 3) = RW_DT(2)

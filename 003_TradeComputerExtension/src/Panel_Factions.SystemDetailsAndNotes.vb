@@ -314,8 +314,7 @@ Partial Public Class Panel_Factions
 
 			Using SQLCommander As New SQLiteCommand(SQL_Qry, SQLConnector)
 				SQLCommander.Parameters.AddWithValue("@FactionName", FactionName)
-				Dim RowCount = SQLCommander.ExecuteScalar()
-				AzFactionSystems = Convert.ToInt32(RowCount)
+				AzFactionSystems = Convert.ToInt32(SQLCommander.ExecuteScalar())
 			End Using
 		End Using
 		'#### Feedreader aktivieren ####

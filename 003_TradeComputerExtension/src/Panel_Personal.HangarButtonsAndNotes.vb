@@ -226,10 +226,9 @@ Partial Public Class Panel_Personal
         Dim TMP_CheckID As Long = Val(Microsoft.VisualBasic.Right(DirectCast(sender, Control).Name, 1))
         Dim tmpControl As Control() = MyBase.Controls.Find("HG_ShipPic" & TMP_CheckID, True)
 
-        Dim TMP_IndexV As Integer = SB_Hangar.Value
         ' The slot becomes a list position by adding the scroll offset. For example, slot 3 with
         ' SB_Hangar.Value 4 gives HovID 7, which is array row 6.
-        TMP_CheckID = TMP_CheckID + TMP_IndexV
+        TMP_CheckID = TMP_CheckID + SB_Hangar.Value
 
         ' Staying on the same ship with its overlay already shown exits early, so the buttons are
         ' not repositioned on every mouse move.

@@ -187,8 +187,7 @@ Partial Public Class Panel_Personal
     ''' </summary>
     Private Sub TXT_Bounty_Click(sender As Object, e As EventArgs) Handles TXT_Bounty.Click, TXT_Mission.Click, TXT_Exploration.Click, TXT_Trade.Click, TXT_CombatZone.Click, TXT_Smuggling.Click, TXT_Powerplay.Click, TXT_Revs.Click, TXT_Cash.Click,
         TXT_Shipyard.Click, TXT_Module.Click, TXT_Restock.Click, TXT_Repair.Click, TXT_Refuel.Click, TXT_Fine.Click, TXT_Loan.Click, TXT_Donation.Click
-        Dim ObjectControl As Control = DirectCast(sender, Control)
-        CatInfo = ObjectControl.Name
+        CatInfo = DirectCast(sender, Control).Name
 
         Play_Click()
 

@@ -28,9 +28,6 @@ Partial Public Class Panel_Personal
 
         Dim nodeMissionsC As TreeNode
 
-        Dim cczDateTimeNowLock As Date = Date.UtcNow()
-        Dim cclLockValue As Integer = CInt(Fix(cczDateTimeNowLock.ToOADate()))
-
 
         Dim czsMission_HeadLine As String = ""
         Dim czrMission_Count As Integer = 0
@@ -41,13 +38,9 @@ Partial Public Class Panel_Personal
         ' The whole subtree is built detached from the control, so the loop can add nodes without
         ' Invoke. It is attached in one call at the end.
         Dim NodeHeadLine As New TreeNode(czsMission_HeadLine)
-        Dim AznMissionsSessionTargets1 As Integer = GetCountMissionSession("TARGETS")
+        NodeMain = New TreeNode(CL_Session + ": " & GetCountMissionSession("TARGETS"))
 
-        NodeMain = New TreeNode(CL_Session + ": " & AznMissionsSessionTargets1)
-
-        Dim AznMissionsSessionTargets1L As Integer = GetCountMissionLastSession("TARGETS")
-
-        NodeMain1 = New TreeNode(MD_VELRELIN_Functions.CheckLang("LAST SESSION") + ": " & AznMissionsSessionTargets1L)
+        NodeMain1 = New TreeNode(MD_VELRELIN_Functions.CheckLang("LAST SESSION") + ": " & GetCountMissionLastSession("TARGETS"))
 
         nodeMissions = New TreeNode(CL_Last & ": " & Targets)
 
