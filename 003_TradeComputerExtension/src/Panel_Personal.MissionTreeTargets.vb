@@ -22,29 +22,29 @@ Partial Public Class Panel_Personal
         Dim Num1 As Int32
         Dim Num2 As Int32
 
-        Dim czsMission_ChkNames As String = ""
-        Dim czsMission_ChkNamesEnd As String = ""
-        Dim czsMission_ChkNamesOld As String = ""
+        Dim Mission_ChkNames As String = ""
+        Dim Mission_ChkNamesEnd As String = ""
+        Dim Mission_ChkNamesOld As String = ""
 
         Dim nodeMissionsC As TreeNode
 
 
-        Dim czsMission_HeadLine As String = ""
-        Dim czrMission_Count As Integer = 0
+        Dim Mission_HeadLine As String = ""
+        Dim BucketIndex As Integer = 0
 
-        czsMission_HeadLine = CL_Targets
+        Mission_HeadLine = CL_Targets
         Dim Targets As Integer = GetCountMissionRecent("TARGETS")
 
         ' The whole subtree is built detached from the control, so the loop can add nodes without
         ' Invoke. It is attached in one call at the end.
-        Dim NodeHeadLine As New TreeNode(czsMission_HeadLine)
+        Dim NodeHeadLine As New TreeNode(Mission_HeadLine)
         NodeMain = New TreeNode(CL_Session + ": " & GetCountMissionSession("TARGETS"))
 
         NodeMain1 = New TreeNode(MD_VELRELIN_Functions.CheckLang("LAST SESSION") + ": " & GetCountMissionLastSession("TARGETS"))
 
         nodeMissions = New TreeNode(CL_Last & ": " & Targets)
 
-        ' The order of these three adds fixes the indices 0, 1 and 2 that czrMission_Count selects
+        ' The order of these three adds fixes the indices 0, 1 and 2 that BucketIndex selects
         ' in the loop. Reordering them files entries under the wrong heading.
         NodeHeadLine.Nodes.Add(NodeMain)
         NodeHeadLine.Nodes.Add(NodeMain1)
@@ -57,8 +57,8 @@ Partial Public Class Panel_Personal
 
         For i As Integer = 0 To AzFTRTargets - 1
 
-            Dim cczDateTimeNow As Date = ConvertDate(Ar_FTRTargets(i, 13))
-            Dim cclCheckValue As Integer = CInt(Fix(cczDateTimeNow.ToOADate()))
+            Dim EndDate As Date = ConvertDate(Ar_FTRTargets(i, 13))
+            Dim cclCheckValue As Integer = CInt(Fix(EndDate.ToOADate()))
 
 
             Nodes0 = New TreeNode(UCase(Ar_FTRTargets(i, 10)))
@@ -66,66 +66,66 @@ Partial Public Class Panel_Personal
 
 
             ' Entries are bucketed by their end date in column 13, not their start. The value of
-            ' czrMission_Count is the index of the bucket node: 0 for this session, 1 for the last
+            ' BucketIndex is the index of the bucket node: 0 for this session, 1 for the last
             ' session, 2 for older ones.
-            If cczDateTimeNow >= LastEDSessionStarted Then
-                czrMission_Count = 0
+            If EndDate >= LastEDSessionStarted Then
+                BucketIndex = 0
 
                 ' A type node is added only when it differs from the previous type in the same
                 ' bucket. Entries of one type therefore merge only if they come consecutively, and
                 ' a type that reappears later gets a second node.
-                If UCase(Ar_FTRTargets(i, 10)) <> czsMission_ChkNames Then
-                    NodeHeadLine.Nodes(czrMission_Count).Nodes.Add(Nodes0)
+                If UCase(Ar_FTRTargets(i, 10)) <> Mission_ChkNames Then
+                    NodeHeadLine.Nodes(BucketIndex).Nodes.Add(Nodes0)
                 End If
 
-                czsMission_ChkNames = Nodes0.Text
+                Mission_ChkNames = Nodes0.Text
 
             End If
 
-            If cczDateTimeNow >= Player.LastSessionPlayed And cczDateTimeNow < LastEDSessionStarted Then
-                czrMission_Count = 1
+            If EndDate >= Player.LastSessionPlayed And EndDate < LastEDSessionStarted Then
+                BucketIndex = 1
 
-                If UCase(Ar_FTRTargets(i, 10)) <> czsMission_ChkNamesEnd Then
-                    NodeHeadLine.Nodes(czrMission_Count).Nodes.Add(Nodes0)
+                If UCase(Ar_FTRTargets(i, 10)) <> Mission_ChkNamesEnd Then
+                    NodeHeadLine.Nodes(BucketIndex).Nodes.Add(Nodes0)
                 End If
 
-                czsMission_ChkNamesEnd = Nodes0.Text
+                Mission_ChkNamesEnd = Nodes0.Text
 
             End If
 
-            If cczDateTimeNow < Player.LastSessionPlayed Then
-                czrMission_Count = 2
+            If EndDate < Player.LastSessionPlayed Then
+                BucketIndex = 2
 
-                If UCase(Ar_FTRTargets(i, 10)) <> czsMission_ChkNamesOld Then
-                    NodeHeadLine.Nodes(czrMission_Count).Nodes.Add(Nodes0)
+                If UCase(Ar_FTRTargets(i, 10)) <> Mission_ChkNamesOld Then
+                    NodeHeadLine.Nodes(BucketIndex).Nodes.Add(Nodes0)
                 End If
 
-                czsMission_ChkNamesOld = Nodes0.Text
+                Mission_ChkNamesOld = Nodes0.Text
 
             End If
 
             ' Num1 points at the last type node in the bucket, so the entry always attaches to the
             ' type node just added or matched above.
-            Num1 = NodeHeadLine.Nodes(czrMission_Count).GetNodeCount(False) - 1
-            NodeHeadLine.Nodes(czrMission_Count).Nodes(Num1).Nodes.Add(nodeMissionsC)
+            Num1 = NodeHeadLine.Nodes(BucketIndex).GetNodeCount(False) - 1
+            NodeHeadLine.Nodes(BucketIndex).Nodes(Num1).Nodes.Add(nodeMissionsC)
 
-            Num2 = NodeHeadLine.Nodes(czrMission_Count).Nodes(Num1).GetNodeCount(False) - 1
+            Num2 = NodeHeadLine.Nodes(BucketIndex).Nodes(Num1).GetNodeCount(False) - 1
 
-            Dim czDateTimeNow As Date = ConvertDate(Ar_FTRTargets(i, 12))
+            Dim MissionDate As Date = ConvertDate(Ar_FTRTargets(i, 12))
             ' This shifts the real date into the game calendar, for example 2020 becomes 3306.
-            Dim clValue = czDateTimeNow.AddYears(1286)
+            Dim GameDate = MissionDate.AddYears(1286)
 
-            Dim Node4 As New TreeNode(CL_Start & ": " & clValue)
+            Dim Node4 As New TreeNode(CL_Start & ": " & GameDate)
 
             Node4.ForeColor = Color.White
-            NodeHeadLine.Nodes(czrMission_Count).Nodes(Num1).Nodes(Num2).Nodes.Add(Node4)
+            NodeHeadLine.Nodes(BucketIndex).Nodes(Num1).Nodes(Num2).Nodes.Add(Node4)
 
-            czDateTimeNow = ConvertDate(Ar_FTRTargets(i, 13))
-            clValue = czDateTimeNow.AddYears(1286)
+            MissionDate = ConvertDate(Ar_FTRTargets(i, 13))
+            GameDate = MissionDate.AddYears(1286)
 
-            Node4 = New TreeNode(CL_End & ": " & clValue)
+            Node4 = New TreeNode(CL_End & ": " & GameDate)
             Node4.ForeColor = Color.White
-            NodeHeadLine.Nodes(czrMission_Count).Nodes(Num1).Nodes(Num2).Nodes.Add(Node4)
+            NodeHeadLine.Nodes(BucketIndex).Nodes(Num1).Nodes(Num2).Nodes.Add(Node4)
 
             ' Completed takes precedence over aborted, and any entry that is neither is shown as
             ' failed.
@@ -140,16 +140,16 @@ Partial Public Class Panel_Personal
                 Node4.ForeColor = Color.DarkRed
             End If
 
-            NodeHeadLine.Nodes(czrMission_Count).Nodes(Num1).Nodes(Num2).Nodes.Add(Node4)
+            NodeHeadLine.Nodes(BucketIndex).Nodes(Num1).Nodes(Num2).Nodes.Add(Node4)
 
             Node4 = New TreeNode(MD_VELRELIN_Vars.CL_StarSystem & ": " & Ar_FTRTargets(i, 3))
             Node4.ForeColor = Color.Yellow
-            NodeHeadLine.Nodes(czrMission_Count).Nodes(Num1).Nodes(Num2).Nodes.Add(Node4)
+            NodeHeadLine.Nodes(BucketIndex).Nodes(Num1).Nodes(Num2).Nodes.Add(Node4)
 
             Node4 = New TreeNode(CL_Location & ": " & Ar_FTRTargets(i, 4))
             Node4.ForeColor = Color.Yellow
 
-            NodeHeadLine.Nodes(czrMission_Count).Nodes(Num1).Nodes(Num2).Nodes.Add(Node4)
+            NodeHeadLine.Nodes(BucketIndex).Nodes(Num1).Nodes(Num2).Nodes.Add(Node4)
 
             ' An empty value is shown as "---" in gray rather than as a blank label.
             If Ar_FTRTargets(i, 6) = "" Then
@@ -160,7 +160,7 @@ Partial Public Class Panel_Personal
                 Node4.ForeColor = Color.LimeGreen
             End If
 
-            NodeHeadLine.Nodes(czrMission_Count).Nodes(Num1).Nodes(Num2).Nodes.Add(Node4)
+            NodeHeadLine.Nodes(BucketIndex).Nodes(Num1).Nodes(Num2).Nodes.Add(Node4)
 
             If Ar_FTRTargets(i, 7) = "" Then
                 Node4 = New TreeNode(CL_Reputation & ": ---")
@@ -170,7 +170,7 @@ Partial Public Class Panel_Personal
                 Node4.ForeColor = Color.LimeGreen
             End If
 
-            NodeHeadLine.Nodes(czrMission_Count).Nodes(Num1).Nodes(Num2).Nodes.Add(Node4)
+            NodeHeadLine.Nodes(BucketIndex).Nodes(Num1).Nodes(Num2).Nodes.Add(Node4)
 
             If Ar_FTRTargets(i, 16) = "" Then
                 Node4 = New TreeNode(CL_Reward & ": ---")
@@ -180,7 +180,7 @@ Partial Public Class Panel_Personal
                 Node4.ForeColor = Color.LimeGreen
             End If
 
-            NodeHeadLine.Nodes(czrMission_Count).Nodes(Num1).Nodes(Num2).Nodes.Add(Node4)
+            NodeHeadLine.Nodes(BucketIndex).Nodes(Num1).Nodes(Num2).Nodes.Add(Node4)
 
             ' This keeps the window responsive while a long history is built.
             Application.DoEvents()
