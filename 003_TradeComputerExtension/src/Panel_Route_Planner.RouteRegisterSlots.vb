@@ -24,7 +24,7 @@ Partial Public Class Panel_Route_Planner
         For n As Integer = 1 To 6
             Dim Slot As Panel = SPanel(n - 1)
             Dim Ctrl As Control = Controls.Find("BTN_SControl" & n, False)(0)
-            Dim r As Integer = CInt(TR_Scrollbar.Value) + n
+            Dim r As Integer = TR_Scrollbar.Value + n
             Dim Value_Order As Label = Slot.Controls("Value_Order" & n)
             Dim Value_StarName As Label = Slot.Controls("Value_StarName" & n)
             Dim Value_SystemSecurity As Label = Slot.Controls("Value_SystemSecurity" & n)

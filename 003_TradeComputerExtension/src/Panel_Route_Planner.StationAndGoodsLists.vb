@@ -49,7 +49,7 @@ Partial Public Class Panel_Route_Planner
         TS_Highlight.Visible = False
         For n As Integer = 1 To 10
             Dim Row() As Label = TS_Row(n)
-            Dim idx As Integer = CInt(TS_Scrollbar.Value) + n - 1
+            Dim idx As Integer = TS_Scrollbar.Value + n - 1
             Dim Found() As DataRow = {}
             If Not ProcessStations And Not IsNothing(sTable) And idx < Ar_StationPool.Count Then
                 Found = sTable.Select("ID = " & Ar_StationPool(idx))
@@ -141,7 +141,7 @@ Partial Public Class Panel_Route_Planner
         TS_Type8.Click, TS_Type9.Click, TS_Update1.Click, TS_Update10.Click, TS_Update2.Click, TS_Update3.Click, TS_Update4.Click, TS_Update5.Click, TS_Update6.Click,
         TS_Update7.Click, TS_Update8.Click, TS_Update9.Click
         If ProcessStations Then Exit Sub
-        Dim idx As Integer = CInt(TS_Scrollbar.Value) + Row_No(sender)
+        Dim idx As Integer = TS_Scrollbar.Value + Row_No(sender)
         If idx > Ar_StationPool.Count Then Exit Sub
         Play_Click()
         TS_SelectID = idx
@@ -321,7 +321,7 @@ Partial Public Class Panel_Route_Planner
     Private Sub Show_Export()
         SE_Scrollbar.Visible = AzStation_EXP > 7
         For n As Integer = 1 To 7
-            Dim idx As Integer = CInt(SE_Scrollbar.Value) + n - 1
+            Dim idx As Integer = SE_Scrollbar.Value + n - 1
             Dim Sel As Label = FRM_TS_Select.Controls("SE_Select" & n)
             Dim Cells() As Label = {FRM_TS_Select.Controls("SE_Back" & n), FRM_TS_Select.Controls("SE_Price" & n),
                                     FRM_TS_Select.Controls("SE_Avg" & n), FRM_TS_Select.Controls("SE_Balance" & n),
@@ -354,7 +354,7 @@ Partial Public Class Panel_Route_Planner
     Private Sub Show_Import()
         SI_Scrollbar.Visible = AzStation_IMP > 7
         For n As Integer = 1 To 7
-            Dim idx As Integer = CInt(SI_Scrollbar.Value) + n - 1
+            Dim idx As Integer = SI_Scrollbar.Value + n - 1
             Dim Sel As Label = FRM_TS_Select.Controls("SI_Select" & n)
             Dim Cells() As Label = {FRM_TS_Select.Controls("SI_Back" & n), FRM_TS_Select.Controls("SI_Price" & n),
                                     FRM_TS_Select.Controls("SI_Avg" & n), FRM_TS_Select.Controls("SI_Balance" & n),
@@ -410,7 +410,7 @@ Partial Public Class Panel_Route_Planner
         SE_Profit3.Click, SE_Profit4.Click, SE_Profit5.Click, SE_Profit6.Click, SE_Profit7.Click, SE_Select1.Click, SE_Select2.Click, SE_Select3.Click, SE_Select4.Click,
         SE_Select5.Click, SE_Select6.Click, SE_Select7.Click, SE_Stock1.Click, SE_Stock2.Click, SE_Stock3.Click, SE_Stock4.Click, SE_Stock5.Click, SE_Stock6.Click,
         SE_Stock7.Click
-        Dim idx As Integer = CInt(SE_Scrollbar.Value) + Row_No(sender)
+        Dim idx As Integer = SE_Scrollbar.Value + Row_No(sender)
         If idx > AzStation_EXP Then Exit Sub
         Play_Click()
         EX_SelectID = idx
@@ -425,7 +425,7 @@ Partial Public Class Panel_Route_Planner
         SI_Balance6.Click, SI_Balance7.Click, SI_Price1.Click, SI_Price2.Click, SI_Price3.Click, SI_Price4.Click, SI_Price5.Click, SI_Price6.Click, SI_Price7.Click,
         SI_Select1.Click, SI_Select2.Click, SI_Select3.Click, SI_Select4.Click, SI_Select5.Click, SI_Select6.Click, SI_Select7.Click, SI_Stock1.Click, SI_Stock2.Click,
         SI_Stock3.Click, SI_Stock4.Click, SI_Stock5.Click, SI_Stock6.Click, SI_Stock7.Click
-        Dim idx As Integer = CInt(SI_Scrollbar.Value) + Row_No(sender)
+        Dim idx As Integer = SI_Scrollbar.Value + Row_No(sender)
         If idx > AzStation_IMP Then Exit Sub
         Play_Click()
         IM_SelectID = idx
