@@ -171,8 +171,8 @@ Partial Public Class Panel_Trade_Overview
         Dim Item As String = BTN_SelectItem.Text
 
         Dim Img1 As Bitmap
-        Img1 = CType(My.Resources.Work_indicator, Bitmap)
-        BTN_FM_Shopping.Image = CType(New Bitmap(CType(Img1, Image)), Image)
+        Img1 = My.Resources.Work_indicator
+        BTN_FM_Shopping.Image = New Bitmap(Img1)
         Application.DoEvents()
         ' Each category check is separate, so every highlighted category is searched for the same
         ' item text.
@@ -219,8 +219,8 @@ Partial Public Class Panel_Trade_Overview
                 Row += 1
             Loop
         End If
-        Img1 = CType(My.Resources.shopping_off, Bitmap)
-        BTN_FM_Shopping.Image = CType(New Bitmap(CType(Img1, Image)), Image)
+        Img1 = My.Resources.shopping_off
+        BTN_FM_Shopping.Image = New Bitmap(Img1)
         BTN_FM_Shopping.Visible = False
         AddToShop = False
     End Sub
