@@ -600,8 +600,7 @@ Partial Public Class Panel_Route_Planner
     Private Sub BTN_StationSelect_MouseMove(sender As Object, e As MouseEventArgs) Handles Value_StationAllegiance1.MouseMove, Value_StationDistance1.MouseMove, Value_JumpDistance1.MouseMove, Value_StationAllegiance2.MouseMove, Value_StationDistance2.MouseMove, Value_JumpDistance2.MouseMove, Value_StationAllegiance3.MouseMove, Value_StationDistance3.MouseMove, Value_JumpDistance3.MouseMove, Value_StationAllegiance4.MouseMove, Value_StationDistance4.MouseMove, Value_JumpDistance4.MouseMove, Value_StationAllegiance5.MouseMove, Value_StationDistance5.MouseMove, Value_JumpDistance5.MouseMove, Value_StationAllegiance6.MouseMove, Value_StationDistance6.MouseMove, Value_JumpDistance6.MouseMove
 
         Dim Btn As Control = CType(sender, Control)
-        Dim TMP_VPos As Integer = TR_Scrollbar.Value
-        Dim TMP_RegPos As Integer = CInt(Microsoft.VisualBasic.Right(Btn.Name, 1)) + TMP_VPos
+        Dim TMP_RegPos As Integer = CInt(Microsoft.VisualBasic.Right(Btn.Name, 1)) + TR_Scrollbar.Value
 
         If Not (Ar_TradeReg(TMP_RegPos, 2) > 0) Then Button_Highlight(sender)
 

@@ -11,11 +11,10 @@ Partial Public Class Panel_Route_Planner
 
     Private Sub BTN_StationSelect_MouseLeave(sender As Object, e As EventArgs) Handles Value_StationAllegiance1.MouseLeave, Value_StationDistance1.MouseLeave, Value_JumpDistance1.MouseLeave, Value_StationAllegiance2.MouseLeave, Value_StationDistance2.MouseLeave, Value_JumpDistance2.MouseLeave, Value_StationAllegiance3.MouseLeave, Value_StationDistance3.MouseLeave, Value_JumpDistance3.MouseLeave, Value_StationAllegiance4.MouseLeave, Value_StationDistance4.MouseLeave, Value_JumpDistance4.MouseLeave, Value_StationAllegiance5.MouseLeave, Value_StationDistance5.MouseLeave, Value_JumpDistance5.MouseLeave, Value_StationAllegiance6.MouseLeave, Value_StationDistance6.MouseLeave, Value_JumpDistance6.MouseLeave
         Dim tmp_ctrl As Control = DirectCast(sender, Control)
-        Dim tmp_TRScroll As Integer = TR_Scrollbar.Value
         ' The slot digit is the last character of the control name, offset by the scrollbar, so it
         ' indexes the full register. For example, slot 3 with the scrollbar at 2 reads entry 5.
         ' Names must end in a single digit.
-        Dim tmp_Ar_call As Integer = CInt(Strings.Right(tmp_ctrl.Name, 1)) + tmp_TRScroll
+        Dim tmp_Ar_call As Integer = CInt(Strings.Right(tmp_ctrl.Name, 1)) + TR_Scrollbar.Value
         If Not (Ar_TradeReg(tmp_Ar_call, 2) > 0) Then Button_Dehighlight(sender)
     End Sub
 

@@ -32,10 +32,9 @@ Partial Public Class Panel_Route_Planner
         Next
 
         ' SPanel must be filled before the first hover, since For Each over Nothing throws.
-        Dim lb_PanelPart = SPanel
         ' Every row is repainted to its column colors before the new cell is lit, which clears the
         ' previous highlight wherever it was. Rows whose panel is black are left as they are.
-        For Each lb_Panel As Panel In lb_PanelPart
+        For Each lb_Panel As Panel In SPanel
             If Not lb_Panel.BackColor = Color.Black Then
                 For Each lb_Control As Control In lb_Panel.Controls
                     ' Columns are matched by a substring of the control name, and each existing
