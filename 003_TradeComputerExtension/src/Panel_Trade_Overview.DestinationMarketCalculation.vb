@@ -218,22 +218,22 @@ Partial Public Class Panel_Trade_Overview
             DES_OutfitView.Nodes.Clear()
             Exit Sub
         End If
-        Dim TestTable As DataTable
-        TestTable = New DataTable
-        TestTable.Columns.Add("Category")
-        TestTable.Columns.Add("Name")
-        TestTable.Columns.Add("Mount")
-        TestTable.Columns.Add("Guidance")
-        TestTable.Columns.Add("Ship")
-        TestTable.Columns.Add("Class")
-        TestTable.Columns.Add("Rating")
+        Dim OutfitTable As DataTable
+        OutfitTable = New DataTable
+        OutfitTable.Columns.Add("Category")
+        OutfitTable.Columns.Add("Name")
+        OutfitTable.Columns.Add("Mount")
+        OutfitTable.Columns.Add("Guidance")
+        OutfitTable.Columns.Add("Ship")
+        OutfitTable.Columns.Add("Class")
+        OutfitTable.Columns.Add("Rating")
         Dim i As Long
         For i = 1 To AzMarketOutfit
-            TestTable.Rows.Add(UCase(Ar_MarketOutfit(i, 2)), Ar_MarketOutfit(i, 3), Ar_MarketOutfit(i, 4), Ar_MarketOutfit(i, 5), Ar_MarketOutfit(i, 6), Ar_MarketOutfit(i, 7), Ar_MarketOutfit(i, 8))
+            OutfitTable.Rows.Add(UCase(Ar_MarketOutfit(i, 2)), Ar_MarketOutfit(i, 3), Ar_MarketOutfit(i, 4), Ar_MarketOutfit(i, 5), Ar_MarketOutfit(i, 6), Ar_MarketOutfit(i, 7), Ar_MarketOutfit(i, 8))
         Next
 
         'Setup sort order
-        dv_stand = TestTable.DefaultView
+        dv_stand = OutfitTable.DefaultView
         dv_stand.Sort = "Category asc, Name asc, Ship asc, Class asc, rating asc"
         Dim ResultsTable As DataTable
         ResultsTable = dv_stand.ToTable()
