@@ -1,4 +1,0 @@
-Partial Public Class VELRELIN_Launcher_UI
-    Inherits System.Windows.Forms.Form
-
-End Class
