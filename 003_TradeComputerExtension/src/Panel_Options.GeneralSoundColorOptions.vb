@@ -201,7 +201,7 @@ Partial Public Class Panel_Options
     ' waveOutSetVolume takes the left channel in the low word and the right channel in the high
     ' word. The same level goes into both, so 50 % becomes &H80008000. Masking with
     ' UInt16.MaxValue keeps the shift from spilling past 32 bits.
-    Dim NewVolumeAllChannels As UInt32 = (CType(NewVolume And UInt16.MaxValue, UInt32) Or CType(CType(NewVolume And UInt16.MaxValue, UInt32) << 16, UInt32))
+    Dim NewVolumeAllChannels As UInt32 = (CType(NewVolume And UInt16.MaxValue, UInt32) Or (CType(NewVolume And UInt16.MaxValue, UInt32) << 16))
     ' The percentage is stored, not the scaled value, so the label and the saved setting stay in
     ' the 0 to 100 range.
     VolLevel = VolumeBar.Value

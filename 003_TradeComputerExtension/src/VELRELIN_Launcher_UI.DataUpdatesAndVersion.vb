@@ -152,11 +152,11 @@ Partial Public Class VELRELIN_Launcher_UI
                 Dim si As Integer = DB_StarIDs.IndexOf(StarID) + 1
                 Dim AzSi As Integer = Ar_DBStars(si, 1)
                 Dim StarSystem As String = Ar_DBStars(si, 2)
-                Dim LastUpdate As Date = Date.FromOADate(CDec(TryCDec(REF_FacUpdate(d), 0D)))
+                Dim LastUpdate As Date = Date.FromOADate(TryCDec(REF_FacUpdate(d), 0D))
                 Dim Updated = LastUpdate.AddYears(1286)
                 Dim NowUpdate As String = Updated.ToString("HH:mm:ss")
                 Dim DB_EntryPosition As Integer = 0
-                Dim InfDataD As Double = CDec(TryCDec(REF_FacInf(d), 0D))
+                Dim InfDataD As Double = TryCDec(REF_FacInf(d), 0D)
                 DoUpdate = True
 
                 For k = 1 To AzDBFactions

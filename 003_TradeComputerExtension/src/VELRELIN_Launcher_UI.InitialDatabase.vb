@@ -340,7 +340,7 @@ Partial Public Class VELRELIN_Launcher_UI
                             Ar_DBRegMarkets(ZD, 8) = 0
                             Ar_DBRegMarkets(ZD, 9) = Ar_EDDB(Ar_REF_NewStations(ZY, ZA, 1), 7)
                             Ar_DBRegMarkets(ZD, 10) = 0
-                            Ar_DBRegMarkets(ZD, 11) = CStr("00:00:00")
+                            Ar_DBRegMarkets(ZD, 11) = "00:00:00"
                             Ar_DBRegMarkets(ZD, 12) = 0
                             Ar_DBRegMarkets(ZD, 13) = 0
                             Ar_DBRegMarkets(ZD, 14) = 0
@@ -416,7 +416,7 @@ Partial Public Class VELRELIN_Launcher_UI
                             Ar_DBRegMarkets(ZD, 8) = SQLDataSet(8)
                             Ar_DBRegMarkets(ZD, 9) = Ar_EDDB(Ar_REF_NewStations(ZY, ZA, 1), 7)
                             Ar_DBRegMarkets(ZD, 10) = 0
-                            Ar_DBRegMarkets(ZD, 11) = CStr("00:00:00")
+                            Ar_DBRegMarkets(ZD, 11) = "00:00:00"
                             Ar_DBRegMarkets(ZD, 12) = SQLDataSet(9)
                             Ar_DBRegMarkets(ZD, 13) = SQLDataSet(10)
                             Ar_DBRegMarkets(ZD, 14) = SQLDataSet(12)
