@@ -13,7 +13,7 @@ Partial Public Class Panel_Database
         Dim KeyCode As Integer = Asc(e.KeyChar)
         ' While the pick list is shown, Enter belongs to the list, so nothing here is filtered or
         ' committed.
-        If KeyCode = 13 And LB_Data.Visible = True Then Exit Sub
+        If KeyCode = Keys.Enter And LB_Data.Visible = True Then Exit Sub
 #Disable Warning BC42016 ' Konvertierung von "Integer" in "Char" kann zu einem Überlauf führen.
         If Selected_StarSystems = True Then
             If Value_X.BackColor = VELRELIN_Color Or Value_Y.BackColor = VELRELIN_Color Or Value_Z.BackColor = VELRELIN_Color Then

@@ -7,7 +7,7 @@ Partial Public Class Panel_Options
         ' Only digits, backspace (8) and minus (45) reach the text. Enter is swallowed too, but
         ' the commit below still runs for it.
         If (Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57) _
-        And (Asc(e.KeyChar) <> 8) _
+        And (Asc(e.KeyChar) <> Keys.Back) _
         And (Asc(e.KeyChar) <> 45) Then
             e.Handled = True
         End If
