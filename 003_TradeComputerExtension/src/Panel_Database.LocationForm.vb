@@ -357,8 +357,7 @@ Partial Public Class Panel_Database
         ' DB_Locations_AddEntry.
         If Selected_NewEntry Then
             LocationData(1) = AzStore + 1
-            Dim j As Long = AzStore
-            For i = 1 To j
+            For i = 1 To AzStore
                 If Ar_DBStore(i, 8) = "#EMPTY" Then
                     LocationData(1) = Ar_DBStore(i, 1)
                     InsertEntry = True
