@@ -170,9 +170,9 @@ Partial Public Class Panel_Database
         Next
         DB_RegMarkets_ModEntry()
 
-        Dim tmpcounter2 As Long = Current.MarketID
+        Dim SavedMarketID As Long = Current.MarketID
         Current.MarketID = CInt(MarketData(1))
-        Current.MarketID = tmpcounter2
+        Current.MarketID = SavedMarketID
 
         ' Runs on a thread-pool thread. The calculations below start without waiting for it.
         Call New Action(AddressOf L1_GetURegMarkets).BeginInvoke(Nothing, Nothing)

@@ -9,7 +9,7 @@ Partial Public Class VELRELIN_Launcher_UI
         If File.Exists(MD_VELRELIN_Vars.TempDir & "\DB\VELRELIN_RMarkets.db") Then
             If MD_VELRELIN_Vars.AzIMPMarkets > 0 Then
                 Dim WV, Wx As Integer
-                Dim WRstr1 As Object
+                Dim KeptMarkets As Object
                 Dim ColName As String
                 STA_Markets.Text = "PROCESSING"
                 STA_Markets.ForeColor = Color.White
@@ -19,7 +19,7 @@ Partial Public Class VELRELIN_Launcher_UI
                 Wx = 0
                 ' Row 0 and column 0 stay unused. Kept rows are packed from row 1 by Wx, so only
                 ' the first Wx rows hold data.
-                WRstr1 = New Object(MD_VELRELIN_Vars.AzIMPMarkets, UBound(MD_VELRELIN_Vars.Ar_IMPMarkets, 2)) {}
+                KeptMarkets = New Object(MD_VELRELIN_Vars.AzIMPMarkets, UBound(MD_VELRELIN_Vars.Ar_IMPMarkets, 2)) {}
 
                 For WV = 1 To MD_VELRELIN_Vars.AzIMPMarkets
                     ' The DoEvents calls let the stop control run. Transfer_Halted is checked once
@@ -40,184 +40,184 @@ Partial Public Class VELRELIN_Launcher_UI
                         Wx = Wx + 1
 
                         For WF As Integer = 1 To UBound(MD_VELRELIN_Vars.Ar_IMPMarkets, 2)
-                            WRstr1(Wx, WF) = MD_VELRELIN_Vars.Ar_IMPMarkets(WV, WF)
+                            KeptMarkets(Wx, WF) = MD_VELRELIN_Vars.Ar_IMPMarkets(WV, WF)
                         Next
 
                         ' A doubled quote becomes one, so A''B is stored as A'B.
-                        If WRstr1(Wx, 2).ToString.Contains("''") Then
-                            WRstr1(Wx, 2) = Replace(WRstr1(Wx, 2), "''", "'")
+                        If KeptMarkets(Wx, 2).ToString.Contains("''") Then
+                            KeptMarkets(Wx, 2) = Replace(KeptMarkets(Wx, 2), "''", "'")
                         End If
 
-                        If IsDBNull(WRstr1(Wx, 20)) Then
-                            WRstr1(Wx, 20) = 0
+                        If IsDBNull(KeptMarkets(Wx, 20)) Then
+                            KeptMarkets(Wx, 20) = 0
                         End If
-                        If IsDBNull(WRstr1(Wx, 23)) Then
-                            WRstr1(Wx, 23) = 0
+                        If IsDBNull(KeptMarkets(Wx, 23)) Then
+                            KeptMarkets(Wx, 23) = 0
                         End If
-                        If IsDBNull(WRstr1(Wx, 24)) Then
-                            WRstr1(Wx, 24) = 0
+                        If IsDBNull(KeptMarkets(Wx, 24)) Then
+                            KeptMarkets(Wx, 24) = 0
                         End If
-                        If IsDBNull(WRstr1(Wx, 25)) Then
-                            WRstr1(Wx, 25) = 0
+                        If IsDBNull(KeptMarkets(Wx, 25)) Then
+                            KeptMarkets(Wx, 25) = 0
                         End If
-                        If IsDBNull(WRstr1(Wx, 26)) Then
-                            WRstr1(Wx, 26) = ""
+                        If IsDBNull(KeptMarkets(Wx, 26)) Then
+                            KeptMarkets(Wx, 26) = ""
                         End If
-                        If IsDBNull(WRstr1(Wx, 27)) Then
-                            WRstr1(Wx, 27) = ""
+                        If IsDBNull(KeptMarkets(Wx, 27)) Then
+                            KeptMarkets(Wx, 27) = ""
                         End If
-                        If IsDBNull(WRstr1(Wx, 28)) Then
-                            WRstr1(Wx, 28) = ""
+                        If IsDBNull(KeptMarkets(Wx, 28)) Then
+                            KeptMarkets(Wx, 28) = ""
                         End If
-                        If IsDBNull(WRstr1(Wx, 29)) Then
-                            WRstr1(Wx, 29) = ""
+                        If IsDBNull(KeptMarkets(Wx, 29)) Then
+                            KeptMarkets(Wx, 29) = ""
                         End If
-                        If IsDBNull(WRstr1(Wx, 30)) Then
-                            WRstr1(Wx, 30) = ""
+                        If IsDBNull(KeptMarkets(Wx, 30)) Then
+                            KeptMarkets(Wx, 30) = ""
                         End If
-                        If IsDBNull(WRstr1(Wx, 31)) Then
-                            WRstr1(Wx, 31) = 0
+                        If IsDBNull(KeptMarkets(Wx, 31)) Then
+                            KeptMarkets(Wx, 31) = 0
                         End If
 
                         ' Cells the copy left as Nothing get the same defaults. Columns 32 to 40
                         ' are only checked in this pass.
-                        If IsNothing(WRstr1(Wx, 20)) Then
-                            WRstr1(Wx, 20) = 0
+                        If IsNothing(KeptMarkets(Wx, 20)) Then
+                            KeptMarkets(Wx, 20) = 0
                         End If
-                        If IsNothing(WRstr1(Wx, 23)) Then
-                            WRstr1(Wx, 23) = 0
+                        If IsNothing(KeptMarkets(Wx, 23)) Then
+                            KeptMarkets(Wx, 23) = 0
                         End If
-                        If IsNothing(WRstr1(Wx, 24)) Then
-                            WRstr1(Wx, 24) = 0
+                        If IsNothing(KeptMarkets(Wx, 24)) Then
+                            KeptMarkets(Wx, 24) = 0
                         End If
-                        If IsNothing(WRstr1(Wx, 25)) Then
-                            WRstr1(Wx, 25) = 0
+                        If IsNothing(KeptMarkets(Wx, 25)) Then
+                            KeptMarkets(Wx, 25) = 0
                         End If
-                        If IsNothing(WRstr1(Wx, 26)) Then
-                            WRstr1(Wx, 26) = ""
+                        If IsNothing(KeptMarkets(Wx, 26)) Then
+                            KeptMarkets(Wx, 26) = ""
                         End If
-                        If IsNothing(WRstr1(Wx, 27)) Then
-                            WRstr1(Wx, 27) = ""
+                        If IsNothing(KeptMarkets(Wx, 27)) Then
+                            KeptMarkets(Wx, 27) = ""
                         End If
-                        If IsNothing(WRstr1(Wx, 28)) Then
-                            WRstr1(Wx, 28) = ""
+                        If IsNothing(KeptMarkets(Wx, 28)) Then
+                            KeptMarkets(Wx, 28) = ""
                         End If
-                        If IsNothing(WRstr1(Wx, 29)) Then
-                            WRstr1(Wx, 29) = ""
+                        If IsNothing(KeptMarkets(Wx, 29)) Then
+                            KeptMarkets(Wx, 29) = ""
                         End If
-                        If IsNothing(WRstr1(Wx, 30)) Then
-                            WRstr1(Wx, 30) = ""
+                        If IsNothing(KeptMarkets(Wx, 30)) Then
+                            KeptMarkets(Wx, 30) = ""
                         End If
-                        If IsNothing(WRstr1(Wx, 31)) Then
-                            WRstr1(Wx, 31) = 0
+                        If IsNothing(KeptMarkets(Wx, 31)) Then
+                            KeptMarkets(Wx, 31) = 0
                         End If
-                        If IsNothing(WRstr1(Wx, 32)) Then
-                            WRstr1(Wx, 32) = 0
+                        If IsNothing(KeptMarkets(Wx, 32)) Then
+                            KeptMarkets(Wx, 32) = 0
                         End If
-                        If IsNothing(WRstr1(Wx, 33)) Then
-                            WRstr1(Wx, 33) = 0
+                        If IsNothing(KeptMarkets(Wx, 33)) Then
+                            KeptMarkets(Wx, 33) = 0
                         End If
-                        If IsNothing(WRstr1(Wx, 34)) Then
-                            WRstr1(Wx, 34) = 0
+                        If IsNothing(KeptMarkets(Wx, 34)) Then
+                            KeptMarkets(Wx, 34) = 0
                         End If
-                        If IsNothing(WRstr1(Wx, 35)) Then
-                            WRstr1(Wx, 35) = 0
+                        If IsNothing(KeptMarkets(Wx, 35)) Then
+                            KeptMarkets(Wx, 35) = 0
                         End If
-                        If IsNothing(WRstr1(Wx, 36)) Then
-                            WRstr1(Wx, 36) = 0
+                        If IsNothing(KeptMarkets(Wx, 36)) Then
+                            KeptMarkets(Wx, 36) = 0
                         End If
-                        If IsNothing(WRstr1(Wx, 37)) Then
-                            WRstr1(Wx, 37) = ""
+                        If IsNothing(KeptMarkets(Wx, 37)) Then
+                            KeptMarkets(Wx, 37) = ""
                         End If
-                        If IsNothing(WRstr1(Wx, 38)) Then
-                            WRstr1(Wx, 38) = 0
+                        If IsNothing(KeptMarkets(Wx, 38)) Then
+                            KeptMarkets(Wx, 38) = 0
                         End If
-                        If IsNothing(WRstr1(Wx, 39)) Then
-                            WRstr1(Wx, 39) = ""
+                        If IsNothing(KeptMarkets(Wx, 39)) Then
+                            KeptMarkets(Wx, 39) = ""
                         End If
-                        If IsNothing(WRstr1(Wx, 40)) Then
-                            WRstr1(Wx, 40) = ""
+                        If IsNothing(KeptMarkets(Wx, 40)) Then
+                            KeptMarkets(Wx, 40) = ""
                         End If
 
-                        ColName = WRstr1(Wx, 4)
+                        ColName = KeptMarkets(Wx, 4)
 
                         ' A name of the form system:planet is split. Column 4 takes the name held
                         ' in Ar_DBStars for the ID in column 3. Column 30 takes the text after the
                         ' colon, less one more character, so "Sol: Earth" gives "Earth" (10 - 4 -
                         ' 1 = 5 characters from the right).
                         If ColName.Contains(":") Then
-                            WRstr1(Wx, 4) = MD_VELRELIN_Vars.Ar_DBStars(WRstr1(Wx, 3), 2) ' CANONICAL NAME
-                            WRstr1(Wx, 30) = Strings.Right(ColName, Len(ColName) - InStr(ColName, ":") - 1) 'Planet Name
+                            KeptMarkets(Wx, 4) = MD_VELRELIN_Vars.Ar_DBStars(KeptMarkets(Wx, 3), 2) ' CANONICAL NAME
+                            KeptMarkets(Wx, 30) = Strings.Right(ColName, Len(ColName) - InStr(ColName, ":") - 1) 'Planet Name
                         End If
 
                         ' A comma is read as a decimal point for this check only. A nonzero X with
                         ' no decimal point means X, Y and Z are scaled by 1000, so 12345 becomes
                         ' 12.345. Y and Z follow the test on X, and when X is 0 they are left as
                         ' they are.
-                        ColName = Replace(WRstr1(Wx, 23).ToString, ",", ".")
+                        ColName = Replace(KeptMarkets(Wx, 23).ToString, ",", ".")
                         If ColName <> "0" Then
                             If Not ColName.Contains(".") Then
-                                WRstr1(Wx, 23) = (WRstr1(Wx, 23) / 1000)
-                                WRstr1(Wx, 24) = (WRstr1(Wx, 24) / 1000)
-                                WRstr1(Wx, 25) = (WRstr1(Wx, 25) / 1000)
+                                KeptMarkets(Wx, 23) = (KeptMarkets(Wx, 23) / 1000)
+                                KeptMarkets(Wx, 24) = (KeptMarkets(Wx, 24) / 1000)
+                                KeptMarkets(Wx, 25) = (KeptMarkets(Wx, 25) / 1000)
                             End If
                         End If
 
                         ' The ID in column 3 names table row ID - 1. If that row's name differs
                         ' from column 4, the ID is looked up again by name. An ID of 0 or above
                         ' the row count becomes 0.
-                        If WRstr1(Wx, 3) <= MD_Tables.Table_StarSystems.Rows.Count And WRstr1(Wx, 3) <> 0 Then
-                            If MD_Tables.Table_StarSystems.Rows(WRstr1(Wx, 3) - 1)(1) <> WRstr1(Wx, 4) Then
-                                WRstr1(Wx, 3) = MD_Tables.Stars_FindID(WRstr1(Wx, 4), 0)
+                        If KeptMarkets(Wx, 3) <= MD_Tables.Table_StarSystems.Rows.Count And KeptMarkets(Wx, 3) <> 0 Then
+                            If MD_Tables.Table_StarSystems.Rows(KeptMarkets(Wx, 3) - 1)(1) <> KeptMarkets(Wx, 4) Then
+                                KeptMarkets(Wx, 3) = MD_Tables.Stars_FindID(KeptMarkets(Wx, 4), 0)
 
                             End If
 
                         Else
-                            WRstr1(Wx, 3) = 0
+                            KeptMarkets(Wx, 3) = 0
                         End If
 
                         ' A row that still has no star ID stays in the output as an "#EMPTY"
                         ' placeholder with every field reset, so Wx still counts it.
-                        If WRstr1(Wx, 3) = 0 Then
-                            WRstr1(Wx, 2) = "#EMPTY"
-                            WRstr1(Wx, 3) = 0
-                            WRstr1(Wx, 4) = ""
-                            WRstr1(Wx, 5) = 0 'status
-                            WRstr1(Wx, 6) = 0 'Stamp
-                            WRstr1(Wx, 7) = 0
-                            WRstr1(Wx, 8) = 0 'sell
-                            WRstr1(Wx, 9) = 0 ' sellprice
-                            WRstr1(Wx, 10) = 0 ' sellamount
-                            WRstr1(Wx, 11) = "00:00:00" ' time
-                            WRstr1(Wx, 12) = 0 ' status index
-                            WRstr1(Wx, 13) = 0 'level index
-                            WRstr1(Wx, 14) = 0 ' stamp
-                            WRstr1(Wx, 15) = 0 ' ID
-                            WRstr1(Wx, 16) = 0 'Buy
-                            WRstr1(Wx, 17) = 0 'buyprice
-                            WRstr1(Wx, 18) = 0 'buyamount
-                            WRstr1(Wx, 19) = 0 'time
-                            WRstr1(Wx, 20) = 0 'index status
-                            WRstr1(Wx, 21) = 0 ' Level index
-                            WRstr1(Wx, 22) = "" 'Time stamp
-                            WRstr1(Wx, 23) = 0 'X
-                            WRstr1(Wx, 24) = 0 'Y
-                            WRstr1(Wx, 25) = 0 'Z
-                            WRstr1(Wx, 26) = ""
-                            WRstr1(Wx, 27) = ""
-                            WRstr1(Wx, 28) = ""
-                            WRstr1(Wx, 29) = ""
-                            WRstr1(Wx, 30) = ""
-                            WRstr1(Wx, 31) = 0
-                            WRstr1(Wx, 32) = 0
-                            WRstr1(Wx, 33) = 0
-                            WRstr1(Wx, 34) = 0
-                            WRstr1(Wx, 35) = 0
-                            WRstr1(Wx, 36) = 0
-                            WRstr1(Wx, 37) = ""
-                            WRstr1(Wx, 38) = 0
-                            WRstr1(Wx, 39) = ""
-                            WRstr1(Wx, 40) = ""
+                        If KeptMarkets(Wx, 3) = 0 Then
+                            KeptMarkets(Wx, 2) = "#EMPTY"
+                            KeptMarkets(Wx, 3) = 0
+                            KeptMarkets(Wx, 4) = ""
+                            KeptMarkets(Wx, 5) = 0 'status
+                            KeptMarkets(Wx, 6) = 0 'Stamp
+                            KeptMarkets(Wx, 7) = 0
+                            KeptMarkets(Wx, 8) = 0 'sell
+                            KeptMarkets(Wx, 9) = 0 ' sellprice
+                            KeptMarkets(Wx, 10) = 0 ' sellamount
+                            KeptMarkets(Wx, 11) = "00:00:00" ' time
+                            KeptMarkets(Wx, 12) = 0 ' status index
+                            KeptMarkets(Wx, 13) = 0 'level index
+                            KeptMarkets(Wx, 14) = 0 ' stamp
+                            KeptMarkets(Wx, 15) = 0 ' ID
+                            KeptMarkets(Wx, 16) = 0 'Buy
+                            KeptMarkets(Wx, 17) = 0 'buyprice
+                            KeptMarkets(Wx, 18) = 0 'buyamount
+                            KeptMarkets(Wx, 19) = 0 'time
+                            KeptMarkets(Wx, 20) = 0 'index status
+                            KeptMarkets(Wx, 21) = 0 ' Level index
+                            KeptMarkets(Wx, 22) = "" 'Time stamp
+                            KeptMarkets(Wx, 23) = 0 'X
+                            KeptMarkets(Wx, 24) = 0 'Y
+                            KeptMarkets(Wx, 25) = 0 'Z
+                            KeptMarkets(Wx, 26) = ""
+                            KeptMarkets(Wx, 27) = ""
+                            KeptMarkets(Wx, 28) = ""
+                            KeptMarkets(Wx, 29) = ""
+                            KeptMarkets(Wx, 30) = ""
+                            KeptMarkets(Wx, 31) = 0
+                            KeptMarkets(Wx, 32) = 0
+                            KeptMarkets(Wx, 33) = 0
+                            KeptMarkets(Wx, 34) = 0
+                            KeptMarkets(Wx, 35) = 0
+                            KeptMarkets(Wx, 36) = 0
+                            KeptMarkets(Wx, 37) = ""
+                            KeptMarkets(Wx, 38) = 0
+                            KeptMarkets(Wx, 39) = ""
+                            KeptMarkets(Wx, 40) = ""
                         End If
 
                     End If
@@ -232,8 +232,8 @@ Partial Public Class VELRELIN_Launcher_UI
                 Application.DoEvents()
 
                 ' Reads the records gathered from the temp import and writes to the database under
-                ' AppPath. Wx is the number of filled rows in WRstr1.
-                Call MD_Transfer.SQLite_Transfer_DBRMarkets(MD_VELRELIN_Vars.AppPath & "\TDM\DB\VELRELIN_RMarkets.db", WRstr1, Wx)
+                ' AppPath. Wx is the number of filled rows in KeptMarkets.
+                Call MD_Transfer.SQLite_Transfer_DBRMarkets(MD_VELRELIN_Vars.AppPath & "\TDM\DB\VELRELIN_RMarkets.db", KeptMarkets, Wx)
 
 
             End If
