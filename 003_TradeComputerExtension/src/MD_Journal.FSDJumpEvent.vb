@@ -41,16 +41,16 @@ Partial Module MD_Journal
 
         Dim TmpStarName As String = UCase(CStr(JEntry("StarSystem")))
         Dim TmpSystemAddress As Long = Convert.ToInt64(CStr(JEntry("SystemAddress")))
-        Dim TmpStarPosX As Double = CDec(TryCDec(JEntry("StarPos")(0), 0))
-        Dim TmpStarPosY As Double = CDec(TryCDec(JEntry("StarPos")(1), 0))
-        Dim TmpStarPosZ As Double = CDec(TryCDec(JEntry("StarPos")(2), 0))
+        Dim TmpStarPosX As Double = TryCDec(JEntry("StarPos")(0), 0)
+        Dim TmpStarPosY As Double = TryCDec(JEntry("StarPos")(1), 0)
+        Dim TmpStarPosZ As Double = TryCDec(JEntry("StarPos")(2), 0)
         Dim TmpSystemAllegiance As String = TranslateNames_EDtoVELRELIN(UCase(CStr(JEntry("SystemAllegiance"))))
         Dim TmpSystemEconomy As String = GetRealEconomy(Replace(Replace(JEntry("SystemEconomy"), "$economy_", ""), ";", ""))
         Dim TmpSystemGovernment As String = GetRealGovernment(Replace(Replace(JEntry("SystemGovernment"), "$government_", ""), ";", ""))
         Dim TmpSystemSecurity As String = GetRealSecurityState(JEntry("SystemSecurity"), False)
         Dim TmpSystemPopulation As Decimal = JEntry("Population")
         Dim TmpFriendlyDist As Decimal = TryCDec(JEntry("JumpDist"), 0)
-        Dim TmpFuelUsed As Double = CDec(TryCDec(JEntry("FuelUsed"), 0))
+        Dim TmpFuelUsed As Double = TryCDec(JEntry("FuelUsed"), 0)
         Dim TmpFuelLevel As Double = TryCDec(JEntry("FuelLevel"), 0)
         Dim TmpLocalFaction As String
         Dim FactionChcek As String
