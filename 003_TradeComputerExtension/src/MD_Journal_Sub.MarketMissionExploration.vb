@@ -240,9 +240,9 @@ Partial Module MD_Journal_Sub
                 End Try
 
                 MissionHistoryData(22) = Date.UtcNow().ToString
-                MissionHistoryData(24) = CBool(MSuccess)
-                MissionHistoryData(25) = CBool(MAborted)
-                MissionHistoryData(26) = CStr(RewStr)
+                MissionHistoryData(24) = MSuccess
+                MissionHistoryData(25) = MAborted
+                MissionHistoryData(26) = RewStr
                 MissionHistoryData(27) = Ar_Missions(i, 24)
                 MissionHistoryData(28) = Ar_Missions(i, 25)
                 DB_Missions_DelEntry()
