@@ -124,8 +124,7 @@ Partial Module MD_Journal
     Sub Event_MissionAbandoned()
         ' Failed count and mission finalising also run during startup replay; routing, views and
         ' the fine run only afterwards.
-        Dim Action As Boolean = CheckNewEvent(Timestamp, False)
-        If Action = False Then Exit Sub
+        If CheckNewEvent(Timestamp, False) = False Then Exit Sub
         Dim Title As String = UCase(JEntry("Name"))
         Dim ID As String = JEntry("MissionID")
         Dim Fine As Decimal = JEntry("Fine")

@@ -25,8 +25,7 @@ Partial Module MD_Journal
             End If
 
             If MD_VELRELIN_Vars.VELRELIN_start = False Then
-                Dim AzPlayerShips As Integer = MD_VELRELIN_Vars.AzPlayerShips
-                For i = 1 To AzPlayerShips
+                For i = 1 To MD_VELRELIN_Vars.AzPlayerShips
                     If MD_VELRELIN_Vars.CurrentShip.ShipID = MD_VELRELIN_Vars.Ar_PlayerShips(i, 1) Then
                         ' The outgoing ship is credited with the minutes since ShipTime. ShipTime
                         ' is then reset so the next ship's interval starts now. This must happen
@@ -38,8 +37,7 @@ Partial Module MD_Journal
                 MD_VELRELIN_Vars.ShipTime = System.DateTime.UtcNow
             End If
 
-            Dim AzShips As Long = MD_VELRELIN_Vars.AzShips
-            For i = 1 To AzShips
+            For i = 1 To MD_VELRELIN_Vars.AzShips
                 If MD_VELRELIN_Vars.Ar_DBShips(i, 6) = sShipType Then
                     MD_VELRELIN_Vars.CurrentShip.ShipTypeID = MD_VELRELIN_Vars.Ar_DBShips(i, 1)
                     MD_VELRELIN_Vars.CurrentShip.ShipType = MD_VELRELIN_Vars.Ar_DBShips(i, 2)
@@ -105,8 +103,7 @@ Partial Module MD_Journal
             For i = 1 To MD_VELRELIN_Vars.AzShips
                 If MD_VELRELIN_Vars.Ar_DBShips(i, 6) = sShipType Then iSellTypeID = MD_VELRELIN_Vars.Ar_DBShips(i, 1) : Exit For
             Next i
-            Dim AzDBRegMarkets As Long = MD_VELRELIN_Vars.AzDBRegMarkets
-            For i = 1 To AzDBRegMarkets
+            For i = 1 To MD_VELRELIN_Vars.AzDBRegMarkets
                 ' A mask below 2^ShipTypeID cannot contain that bit, so those rows are skipped
                 ' before the bit test.
                 If iStarID = MD_VELRELIN_Vars.Ar_DBRegMarkets(i, 3) And iSellTypeID >= 0 And MD_VELRELIN_Vars.Ar_DBRegMarkets(i, 21) >= 2 ^ iSellTypeID Then
@@ -122,8 +119,7 @@ Partial Module MD_Journal
                 End If
             Next i
 
-            Dim AzShips As Long = MD_VELRELIN_Vars.AzShips
-            For i = 1 To AzShips
+            For i = 1 To MD_VELRELIN_Vars.AzShips
                 If MD_VELRELIN_Vars.Ar_DBShips(i, 6) = sShipType Then
                     If MD_VELRELIN_Vars.EveRep.SellItems Then Panel_EventReporter.EventBar(CheckLang("TYPE") & ": " & MD_VELRELIN_Vars.Ar_DBShips(i, 2), 3, 0, 1000)
                     If MD_VELRELIN_Vars.EDMC.ServiceActivated And Not MD_VELRELIN_Vars.VELRELIN_start Then
@@ -155,8 +151,7 @@ Partial Module MD_Journal
             ' Ship time is credited to the ship being left before ShipID is replaced further down.
             ' Otherwise the minutes would go to the new ship.
             If MD_VELRELIN_Vars.VELRELIN_start = False Then
-                Dim AzPlayerShips As Integer = MD_VELRELIN_Vars.AzPlayerShips
-                For i = 1 To AzPlayerShips
+                For i = 1 To MD_VELRELIN_Vars.AzPlayerShips
                     If MD_VELRELIN_Vars.CurrentShip.ShipID = MD_VELRELIN_Vars.Ar_PlayerShips(i, 1) Then
                         MD_VELRELIN_Vars.Ar_PlayerShips(i, 8) += DateDiff(DateInterval.Minute, MD_VELRELIN_Vars.ShipTime, System.DateTime.UtcNow)
                         Exit For
@@ -165,8 +160,7 @@ Partial Module MD_Journal
                 MD_VELRELIN_Vars.ShipTime = System.DateTime.UtcNow
             End If
 
-            Dim AzShips As Long = MD_VELRELIN_Vars.AzShips
-            For i = 1 To AzShips
+            For i = 1 To MD_VELRELIN_Vars.AzShips
                 If MD_VELRELIN_Vars.Ar_DBShips(i, 6) = sShipType Then
                     MD_VELRELIN_Vars.CurrentShip.ShipType = MD_VELRELIN_Vars.Ar_DBShips(i, 2)
                     MD_VELRELIN_Vars.CurrentShip.ShipTypeID = MD_VELRELIN_Vars.Ar_DBShips(i, 1)
