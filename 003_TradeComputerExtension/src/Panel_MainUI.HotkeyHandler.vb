@@ -12,7 +12,7 @@ Partial Public Class Panel_MainUI
         ' 786 (0x312) is the Windows hotkey message, and WParam carries the id the hotkey was
         ' registered with. While Saving is set, hotkeys are dropped but the message still reaches
         ' the base WndProc below.
-        If m.Msg = 786 And Not Saving Then
+        If m.Msg = WM_HOTKEY And Not Saving Then
 
             ' Raised for the length of the Select so code called from here can tell a hotkey
             ' action from a mouse click. It is lowered again after End Select.
