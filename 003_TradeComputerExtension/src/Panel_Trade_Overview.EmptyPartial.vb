@@ -1,4 +1,0 @@
-Partial Public Class Panel_Trade_Overview
-    Inherits Form
-
-End Class
