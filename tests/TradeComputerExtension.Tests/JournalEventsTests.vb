@@ -82,7 +82,7 @@ Public Class JournalEventsTests
     End Sub
 
     ' A completed donation mission whose Donation is a list of faction entries, as the journal samples in
-    ' MD_Journal.18 show it: reward and donation are booked, and the total keeps only the reward's rest.
+    ' MD_Journal.MissionEndModuleNavEvents show it: reward and donation are booked, and the total keeps only the reward's rest.
     <Fact>
     Sub MissionCompleted_WithADonationList_BooksRewardAndDonation()
         Directory.CreateDirectory(Path.Combine(Root, "DB"))
@@ -215,7 +215,7 @@ Public Class JournalEventsTests
                      log.Items.Cast(Of String)().Select(Function(s) s.Substring(s.IndexOf(": ") + 2)))
     End Sub
 
-    ' The Statistics entry as the sample in MD_Journal.24 shows it, Time_Played as duration text: it is kept as
+    ' The Statistics entry as the sample in MD_Journal.StatisticsEvent shows it, Time_Played as duration text: it is kept as
     ' seconds, and the blocks after Exploration are still stored.
     <Fact>
     Sub Statistics_WithTimePlayedAsDurationText_StoresItAndTheLaterBlocks()

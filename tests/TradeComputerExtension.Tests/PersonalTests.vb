@@ -22,7 +22,7 @@ Public Class PersonalTests
     End Sub
 
     ' Selling a module for more than was spent on modules leaves the net module spending negative
-    ' (MD_Journal.18's ModuleSell); showing the balance must not turn that income into spending.
+    ' (MD_Journal.MissionEndModuleNavEvents' ModuleSell); showing the balance must not turn that income into spending.
     <Fact>
     Sub Balance_KeepsANetModuleIncome()
         MD_VELRELIN_Vars.Player.BalanceModule = -80304D
