@@ -16,19 +16,19 @@ Partial Module Paralell
         ' waiting code sees the block as busy until every row here is finished or abandoned.
         PP_Stations_BlockReady(RowSt) = False
 
-        Dim StartNo As Integer
+        Dim MaxNo As Integer
         ' Only the last block runs to the total row count, which picks up rows left over when the
         ' count does not divide evenly. With BR = 100, this block normally covers rows 2401 to
         ' 2500.
         If UsedCPUCores = RowSt Then 'final process
-            StartNo = AzDBRegMarkets
+            MaxNo = AzDBRegMarkets
         Else
-            StartNo = BR * RowSt
+            MaxNo = BR * RowSt
         End If
 
         Dim MinNo As Integer = BR * (RowSt - 1) + 1
 
-        For Y = MinNo To StartNo
+        For Y = MinNo To MaxNo
             T1 = Now
             ' StationStr is zero-based while the market rows start at 1.
             Dim ThisStation As String = StationStr(Y - 1)
