@@ -75,14 +75,14 @@ Public Class Form1
 
         Dim cnt As Integer
         Dim number As String
-        Dim cnt2 As Boolean
+        Dim FreeSuffixFound As Boolean
 
         number = ""
         cnt = 0
-        cnt2 = False
+        FreeSuffixFound = False
 
         'Make Backup of original Model
-        Do Until cnt2 = True
+        Do Until FreeSuffixFound = True
             ' Finds the first free backup suffix, then moves ".old" there so ".old" is free again.
             ' Example: ".old" and ".old1" exist, cnt ends at 2, and ".old" becomes ".old2".
             If IO.Directory.Exists(OldVELRELINPath & ".old" & number) Then
@@ -92,7 +92,7 @@ Public Class Form1
                 If cnt > 0 Then
                     IO.Directory.Move(OldVELRELINPath & ".old", OldVELRELINPath & ".old" & number)
                 End If
-                cnt2 = True
+                FreeSuffixFound = True
             End If
         Loop
 
