@@ -305,7 +305,7 @@ Public Class Setup
     ''' The button captions act as mode state; the checks in the Add, Close/Verify and Remove/Save
     ''' handlers compare against these exact texts. Add mode appends one pending entry to each of
     ''' the three parallel lists, and Cancel removes the last entry from each. Server_Count is
-    ''' updated only on Save.
+    ''' updated only on Save and Remove.
     ''' </summary>
     Private Sub Button_ServerAdd_Click(sender As Object, e As EventArgs) Handles Button_ServerAdd.Click
         UpdateUI = True
@@ -385,12 +385,16 @@ Public Class Setup
             MsgBoxResult = MsgBox("Do you really want to remove the server from the list?", MsgBoxStyle.YesNo, "VELRELIN-Relay request")
             If MsgBoxResult = MsgBoxResult.Yes Then
                 ' The three lists and the combo items are removed at the same index to keep them
-                ' parallel. Selecting the last item fires the selection handler, which updates
-                ' SelectedServerID and saves.
+                ' parallel, and Server_Count follows the shortened list. UpdateUI keeps the removal
+                ' from firing the selection handler; selecting the last item then fires it, which
+                ' updates SelectedServerID and saves.
                 DownloadServerNames.RemoveAt(SelectedServerID)
                 DownloadServerAddressSystems.RemoveAt(SelectedServerID)
                 DownloadServerAddressStations.RemoveAt(SelectedServerID)
+                Server_Count = DownloadServerNames.Count
+                UpdateUI = True
                 ComboBox_ServerSelect.Items.RemoveAt(SelectedServerID)
+                UpdateUI = False
                 ComboBox_ServerSelect.SelectedIndex = ComboBox_ServerSelect.Items.Count - 1
             End If
         Else

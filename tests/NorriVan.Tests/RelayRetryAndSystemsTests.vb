@@ -1,7 +1,7 @@
 Imports NorriVan
 Imports Newtonsoft.Json.Linq
 
-' The relay's download retry, a server added in Setup, and the power and z of every system in
+' The relay's download retry, a server added or removed in Setup, and the power and z of every system in
 ' Systems.jsonl (issue 15). Needs MONO_IOMAP=all and a display (xvfb-run), see the README.
 Public Class RelayRetryAndSystemsTests
     Inherits RelayFixture
@@ -64,6 +64,40 @@ Public Class RelayRetryAndSystemsTests
         Assert.Equal(systems0, Files.DownloadServerAddressSystems(0))
         Assert.Equal("Second server", Files.DownloadServerNames(Launch.SelectedServerID))
         Assert.Equal("http://127.0.0.1:" & Port & "/second/galaxy_stations.json.gz", Files.DownloadServerAddressStations(Launch.SelectedServerID))
+    End Sub
+
+    <Fact>
+    Sub Setup_ServerPanelOpensAgainAfterARemove()
+        WriteRelayConfig(Main, 1)
+        LoadRelay(Main)
+        Launch.SetupOnly = True
+        Dim f As New Setup()
+        f.Show()
+        f.Button_ServerConfig.PerformClick()
+        ' Yes in the confirmation, pressed once it shows.
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(o) o.Visible AndAlso o.Text = "VELRELIN-Relay request")
+                               If box IsNot Nothing Then
+                                   t.Stop()
+                                   box.BeginInvoke(New Action(AddressOf box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Yes").PerformClick))
+                               End If
+                           End Sub
+        t.Start()
+        f.Button_ServerRemove.PerformClick() ' Remove Server
+        t.Stop()
+        f.Button_ServerConfig_Exit.PerformClick() ' Close
+        f.Button_ServerConfig.PerformClick()
+        Dim items = f.ComboBox_ServerSelect.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToList()
+        Dim selected As String = f.ComboBox_ServerSelect.Text
+        f.Hide()
+        f.Dispose()
+        Launch.SetupOnly = False
+
+        Assert.Equal(New List(Of String) From {"Download by Browser"}, items)
+        Assert.Equal("Download by Browser", selected)
+        LoadRelay(Main)
+        Assert.Equal("Download by Browser", Files.DownloadServerNames(Launch.SelectedServerID))
     End Sub
 
     ''' <summary>A populated system of the dump, with no factions, bodies or stations.</summary>
