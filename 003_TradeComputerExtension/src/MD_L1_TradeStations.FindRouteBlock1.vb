@@ -134,11 +134,13 @@ Partial Module MD_L1_TradeStations
 
                                     ' Capacity grows by 200000 rows once the next row would pass
                                     ' the last index.
-                                    If RouteCount + 1 > UBound(Ar_FinalPool, 2) And PauseProcess = False Then
-                                        PauseProcess = True
-                                        ReDimEx3(Ar_FinalPool, 6, RouteCount + 200000, 12)
-                                        PauseProcess = False
-                                    End If
+                                    SyncLock FinalPoolLock
+                                        If RouteCount + 1 > UBound(Ar_FinalPool, 2) And PauseProcess = False Then
+                                            PauseProcess = True
+                                            ReDimEx3(Ar_FinalPool, 6, RouteCount + 200000, 12)
+                                            PauseProcess = False
+                                        End If
+                                    End SyncLock
 
                                     ' Waits while PauseProcess is set so no row is written while
                                     ' Ar_FinalPool is being resized.
@@ -150,9 +152,11 @@ Partial Module MD_L1_TradeStations
                                         ' columns 5 to 7 hold the outbound leg and the row is
                                         ' released below if the route fails.
                                         RouteCount += 1
-                                        Ar_FinalPool(Block, RouteCount, 5) = GewinnMid
-                                        Ar_FinalPool(Block, RouteCount, 6) = GewinnMidA
-                                        Ar_FinalPool(Block, RouteCount, 7) = Gewinn1
+                                        SyncLock FinalPoolLock
+                                            Ar_FinalPool(Block, RouteCount, 5) = GewinnMid
+                                            Ar_FinalPool(Block, RouteCount, 6) = GewinnMidA
+                                            Ar_FinalPool(Block, RouteCount, 7) = Gewinn1
+                                        End SyncLock
 
                                         Gewinn1 = 0
                                         GewinnMid = 0
@@ -188,21 +192,23 @@ Partial Module MD_L1_TradeStations
 
                                             ' Combined profit per unit, e.g. outbound 60 plus
                                             ' return 45 gives 105, kept when PRoute is 100.
-                                            If Ar_FinalPool(Block, RouteCount, 7) + Gewinn1 >= PRoute Then
-                                                Ar_FinalPool(Block, RouteCount, 1) = Ar_MarketPool(i1)
-                                                Ar_FinalPool(Block, RouteCount, 2) = Ar_DBRegMarkets(Ar_MarketPool(i1), 2)
-                                                Ar_FinalPool(Block, RouteCount, 3) = Ar_MarketPool(i4)
-                                                Ar_FinalPool(Block, RouteCount, 4) = Ar_DBRegMarkets(Ar_MarketPool(i4), 2)
-                                                Ar_FinalPool(Block, RouteCount, 8) = SysDistance
-                                                Ar_FinalPool(Block, RouteCount, 9) = GewinnMid
-                                                Ar_FinalPool(Block, RouteCount, 10) = GewinnMidA
-                                                Ar_FinalPool(Block, RouteCount, 11) = Gewinn1
-                                                Ar_FinalPool(Block, RouteCount, 12) = Ar_FinalPool(Block, RouteCount, 7) + Gewinn1
-                                            Else
-                                                ' Releasing the row lets the next candidate
-                                                ' overwrite its columns 5 to 7.
-                                                RouteCount -= 1
-                                            End If
+                                            SyncLock FinalPoolLock
+                                                If Ar_FinalPool(Block, RouteCount, 7) + Gewinn1 >= PRoute Then
+                                                    Ar_FinalPool(Block, RouteCount, 1) = Ar_MarketPool(i1)
+                                                    Ar_FinalPool(Block, RouteCount, 2) = Ar_DBRegMarkets(Ar_MarketPool(i1), 2)
+                                                    Ar_FinalPool(Block, RouteCount, 3) = Ar_MarketPool(i4)
+                                                    Ar_FinalPool(Block, RouteCount, 4) = Ar_DBRegMarkets(Ar_MarketPool(i4), 2)
+                                                    Ar_FinalPool(Block, RouteCount, 8) = SysDistance
+                                                    Ar_FinalPool(Block, RouteCount, 9) = GewinnMid
+                                                    Ar_FinalPool(Block, RouteCount, 10) = GewinnMidA
+                                                    Ar_FinalPool(Block, RouteCount, 11) = Gewinn1
+                                                    Ar_FinalPool(Block, RouteCount, 12) = Ar_FinalPool(Block, RouteCount, 7) + Gewinn1
+                                                Else
+                                                    ' Releasing the row lets the next candidate
+                                                    ' overwrite its columns 5 to 7.
+                                                    RouteCount -= 1
+                                                End If
+                                            End SyncLock
                                         Else
                                             RouteCount -= 1
                                         End If
@@ -220,7 +226,9 @@ Partial Module MD_L1_TradeStations
         Next
         ' Row 0 is reserved for the count; results occupy rows 1 to RouteCount. The count is
         ' written before the ready flag so a reader that sees the flag also sees the final count.
-        Ar_FinalPool(Block, 0, 0) = RouteCount
+        SyncLock FinalPoolLock
+            Ar_FinalPool(Block, 0, 0) = RouteCount
+        End SyncLock
         FindRouteBlockReady(Block) = True
 
     End Sub

@@ -152,12 +152,14 @@ Partial Module MD_L1_TradeStations
                 Next
 
                 'ResetRedimming if necessary 
-                If BestRoute + 1 > UBound(Ar_FinalPool, 2) And PauseProcess = False Then
-                    PauseProcess = True
-                    ' Grows the route dimension with 200000 spare slots, so resizes stay rare.
-                    ReDimEx3(Ar_FinalPool, 6, BestRoute + 200000, 12)
-                    PauseProcess = False
-                End If
+                SyncLock FinalPoolLock
+                    If BestRoute + 1 > UBound(Ar_FinalPool, 2) And PauseProcess = False Then
+                        PauseProcess = True
+                        ' Grows the route dimension with 200000 spare slots, so resizes stay rare.
+                        ReDimEx3(Ar_FinalPool, 6, BestRoute + 200000, 12)
+                        PauseProcess = False
+                    End If
+                End SyncLock
                 ' Waits until no block is resizing the shared pool before writing to it.
                 Do
                 Loop While PauseProcess = True
@@ -166,9 +168,11 @@ Partial Module MD_L1_TradeStations
                 ' Reserves the next slot before the return leg is known.
                 If BestID <> 0 Then
                     BestRoute += 1
-                    Ar_FinalPool(Block, BestRoute, 5) = BestID
-                    Ar_FinalPool(Block, BestRoute, 6) = BestName
-                    Ar_FinalPool(Block, BestRoute, 7) = BestValue : BestValue = 0
+                    SyncLock FinalPoolLock
+                        Ar_FinalPool(Block, BestRoute, 5) = BestID
+                        Ar_FinalPool(Block, BestRoute, 6) = BestName
+                        Ar_FinalPool(Block, BestRoute, 7) = BestValue : BestValue = 0
+                    End SyncLock
                     BestID = 0
 
                     'Checking for the Second Object
@@ -200,22 +204,24 @@ Partial Module MD_L1_TradeStations
 
                         ' The total is the per-unit profit of both legs. For example, 40 + 25 = 65
                         ' is kept when PRoute is 60.
-                        If Ar_FinalPool(Block, BestRoute, 7) + BestValue >= PRoute Then
-                            Ar_FinalPool(Block, BestRoute, 1) = Ar_MarketPool(ID)
-                            Ar_FinalPool(Block, BestRoute, 2) = Ar_DBRegMarkets(Ar_MarketPool(ID), 2)
-                            Ar_FinalPool(Block, BestRoute, 3) = Ar_MarketPool(StationNr2)
-                            Ar_FinalPool(Block, BestRoute, 4) = Ar_DBRegMarkets(Ar_MarketPool(StationNr2), 2)
-                            Ar_FinalPool(Block, BestRoute, 8) = Distance
-                            Ar_FinalPool(Block, BestRoute, 9) = BestID
-                            Ar_FinalPool(Block, BestRoute, 10) = BestName
-                            Ar_FinalPool(Block, BestRoute, 11) = BestValue
-                            Ar_FinalPool(Block, BestRoute, 12) = Ar_FinalPool(Block, BestRoute, 7) + BestValue
-                        Else
-                            ' The slot reserved above is given back when the return leg fails.
-                            ' Columns 5 to 7 keep stale values, but they lie beyond the stored
-                            ' count and the next route overwrites them.
-                            BestRoute -= 1
-                        End If
+                        SyncLock FinalPoolLock
+                            If Ar_FinalPool(Block, BestRoute, 7) + BestValue >= PRoute Then
+                                Ar_FinalPool(Block, BestRoute, 1) = Ar_MarketPool(ID)
+                                Ar_FinalPool(Block, BestRoute, 2) = Ar_DBRegMarkets(Ar_MarketPool(ID), 2)
+                                Ar_FinalPool(Block, BestRoute, 3) = Ar_MarketPool(StationNr2)
+                                Ar_FinalPool(Block, BestRoute, 4) = Ar_DBRegMarkets(Ar_MarketPool(StationNr2), 2)
+                                Ar_FinalPool(Block, BestRoute, 8) = Distance
+                                Ar_FinalPool(Block, BestRoute, 9) = BestID
+                                Ar_FinalPool(Block, BestRoute, 10) = BestName
+                                Ar_FinalPool(Block, BestRoute, 11) = BestValue
+                                Ar_FinalPool(Block, BestRoute, 12) = Ar_FinalPool(Block, BestRoute, 7) + BestValue
+                            Else
+                                ' The slot reserved above is given back when the return leg fails.
+                                ' Columns 5 to 7 keep stale values, but they lie beyond the stored
+                                ' count and the next route overwrites them.
+                                BestRoute -= 1
+                            End If
+                        End SyncLock
                     Else
                         BestRoute -= 1
                     End If
@@ -228,7 +234,9 @@ Partial Module MD_L1_TradeStations
         Next
         ' Element (Block, 0, 0) holds the route count for this block, and its routes sit in rows 1
         ' to BestRoute.
-        Ar_FinalPool(Block, 0, 0) = BestRoute
+        SyncLock FinalPoolLock
+            Ar_FinalPool(Block, 0, 0) = BestRoute
+        End SyncLock
 
         ' Set last, so the count is already stored when the block reports ready.
         FindRouteBlockReady(Block) = True

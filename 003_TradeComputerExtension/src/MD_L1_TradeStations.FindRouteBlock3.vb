@@ -127,13 +127,15 @@ Partial Module MD_L1_TradeStations
                                         ' Grows the pool by 200000 rows when the next slot would
                                         ' overflow. PauseProcess makes other blocks wait in the
                                         ' loop below while the array is resized.
-                                        If idxNum + 1 > UBound(Ar_FinalPool, 2) Then
-                                            If Not PauseProcess Then
-                                                PauseProcess = True
-                                                ReDimEx3(Ar_FinalPool, 6, idxNum + 200000, 12)
-                                                PauseProcess = False
+                                        SyncLock FinalPoolLock
+                                            If idxNum + 1 > UBound(Ar_FinalPool, 2) Then
+                                                If Not PauseProcess Then
+                                                    PauseProcess = True
+                                                    ReDimEx3(Ar_FinalPool, 6, idxNum + 200000, 12)
+                                                    PauseProcess = False
+                                                End If
                                             End If
-                                        End If
+                                        End SyncLock
                                         Do While PauseProcess = True
                                         Loop
                                         ' tBestGood stays 0 when the filter rejected every
@@ -141,9 +143,11 @@ Partial Module MD_L1_TradeStations
                                         ' idxNum -= 1 branches if the return leg fails.
                                         If tBestGood <> 0 Then
                                             idxNum += 1
-                                            Ar_FinalPool(BlockNum, idxNum, 5) = tBestGood
-                                            Ar_FinalPool(BlockNum, idxNum, 6) = tBestGoodName
-                                            Ar_FinalPool(BlockNum, idxNum, 7) = tBestGoodProfit
+                                            SyncLock FinalPoolLock
+                                                Ar_FinalPool(BlockNum, idxNum, 5) = tBestGood
+                                                Ar_FinalPool(BlockNum, idxNum, 6) = tBestGoodName
+                                                Ar_FinalPool(BlockNum, idxNum, 7) = tBestGoodProfit
+                                            End SyncLock
                                             ' Reset so the return-leg search starts from zero and
                                             ' not from the outbound profit.
                                             tBestGoodProfit = 0
@@ -184,19 +188,21 @@ Partial Module MD_L1_TradeStations
                                                 ' of 45. Otherwise the reserved row is given back,
                                                 ' and its columns 5 to 7 are overwritten by the next
                                                 ' route.
-                                                If Ar_FinalPool(BlockNum, idxNum, 7) + tBestGoodProfit >= PRoute Then
-                                                    Ar_FinalPool(BlockNum, idxNum, 1) = Ar_MarketPool(idx)
-                                                    Ar_FinalPool(BlockNum, idxNum, 2) = Ar_DBRegMarkets(Ar_MarketPool(idx), 2)
-                                                    Ar_FinalPool(BlockNum, idxNum, 3) = Ar_MarketPool(TidxLoop)
-                                                    Ar_FinalPool(BlockNum, idxNum, 4) = Ar_DBRegMarkets(Ar_MarketPool(TidxLoop), 2)
-                                                    Ar_FinalPool(BlockNum, idxNum, 8) = stationtostation
-                                                    Ar_FinalPool(BlockNum, idxNum, 9) = tBestGood
-                                                    Ar_FinalPool(BlockNum, idxNum, 10) = tBestGoodName
-                                                    Ar_FinalPool(BlockNum, idxNum, 11) = tBestGoodProfit
-                                                    Ar_FinalPool(BlockNum, idxNum, 12) = Ar_FinalPool(BlockNum, idxNum, 7) + tBestGoodProfit
-                                                Else
-                                                    idxNum -= 1
-                                                End If
+                                                SyncLock FinalPoolLock
+                                                    If Ar_FinalPool(BlockNum, idxNum, 7) + tBestGoodProfit >= PRoute Then
+                                                        Ar_FinalPool(BlockNum, idxNum, 1) = Ar_MarketPool(idx)
+                                                        Ar_FinalPool(BlockNum, idxNum, 2) = Ar_DBRegMarkets(Ar_MarketPool(idx), 2)
+                                                        Ar_FinalPool(BlockNum, idxNum, 3) = Ar_MarketPool(TidxLoop)
+                                                        Ar_FinalPool(BlockNum, idxNum, 4) = Ar_DBRegMarkets(Ar_MarketPool(TidxLoop), 2)
+                                                        Ar_FinalPool(BlockNum, idxNum, 8) = stationtostation
+                                                        Ar_FinalPool(BlockNum, idxNum, 9) = tBestGood
+                                                        Ar_FinalPool(BlockNum, idxNum, 10) = tBestGoodName
+                                                        Ar_FinalPool(BlockNum, idxNum, 11) = tBestGoodProfit
+                                                        Ar_FinalPool(BlockNum, idxNum, 12) = Ar_FinalPool(BlockNum, idxNum, 7) + tBestGoodProfit
+                                                    Else
+                                                        idxNum -= 1
+                                                    End If
+                                                End SyncLock
                                             Else
                                                 idxNum -= 1
                                             End If
@@ -213,7 +219,9 @@ Partial Module MD_L1_TradeStations
             Threading.Interlocked.Increment(AzProcessed)
         Next idx
         ' Row 0, column 0 holds the number of routes, which are stored in rows 1 to idxNum.
-        Ar_FinalPool(BlockNum, 0, 0) = idxNum
+        SyncLock FinalPoolLock
+            Ar_FinalPool(BlockNum, 0, 0) = idxNum
+        End SyncLock
         ' Set last so the count above is complete before the block is reported ready.
         FindRouteBlockReady(BlockNum) = True
     End Sub

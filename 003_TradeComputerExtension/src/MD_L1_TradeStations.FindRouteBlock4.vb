@@ -156,17 +156,19 @@ Partial Module MD_L1_TradeStations
                                         Next i
 
                                         'Check FinalPool Size ++++++++++++++
-                                        If tmpSum + 1 > UBound(Ar_FinalPool, 2) And PauseProcess = False Then
-                                            ' Ar_FinalPool is shared by all blocks, and its first
-                                            ' index is the block number. PauseProcess is raised
-                                            ' while it is resized. Once the next row would pass
-                                            ' UBound(Ar_FinalPool, 2), room is requested up to
-                                            ' tmpSum + 200000 rows. For example, tmpSum 100000
-                                            ' with bound 100000 grows to 300000.
-                                            PauseProcess = True
-                                            ReDimEx3(Ar_FinalPool, 6, tmpSum + 200000, 12)
-                                            PauseProcess = False
-                                        End If
+                                        SyncLock FinalPoolLock
+                                            If tmpSum + 1 > UBound(Ar_FinalPool, 2) And PauseProcess = False Then
+                                                ' Ar_FinalPool is shared by all blocks, and its first
+                                                ' index is the block number. PauseProcess is raised
+                                                ' while it is resized. Once the next row would pass
+                                                ' UBound(Ar_FinalPool, 2), room is requested up to
+                                                ' tmpSum + 200000 rows. For example, tmpSum 100000
+                                                ' with bound 100000 grows to 300000.
+                                                PauseProcess = True
+                                                ReDimEx3(Ar_FinalPool, 6, tmpSum + 200000, 12)
+                                                PauseProcess = False
+                                            End If
+                                        End SyncLock
 
                                         ' Waits here until any resize that has set PauseProcess
                                         ' clears it, before this block writes its next row.
@@ -181,9 +183,11 @@ Partial Module MD_L1_TradeStations
                                         ' is stepped back so the next route overwrites this row.
                                         ' Rows start at 1 because row 0 holds the count.
                                         tmpSum += 1
-                                        Ar_FinalPool(myMonitor, tmpSum, 5) = finalStation
-                                        Ar_FinalPool(myMonitor, tmpSum, 6) = tmpHopsGood
-                                        Ar_FinalPool(myMonitor, tmpSum, 7) = iSum
+                                        SyncLock FinalPoolLock
+                                            Ar_FinalPool(myMonitor, tmpSum, 5) = finalStation
+                                            Ar_FinalPool(myMonitor, tmpSum, 6) = tmpHopsGood
+                                            Ar_FinalPool(myMonitor, tmpSum, 7) = iSum
+                                        End SyncLock
 
                                         ' Reset before the return leg, because the outbound margin
                                         ' is already stored in column 7.
@@ -227,23 +231,25 @@ Partial Module MD_L1_TradeStations
                                         ' 200 passes with PRoute = 200.
                                         If finalStation <> 0 Then
                                             'Test if route is Pofitable
-                                            If Ar_FinalPool(myMonitor, tmpSum, 7) + iSum >= PRoute Then
-                                                'Complete route for VA
-                                                Ar_FinalPool(myMonitor, tmpSum, 1) = Ar_MarketPool(v)
-                                                Ar_FinalPool(myMonitor, tmpSum, 2) = Ar_DBRegMarkets(Ar_MarketPool(v), 2)
-                                                Ar_FinalPool(myMonitor, tmpSum, 3) = Ar_MarketPool(w)
-                                                Ar_FinalPool(myMonitor, tmpSum, 4) = Ar_DBRegMarkets(Ar_MarketPool(w), 2)
-                                                Ar_FinalPool(myMonitor, tmpSum, 8) = Distance
-                                                'Last Hop
-                                                Ar_FinalPool(myMonitor, tmpSum, 9) = finalStation
-                                                Ar_FinalPool(myMonitor, tmpSum, 10) = tmpHopsGood
-                                                Ar_FinalPool(myMonitor, tmpSum, 11) = iSum
-                                                'Profit
-                                                Ar_FinalPool(myMonitor, tmpSum, 12) = Ar_FinalPool(myMonitor, tmpSum, 7) + iSum
-                                            Else
-                                                'Remove last leg
-                                                tmpSum -= 1
-                                            End If
+                                            SyncLock FinalPoolLock
+                                                If Ar_FinalPool(myMonitor, tmpSum, 7) + iSum >= PRoute Then
+                                                    'Complete route for VA
+                                                    Ar_FinalPool(myMonitor, tmpSum, 1) = Ar_MarketPool(v)
+                                                    Ar_FinalPool(myMonitor, tmpSum, 2) = Ar_DBRegMarkets(Ar_MarketPool(v), 2)
+                                                    Ar_FinalPool(myMonitor, tmpSum, 3) = Ar_MarketPool(w)
+                                                    Ar_FinalPool(myMonitor, tmpSum, 4) = Ar_DBRegMarkets(Ar_MarketPool(w), 2)
+                                                    Ar_FinalPool(myMonitor, tmpSum, 8) = Distance
+                                                    'Last Hop
+                                                    Ar_FinalPool(myMonitor, tmpSum, 9) = finalStation
+                                                    Ar_FinalPool(myMonitor, tmpSum, 10) = tmpHopsGood
+                                                    Ar_FinalPool(myMonitor, tmpSum, 11) = iSum
+                                                    'Profit
+                                                    Ar_FinalPool(myMonitor, tmpSum, 12) = Ar_FinalPool(myMonitor, tmpSum, 7) + iSum
+                                                Else
+                                                    'Remove last leg
+                                                    tmpSum -= 1
+                                                End If
+                                            End SyncLock
                                         Else
                                             'Remove last leg
                                             tmpSum -= 1
@@ -264,7 +270,9 @@ NextCycle:
 
         ' Row 0, column 0 of this block holds the number of routes kept. Only rows 1 to tmpSum are
         ' valid, and a row beyond that may still hold a dropped outbound leg.
-        Ar_FinalPool(myMonitor, 0, 0) = tmpSum
+        SyncLock FinalPoolLock
+            Ar_FinalPool(myMonitor, 0, 0) = tmpSum
+        End SyncLock
         FindRouteBlockReady(myMonitor) = True
 
     End Sub

@@ -144,11 +144,13 @@ Partial Module MD_L1_TradeStations
                                         ' would pass its upper bound. PauseProcess is raised for
                                         ' the duration so that code waiting in the loop below does
                                         ' not write during the resize.
-                                        If RouteCount + 1 > UBound(Ar_FinalPool, 2) And PauseProcess = False Then
-                                            PauseProcess = True
-                                            ReDimEx3(Ar_FinalPool, 6, RouteCount + 200000, 12)
-                                            PauseProcess = False
-                                        End If
+                                        SyncLock FinalPoolLock
+                                            If RouteCount + 1 > UBound(Ar_FinalPool, 2) And PauseProcess = False Then
+                                                PauseProcess = True
+                                                ReDimEx3(Ar_FinalPool, 6, RouteCount + 200000, 12)
+                                                PauseProcess = False
+                                            End If
+                                        End SyncLock
 
                                         Do Until PauseProcess = False
                                         Loop
@@ -158,9 +160,11 @@ Partial Module MD_L1_TradeStations
                                         ' is then reused.
                                         If GoodCommodity_id <> 0 Then
                                             RouteCount += 1
-                                            Ar_FinalPool(BlockIndex, RouteCount, 5) = GoodCommodity_id
-                                            Ar_FinalPool(BlockIndex, RouteCount, 6) = GoodCommodity
-                                            Ar_FinalPool(BlockIndex, RouteCount, 7) = MaxProfit
+                                            SyncLock FinalPoolLock
+                                                Ar_FinalPool(BlockIndex, RouteCount, 5) = GoodCommodity_id
+                                                Ar_FinalPool(BlockIndex, RouteCount, 6) = GoodCommodity
+                                                Ar_FinalPool(BlockIndex, RouteCount, 7) = MaxProfit
+                                            End SyncLock
 
                                             MaxProfit = 0
                                             GoodCommodity_id = 0
@@ -196,22 +200,24 @@ Partial Module MD_L1_TradeStations
                                             If GoodCommodity_id <> 0 Then
                                                 ' The round-trip total must reach PRoute. For
                                                 ' example, 200 outbound plus 150 return gives 350.
-                                                If Ar_FinalPool(BlockIndex, RouteCount, 7) + MaxProfit >= PRoute Then
-                                                    ' Columns 1 to 2 come from the origin and 3 to 4
-                                                    ' from the destination. Column 8 is the distance, 9
-                                                    ' to 11 the return good, and 12 the total.
-                                                    Ar_FinalPool(BlockIndex, RouteCount, 1) = Ar_MarketPool(VSPCount)
-                                                    Ar_FinalPool(BlockIndex, RouteCount, 2) = Ar_DBRegMarkets(Ar_MarketPool(VSPCount), 2)
-                                                    Ar_FinalPool(BlockIndex, RouteCount, 3) = Ar_MarketPool(SCount)
-                                                    Ar_FinalPool(BlockIndex, RouteCount, 4) = Ar_DBRegMarkets(Ar_MarketPool(SCount), 2)
-                                                    Ar_FinalPool(BlockIndex, RouteCount, 8) = StnBuySellDistance
-                                                    Ar_FinalPool(BlockIndex, RouteCount, 9) = GoodCommodity_id
-                                                    Ar_FinalPool(BlockIndex, RouteCount, 10) = GoodCommodity
-                                                    Ar_FinalPool(BlockIndex, RouteCount, 11) = MaxProfit
-                                                    Ar_FinalPool(BlockIndex, RouteCount, 12) = Ar_FinalPool(BlockIndex, RouteCount, 7) + MaxProfit
-                                                Else
-                                                    RouteCount -= 1
-                                                End If
+                                                SyncLock FinalPoolLock
+                                                    If Ar_FinalPool(BlockIndex, RouteCount, 7) + MaxProfit >= PRoute Then
+                                                        ' Columns 1 to 2 come from the origin and 3 to 4
+                                                        ' from the destination. Column 8 is the distance, 9
+                                                        ' to 11 the return good, and 12 the total.
+                                                        Ar_FinalPool(BlockIndex, RouteCount, 1) = Ar_MarketPool(VSPCount)
+                                                        Ar_FinalPool(BlockIndex, RouteCount, 2) = Ar_DBRegMarkets(Ar_MarketPool(VSPCount), 2)
+                                                        Ar_FinalPool(BlockIndex, RouteCount, 3) = Ar_MarketPool(SCount)
+                                                        Ar_FinalPool(BlockIndex, RouteCount, 4) = Ar_DBRegMarkets(Ar_MarketPool(SCount), 2)
+                                                        Ar_FinalPool(BlockIndex, RouteCount, 8) = StnBuySellDistance
+                                                        Ar_FinalPool(BlockIndex, RouteCount, 9) = GoodCommodity_id
+                                                        Ar_FinalPool(BlockIndex, RouteCount, 10) = GoodCommodity
+                                                        Ar_FinalPool(BlockIndex, RouteCount, 11) = MaxProfit
+                                                        Ar_FinalPool(BlockIndex, RouteCount, 12) = Ar_FinalPool(BlockIndex, RouteCount, 7) + MaxProfit
+                                                    Else
+                                                        RouteCount -= 1
+                                                    End If
+                                                End SyncLock
                                             Else
                                                 RouteCount -= 1
                                             End If
@@ -226,7 +232,9 @@ Partial Module MD_L1_TradeStations
             ' Counts every origin in the block, stale ones included.
             Threading.Interlocked.Increment(AzProcessed)
         Next
-        Ar_FinalPool(BlockIndex, 0, 0) = RouteCount
+        SyncLock FinalPoolLock
+            Ar_FinalPool(BlockIndex, 0, 0) = RouteCount
+        End SyncLock
         FindRouteBlockReady(BlockIndex) = True
     End Sub
 

@@ -128,11 +128,13 @@ Partial Module MD_L1_TradeStations
 
                     ' Grows the pool by 200000 rows when the next row would pass the bound. Blocks
                     ' that see PauseProcess wait at Rede04 until the resize ends.
-                    If X + 1 > UBound(Ar_FinalPool, 2) And PauseProcess = False Then
-                        PauseProcess = True
-                        ReDimEx3(Ar_FinalPool, 6, X + 200000, 12)
-                        PauseProcess = False
-                    End If
+                    SyncLock FinalPoolLock
+                        If X + 1 > UBound(Ar_FinalPool, 2) And PauseProcess = False Then
+                            PauseProcess = True
+                            ReDimEx3(Ar_FinalPool, 6, X + 200000, 12)
+                            PauseProcess = False
+                        End If
+                    End SyncLock
 
 
 Rede04:
@@ -142,9 +144,11 @@ Rede04:
                     ' that row.
                     If X5C <> 0 Then
                         X += 1
-                        Ar_FinalPool(Bl, X, 5) = X5C
-                        Ar_FinalPool(Bl, X, 6) = X5CN
-                        Ar_FinalPool(Bl, X, 7) = X5
+                        SyncLock FinalPoolLock
+                            Ar_FinalPool(Bl, X, 5) = X5C
+                            Ar_FinalPool(Bl, X, 6) = X5CN
+                            Ar_FinalPool(Bl, X, 7) = X5
+                        End SyncLock
                         X5 = 0
                         X5C = 0
                         ' The return leg sells at A, so it is filtered by A's contraband list.
@@ -174,19 +178,21 @@ Rede04:
                         If X5C <> 0 Then
                             ' Round-trip profit is outbound plus return unit profit (for example
                             ' 30 + 25 = 55), and it must reach PRoute.
-                            If Ar_FinalPool(Bl, X, 7) + X5 >= PRoute Then
-                                Ar_FinalPool(Bl, X, 1) = Ar_MarketPool(A)
-                                Ar_FinalPool(Bl, X, 2) = Ar_DBRegMarkets(Ar_MarketPool(A), 2)
-                                Ar_FinalPool(Bl, X, 3) = Ar_MarketPool(B)
-                                Ar_FinalPool(Bl, X, 4) = Ar_DBRegMarkets(Ar_MarketPool(B), 2)
-                                Ar_FinalPool(Bl, X, 8) = Station2X
-                                Ar_FinalPool(Bl, X, 9) = X5C
-                                Ar_FinalPool(Bl, X, 10) = X5CN
-                                Ar_FinalPool(Bl, X, 11) = X5
-                                Ar_FinalPool(Bl, X, 12) = Ar_FinalPool(Bl, X, 7) + X5
-                            Else
-                                X -= 1
-                            End If
+                            SyncLock FinalPoolLock
+                                If Ar_FinalPool(Bl, X, 7) + X5 >= PRoute Then
+                                    Ar_FinalPool(Bl, X, 1) = Ar_MarketPool(A)
+                                    Ar_FinalPool(Bl, X, 2) = Ar_DBRegMarkets(Ar_MarketPool(A), 2)
+                                    Ar_FinalPool(Bl, X, 3) = Ar_MarketPool(B)
+                                    Ar_FinalPool(Bl, X, 4) = Ar_DBRegMarkets(Ar_MarketPool(B), 2)
+                                    Ar_FinalPool(Bl, X, 8) = Station2X
+                                    Ar_FinalPool(Bl, X, 9) = X5C
+                                    Ar_FinalPool(Bl, X, 10) = X5CN
+                                    Ar_FinalPool(Bl, X, 11) = X5
+                                    Ar_FinalPool(Bl, X, 12) = Ar_FinalPool(Bl, X, 7) + X5
+                                Else
+                                    X -= 1
+                                End If
+                            End SyncLock
                         Else
                             X -= 1
                         End If
@@ -199,7 +205,9 @@ Rede04:
         Next
 
         ' Row 0, column 0 holds the number of routes this block wrote.
-        Ar_FinalPool(Bl, 0, 0) = X
+        SyncLock FinalPoolLock
+            Ar_FinalPool(Bl, 0, 0) = X
+        End SyncLock
 
         FindRouteBlockReady(Bl) = True
     End Sub

@@ -7,6 +7,9 @@ Partial Module MD_L1_TradeStations
     Dim Ar_GoodPool() As Integer
     Dim Ar_FinalPool As Object
     Dim PauseProcess As Boolean
+    ' The route blocks hold this to test and grow Ar_FinalPool, so only one of them resizes it,
+    ' and to write or read their rows, so no row goes into the old array while ReDimEx3 copies it.
+    ReadOnly FinalPoolLock As New Object
     Dim StationProcessed(,) As Boolean
     Dim StationEffiencyBlockReady() As Boolean
     Dim AzSEProcessed As Integer
