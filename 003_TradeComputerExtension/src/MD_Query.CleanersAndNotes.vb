@@ -326,8 +326,8 @@ Partial Module MD_Query
 
     End Function 'Query notes for markets
     ''' <summary>
-    ''' There is no current-location exception here. With both inputs empty, every row whose note is
-    ''' not '' or '#EMPTY' is counted.
+    ''' There is no current-location exception here. With both inputs empty, every row with a note
+    ''' other than '' or '#EMPTY' is counted.
     ''' </summary>
     Public Function Query_LocationNotes(LocationName As String, SearchText As String)
 
@@ -349,9 +349,9 @@ Partial Module MD_Query
 
             'Query total row #
             If LocationName = "" And SearchText = "" Then
-                ' The count uses IS NOT while the row query uses <> for '#EMPTY'. Keep these two
-                ' WHERE clauses in step so the row counts agree.
-                SQLQuery = "SELECT COUNT(*) FROM public_Store WHERE LocNote IS NOT '' AND LocNote IS NOT '#EMPTY'"
+                ' The <> leaves out rows whose note is NULL, as the row query below does. Keep these
+                ' two WHERE clauses in step so the row counts agree.
+                SQLQuery = "SELECT COUNT(*) FROM public_Store WHERE LocNote IS NOT '' AND LocNote <> '#EMPTY'"
             ElseIf LocationName <> "" Then
                 SQLQuery = "SELECT COUNT(*) FROM public_Store WHERE LocName LIKE '%" & LName & "%'"
             Else
