@@ -46,7 +46,7 @@ Partial Module MD_Query
                     ' row.
                     If Not DB_Reader.HasRows And Not AddressID = 0 Then
                         NoResult = True
-                    Else
+                    ElseIf DB_Reader.HasRows Then
                         r.ID = CType(DB_Reader("ID"), Int32)
                         r.Name = CType(DB_Reader("StarName"), String)
                         r.X_coordinate = CType(DB_Reader("X"), Double)
