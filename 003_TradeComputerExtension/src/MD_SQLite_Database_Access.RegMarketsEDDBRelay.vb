@@ -50,9 +50,10 @@ Partial Module MD_SQLite_Database_Access
                     ' rounds to 25. The last row always gives 100. When AzDBRegMarkets is 0 the
                     ' loop body never runs, so there is no division by zero.
                     VELRELIN_Launcher_UI.EDDB_Progressbar.Value = CInt(count / AzDBRegMarkets * 100)
-                    ' Lets the progress bar repaint during the long loop. Re-entry into another
-                    ' registered-markets routine is held off by the DatabaseOpen.RMarkets flag.
-                    Application.DoEvents()
+                    ' Repaints only the progress bar during the long loop. No messages are pumped
+                    ' while the flag is held: a click that started another registered-markets
+                    ' routine here would wait on the flag for ever, as this loop resumes only after it.
+                    VELRELIN_Launcher_UI.EDDB_Progressbar.Update()
 
                     ' Copies row count of the downloaded table into MarketData, starting at index
                     ' 1. Index 0 is never used. The second dimension of Ar_DBRegMarkets must reach
@@ -172,7 +173,7 @@ Partial Module MD_SQLite_Database_Access
 
         For count = 1 To AzDBRegMarkets
 
-            ' No DoEvents here, the bar repaints at the DoEvents after the insert.
+            ' The bar repaints at the Update after the insert.
             VELRELIN_Launcher_UI.EDDB_Progressbar.Value = CInt(count / AzDBRegMarkets * 100)
 
             ' Same row copy as in the update routine: index 1 up to UBound(MarketData) from
@@ -232,8 +233,9 @@ Partial Module MD_SQLite_Database_Access
 
             End With
 
-            ' Pumps messages once per inserted row so the window and progress bar stay responsive.
-            Application.DoEvents()
+            ' Repaints the progress bar once per inserted row. As in the update routine, no messages
+            ' are pumped while the flag is held.
+            VELRELIN_Launcher_UI.EDDB_Progressbar.Update()
 
         Next
 
