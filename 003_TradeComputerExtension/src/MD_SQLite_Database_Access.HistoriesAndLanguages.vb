@@ -20,42 +20,45 @@ Partial Module MD_SQLite_Database_Access
             Application.DoEvents()
         End While
         DatabaseOpen.History = True
+        Try
+            Dim SQL As String
+            Dim DBCon As New SQLiteConnection
+            DBCon.ConnectionString = "Data Source=" & Folder & "\DB\VELRELIN_History.db;"
+            DBCon.Open()
 
-        Dim SQL As String
-        Dim DBCon As New SQLiteConnection
-        DBCon.ConnectionString = "Data Source=" & Folder & "\DB\VELRELIN_History.db;"
-        DBCon.Open()
+            '----------Begin Transaction----------
+            Dim sqliteCmd As SQLiteCommand
+            sqliteCmd = New SQLiteCommand("begin", DBCon)
+            sqliteCmd.ExecuteNonQuery()
 
-        '----------Begin Transaction----------
-        Dim sqliteCmd As SQLiteCommand
-        sqliteCmd = New SQLiteCommand("begin", DBCon)
-        sqliteCmd.ExecuteNonQuery()
+            'Daten löschen
+            If ID = 0 Then
+                ' Reuses the command that ran "begin", so its parameter list is still empty when the
+                ' faction parameter is added.
+                SQL = "DELETE FROM public_Bounty WHERE Faction=@colFaction"
+                sqliteCmd.CommandText = SQL
+                sqliteCmd.Parameters.AddWithValue("@colFaction", Current.RedeemFaction)
+            Else
+                SQL = "DELETE FROM public_Bounty WHERE ID=@ColID"
+                sqliteCmd.CommandText = SQL
+                sqliteCmd.Parameters.AddWithValue("@ColID", ID)
+            End If
+            sqliteCmd.ExecuteNonQuery()
 
-        'Daten löschen
-        If ID = 0 Then
-            ' Reuses the command that ran "begin", so its parameter list is still empty when the
-            ' faction parameter is added.
-            SQL = "DELETE FROM public_Bounty WHERE Faction=@colFaction"
-            sqliteCmd.CommandText = SQL
-            sqliteCmd.Parameters.AddWithValue("@colFaction", Current.RedeemFaction)
-        Else
-            SQL = "DELETE FROM public_Bounty WHERE ID=@ColID"
-            sqliteCmd.CommandText = SQL
-            sqliteCmd.Parameters.AddWithValue("@ColID", ID)
-        End If
-        sqliteCmd.ExecuteNonQuery()
+            '//-End Transaction----------
+            sqliteCmd = New SQLiteCommand("end", DBCon)
+            sqliteCmd.ExecuteNonQuery()
+            sqliteCmd.Dispose()
 
-        '//-End Transaction----------
-        sqliteCmd = New SQLiteCommand("end", DBCon)
-        sqliteCmd.ExecuteNonQuery()
-        sqliteCmd.Dispose()
-
-        'Close Connection to DB
-        DBCon.Close()
-        DBCon.Dispose()
-        ' Clearing the flag must be the last step and must happen on every path out of the method.
-        ' If it stays True, every later call into the History database keeps looping.
-        DatabaseOpen.History = False
+            'Close Connection to DB
+            DBCon.Close()
+            DBCon.Dispose()
+        Finally
+            ' Clearing the flag must be the last step and must happen on every path out of the
+            ' method, an exception included. If it stays True, every later call into the History
+            ' database keeps looping.
+            DatabaseOpen.History = False
+        End Try
     End Sub
 
     ''' <summary>
@@ -141,32 +144,34 @@ Partial Module MD_SQLite_Database_Access
             Application.DoEvents()
         End While
         DatabaseOpen.History = True
+        Try
+            Dim SQL As String
+            Dim DBCon As New SQLiteConnection
+            DBCon.ConnectionString = "Data Source=" & Folder & "\DB\VELRELIN_History.db;"
+            DBCon.Open()
 
-        Dim SQL As String
-        Dim DBCon As New SQLiteConnection
-        DBCon.ConnectionString = "Data Source=" & Folder & "\DB\VELRELIN_History.db;"
-        DBCon.Open()
+            '----------Begin Transaction----------
+            Dim sqliteCmd As SQLiteCommand
+            sqliteCmd = New SQLiteCommand("begin", DBCon)
+            sqliteCmd.ExecuteNonQuery()
 
-        '----------Begin Transaction----------
-        Dim sqliteCmd As SQLiteCommand
-        sqliteCmd = New SQLiteCommand("begin", DBCon)
-        sqliteCmd.ExecuteNonQuery()
+            'Daten löschen
+            SQL = "DELETE FROM public_History_Bounty WHERE ID=@ColID"
+            sqliteCmd.CommandText = SQL
+            sqliteCmd.Parameters.AddWithValue("@ColID", ID)
+            sqliteCmd.ExecuteNonQuery()
 
-        'Daten löschen
-        SQL = "DELETE FROM public_History_Bounty WHERE ID=@ColID"
-        sqliteCmd.CommandText = SQL
-        sqliteCmd.Parameters.AddWithValue("@ColID", ID)
-        sqliteCmd.ExecuteNonQuery()
+            '//-End Transaction----------
+            sqliteCmd = New SQLiteCommand("end", DBCon)
+            sqliteCmd.ExecuteNonQuery()
+            sqliteCmd.Dispose()
 
-        '//-End Transaction----------
-        sqliteCmd = New SQLiteCommand("end", DBCon)
-        sqliteCmd.ExecuteNonQuery()
-        sqliteCmd.Dispose()
-
-        'Close Connection to DB
-        DBCon.Close()
-        DBCon.Dispose()
-        DatabaseOpen.History = False
+            'Close Connection to DB
+            DBCon.Close()
+            DBCon.Dispose()
+        Finally
+            DatabaseOpen.History = False
+        End Try
     End Sub
 
     Public Sub DB_CommoditiesHistory_AddInitialEntries() 'CHECKED
@@ -258,37 +263,39 @@ Partial Module MD_SQLite_Database_Access
             Application.DoEvents()
         End While
         DatabaseOpen.History = True
+        Try
+            Dim SQL As String
+            Dim Ar_Items As Object()
+            Ar_Items = HistoryData
 
-        Dim SQL As String
-        Dim Ar_Items As Object()
-        Ar_Items = HistoryData
+            Dim DBCon As New SQLiteConnection
+            DBCon.ConnectionString = "Data Source=" & Folder & "\DB\VELRELIN_History.db;"
+            DBCon.Open()
 
-        Dim DBCon As New SQLiteConnection
-        DBCon.ConnectionString = "Data Source=" & Folder & "\DB\VELRELIN_History.db;"
-        DBCon.Open()
+            '----------Begin Transaction----------
+            Dim sqliteCmd As SQLiteCommand
+            sqliteCmd = New SQLiteCommand("begin", DBCon)
+            sqliteCmd.ExecuteNonQuery()
 
-        '----------Begin Transaction----------
-        Dim sqliteCmd As SQLiteCommand
-        sqliteCmd = New SQLiteCommand("begin", DBCon)
-        sqliteCmd.ExecuteNonQuery()
+            'Daten löschen
+            SQL = "DELETE FROM public_History_Commodity WHERE GoodID=@colGoodID AND Average=@colAverage"
+            sqliteCmd.CommandText = SQL
+            sqliteCmd.Parameters.AddWithValue("@colGoodID", Ar_Items(1))
+            sqliteCmd.Parameters.AddWithValue("@colAverage", Ar_Items(2))
 
-        'Daten löschen
-        SQL = "DELETE FROM public_History_Commodity WHERE GoodID=@colGoodID AND Average=@colAverage"
-        sqliteCmd.CommandText = SQL
-        sqliteCmd.Parameters.AddWithValue("@colGoodID", Ar_Items(1))
-        sqliteCmd.Parameters.AddWithValue("@colAverage", Ar_Items(2))
+            sqliteCmd.ExecuteNonQuery()
 
-        sqliteCmd.ExecuteNonQuery()
+            '//-End Transaction----------
+            sqliteCmd = New SQLiteCommand("end", DBCon)
+            sqliteCmd.ExecuteNonQuery()
+            sqliteCmd.Dispose()
 
-        '//-End Transaction----------
-        sqliteCmd = New SQLiteCommand("end", DBCon)
-        sqliteCmd.ExecuteNonQuery()
-        sqliteCmd.Dispose()
-
-        'Close Connection to DB
-        DBCon.Close()
-        DBCon.Dispose()
-        DatabaseOpen.History = False
+            'Close Connection to DB
+            DBCon.Close()
+            DBCon.Dispose()
+        Finally
+            DatabaseOpen.History = False
+        End Try
     End Sub
 
     Public Sub DB_CashHistory_AddEntry() 'CHECKED
@@ -442,32 +449,34 @@ Partial Module MD_SQLite_Database_Access
             Application.DoEvents()
         End While
         DatabaseOpen.History = True
+        Try
+            Dim SQL As String
+            Dim DBCon As New SQLiteConnection
+            DBCon.ConnectionString = "Data Source=" & Folder & "\DB\VELRELIN_History.db;"
+            DBCon.Open()
 
-        Dim SQL As String
-        Dim DBCon As New SQLiteConnection
-        DBCon.ConnectionString = "Data Source=" & Folder & "\DB\VELRELIN_History.db;"
-        DBCon.Open()
+            '----------Begin Transaction----------
+            Dim sqliteCmd As SQLiteCommand
+            sqliteCmd = New SQLiteCommand("begin", DBCon)
+            sqliteCmd.ExecuteNonQuery()
 
-        '----------Begin Transaction----------
-        Dim sqliteCmd As SQLiteCommand
-        sqliteCmd = New SQLiteCommand("begin", DBCon)
-        sqliteCmd.ExecuteNonQuery()
+            'Daten löschen
+            SQL = "DELETE FROM public_History_Cash WHERE ID=@ColID"
+            sqliteCmd.CommandText = SQL
+            sqliteCmd.Parameters.AddWithValue("@ColID", ID)
+            sqliteCmd.ExecuteNonQuery()
 
-        'Daten löschen
-        SQL = "DELETE FROM public_History_Cash WHERE ID=@ColID"
-        sqliteCmd.CommandText = SQL
-        sqliteCmd.Parameters.AddWithValue("@ColID", ID)
-        sqliteCmd.ExecuteNonQuery()
+            '//-End Transaction----------
+            sqliteCmd = New SQLiteCommand("end", DBCon)
+            sqliteCmd.ExecuteNonQuery()
+            sqliteCmd.Dispose()
 
-        '//-End Transaction----------
-        sqliteCmd = New SQLiteCommand("end", DBCon)
-        sqliteCmd.ExecuteNonQuery()
-        sqliteCmd.Dispose()
-
-        'Close Connection to DB
-        DBCon.Close()
-        DBCon.Dispose()
-        DatabaseOpen.History = False
+            'Close Connection to DB
+            DBCon.Close()
+            DBCon.Dispose()
+        Finally
+            DatabaseOpen.History = False
+        End Try
     End Sub
 
 #End Region
