@@ -62,8 +62,8 @@ Partial Public Class Panel_Classic
 
                 ' The line bitmap is sized from these measurements at aFont.Size, and the names
                 ' below are drawn with aFont at offsets taken from them.
-                aSize1 = SetStringSize(DESData.StarSystem.Content, aFont.Size, 1)
-                aSize2 = SetStringSize(DESData.Location.Content, aFont.Size, 1)
+                aSize1 = SetStringSize(DESData.StarSystem.Content, aFont.Size * 100 / Ar_DBPanel(1, 7), 1)
+                aSize2 = SetStringSize(DESData.Location.Content, aFont.Size * 100 / Ar_DBPanel(1, 7), 1)
                 collen = High.Width + aSize1.Width + aSize2.Width
                 ' CInt rounds the measured sizes to whole pixels for the line bitmap.
                 Dim DESline As New Bitmap(CInt(collen), CInt(aSize1.Height))
@@ -179,8 +179,8 @@ Partial Public Class Panel_Classic
 
                 ' The line bitmap and the draw offsets below come from these measurements at
                 ' aFont.Size, and the names are drawn with aFont.
-                aSize1 = SetStringSize(DESData.StarSystem.Content, aFont.Size, 1)
-                aSize2 = SetStringSize(DESData.Location.Content, aFont.Size, 1)
+                aSize1 = SetStringSize(DESData.StarSystem.Content, aFont.Size * 100 / Ar_DBPanel(1, 7), 1)
+                aSize2 = SetStringSize(DESData.Location.Content, aFont.Size * 100 / Ar_DBPanel(1, 7), 1)
                 collen = High.Width + aSize1.Width + aSize2.Width
                 Dim DESline As New Bitmap(CInt(collen), CInt(aSize1.Height))
                 Dim aDESline As Graphics = Graphics.FromImage(DESline)

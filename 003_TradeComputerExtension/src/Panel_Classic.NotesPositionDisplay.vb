@@ -329,10 +329,11 @@ Partial Public Class Panel_Classic
                         MyLength = titleString.Width + sSize.Width + slSize.Width
                     Loop
 
-                    ' Both names are measured again at aFont.Size with factor 1, and the strip
-                    ' bitmap is sized from these widths.
-                    sSize = SetStringSize(POSData.StarSystem.Content, aFont.Size, 1)
-                    slSize = SetStringSize(POSData.Location.Content, aFont.Size, 1)
+                    ' Both names are measured again at aFont.Size (taken back out of the font
+                    ' percent that SetStringSize applies), and the strip bitmap is sized from these
+                    ' widths.
+                    sSize = SetStringSize(POSData.StarSystem.Content, aFont.Size * 100 / Ar_DBPanel(1, 7), 1)
+                    slSize = SetStringSize(POSData.Location.Content, aFont.Size * 100 / Ar_DBPanel(1, 7), 1)
                     MyLength = titleString.Width + sSize.Width + slSize.Width
 
                     Dim Text1 As New Bitmap(CInt(MyLength), CInt(sSize.Height))

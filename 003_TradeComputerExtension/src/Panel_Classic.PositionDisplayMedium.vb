@@ -145,8 +145,8 @@ Partial Public Class Panel_Classic
                 Loop
 
                 ' Create Bitmap
-                SS_Label = SetStringSize(POSData.StarSystem.Content, aFont.Size, 1)
-                Loc_Wid = SetStringSize(POSData.Location.Content, aFont.Size, 1)
+                SS_Label = SetStringSize(POSData.StarSystem.Content, aFont.Size * 100 / Ar_DBPanel(1, 7), 1)
+                Loc_Wid = SetStringSize(POSData.Location.Content, aFont.Size * 100 / Ar_DBPanel(1, 7), 1)
                 L_br = Str_Wid.Width + SS_Label.Width + Loc_Wid.Width
 
                 ' Init Display Bitmap

@@ -1,0 +1,49 @@
+' The overlay panels' drawing, through their own routines: the classic HUD's position and destination
+' lines (system name and location, shrunk until both fit the panel, at the panel font percent the
+' user set).
+<Collection("Main program state")>
+Public Class OverlayPanelsTests
+
+    ' The leftmost and rightmost column of the picture that holds the given colour.
+    Shared Function Span(picture As System.Drawing.Image, colour As System.Drawing.Color) As Integer()
+        Dim bmp = CType(picture, System.Drawing.Bitmap)
+        Dim columns = Enumerable.Range(0, bmp.Width).Where(Function(x) Enumerable.Range(0, bmp.Height).Any(
+            Function(y) bmp.GetPixel(x, y).A > 100 AndAlso Math.Abs(CInt(bmp.GetPixel(x, y).R) - colour.R) < 90 AndAlso
+                        Math.Abs(CInt(bmp.GetPixel(x, y).G) - colour.G) < 90 AndAlso Math.Abs(CInt(bmp.GetPixel(x, y).B) - colour.B) < 90)).ToList()
+        Return {columns.First(), columns.Last()}
+    End Function
+
+    ' Docked, with a long system name and station name in the panel font set to 150 %: on each of the
+    ' four lines the shrink loop runs, and the system name in red and the location in green stay
+    ' inside the panel, side by side.
+    <Fact>
+    Sub ClassicHUD_SystemAndLocationStayInsideThePanelAtAFontOf150Percent()
+        MD_VELRELIN_Vars.VELRELIN_Font_txt = "DejaVu Sans"
+        MD_VELRELIN_Vars.Ar_DBPanel = New Object(30, 7) {}
+        MD_VELRELIN_Vars.Ar_DBPanel(1, 5) = 100
+        MD_VELRELIN_Vars.Ar_DBPanel(1, 7) = 150
+        MD_VELRELIN_Vars.Current.MarketPresent = True
+        MD_VELRELIN_Vars.ShipDestination.Destination.StarID = 5
+        MD_VELRELIN_Vars.POSData = New POSState
+        MD_VELRELIN_Vars.DESData = New DESState
+        For Each line In {MD_VELRELIN_Vars.POSData.StarSystem, MD_VELRELIN_Vars.DESData.StarSystem, MD_VELRELIN_Vars.POSData.Location, MD_VELRELIN_Vars.DESData.Location}
+            line.FontSize = 14
+        Next
+        MD_VELRELIN_Vars.POSData.StarSystem.Content = "COL 285 SECTOR AB-C D12-34" : MD_VELRELIN_Vars.POSData.StarSystem.FontColor = System.Drawing.Color.Red
+        MD_VELRELIN_Vars.DESData.StarSystem.Content = "COL 285 SECTOR AB-C D12-34" : MD_VELRELIN_Vars.DESData.StarSystem.FontColor = System.Drawing.Color.Red
+        MD_VELRELIN_Vars.POSData.Location.Content = "JAMESON MEMORIAL ORBITAL" : MD_VELRELIN_Vars.POSData.Location.FontColor = System.Drawing.Color.Lime
+        MD_VELRELIN_Vars.DESData.Location.Content = "JAMESON MEMORIAL ORBITAL" : MD_VELRELIN_Vars.DESData.Location.FontColor = System.Drawing.Color.Lime
+        MD_VELRELIN_Vars.POSData.ShipState = "DOCKED"
+        MD_VELRELIN_Vars.DESData.Mode = "TRADE"
+
+        Using panel As New Panel_Classic()
+            For Each show In {"POSDisplaySmall", "POSDisplayMedium", "DESDisplaySmall", "DESDisplayMedium"}
+                CallByName(panel, "Update_" & show, CallType.Method)
+                Dim picture = CType(panel.Controls.Find(If(show.StartsWith("POS"), "Panel_PositionDisplay", "Panel_DestinationDisplay"), True)(0), PictureBox).Image
+                Dim name = Span(picture, System.Drawing.Color.Red), location = Span(picture, System.Drawing.Color.Lime)
+                Assert.True(name(0) > 0 AndAlso name(1) < location(0) AndAlso location(1) < picture.Width - 1, show & ": " & String.Join("..", name) & " / " & String.Join("..", location) & " of " & picture.Width)
+            Next
+        End Using
+    End Sub
+
+End Class
