@@ -721,17 +721,19 @@ Public Class Panel_Minimap
         If distRadLat2 = 0 And distRadLong = 0 Then Exit Sub
 
         ' This is the bearing from the player to the object, in the atan2 form used for a
-        ' great-circle initial bearing.
-        Dim y As Double = Math.Cos(distRadLat2) * Math.Sin(distRadLong0)
-        Dim x As Double = Math.Cos(Current.Latitude) * Math.Sin(distRadLat2) -
-                Math.Sin(Current.Latitude) * Math.Cos(distRadLat2) * Math.Cos(distRadLong0)
+        ' great-circle initial bearing. Latitude and longitude are in degrees, so they are turned
+        ' into radians for the trig functions.
+        Dim y As Double = Math.Cos(distRadLat2 * Math.PI / 180) * Math.Sin(distRadLong0 * Math.PI / 180)
+        Dim x As Double = Math.Cos(Current.Latitude * Math.PI / 180) * Math.Sin(distRadLat2 * Math.PI / 180) -
+                Math.Sin(Current.Latitude * Math.PI / 180) * Math.Cos(distRadLat2 * Math.PI / 180) * Math.Cos(distRadLong0 * Math.PI / 180)
 
         Dim angBrng As Double = Math.Atan2(y, x)
         Dim angBrng_D As Double
         If angBrng <> 0 Then
-            ' The bearing is converted to degrees and mirrored (360 minus). The next lines make it
-            ' relative to the heading and wrap it into -180..180.
-            angBrng_D = 360 - angBrng * (180 / Math.PI)
+            ' The bearing is converted to degrees, clockwise from north like the heading, and
+            ' 360 is added. The next lines make it relative to the heading and wrap it into
+            ' -180..180.
+            angBrng_D = 360 + angBrng * (180 / Math.PI)
         Else
             angBrng_D = 0
         End If

@@ -1,6 +1,7 @@
 ' The overlay panels' drawing, through their own routines: the classic HUD's position and destination
 ' lines (system name and location, shrunk until both fit the panel, at the panel font percent the
-' user set).
+' user set), and the minimap's heading strip, where an object sits at its bearing relative to the
+' ship's heading (-90 at 100 px left of the centre, +90 at 100 px right of it).
 <Collection("Main program state")>
 Public Class OverlayPanelsTests
 
@@ -42,6 +43,41 @@ Public Class OverlayPanelsTests
                 Dim picture = CType(panel.Controls.Find(If(show.StartsWith("POS"), "Panel_PositionDisplay", "Panel_DestinationDisplay"), True)(0), PictureBox).Image
                 Dim name = Span(picture, System.Drawing.Color.Red), location = Span(picture, System.Drawing.Color.Lime)
                 Assert.True(name(0) > 0 AndAlso name(1) < location(0) AndAlso location(1) < picture.Width - 1, show & ": " & String.Join("..", name) & " / " & String.Join("..", location) & " of " & picture.Width)
+            Next
+        End Using
+    End Sub
+
+    ' Near a planet at latitude 30, longitude 40, facing north: a place due east (same latitude,
+    ' 0.1 degree further east) shows at +90 on the heading strip; turned to face east, it shows
+    ' straight ahead.
+    <Fact>
+    Sub Minimap_APlaceDueEastShowsAtItsBearingOnTheHeadingStrip()
+        MD_VELRELIN_Vars.AzObjects = 1
+        MD_VELRELIN_Vars.Ar_Objects = New Object(0, 7) {}
+        MD_VELRELIN_Vars.Ar_Objects(0, 1) = 2
+        MD_VELRELIN_Vars.Ar_Objects(0, 2) = 1
+        MD_VELRELIN_Vars.Ar_Objects(0, 3) = "EAST POINT"
+        MD_VELRELIN_Vars.Ar_Objects(0, 4) = 30.0
+        MD_VELRELIN_Vars.Ar_Objects(0, 5) = 40.1
+        MD_VELRELIN_Vars.Ar_DBStore = New Object(1, 3) {}
+        MD_VELRELIN_Vars.Ar_DBStore(1, 3) = 0
+        MD_VELRELIN_Vars.ICO_Locations = {New System.Drawing.Bitmap(8, 8)}
+        MD_VELRELIN_Vars.Current.PlanetRadius = 3000
+        MD_VELRELIN_Vars.Current.Latitude = 30.0
+        MD_VELRELIN_Vars.Current.Longitude = 40.0
+
+        Using map As New Panel_Minimap()
+            Dim handle = map.Handle
+            map.MapRange = 400
+            map.CreateArray()
+            Application.DoEvents()
+            Dim centre = map.Controls.Find("Player_Pic", True)(0).Left + map.Controls.Find("Player_Pic", True)(0).Width \ 2
+            Dim marker = map.Controls.Find("HObj1", True)(0)
+            For Each turn In {New With {.Heading = 0, .Offset = 100}, New With {.Heading = 90, .Offset = 0}}
+                MD_VELRELIN_Vars.Current.Heading = turn.Heading
+                map.DrawObject(0)
+                Application.DoEvents()
+                Assert.InRange(marker.Left + marker.Width \ 2 - centre, turn.Offset - 2, turn.Offset + 2)
             Next
         End Using
     End Sub
