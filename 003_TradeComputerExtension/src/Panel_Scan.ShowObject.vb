@@ -83,8 +83,8 @@ Partial Public Class Panel_Scan
             If Ar_CartoStars(rowID, 6) = 0 Then
                 Value_StarRadius.Text = CL_Unknown
             Else
-                ' Example: 696342000 / 348171000 = 2.0000 CL_Sol.
-                Value_StarRadius.Text = Format(Ar_CartoStars(rowID, 6) / 348171000, "###,###,###,##0.0000") & " " & CL_Sol
+                ' Example: 696342000 / 696342000 = 1.0000 CL_Sol.
+                Value_StarRadius.Text = Format(Ar_CartoStars(rowID, 6) / 696342000, "###,###,###,##0.0000") & " " & CL_Sol
             End If
             '// Display Magnatude.
             If Ar_CartoStars(rowID, 7) = 0 Then
