@@ -97,9 +97,10 @@ Partial Public Class Panel_Cartography
         End If
 
         Value_StarAge.Text = Format(Ar_CartoStars(IDS, 14), "#,##0") & " " & CL_MillYears
-        ' Field 8 is in seconds. 31,536,000 seconds shows as 1.000 years, while smaller non-zero
-        ' values are shown in days.
-        If Ar_CartoStars(IDS, 8) > 86000 Then
+        ' Field 8 is in seconds. Above 15,695,000 s (about 182 days) the period is shown in years,
+        ' so 31,536,000 seconds shows as 1.000 years, while smaller non-zero values are shown in
+        ' days.
+        If Ar_CartoStars(IDS, 8) > 15695000 Then
             Value_StarOrbit.Text = Format((Math.Round(((((Ar_CartoStars(IDS, 8) / 365) / 3600) / 24)), 2)), "#,##0.000") & " " & CheckLang("YEARS")
         ElseIf Ar_CartoStars(IDS, 8) = 0 Then
             Value_StarOrbit.Text = CL_No

@@ -413,18 +413,18 @@ Partial Public Class Panel_Cartography
 
         ' STAR ORBIT PERIOD
         '-------------------------------
-        If Ar_CartoStars(ID, 8) > 86000 Then
-            'GREATER THAN ONE DAY
+        If Ar_CartoStars(ID, 8) > 15695000 Then
+            'GREATER THAN ABOUT HALF A YEAR
             INFOS_Value_StarOrbitPeriod.Text = Format(Math.Round(Ar_CartoStars(ID, 8) / 365 / 3600 / 24, 2), "#,##0.000") & " " & CheckLang("YEARS")
         Else
-            'LESS THAN ONE DAY
+            'UP TO ABOUT HALF A YEAR
             If Ar_CartoStars(ID, 8) = 0 Then
                 ' A zero orbital period means the star does not orbit and is shown as CL_No.
                 INFOS_Value_StarOrbitPeriod.Text = CL_No
             Else
-                ' Periods up to 86,000 s are shown in days, for example 43,200 s gives 0.500 days.
-                ' Above that they switch to years of 31,536,000 s, so 63,072,000 s gives 2.000
-                ' years.
+                ' Periods up to 15,695,000 s are shown in days, for example 864,000 s gives 10.000
+                ' days. Above that they switch to years of 31,536,000 s, so 63,072,000 s gives
+                ' 2.000 years.
                 INFOS_Value_StarOrbitPeriod.Text = Format(Math.Round(Ar_CartoStars(ID, 8) / 3600 / 24, 2), "#,##0.000") & " " & CL_Days
             End If
         End If

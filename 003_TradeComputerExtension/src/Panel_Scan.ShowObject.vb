@@ -93,7 +93,7 @@ Partial Public Class Panel_Scan
                 Value_StarMag.Text = Format(Ar_CartoStars(rowID, 7), "0.000") & " MAG"
             End If
             '//Orbit
-            If Ar_CartoStars(rowID, 8) > 86000 Then
+            If Ar_CartoStars(rowID, 8) > 15695000 Then
                 Value_StarOrbit.Text = Format(Math.Round((Ar_CartoStars(rowID, 8) / 365) / 3600 / 24, 2), "###,##0.000") & " " & CheckLang("YEARS") & ""
             ElseIf Ar_CartoStars(rowID, 8) = 0 Then
                 Value_StarOrbit.Text = CL_No
@@ -206,7 +206,7 @@ Partial Public Class Panel_Scan
             '//Orbit
             If Ar_CartoBodies(rowID, 16) = 0 Then
                 Value_BodyOrbit.Text = CL_Unknown
-            ElseIf Ar_CartoBodies(rowID, 16) > 86000 Then
+            ElseIf Ar_CartoBodies(rowID, 16) > 15695000 Then
                 Value_BodyOrbit.Text = Format(Math.Round((Ar_CartoBodies(rowID, 16) / 365) / 3600 / 24, 2), "###,##0.000") & " " & CheckLang("YEARS") & ""
             Else
                 Value_BodyOrbit.Text = Format(Math.Round(Ar_CartoBodies(rowID, 16) / 3600 / 24, 2), "###,##0.000") & " " & CL_Days & ""

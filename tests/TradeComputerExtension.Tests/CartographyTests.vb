@@ -79,4 +79,21 @@ Public Class CartographyTests
         End Using
     End Sub
 
+    ' A star's orbital period as the scan stores it, in seconds (column 8): the star panel shows a
+    ' period of 10 days (864,000 s) in days, not as a hundredth of a year.
+    <Fact>
+    Sub StarInfo_ShowsAnOrbitOfTenDaysInDays()
+        ScannedStars("TEST B", 1, "0")
+        For c = 3 To 24
+            If c <> 4 AndAlso c <> 12 Then MD_VELRELIN_Vars.Ar_CartoStars(1, c) = 0
+        Next
+        MD_VELRELIN_Vars.Ar_CartoStars(1, 8) = 864000D
+
+        Using panel As New Panel_Cartography()
+            panel.Info_Star(1)
+
+            Assert.StartsWith("10.000 ", panel.Controls.Find("INFOS_Value_StarOrbitPeriod", True)(0).Text)
+        End Using
+    End Sub
+
 End Class
