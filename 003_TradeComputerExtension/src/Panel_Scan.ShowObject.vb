@@ -127,7 +127,7 @@ Partial Public Class Panel_Scan
                 TB_StarRingdata.Text = Ar_CartoStars(rowID, 12)
             End If
             If Ar_CartoStars(rowID, 3) > 100000 Then
-                Value_StarDistanceLS.Text = Format(Ar_CartoStars(rowID, 3) / 3600 / 365, "###,###,###,##0.00") & " " & CL_ly & ""
+                Value_StarDistanceLS.Text = Format(Ar_CartoStars(rowID, 3) / 3600 / 24 / 365, "###,###,###,##0.00") & " " & CL_ly & ""
             Else
                 Value_StarDistanceLS.Text = Format(Ar_CartoStars(rowID, 3), "###,###,###,##0") & " " & CL_ls & ""
             End If
@@ -238,7 +238,7 @@ Partial Public Class Panel_Scan
             End If
             '// Display Distance
             If Ar_CartoBodies(rowID, 4) > 100000 Then
-                Value_BodyDistanceLS.Text = Format(Ar_CartoBodies(rowID, 4) / 3600 / 365, "###,###,###,##0.00") & " " & CL_ly & ""
+                Value_BodyDistanceLS.Text = Format(Ar_CartoBodies(rowID, 4) / 3600 / 24 / 365, "###,###,###,##0.00") & " " & CL_ly & ""
             Else
                 Value_BodyDistanceLS.Text = Format(Ar_CartoBodies(rowID, 4), "###,###,###,##0") & " " & CL_ls & ""
             End If

@@ -297,4 +297,48 @@ Public Class TradePanelsTests
         End Using
     End Sub
 
+    ' The scan protocol's figures for a scanned star and a moon, from what the journal's Scan stores:
+    ' radius in metres, orbital period in seconds, distance in light seconds. A star the size of the
+    ' sun reads 1 solar radius; a star 31,536,000 ls out (a 365-day light year) reads 1 LY; orbits
+    ' of 10 and 2 days read in days.
+    <Fact>
+    Sub ScanProtocol_ShowsAStarsAndAMoonsFiguresInTheirUnits()
+        MD_VELRELIN_Vars.AzDBStars = 1
+        MD_VELRELIN_Vars.Ar_DBStars = New Object(1, 19) {}
+        MD_VELRELIN_Vars.Ar_DBStars(1, 1) = 1
+        MD_VELRELIN_Vars.Ar_DBStars(1, 2) = "SOL"
+        MD_VELRELIN_Vars.Ar_CartoStars = New Object(1, 24) {}
+        MD_VELRELIN_Vars.Ar_CartoBodies = New Object(1, 40) {}
+        For c = 1 To 40
+            If c <= 24 Then MD_VELRELIN_Vars.Ar_CartoStars(1, c) = 0
+            MD_VELRELIN_Vars.Ar_CartoBodies(1, c) = If({3, 6, 7, 8, 9, 19, 20, 22, 33}.Contains(c), "", 0)
+        Next
+        MD_VELRELIN_Vars.Ar_CartoStars(1, 1) = 1
+        MD_VELRELIN_Vars.Ar_CartoStars(1, 2) = "SOL B"
+        MD_VELRELIN_Vars.Ar_CartoStars(1, 4) = ""
+        MD_VELRELIN_Vars.Ar_CartoStars(1, 3) = 31536000D
+        MD_VELRELIN_Vars.Ar_CartoStars(1, 6) = 696342000D
+        MD_VELRELIN_Vars.Ar_CartoStars(1, 8) = 864000D
+        MD_VELRELIN_Vars.Ar_CartoBodies(1, 1) = 1
+        MD_VELRELIN_Vars.Ar_CartoBodies(1, 3) = "SOL B 1 A"
+        MD_VELRELIN_Vars.Ar_CartoBodies(1, 7) = "Icy body"
+        MD_VELRELIN_Vars.Ar_CartoBodies(1, 16) = 172800D
+        MD_VELRELIN_Vars.AzPlanetClass = 0
+        MD_VELRELIN_Vars.Current.AutoScan = False
+        MD_VELRELIN_Vars.PanelState.Scan_Loaded = False
+        Dim shown = Function(panel As Panel_Scan, label As String) panel.Controls.Find(label, True)(0).Text.Split(" "c)(0)
+
+        Using panel As New Panel_Scan()
+            MD_VELRELIN_Vars.StarScans.Add(1)
+            MD_VELRELIN_Vars.StarScanType.Add("Detailed")
+            MD_VELRELIN_Vars.BodyScans.Add(1)
+            MD_VELRELIN_Vars.BodyScanType.Add("Detailed")
+            panel.Update_Scans()
+            Assert.Equal({"1.0000", "10.000", "1.00"}, {shown(panel, "Value_StarRadius"), shown(panel, "Value_StarOrbit"), shown(panel, "Value_StarDistanceLS")})
+
+            FlightPlanTests.Click(panel, "Name2")
+            Assert.Equal("2.000", shown(panel, "Value_BodyOrbit"))
+        End Using
+    End Sub
+
 End Class
