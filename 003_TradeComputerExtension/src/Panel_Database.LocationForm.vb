@@ -177,19 +177,16 @@ Partial Public Class Panel_Database
         If Ar_DBStore(ID, 14) <> "" Then
             Value_LocationPlanet.Text = Ar_DBStore(ID, 14).ToString
             ' The live radius is used only when both the body name and the body ID match the
-            ' current body; otherwise it is computed from stored columns 11 to 13.
+            ' current body; the table stores no radius, so any other body shows 0.
             If Ar_DBStore(ID, 14) = Current.BodyName And Ar_DBStore(ID, 5) = Current.BodyID Then
                 temp = Current.PlanetRadius
-            Else
-                temp = GetRadius(Ar_DBStore(ID, 11), Ar_DBStore(ID, 12), Ar_DBStore(ID, 13))
             End If
 
-            ' Column 13 is passed before column 12 here, unlike in the GetRadius call above.
-            Dim ll As List(Of Double) = XYZtoLatLon(Ar_DBStore(ID, 11), Ar_DBStore(ID, 13), Ar_DBStore(ID, 12))
-
+            ' Columns 11 and 12 hold the latitude and longitude as FRM_Location_GetLocationData
+            ' saves them.
             Value_LocationRadius.Text = Format(temp, "#,##0.000")
-            Value_LocationLatitude.Text = ll(0)
-            Value_LocationLongitude.Text = ll(1)
+            Value_LocationLatitude.Text = Ar_DBStore(ID, 11).ToString
+            Value_LocationLongitude.Text = Ar_DBStore(ID, 12).ToString
             Location_PlanetCover.Visible = False
         Else
             Location_PlanetCover.BringToFront()

@@ -85,4 +85,36 @@ Public Class DatabasePanelTests
         Assert.Equal({"0", market}, {CStr(MD_VELRELIN_Vars.Ar_DBRares(1, 7)), CStr(MD_VELRELIN_Vars.Ar_DBRares(1, 8))})
     End Sub
 
+    ' A new location on a planet of Sol (not the body the ship is at), typed in with its latitude
+    ' and longitude, read for saving and stored as the first location; shown again, it has the
+    ' latitude and longitude typed in.
+    <Fact>
+    Sub PlanetaryLocation_ShowsTheLatitudeAndLongitudeItWasSavedWith()
+        MD_VELRELIN_Vars.LocationTypes = {"UNKNOWN", "CAMP"}
+        MD_VELRELIN_Vars.ICO_Locations = {New Drawing.Bitmap(1, 1), New Drawing.Bitmap(1, 1)}
+        MD_VELRELIN_Vars.Current.BodyName = ""
+        MD_VELRELIN_Vars.AzStore = 1
+        MD_VELRELIN_Vars.Ar_DBStore = New Object(1, 15) {}
+        Using panel As New Panel_Database
+            panel.Value_LocationName.Text = "CAMP A"
+            panel.Value_LocationType.Text = "CAMP"
+            panel.Value_LocationSystem.Text = "SOL"
+            panel.Value_LocationSectorID.Text = "3"
+            panel.Value_LocationDistance.Text = "500"
+            panel.Value_LocationVisits.Text = "0"
+            panel.Value_LocationPlanet.Text = "EARTH"
+            panel.Value_LocationRadius.Text = "6,371.000"
+            panel.Value_LocationLatitude.Text = "12.5"
+            panel.Value_LocationLongitude.Text = "-45.25"
+            panel.FRM_Location_GetLocationData()
+            For c = 1 To 15
+                MD_VELRELIN_Vars.Ar_DBStore(1, c) = MD_VELRELIN_Vars.LocationData(c)
+            Next
+
+            panel.FRM_Location_Init()
+            panel.FRM_Location_Update(1)
+            Assert.Equal({"EARTH", "12.5", "-45.25"}, {panel.Value_LocationPlanet.Text, panel.Value_LocationLatitude.Text, panel.Value_LocationLongitude.Text})
+        End Using
+    End Sub
+
 End Class
