@@ -30,66 +30,67 @@ Partial Public Class Panel_Navigation
         Ar_SystemContent(SysIx, 21) = Ar_SystemContent(SysIx, 21) - 1
         ' Column 9 of the location row gives the index of this market's entry in Ar_DBURegMarkets.
         Ar_DBURegMarkets(ArLOC(SSD_RowID, 9), 3) = 0
-        ' Category 0 changes no type counter. Several categories share a column: 2, 4 and 11 all
-        ' decrement column 3, and 5–9 and 12 all decrement column 4.
-        If ArLOC(SSD_RowID, 8) <> 0 Then
-            If ArLOC(SSD_RowID, 8) = 1 Then
+        ' Column 7 of the location row holds the market's category, as C4_SystemContent_UMarkets
+        ' counted it. Category 0 changes no type counter. Several categories share a column: 2, 4
+        ' and 11 all decrement column 3, and 5–9 and 12 all decrement column 4.
+        If ArLOC(SSD_RowID, 7) <> 0 Then
+            If ArLOC(SSD_RowID, 7) = 1 Then
                 '  SysName1
                 Ar_SystemContent(SysIx, 1) = Ar_SystemContent(SysIx, 1) - 1
             End If
-            If ArLOC(SSD_RowID, 8) = 2 Then
+            If ArLOC(SSD_RowID, 7) = 2 Then
                 ' Industrial
                 Ar_SystemContent(SysIx, 3) = Ar_SystemContent(SysIx, 3) - 1
             End If
-            If ArLOC(SSD_RowID, 8) = 3 Then
+            If ArLOC(SSD_RowID, 7) = 3 Then
                 ' Agriculture
                 Ar_SystemContent(SysIx, 2) = Ar_SystemContent(SysIx, 2) - 1
             End If
-            If ArLOC(SSD_RowID, 8) = 4 Then
+            If ArLOC(SSD_RowID, 7) = 4 Then
                 ' Medical
                 Ar_SystemContent(SysIx, 3) = Ar_SystemContent(SysIx, 3) - 1
             End If
-            If ArLOC(SSD_RowID, 8) = 5 Then
+            If ArLOC(SSD_RowID, 7) = 5 Then
                 ' HiTech
                 Ar_SystemContent(SysIx, 4) = Ar_SystemContent(SysIx, 4) - 1
             End If
-            If ArLOC(SSD_RowID, 8) = 6 Then
+            If ArLOC(SSD_RowID, 7) = 6 Then
                 ' Military
                 Ar_SystemContent(SysIx, 4) = Ar_SystemContent(SysIx, 4) - 1
             End If
-            If ArLOC(SSD_RowID, 8) = 7 Then
+            If ArLOC(SSD_RowID, 7) = 7 Then
                 ' Tourist
                 Ar_SystemContent(SysIx, 4) = Ar_SystemContent(SysIx, 4) - 1
             End If
-            If ArLOC(SSD_RowID, 8) = 8 Then
+            If ArLOC(SSD_RowID, 7) = 8 Then
                 ' Extraction
                 Ar_SystemContent(SysIx, 4) = Ar_SystemContent(SysIx, 4) - 1
             End If
-            If ArLOC(SSD_RowID, 8) = 9 Then
+            If ArLOC(SSD_RowID, 7) = 9 Then
                 ' Refinary
                 Ar_SystemContent(SysIx, 4) = Ar_SystemContent(SysIx, 4) - 1
             End If
-            If ArLOC(SSD_RowID, 8) = 10 Then
+            If ArLOC(SSD_RowID, 7) = 10 Then
                 ' Colony
                 Ar_SystemContent(SysIx, 1) = Ar_SystemContent(SysIx, 1) - 1
             End If
-            If ArLOC(SSD_RowID, 8) = 11 Then
+            If ArLOC(SSD_RowID, 7) = 11 Then
                 ' Research
                 Ar_SystemContent(SysIx, 3) = Ar_SystemContent(SysIx, 3) - 1
             End If
-            If ArLOC(SSD_RowID, 8) = 12 Then
+            If ArLOC(SSD_RowID, 7) = 12 Then
                 ' Civilian
                 Ar_SystemContent(SysIx, 4) = Ar_SystemContent(SysIx, 4) - 1
             End If
-            If ArLOC(SSD_RowID, 8) = 13 Then
+            If ArLOC(SSD_RowID, 7) = 13 Then
                 ' Scavenger
                 Ar_SystemContent(SysIx, 5) = Ar_SystemContent(SysIx, 5) - 1
             End If
-            If ArLOC(SSD_RowID, 8) = 14 Then
+            If ArLOC(SSD_RowID, 7) = 14 Then
                 ' Retail
                 Ar_SystemContent(SysIx, 6) = Ar_SystemContent(SysIx, 6) - 1
             End If
-            If ArLOC(SSD_RowID, 8) = 15 Then
+            If ArLOC(SSD_RowID, 7) = 15 Then
                 ' Foodcoutier
                 Ar_SystemContent(SysIx, 8) = Ar_SystemContent(SysIx, 8) - 1
             End If
