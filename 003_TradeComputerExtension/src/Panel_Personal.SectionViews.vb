@@ -23,7 +23,7 @@ Partial Public Class Panel_Personal
         Value_FinesCount.Text = Format(Stats.FinesCount, "#,##0")
         Value_FinesTotal.Text = Format(Stats.FinesTotal, "#,##0") & " CR."
 
-        Value_BountiesReceived.Text = Format(Stats.BountiesClaimed, "#,##0")
+        Value_BountiesReceived.Text = Format(Stats.Bounties, "#,##0")
         Value_BountiesTotal.Text = Format(Stats.BountiesTotal, "#,##0") & " CR."
         Value_HighestBounty.Text = Format(Stats.HighestBounty, "#,##0") & " CR."
 
