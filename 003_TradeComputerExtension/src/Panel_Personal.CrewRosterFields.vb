@@ -49,7 +49,8 @@ Partial Public Class Panel_Personal
             TB_CrewRoster.Visible = False
 
             ' The name field is matched by Top alone. Faction and wage need both Top and Left to
-            ' match. An empty entry leaves the label and the stored value unchanged.
+            ' match. An empty entry leaves the label and the stored value unchanged, and so does a
+            ' wage holding anything but digits, which a paste can bring past the key filter.
             If TB_CrewRoster.Top = TXT_CrewName.Top And TB_CrewRoster.Text <> "" Then
                 TXT_CrewName.Text = TB_CrewRoster.Text
                 If Crew_SelectedID <= AzCrew Then
@@ -62,7 +63,7 @@ Partial Public Class Panel_Personal
                     Ar_Crew(Crew_SelectedID, 2) = TXT_CrewFactionNote.Text
                 End If
             End If
-            If TB_CrewRoster.Top = TXT_CrewWageNote.Top And TB_CrewRoster.Left = TXT_CrewWageNote.Left And TB_CrewRoster.Text <> "" Then
+            If TB_CrewRoster.Top = TXT_CrewWageNote.Top And TB_CrewRoster.Left = TXT_CrewWageNote.Left And TB_CrewRoster.Text <> "" And Not TB_CrewRoster.Text Like "*[!0-9]*" Then
                 ' The text holds only digits at this point, so CDec cannot fail on separators. For
                 ' example 12500 shows as "12,500 CR." under the current culture's grouping.
                 TXT_CrewWageNote.Text = Format(CDec(TB_CrewRoster.Text), "#,##0") & " CR."
