@@ -260,10 +260,14 @@ Partial Public Class Panel_Route_Planner
 
             RouteName = OFD_File.FileName
             SQLite_Import(RouteName, "RouteData")
+            ' Empty cells read as 0 are written back into the file, but only after an import that
+            ' read the whole file; a failed one (RetCode -1) leaves the file as it is.
             If ErrCont Then
                 ErrCont = False
-                System.IO.File.Copy(AppPath & "\ROUTES\Route.velrelin", RouteName, True)
-                DB_Routes_AddEntry(RouteName)
+                If RetCode = 0 Then
+                    System.IO.File.Copy(AppPath & "\ROUTES\Route.velrelin", RouteName, True)
+                    DB_Routes_AddEntry(RouteName)
+                End If
             End If
 
             TMP_MarketID = 0
