@@ -575,7 +575,7 @@ Partial Public Class Panel_Route_Planner
         WaitForStationCalc.Visible = False
         PB_Stations.Visible = False
         If SetCurrent Or SetDestination Then
-            For lb_Index As Integer = 0 To lb_StIndex - 1
+            For lb_Index As Integer = 0 To Ar_StationPool.Count - 1
                 Dim lb_SetID As Integer
                 If SetCurrent = True Then lb_SetID = Current.MarketID Else lb_SetID = ShipDestination.Destination.StationID
                 If Ar_StationPool(lb_Index) = lb_SetID Then
