@@ -1,5 +1,6 @@
 ' The database panel's forms, on databases made from the program's templates: a star system picked
-' for modifying and saved, and a rare commodity's form read for saving with its optional game ID left empty.
+' for modifying and saved, a rare commodity's form read for saving with its optional game ID left empty,
+' and a planetary location's form read for saving and filled again from the stored row.
 <Collection("Main program state")>
 Public Class DatabasePanelTests
 

@@ -1,6 +1,7 @@
 ' The Personal panel's routines on the state the program gives them: the balance summary over the
-' commander's totals, the hangar list of ships for sale in the station bubble, and the bounty and
-' mission trees over the commander's history, split at the last session's and this session's start.
+' commander's totals, the hangar list of ships for sale in the station bubble, the bounty and
+' mission trees over the commander's history, split at the last session's and this session's start,
+' the statistics view and the crew roster's wage box.
 <Collection("Main program state")>
 Public Class PersonalTests
 
@@ -130,6 +131,37 @@ Public Class PersonalTests
             panel.Show_MissionTreeClients()
             Dim session = panel.MissionTreeView.Nodes(0).Nodes(0)
             Assert.Equal({"=1", "Lave Radio=1"}, session.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text & "=" & n.Nodes.Count).ToArray())
+        End Using
+    End Sub
+
+    ' The statistics the game gave: twelve bounties claimed, three received on the commander.
+    <Fact>
+    Sub Statistics_ShowBountiesReceivedApartFromBountiesClaimed()
+        MD_VELRELIN_Vars.Stats = New Statistics With {.BountiesClaimed = 12D, .Bounties = 3D}
+        Using panel As New Panel_Personal()
+            panel.Show_Statistics()
+            Assert.Equal({"12", "3"}, {panel.Value_BountiesClaimed.Text, panel.Value_BountiesReceived.Text})
+        End Using
+        MD_VELRELIN_Vars.Stats = New Statistics
+    End Sub
+
+    ' A wage copied from the label ("12,500 CR.") is pasted into the wage box of a new crew member
+    ' and Enter is pressed: the wage shown stays as it was.
+    <Fact>
+    Sub CrewWage_APastedTextThatIsNoNumber_LeavesTheWage()
+        MD_VELRELIN_Vars.VELRELIN_Font_txt = "Arial"
+        MD_VELRELIN_Vars.AzCrew = 0
+        Using panel As New Panel_Personal()
+            panel.Crew_SelectedID = 1
+            panel.TXT_CrewWageNote.Text = "0 CR."
+            panel.TB_SetPosition(panel.TXT_CrewWageNote)
+            panel.TB_CrewRoster.Text = "12,500 CR."
+            Try
+                GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(panel.TB_CrewRoster, {New KeyPressEventArgs(ChrW(13))})
+            Catch ex As Reflection.TargetInvocationException
+                Throw ex.InnerException
+            End Try
+            Assert.Equal("0 CR.", panel.TXT_CrewWageNote.Text)
         End Using
     End Sub
 
