@@ -1,7 +1,8 @@
 ' The Navigation panel's lists, through its own filter routines: Filter_Logbook over the logbook rows
 ' (Ar_DBLogbook: 1 the entry, 2 its day number on the program's shifted calendar, 3 the time, 4 the
 ' system, 5 the location, 6 the distance, 7 the note) and Filter_Locations over the stored locations
-' of the location bubble (Ar_DBStore: 3 the type, 4 the system, 7 the distance, 8 the name, 9 the note).
+' of the location bubble (Ar_DBStore: 3 the type, 4 the system, 7 the distance, 8 the name, 9 the note),
+' and the delete button of a star system's details, on databases made from the program's templates.
 <Collection("Main program state")>
 Public Class NavigationTests
 
@@ -89,6 +90,53 @@ Public Class NavigationTests
             Assert.Equal(1, MD_VELRELIN_Vars.AzFTRLocations)
             Assert.Equal("CAMP B", MD_VELRELIN_Vars.Ar_FTRLocations(0, 2))
         End Using
+    End Sub
+
+    ' An unregistered market of category 13 in Lave, the second of two systems, deleted from Lave's
+    ' details (its row as Show_SS_Details lists it: 1 the market ID, 7 its category, 8 the system,
+    ' 9 its row): Lave's location, market and category 13 counts (columns 0, 21 and 5) lose one.
+    <Fact>
+    Sub DeletedUnregisteredMarket_LowersTheCountOfItsOwnCategory()
+        Dim root = Path.Combine(Path.GetTempPath(), "navtest_" & Guid.NewGuid().ToString("N"))
+        My.Computer.FileSystem.CopyDirectory(Path.Combine(StartRulesTests.BuildDir(), "TDM"), Path.Combine(root, "TDM"))
+        Directory.CreateDirectory(Path.Combine(root, "DB"))
+        MD_VELRELIN_Vars.AppPath = root
+        MD_VELRELIN_Vars.Player.Folder = root
+        MD_VELRELIN_Vars.DatabaseOpen.UMarkets = False
+        Ablauf_Startprozedur.Check_Databases()
+        MD_VELRELIN_Vars.AzDBStars = 2
+        MD_VELRELIN_Vars.Ar_DBStars = New Object(2, 19) {}
+        For c = 1 To 19
+            MD_VELRELIN_Vars.Ar_DBStars(2, c) = If(c >= 9 And c <= 14 Or c = 7, "", CObj(0))
+        Next
+        MD_VELRELIN_Vars.Ar_DBStars(1, 2) = "SOL"
+        MD_VELRELIN_Vars.Ar_DBStars(2, 2) = "LAVE"
+        ' Lave has no other markets, locations, scanned stars, bookmarks or factions.
+        MD_VELRELIN_Vars.AzDBRegMarkets = 0
+        MD_VELRELIN_Vars.AzStore = 0
+        MD_VELRELIN_Vars.AzCartoStars = 0
+        MD_VELRELIN_Vars.AzDBBookmarks = 0
+        MD_VELRELIN_Vars.AzDBFactions = 0
+        MD_VELRELIN_Vars.Ar_SystemContent = New Object(2, 23) {}
+        For c = 0 To 23
+            MD_VELRELIN_Vars.Ar_SystemContent(2, c) = 1
+        Next
+        MD_VELRELIN_Vars.AzDBURegMarkets = 1
+        MD_VELRELIN_Vars.Ar_DBURegMarkets = New Object(1, 16) {}
+        MD_VELRELIN_Vars.Ar_DBURegMarkets(1, 1) = 7
+        MD_VELRELIN_Vars.Ar_DBURegMarkets(1, 2) = "LAVE MARKET"
+        MD_VELRELIN_Vars.Ar_DBURegMarkets(1, 3) = 2
+        MD_VELRELIN_Vars.Ar_DBURegMarkets(1, 9) = 13
+        MD_VELRELIN_Vars.ArLOC = New Object(,) {{Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing},
+                                               {Nothing, 7, "LAVE MARKET", "", 0, 0, 3, 13, 2, 1}}
+        MD_VELRELIN_Vars.SSD_RowID = 1
+        MD_VELRELIN_Vars.Current.StarName = "SOL"
+
+        Using panel As New Panel_Navigation()
+            FlightPlanTests.Click(panel, "SSD_BTN_DeleteUnregistered")
+        End Using
+
+        Assert.Equal({0, 0, 0, 1}, {MD_VELRELIN_Vars.Ar_SystemContent(2, 0), MD_VELRELIN_Vars.Ar_SystemContent(2, 21), MD_VELRELIN_Vars.Ar_SystemContent(2, 5), MD_VELRELIN_Vars.Ar_SystemContent(2, 3)})
     End Sub
 
 End Class
