@@ -217,7 +217,7 @@ Partial Module MD_Journal
             Stats.Notoriety = Notoriety
             Stats.FinesCount = Fines
             Stats.FinesTotal = Total_Fines
-            Stats.BountiesClaimed = Bounties_Received
+            Stats.Bounties = Bounties_Received
             Stats.BountiesTotal = Total_Bounties
             Stats.HighestBounty = Highest_Bounty
 
