@@ -1049,10 +1049,9 @@ Module MD_HUD
                     '[Bearing]
                     If Current.Planetary And Current.StarID = irealDESID Then
                         ' A bearing is shown only on a planet in the destination system. Arguments
-                        ' go longitude first, so XYZ(1) sits in the longitude position. Math.Round
-                        ' with 0 digits rounds halves to even: 12.5 gives 12.
-                        Dim XYZ As List(Of Double) = XYZtoLatLon(Ar_DBStore(iRealLID, 11), Ar_DBStore(iRealLID, 13), Ar_DBStore(iRealLID, 12))
-                        DESData.Course.Content = CL_Course & ": " & Math.Round((Calc_FlightDirection(Current.Longitude, Current.Latitude, XYZ(1), XYZ(0))), 0) & "°"
+                        ' go longitude first: the stored longitude is column 12, the latitude column
+                        ' 11. Math.Round with 0 digits rounds halves to even: 12.5 gives 12.
+                        DESData.Course.Content = CL_Course & ": " & Math.Round((Calc_FlightDirection(Current.Longitude, Current.Latitude, Ar_DBStore(iRealLID, 12), Ar_DBStore(iRealLID, 11))), 0) & "°"
                     End If
 
                     '[LOCATIONTYPE]

@@ -21,16 +21,9 @@ Partial Public Class Panel_SummaryInfo
             Me.Value_LocPlanetary.Text = CL_Yes
         End If
         Me.Value_LocPlanetName.Text = Ar_DBStore(ID, 14)
-        '// Work Out Latitude and Longitude
-        Dim Plang As Double = GetRadius(Ar_DBStore(ID, 11), Ar_DBStore(ID, 12), Ar_DBStore(ID, 13))
-        ' Latitude in degrees is the arcsine of column 13 over the GetRadius result. For example,
-        ' 500 over 1000 gives Asin(0.5), which shows as 30.000°.
-        Dim Latrad As Double = Math.Asin(Ar_DBStore(ID, 13) / Plang)
-        Dim Latitude As Double = Latrad * 180 / Math.PI
-        ' Atan2 takes the quadrant from both signs, so longitude runs from -180 to 180. For
-        ' example, column 12 = 1 and column 11 = -1 gives 135°.
-        Dim Lonrad As Double = Math.Atan2(Ar_DBStore(ID, 12), Ar_DBStore(ID, 11))
-        Dim Longitude As Double = Lonrad * 180 / Math.PI
+        '// Latitude and Longitude, stored in columns 11 and 12
+        Dim Latitude As Double = Ar_DBStore(ID, 11)
+        Dim Longitude As Double = Ar_DBStore(ID, 12)
         ' Both angles are always computed, but they are only shown for planetary locations.
         If Ar_DBStore(ID, 14) = "" Then
             Me.Value_Latitude.Text = "-.--" & "°"
