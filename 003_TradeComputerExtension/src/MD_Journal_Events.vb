@@ -46,8 +46,9 @@ Partial Module MD_Journal
 
                 If Ar_ShipData(i).ToString.Contains("MinJump") Then ' Check for JSON entry
 
-                    ' MinJump comes from the stored ship JSON, while the other values come from
-                    ' this journal entry; each falls back to 0.
+                    ' MinJump and the ship's name, ident and ID come from the stored ship JSON, as
+                    ' the Embark entry has none of them; the other values come from this journal
+                    ' entry. The numbers fall back to 0.
                     Dim JMinJump As Decimal = TryCDec(IniShipData("MinJump"), 0)
                     Dim JUnladenMass As Decimal = TryCDec(JEntry("UnladenMass"), 0)
                     Dim JMaxJumpRange As Decimal = TryCDec(JEntry("MaxJumpRange"), 0)
@@ -55,9 +56,9 @@ Partial Module MD_Journal
 
                     Dim JFuelCapacity
 
-                    Dim JShipType As String = UCase(JEntry("ShipName"))
-                    Dim JShipIdent As String = UCase(JEntry("ShipIdent"))
-                    Dim JEntryShipID As Int64 = Convert.ToInt64(JEntry("ShipID"))
+                    Dim JShipType As String = UCase(IniShipData("ShipName"))
+                    Dim JShipIdent As String = UCase(IniShipData("ShipIdent"))
+                    Dim JEntryShipID As Int64 = Convert.ToInt64(IniShipData("ShipID"))
 
                     ' The raw value is used when it can be assigned, otherwise the converted value
                     ' with a default of 0.
