@@ -285,10 +285,11 @@ Partial Module MD_Journal_Sub
         If EDMC.IsProcessing Then Exit Sub
         ' The timer stays off during the import so it does not fire again mid-work.
         WaitForAPI.Enabled = False
-        Dim Mustfinish As Object = True
 
         EXT_EDMC.EDMC_Import_ShipOutfit() 'reimports from EDMC if there are newer data in EDMC
         EXT_EDMC.Get_EDMC_Shipoutfit()
+        ' Still set when the export shows another ship than the current one.
+        Dim Mustfinish As Object = EDMC.APICheck
         If Mustfinish Then  'EDMC has to finish first
             WaitForAPI.Enabled = True
         Else

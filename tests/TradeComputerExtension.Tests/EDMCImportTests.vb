@@ -79,6 +79,33 @@ Public Class EDMCImportTests
         Assert.False(MD_VELRELIN_Vars.EDMC.File_MarketCommoditiesFound Or MD_VELRELIN_Vars.EDMC.File_PlayerFound)
     End Sub
 
+    ' Docked at Galileo, the commander swaps ships and the program waits for EDMC's data of the new
+    ' ship: once the wait has read the ship outfit export, it stops and reports the ship data updated.
+    <Fact>
+    Sub ShipDataWait_EndsAfterTheExportAndReportsTheUpdate()
+        GameReports(docked:=True)
+        ' The folder of EDMC's exports, as the first CONNECT leaves it.
+        Directory.CreateDirectory(Path.Combine(Root, "app/EDMC_Data"))
+        MD_VELRELIN_Vars.Player.Folder = Path.Combine(Root, "app")
+        MD_VELRELIN_Vars.VELRELIN_start = False
+        MD_VELRELIN_Vars.EventReporter = False
+        MD_VELRELIN_Vars.EveRep.Flight = True
+        MD_VELRELIN_Vars.PanelState.Personal_Loaded = False
+        MD_Language.CL_Preprocess()
+        Dim log = Global.Trade_Computer_Extension.My.MyProject.Forms.Panel_EventReporter.Event_Log
+        log.Items.Clear()
+        MD_VELRELIN_Vars.IsSavingFile = True ' player.data, saved with the ship's data, is left alone here
+        MD_Journal.WaitForAPI.Enabled = True
+        MD_Journal_Sub.WaitForAPI_Shipdata()
+        Dim waiting = MD_Journal.WaitForAPI.Enabled
+        MD_Journal.WaitForAPI.Enabled = False
+        MD_VELRELIN_Vars.IsSavingFile = False
+
+        Assert.True(MD_VELRELIN_Vars.EDMC.File_ShipInfoFound)
+        Assert.False(waiting)
+        Assert.Equal({"SHIP DATA UPDATED"}, log.Items.Cast(Of String)().Select(Function(s) s.Substring(s.IndexOf(": ") + 2)))
+    End Sub
+
     <Fact>
     Sub Connect_StarNameUnknown_MarketWithOneGood_TakesTheStarNameFromItsLine()
         File.WriteAllText(Path.Combine(Journal, "Market.json"), "{ ""timestamp"":""2026-12-14T12:10:00Z"", ""event"":""Market"", ""MarketID"":128016640, ""StationName"":""Galileo"", ""StarSystem"":""Sol"", ""Items"":[ " &
