@@ -513,7 +513,8 @@ Public Class Panel_EventReporter
             ' No speech engine answers to SAPI.spvoice: the queued rows are dropped unspoken.
             TXT_SpeechRows.Clear()
         End Try
-        SpeechTimer.Start()
+        ' The worker's thread pumps no messages, so the timer is started on the form's thread.
+        Me.BeginInvoke(New MethodInvoker(AddressOf SpeechTimer.Start))
     End Sub
 
 End Class
