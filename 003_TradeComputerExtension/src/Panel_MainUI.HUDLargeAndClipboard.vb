@@ -134,7 +134,8 @@ Partial Public Class Panel_MainUI
             End If
         End If
 
-        ' The icon layout and the regions are recomputed here only when the new size is 1.
+        ' The icon layout and the regions are recomputed here only when the new size is 1. The
+        ' small and medium sizes hide the icons, as their buttons do, and use no regions.
         If HUD_Size = 1 Then
             'Align Overlay Buttons
             POS_GIF.Top = Panel_PositionDisplay.Top + 2
@@ -148,6 +149,9 @@ Partial Public Class Panel_MainUI
             DES_GIF.Visible = True
 
             Define_Display_Regions()
+        Else
+            POS_GIF.Visible = False
+            DES_GIF.Visible = False
         End If
 
         HUD_Small.Refresh()

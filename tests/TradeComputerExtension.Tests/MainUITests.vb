@@ -1,5 +1,6 @@
-' The main panel and its event reporter, through their own routines: the waypoints hotkey, and the
-' spoken reports of the event reporter.
+' The main panel and its event reporter, through their own routines: the size hotkey's cycle of the
+' position and destination displays, the waypoints hotkey, and the spoken reports of the event
+' reporter.
 <Collection("Main program state")>
 Public Class MainUITests
 
@@ -19,6 +20,32 @@ Public Class MainUITests
     Shared Function SetToShow(control As Control) As Boolean
         Return CBool(GetType(Control).GetProperty("VisibleInternal", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(control))
     End Function
+
+    ' The size hotkey cycles medium, large, small. The large size shows the displays' icons; the
+    ' small size, as its button does, hides them rather than keep them at the large size.
+    <Fact>
+    Sub SizeHotkey_FromLargeToSmall_HidesTheIcons()
+        MD_VELRELIN_Vars.Ar_DBPanel = New Object(20, 7) {}
+        MD_VELRELIN_Vars.Ar_DBPanel(1, 4) = 0 : MD_VELRELIN_Vars.Ar_DBPanel(1, 7) = 100
+        MD_VELRELIN_Vars.ScreenSize = New Drawing.Rectangle(0, 0, 2560, 1440)
+        MD_VELRELIN_Vars.HUD_BaseHeight = 50
+        ' No game yet: the displays show that they wait for it.
+        MD_VELRELIN_Vars.Game_Path = "" : MD_VELRELIN_Vars.Current.StarName = ""
+        ' Each size is saved in VELRELIN.config with the other settings.
+        MD_VELRELIN_Vars.Manual_Commodities = New List(Of Long)
+        MD_VELRELIN_Vars.HUD_Size = 0
+        MainUI.ChangeHUDSize()
+        Assert.Equal(1, MD_VELRELIN_Vars.HUD_Size)
+        ' In flight the large displays show the ship's state and the destination by their icons.
+        MainUI.POS_GIF.Visible = True : MainUI.DES_GIF.Visible = True
+        Assert.Equal({True, True}, {SetToShow(MainUI.POS_GIF), SetToShow(MainUI.DES_GIF)})
+
+        MainUI.ChangeHUDSize()
+
+        Assert.Equal(-1, MD_VELRELIN_Vars.HUD_Size)
+        Assert.Equal(30, MainUI.Panel_DestinationDisplay.Height)
+        Assert.Equal({False, False}, {SetToShow(MainUI.POS_GIF), SetToShow(MainUI.DES_GIF)})
+    End Sub
 
     ' The waypoints hotkey while the focus is kept by hand and not overridden: the waypoints open
     ' and the focus stays with the game, and the mark of a hotkey action is lowered again, so that
