@@ -17,8 +17,8 @@ Partial Public Class Panel_Classic
             ' While Saving is True every hotkey is dropped, though the message still reaches the
             ' base WndProc at the end.
             If Not Saving Then
-                ' HotKeystroke stays True for the whole dispatch and is cleared after the Select.
-                ' The Exit Sub paths return before it is cleared and before MyBase.WndProc runs.
+                ' HotKeystroke stays True for the whole dispatch and is cleared after the Select,
+                ' which the Exit Select paths also reach.
                 HotKeystroke = True
                 Select Case CInt(m.WParam)
                     ' Main Window Commands
@@ -36,7 +36,7 @@ Partial Public Class Panel_Classic
                             ChkEliteProcess()
                             ED_Activate()
                             If ManualFocus And Not ManualOverride Then
-                                Exit Sub
+                                Exit Select
                             End If
                         End If
                     Case 2 ' Show Commodities
@@ -66,9 +66,9 @@ Partial Public Class Panel_Classic
 
                                 ' With ManualFocus on and no ManualOverride, the panel is shown
                                 ' but VELRELIN_Activate is skipped. Cases 1 to 16 keep this early
-                                ' return.
+                                ' Exit Select.
                                 If ManualFocus And Not ManualOverride Then
-                                    Exit Sub
+                                    Exit Select
                                 End If
                                 VELRELIN_Activate(Panel_Commodities.Text)
                             End If
@@ -89,7 +89,7 @@ Partial Public Class Panel_Classic
                                     Panel_Cargo.BTN_Cargo_Click(Panel_Cargo.BTN_Cargo.Name, EventArgs.Empty)
 
                                     If ManualFocus And Not ManualOverride Then
-                                        Exit Sub
+                                        Exit Select
                                     End If
                                     VELRELIN_Activate(Panel_Cargo.Text)
                                 End If
@@ -125,7 +125,7 @@ Partial Public Class Panel_Classic
                                 Panel_Route_Finder.Show()
 
                                 If ManualFocus And Not ManualOverride Then
-                                    Exit Sub
+                                    Exit Select
                                 End If
                                 VELRELIN_Activate(Panel_Route_Finder.Text)
                             End If
@@ -150,7 +150,7 @@ Partial Public Class Panel_Classic
                                 Panel_Navigation.Show()
 
                                 If ManualFocus And Not ManualOverride Then
-                                    Exit Sub
+                                    Exit Select
                                 End If
                                 VELRELIN_Activate(Panel_Navigation.Text)
                             End If
@@ -171,7 +171,7 @@ Partial Public Class Panel_Classic
                                 Panel_Options.Show()
 
                                 If ManualFocus And Not ManualOverride Then
-                                    Exit Sub
+                                    Exit Select
                                 End If
                                 VELRELIN_Activate(Panel_Options.Text)
                             End If
@@ -196,7 +196,7 @@ Partial Public Class Panel_Classic
                                 Panel_Personal.Show()
 
                                 If ManualFocus And Not ManualOverride Then
-                                    Exit Sub
+                                    Exit Select
                                 End If
                                 VELRELIN_Activate(Panel_Personal.Text)
                             End If
@@ -223,7 +223,7 @@ Partial Public Class Panel_Classic
 
                                 Panel_Route_Planner.Show()
                                 If ManualFocus And Not ManualOverride Then
-                                    Exit Sub
+                                    Exit Select
                                 End If
                                 VELRELIN_Activate(Panel_Route_Planner.Text)
                             End If
@@ -253,7 +253,7 @@ Partial Public Class Panel_Classic
                                         ED_Activate()
 
                                         If ManualFocus And Not ManualOverride Then
-                                            Exit Sub
+                                            Exit Select
                                         End If
                                     End If
                                 Else
@@ -270,7 +270,7 @@ Partial Public Class Panel_Classic
                                         ED_Activate()
 
                                         If ManualFocus And Not ManualOverride Then
-                                            Exit Sub
+                                            Exit Select
                                         End If
                                     End If
 
@@ -297,7 +297,7 @@ Partial Public Class Panel_Classic
                                 Panel_Trade_Overview.Show()
 
                                 If ManualFocus And Not ManualOverride Then
-                                    Exit Sub
+                                    Exit Select
                                 End If
                                 VELRELIN_Activate(Panel_Trade_Overview.Text)
                             End If
@@ -320,7 +320,7 @@ Partial Public Class Panel_Classic
                                     Panel_Waypoints.Open_Waypoints()
 
                                     If ManualFocus And Not ManualOverride Then
-                                        Exit Sub
+                                        Exit Select
                                     End If
                                     VELRELIN_Activate(Panel_Waypoints.Text)
                                 End If
@@ -346,7 +346,7 @@ Partial Public Class Panel_Classic
                                 Panel_Cartography.Show()
 
                                 If ManualFocus And Not ManualOverride Then
-                                    Exit Sub
+                                    Exit Select
                                 End If
                                 VELRELIN_Activate(Panel_Cartography.Text)
                             End If
@@ -369,7 +369,7 @@ Partial Public Class Panel_Classic
                                 Panel_Database.Show()
 
                                 If ManualFocus And Not ManualOverride Then
-                                    Exit Sub
+                                    Exit Select
                                 End If
                                 VELRELIN_Activate(Panel_Database.Text)
                             End If
@@ -393,7 +393,7 @@ Partial Public Class Panel_Classic
                                 ChkEliteProcess()
                                 ED_Activate()
                                 If ManualFocus And Not ManualOverride Then
-                                    Exit Sub
+                                    Exit Select
                                 End If
                             End If
                         End If
@@ -430,7 +430,7 @@ Partial Public Class Panel_Classic
                                         ChkEliteProcess()
                                         ED_Activate()
                                         If ManualFocus And Not ManualOverride Then
-                                            Exit Sub
+                                            Exit Select
                                         End If
                                     End If
                                 End If
@@ -1228,7 +1228,7 @@ Partial Public Class Panel_Classic
                     Case 48
                         ChangeHUDSize()
                 End Select
-                ' Reached by every case that does not Exit Sub.
+                ' Reached by every case, Exit Select included.
                 HotKeystroke = False
             End If
         End If

@@ -254,7 +254,7 @@ Partial Public Class Panel_MainUI
                                 Panel_Waypoints.BTN_Waypoints_Click(Panel_Cargo.BTN_Cargo.Name, EventArgs.Empty)
                                 Panel_Waypoints.Open_Waypoints()
                                 If ManualFocus And Not ManualOverride Then
-                                    ' Manual focus without an override leaves the focus with the game.
+                                    Exit Select
                                 Else
                                     VELRELIN_Activate(Panel_Waypoints.Text)
                                 End If

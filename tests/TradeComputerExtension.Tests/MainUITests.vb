@@ -47,25 +47,28 @@ Public Class MainUITests
         Assert.Equal({False, False}, {SetToShow(MainUI.POS_GIF), SetToShow(MainUI.DES_GIF)})
     End Sub
 
-    ' The waypoints hotkey while the focus is kept by hand and not overridden: the waypoints open
-    ' and the focus stays with the game, and the mark of a hotkey action is lowered again, so that
-    ' later clicks count as clicks.
-    <Fact>
-    Sub WaypointsHotkey_WithManualFocus_LowersTheHotkeyMarkAgain()
+    ' The waypoints hotkey while the focus is kept by hand and not overridden, on the main panel
+    ' and on the classic one: the waypoints open and the focus stays with the game, and the mark of
+    ' a hotkey action is lowered again, so that later clicks count as clicks.
+    <Theory>
+    <InlineData("Panel_MainUI")>
+    <InlineData("Panel_Classic")>
+    Sub WaypointsHotkey_WithManualFocus_LowersTheHotkeyMarkAgain(panelName As String)
+        Dim panel = CType(GetType(Global.Trade_Computer_Extension.My.MyProject.MyForms).GetProperty(panelName).GetValue(Global.Trade_Computer_Extension.My.MyProject.Forms), Form)
         MD_VELRELIN_Vars.ManualFocus = True : MD_VELRELIN_Vars.ManualOverride = False
         MD_VELRELIN_Vars.Show_Waypoint = True
         MD_VELRELIN_Vars.Saving = False
         MD_VELRELIN_Vars.HotKeystroke = False
         ' The waypoints are closed.
         Global.Trade_Computer_Extension.My.MyProject.Forms.Panel_Waypoints.FRM_FlightPlan.Visible = False
-        Dim hotkey = Message.Create(MainUI.Handle, MD_VELRELIN_Vars.WM_HOTKEY, New IntPtr(12), IntPtr.Zero)
+        Dim hotkey = Message.Create(panel.Handle, MD_VELRELIN_Vars.WM_HOTKEY, New IntPtr(12), IntPtr.Zero)
         ' The hotkeys act only while the main panel is shown; its own start is left out here.
         Dim shown = GetType(Control).GetField("is_visible", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        shown.SetValue(MainUI, True)
+        shown.SetValue(panel, True)
         Try
-            GetType(Panel_MainUI).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(MainUI, {hotkey})
+            panel.GetType().GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(panel, {hotkey})
         Finally
-            shown.SetValue(MainUI, False)
+            shown.SetValue(panel, False)
             MD_VELRELIN_Vars.ManualFocus = False
         End Try
 
