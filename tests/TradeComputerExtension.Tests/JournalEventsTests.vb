@@ -216,18 +216,20 @@ Public Class JournalEventsTests
     End Sub
 
     ' The Statistics entry as the sample in MD_Journal.StatisticsEvent shows it, Time_Played as duration text: it is kept as
-    ' seconds, and the blocks after Exploration are still stored.
+    ' seconds, and the blocks after Exploration are still stored, bounties received apart from bounties claimed.
     <Fact>
     Sub Statistics_WithTimePlayedAsDurationText_StoresItAndTheLaterBlocks()
         MD_VELRELIN_Vars.Stats.TimePlayed = 0
         MD_VELRELIN_Vars.Stats.SystemsVisited = 0
         MD_VELRELIN_Vars.Stats.PassengerBulk = 0
         Feed("{ ""timestamp"":""2026-12-14T10:00:00Z"", ""event"":""Statistics"", ""Exploration"":{ ""Systems_Visited"":266.0, ""Exploration_Profits"":101685.0, ""Greatest_Distance_From_Start"":58.040329, ""Time_Played"":""PT2677H34M46S"" }, " &
+             """Combat"":{ ""Bounties_Claimed"":12.0 }, ""Crime"":{ ""Bounties_Received"":3.0 }, " &
              """Passengers"":{ ""Passengers_Missions_Bulk"":1.0, ""Passengers_Missions_VIP"":1.0, ""Passengers_Missions_Delivered"":2.0, ""Passengers_Missions_Ejected"":4.0 } }")
 
         Assert.Equal(266D, MD_VELRELIN_Vars.Stats.SystemsVisited)
         Assert.Equal(2677D * 3600 + 34 * 60 + 46, MD_VELRELIN_Vars.Stats.TimePlayed)
         Assert.Equal(1D, MD_VELRELIN_Vars.Stats.PassengerBulk)
+        Assert.Equal({12D, 3D}, {MD_VELRELIN_Vars.Stats.BountiesClaimed, MD_VELRELIN_Vars.Stats.Bounties})
     End Sub
 
     ' Galileo keeps a stored Cobra MkIII (type 3) and Adder (type 7): market mask 2^3 + 2^7 = 136. Storing the
