@@ -46,13 +46,13 @@ Partial Module MD_Journal
 
                 If Ar_ShipData(i).ToString.Contains("MinJump") Then ' Check for JSON entry
 
-                    ' MinJump and the ship's name, ident and ID come from the stored ship JSON, as
-                    ' the Embark entry has none of them; the other values come from this journal
+                    ' The ship's values and its name, ident and ID come from the stored ship JSON,
+                    ' as the Embark entry has none of them; only the fuel comes from this journal
                     ' entry. The numbers fall back to 0.
                     Dim JMinJump As Decimal = TryCDec(IniShipData("MinJump"), 0)
-                    Dim JUnladenMass As Decimal = TryCDec(JEntry("UnladenMass"), 0)
-                    Dim JMaxJumpRange As Decimal = TryCDec(JEntry("MaxJumpRange"), 0)
-                    Dim JCargoCapacity As Decimal = TryCDec(JEntry("CargoCapacity"), 0)
+                    Dim JUnladenMass As Decimal = TryCDec(IniShipData("UnladenMass"), 0)
+                    Dim JMaxJumpRange As Decimal = TryCDec(IniShipData("MaxJumpRange"), 0)
+                    Dim JCargoCapacity As Decimal = TryCDec(IniShipData("CargoCapacity"), 0)
 
                     Dim JFuelCapacity
 

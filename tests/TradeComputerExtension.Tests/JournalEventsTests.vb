@@ -263,19 +263,21 @@ Public Class JournalEventsTests
     End Sub
 
     ' The commander leaves his Cobra, stored in his ship list as its Loadout wrote it, and embarks
-    ' again: the Embark entry names the ship by its ID alone, and the current ship keeps its ID, name
-    ' and ident.
+    ' again: the Embark entry names the ship by its ID alone, and the current ship takes its ID, name,
+    ' ident, mass, cargo and jump range from the store.
     <Fact>
-    Sub Embark_InAStoredShip_KeepsItsIDNameAndIdent()
+    Sub Embark_InAStoredShip_TakesItsIDNameIdentAndFiguresFromTheStore()
         MD_VELRELIN_Vars.VELRELIN_start = False
         MD_VELRELIN_Vars.Ar_ShipData = {Nothing, "{ ""timestamp"":""2026-12-14T12:00:02Z"", ""event"":""Loadout"", ""Ship"":""cobramkiii"", ""ShipID"":1, ""ShipName"":""Test Ship"", ""ShipIdent"":""TS-01"", ""UnladenMass"":250.5, ""CargoCapacity"":16, ""MaxJumpRange"":18.5, ""FuelCapacity"":{ ""Main"":16.0, ""Reserve"":0.49 }, ""ShipTypeID"":3, ""MinJump"":16.4, ""Rebuy"":17500, ""Modules"":[] }"}
         MD_VELRELIN_Vars.CurrentShip.ShipID = 1 : MD_VELRELIN_Vars.CurrentShip.ShipName = "TEST SHIP" : MD_VELRELIN_Vars.CurrentShip.ShipIdent = "TS-01"
+        MD_VELRELIN_Vars.CurrentShip.ShipSize = 0 : MD_VELRELIN_Vars.CurrentShip.CargoSize = 0 : MD_VELRELIN_Vars.CurrentShip.JumpMaxRange = 0
         Feed("{ ""timestamp"":""2026-12-14T10:00:00Z"", ""event"":""Disembark"", ""SRV"":false, ""Taxi"":false, ""Multicrew"":false, ""ID"":1, ""StarSystem"":""Sol"", ""SystemAddress"":10477373803, ""Body"":""Earth"", ""BodyID"":3, ""OnStation"":false, ""OnPlanet"":true }",
              "{ ""timestamp"":""2026-12-14T10:05:00Z"", ""event"":""Embark"", ""SRV"":false, ""Taxi"":false, ""Multicrew"":false, ""ID"":1, ""StarSystem"":""Sol"", ""SystemAddress"":10477373803, ""Body"":""Earth"", ""BodyID"":3, ""OnStation"":false, ""OnPlanet"":true }")
 
         Assert.Equal(1L, CLng(MD_VELRELIN_Vars.CurrentShip.ShipID))
         Assert.Equal("TEST SHIP", MD_VELRELIN_Vars.CurrentShip.ShipName)
         Assert.Equal("TS-01", MD_VELRELIN_Vars.CurrentShip.ShipIdent)
+        Assert.Equal({250.5, 16.0, 18.5}, {CDbl(MD_VELRELIN_Vars.CurrentShip.ShipSize), CDbl(MD_VELRELIN_Vars.CurrentShip.CargoSize), CDbl(MD_VELRELIN_Vars.CurrentShip.JumpMaxRange)})
     End Sub
 
     ' A touchdown the commander flies moves the location to the body named, whether or not flight notices are on.
