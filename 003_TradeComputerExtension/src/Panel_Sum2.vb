@@ -545,11 +545,11 @@ Public Class Panel_Sum2
             BTN_ScrollUp.Visible = False
         End If
 
-        ' VB "/" yields a Double, and assigning it to Integer rounds rather than truncates. 12
-        ' entries give 12 / 7 - 1 = 0.71, stored as 1; 10 entries give 0.43, stored as 0.
-        Dim Pages As Integer = ((AzSummary) / 7) - 1
+        ' Pages is the index of the last page, rounded up so a partly filled page counts: 8
+        ' entries give 1, 14 give 1, 15 give 2. The down arrow shows while a later page remains.
+        Dim Pages As Integer = Math.Ceiling(AzSummary / 7) - 1
 
-        If AzSummary > 7 And (7 * Pages > (ScrollID - 7)) Then
+        If AzSummary > 7 And (7 * Pages - ScrollID) > 0 Then
             BTN_ScrollDown.Visible = True
         Else
             BTN_ScrollDown.Visible = False
@@ -774,9 +774,9 @@ Public Class Panel_Sum2
                 BTN_ScrollUp.Visible = False
             End If
 
-            ' Same rounding as in Show_Panel. For example, 17 entries give 1.43, stored as 1, so
-            ' the down arrow shows while ScrollID is 0 and not at ScrollID 7.
-            Dim Pages As Integer = ((AzSummary) / 7) - 1
+            ' Same page count as in Show_Panel. For example, 17 entries give 2, so the down
+            ' arrow shows at ScrollID 0 and 7 and not at ScrollID 14.
+            Dim Pages As Integer = Math.Ceiling(AzSummary / 7) - 1
 
             If AzSummary > 7 And (7 * Pages - ScrollID) > 0 Then
                 BTN_ScrollDown.Visible = True
