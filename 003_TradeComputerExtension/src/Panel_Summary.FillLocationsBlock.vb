@@ -917,10 +917,10 @@ Partial Public Class Panel_Summary
                     ControlD8(0).ForeColor = Color.RoyalBlue
                     ControlD8(0).Visible = True
 
-                    If Ar_CartoBodies(Ar_Summary(Var1, 2), 13) = 0 Then
+                    If Ar_CartoBodies(Ar_Summary(Var1, 2), 10) = 0 Then
                         ControlD9(0).Text = ""
                     Else
-                        ControlD9(0).Text = Format(Math.Round(Ar_CartoBodies(Ar_Summary(Var1, 2), 13), 0), "#,###,##0") + " " + "°K"
+                        ControlD9(0).Text = Format(Math.Round(Ar_CartoBodies(Ar_Summary(Var1, 2), 10), 0), "#,###,##0") + " " + "°K"
                         ControlD9(0).ForeColor = Color.Snow
                     End If
                     ControlD9(0).Visible = True
