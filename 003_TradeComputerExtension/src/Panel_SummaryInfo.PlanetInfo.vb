@@ -36,10 +36,10 @@ Partial Public Class Panel_SummaryInfo
         ' A pressure of exactly zero shows CL_No rather than 0.00.
         If Ar_CartoBodies(ID, 14) = 0 Then Value_Pressure.Text = CL_No Else Value_Pressure.Text = Format(Math.Round(Ar_CartoBodies(ID, 14), 2), "#,###,##0.00") & " " & CheckLang("ATMOS")
 
-        If Ar_CartoBodies(ID, 13) = 0 Then
+        If Ar_CartoBodies(ID, 10) = 0 Then
             Value_Temperature.Text = CL_NoData
         Else
-            Value_Temperature.Text = Format(Math.Round(Ar_CartoBodies(ID, 13), 0), "#,###,##0") & " °K"
+            Value_Temperature.Text = Format(Math.Round(Ar_CartoBodies(ID, 10), 0), "#,###,##0") & " °K"
         End If
 
         If Ar_CartoBodies(ID, 9) = "" Then Value_Volcanism.Text = CL_No Else Value_Volcanism.Text = Ar_CartoBodies(ID, 9)
