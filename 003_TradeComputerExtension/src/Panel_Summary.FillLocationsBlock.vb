@@ -863,19 +863,19 @@ Partial Public Class Panel_Summary
                     ControlD3(0).ForeColor = Color.Wheat
                     ControlD3(0).Visible = True
 
-                    ' Column 13 is shown in G to two decimals, for example 1.234 as "1.23", and it
-                    ' also drives the colour bands below.
-                    ControlD4(0).Text = Format(Math.Round(Ar_CartoBodies(Ar_Summary(Var1, 2), 13), 2), "#,###,##0.00") + " G"
-                    If Ar_CartoBodies(Ar_Summary(Var1, 2), 13) < 1 Then
+                    ' Column 13 holds m/s²; divided by standard gravity it is shown in G to two
+                    ' decimals, for example 12.1 as "1.23"; the colour bands below use G too.
+                    ControlD4(0).Text = Format(Math.Round(Ar_CartoBodies(Ar_Summary(Var1, 2), 13) / 9.80665, 2), "#,###,##0.00") + " G"
+                    If Ar_CartoBodies(Ar_Summary(Var1, 2), 13) / 9.80665 < 1 Then
                         'IF gravity is < 1, UI Color = GREEN
                         ControlD4(0).ForeColor = Color.LimeGreen
-                    ElseIf Ar_CartoBodies(Ar_Summary(Var1, 2), 13) < 2 Then
+                    ElseIf Ar_CartoBodies(Ar_Summary(Var1, 2), 13) / 9.80665 < 2 Then
                         'IF gravity is < 2, UI Color = LIGHT GREEN
                         ControlD4(0).ForeColor = Color.LightGreen
-                    ElseIf Ar_CartoBodies(Ar_Summary(Var1, 2), 13) < 3 Then
+                    ElseIf Ar_CartoBodies(Ar_Summary(Var1, 2), 13) / 9.80665 < 3 Then
                         'IF gravity is < 3, UI Color = YELLOW
                         ControlD4(0).ForeColor = Color.Yellow
-                    ElseIf Ar_CartoBodies(Ar_Summary(Var1, 2), 13) >= 3 Then
+                    ElseIf Ar_CartoBodies(Ar_Summary(Var1, 2), 13) / 9.80665 >= 3 Then
                         'IF gravity is >= 3, UI Color = RED
                         ControlD4(0).ForeColor = Color.DarkRed
                     End If
@@ -908,11 +908,12 @@ Partial Public Class Panel_Summary
                     ControlD7(0).ForeColor = Color.YellowGreen
                     ControlD7(0).Visible = True
 
-                    ' A column 14 value of 0 blanks the pressure line rather than showing 0.00.
+                    ' Column 14 holds pascals, shown in atmospheres (101325 Pa each). A value of 0
+                    ' blanks the pressure line rather than showing 0.00.
                     If Ar_CartoBodies(Ar_Summary(Var1, 2), 14) = 0 Then
                         ControlD8(0).Text = ""
                     Else
-                        ControlD8(0).Text = Format(Math.Round(Ar_CartoBodies(Ar_Summary(Var1, 2), 14), 2), "#,###,##0.00") + " " + CheckLang("ATMOS")
+                        ControlD8(0).Text = Format(Math.Round(Ar_CartoBodies(Ar_Summary(Var1, 2), 14) / 101325, 2), "#,###,##0.00") + " " + CheckLang("ATMOS")
                     End If
                     ControlD8(0).ForeColor = Color.RoyalBlue
                     ControlD8(0).Visible = True

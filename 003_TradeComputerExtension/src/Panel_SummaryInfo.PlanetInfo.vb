@@ -20,7 +20,8 @@ Partial Public Class Panel_SummaryInfo
         Value_Diameter.Text = Format((Math.Round(2 * Ar_CartoBodies(ID, 12), 0) / 1000), "#,###,##0") & " KM"
 
         Value_EarthMasses.Text = Format(Math.Round(Ar_CartoBodies(ID, 11), 2), "#,###,##0.00")
-        Value_Gravity.Text = Format(Math.Round(Ar_CartoBodies(ID, 13), 2), "#,###,##0.00") & " G"
+        ' Column 13 holds m/s²; dividing by standard gravity gives G.
+        Value_Gravity.Text = Format(Math.Round(Ar_CartoBodies(ID, 13) / 9.80665, 2), "#,###,##0.00") & " G"
 
         If Ar_CartoBodies(ID, 15) Then
             Value_Landable.Text = CL_Yes
@@ -33,8 +34,9 @@ Partial Public Class Panel_SummaryInfo
         If Ar_CartoBodies(ID, 6) = "" Then Value_TerraformState.Text = CL_No Else Value_TerraformState.Text = Ar_CartoBodies(ID, 6)
 
         If Ar_CartoBodies(ID, 8) = "" Then Value_Atmosphere.Text = CL_No Else Value_Atmosphere.Text = Ar_CartoBodies(ID, 8)
-        ' A pressure of exactly zero shows CL_No rather than 0.00.
-        If Ar_CartoBodies(ID, 14) = 0 Then Value_Pressure.Text = CL_No Else Value_Pressure.Text = Format(Math.Round(Ar_CartoBodies(ID, 14), 2), "#,###,##0.00") & " " & CheckLang("ATMOS")
+        ' Column 14 holds pascals, shown in atmospheres (101325 Pa each). A pressure of exactly
+        ' zero shows CL_No rather than 0.00.
+        If Ar_CartoBodies(ID, 14) = 0 Then Value_Pressure.Text = CL_No Else Value_Pressure.Text = Format(Math.Round(Ar_CartoBodies(ID, 14) / 101325, 2), "#,###,##0.00") & " " & CheckLang("ATMOS")
 
         If Ar_CartoBodies(ID, 10) = 0 Then
             Value_Temperature.Text = CL_NoData

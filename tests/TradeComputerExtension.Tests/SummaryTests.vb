@@ -1,5 +1,7 @@
 ' The summary panels, through their own routines: the side panel's down arrow, which shows while a
-' later page of seven entries remains.
+' later page of seven entries remains, and a body's lines in the locations block and in the planet
+' info, read from the columns the Scan event fills (10 temperature in K, 13 gravity in m/s², 14
+' pressure in Pa).
 <Collection("Main program state")>
 Public Class SummaryTests
 
@@ -7,6 +9,23 @@ Public Class SummaryTests
     Shared Function SetToShow(control As Control) As Boolean
         Return CBool(GetType(Control).GetProperty("VisibleInternal", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(control))
     End Function
+
+    ' A body of 245 K, 12.1 m/s² (1.23 G) and 50662.5 Pa (0.50 atmospheres) in row 1.
+    Shared Sub OneBody()
+        MD_VELRELIN_Vars.AppPath = Path.GetTempPath()
+        MD_VELRELIN_Vars.Ar_CartoBodies = New Object(1, 33) {}
+        For c = 1 To 33
+            MD_VELRELIN_Vars.Ar_CartoBodies(1, c) = 0
+        Next
+        For Each c In {2, 3, 6, 7, 8, 9, 33}
+            MD_VELRELIN_Vars.Ar_CartoBodies(1, c) = ""
+        Next
+        MD_VELRELIN_Vars.Ar_CartoBodies(1, 3) = "SOL 3 A"
+        MD_VELRELIN_Vars.Ar_CartoBodies(1, 7) = "ICY BODY"
+        MD_VELRELIN_Vars.Ar_CartoBodies(1, 10) = 245.0
+        MD_VELRELIN_Vars.Ar_CartoBodies(1, 13) = 12.1
+        MD_VELRELIN_Vars.Ar_CartoBodies(1, 14) = 50662.5
+    End Sub
 
     ' The side panel holds a number of entries and is scrolled down some pages, then closed and
     ' opened again on that page: the down arrow shows exactly while entries remain after the page.
@@ -38,6 +57,34 @@ Public Class SummaryTests
             panel.Show_Panel()
             Assert.Equal({expected, expected}, {afterScroll, SetToShow(panel.BTN_ScrollDown)})
             shown.SetValue(panel, False)
+        End Using
+    End Sub
+
+    ' The locations block shows the body's temperature, gravity and pressure in K, G and atmospheres.
+    <Fact>
+    Sub LocationsBlock_ShowsABodysTemperatureGravityAndPressure()
+        OneBody()
+        MD_VELRELIN_Vars.AzSummary = 3
+        MD_VELRELIN_Vars.Ar_Summary = New Object(3, 4) {}
+        MD_VELRELIN_Vars.Ar_Summary(3, 1) = 3
+        MD_VELRELIN_Vars.Ar_Summary(3, 2) = 1
+
+        Using panel As New Panel_Summary()
+            panel.Fill_SystemLocationsBlock()
+            Assert.Equal({"245 °K", "1.23 G", "0.50 " & MD_VELRELIN_Functions.CheckLang("ATMOS")},
+                         {panel.Value_Data9Loc1.Text, panel.Value_Data4Loc1.Text, panel.Value_Data8Loc1.Text})
+        End Using
+    End Sub
+
+    ' The planet info shows the body's temperature, gravity and pressure in K, G and atmospheres.
+    <Fact>
+    Sub PlanetInfo_ShowsABodysTemperatureGravityAndPressure()
+        OneBody()
+
+        Using panel As New Panel_SummaryInfo()
+            panel.Show_Planet(1)
+            Assert.Equal({"245 °K", "1.23 G", "0.50 " & MD_VELRELIN_Functions.CheckLang("ATMOS")},
+                         {panel.Value_Temperature.Text, panel.Value_Gravity.Text, panel.Value_Pressure.Text})
         End Using
     End Sub
 
