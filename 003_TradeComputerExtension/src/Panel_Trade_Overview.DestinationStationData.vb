@@ -217,17 +217,19 @@ Partial Public Class Panel_Trade_Overview
             End If
 
             ' Pad size comes from the station type. Red flags a ship class larger than the pad: L
-            ' or M on a small pad, or L on a medium pad. A large pad never sets the red flag.
+            ' or M on a small pad, or L on a medium pad. A large pad never sets the red flag, and
+            ' the colour goes back first so the red of the previous station never carries over.
+            DES_Value_Pad.ForeColor = VELRELIN_Color
             If Ar_DBType(Ar_DBRegMarkets(marketID, 12), 3) = "S" Then
                 DES_Value_Pad.Text = CheckLang("SMALL")
                 If Ar_DBShips(CurrentShip.ShipTypeID, 3) = "L" Or Ar_DBShips(CurrentShip.ShipTypeID, 3) = "M" Then
-                    POS_Value_Pad.ForeColor = Color.Red
+                    DES_Value_Pad.ForeColor = Color.Red
                 End If
             End If
             If Ar_DBType(Ar_DBRegMarkets(marketID, 12), 3) = "M" Then
                 DES_Value_Pad.Text = CheckLang("MEDIUM")
                 If Ar_DBShips(CurrentShip.ShipTypeID, 3) = "L" Then
-                    POS_Value_Pad.ForeColor = Color.Red
+                    DES_Value_Pad.ForeColor = Color.Red
                 End If
             End If
             If Ar_DBType(Ar_DBRegMarkets(marketID, 12), 3) = "L" Then

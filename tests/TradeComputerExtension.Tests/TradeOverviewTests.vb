@@ -50,4 +50,40 @@ Public Class TradeOverviewTests
         End Using
     End Sub
 
+    ' A private field of the panel.
+    Shared Function Field(panel As Panel_Trade_Overview, name As String) As Reflection.FieldInfo
+        Return GetType(Panel_Trade_Overview).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+    End Function
+
+    ' The destination, a small pad, shown while the current ship needs a large one: its own pad
+    ' label turns red, not the position panel's; a large-pad destination shown next takes the
+    ' usual colour back.
+    <Fact>
+    Sub DestinationPadTooSmall_ColoursTheDestinationPadOnlyUntilALargePadIsShown()
+        MD_VELRELIN_Vars.Ar_DBType = New Object(2, 4) {}
+        MD_VELRELIN_Vars.Ar_DBType(1, 3) = "S"
+        MD_VELRELIN_Vars.Ar_DBType(2, 3) = "L"
+        MD_VELRELIN_Vars.CurrentShip.ShipTypeID = 1
+        MD_VELRELIN_Vars.Ar_DBShips = New Object(1, 4) {}
+        MD_VELRELIN_Vars.Ar_DBShips(1, 3) = "L"
+        MD_VELRELIN_Vars.Ar_DBAllegiance = New Object(0, 2) {}
+        MD_VELRELIN_Vars.GFX_AllegianceTypes = New Drawing.Bitmap(0) {}
+        MD_VELRELIN_Vars.Ar_StarDistance = New Object() {0, 0}
+        MD_VELRELIN_Vars.Ar_DBRegMarkets(2, 2) = "OUTPOST"
+        MD_VELRELIN_Vars.Ar_DBRegMarkets(2, 9) = 0
+        MD_VELRELIN_Vars.Ar_DBRegMarkets(2, 12) = 1
+        MD_VELRELIN_Vars.VELRELIN_Color = Drawing.Color.Orange
+
+        Using panel As New Panel_Trade_Overview()
+            Dim positionColour = panel.POS_Value_Pad.ForeColor
+            panel.Show_DES_StationData(2)
+            Assert.Equal(Drawing.Color.Red, panel.DES_Value_Pad.ForeColor)
+            Assert.Equal(positionColour, panel.POS_Value_Pad.ForeColor)
+
+            MD_VELRELIN_Vars.Ar_DBRegMarkets(2, 12) = 2
+            panel.Show_DES_StationData(2)
+            Assert.Equal(MD_VELRELIN_Vars.VELRELIN_Color, panel.DES_Value_Pad.ForeColor)
+        End Using
+    End Sub
+
 End Class
