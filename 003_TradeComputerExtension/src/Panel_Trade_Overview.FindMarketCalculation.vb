@@ -315,7 +315,8 @@ Partial Public Class Panel_Trade_Overview
                         ' A stock of -2 marks a rare found in the fallback table. It has the same
                         ' single-station rule and the same early exit on the pad check.
                         ResTable(m, 5) = -2  ' Check for for Rares is False and this is Raw material
-                        ResTable(m, 6) = Fix(Date.UtcNow.AddYears(1286).ToOADate()) - Ar_DBRegMarkets(k, 10)
+                        ' The fallback table keeps no last update, so the age is -1, shown as "---".
+                        ResTable(m, 6) = -1
                         m = m + 1
                         Exit For
                     End If

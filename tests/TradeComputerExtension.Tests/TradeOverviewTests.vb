@@ -86,4 +86,33 @@ Public Class TradeOverviewTests
         End Using
     End Sub
 
+    ' A rare sold only at a market of the unregistered table, its third row (past the two
+    ' registered markets): the market is listed with no age, as that table keeps no last update.
+    <Fact>
+    Sub RareFoundOnlyInUnregisteredMarkets_IsListedWithoutAge()
+        MD_VELRELIN_Vars.AzRares = 1
+        MD_VELRELIN_Vars.Ar_DBRares = New Object(1, 4) {}
+        MD_VELRELIN_Vars.Ar_DBRares(1, 1) = 1001
+        MD_VELRELIN_Vars.Ar_DBRares(1, 2) = "LAVIAN BRANDY"
+        MD_VELRELIN_Vars.Ar_DBRares(1, 4) = 5000
+        MD_VELRELIN_Vars.CurrentShip.ShipTypeID = 1
+        MD_VELRELIN_Vars.Ar_DBShips = New Object(1, 4) {}
+        MD_VELRELIN_Vars.Ar_DBShips(1, 3) = "S"
+        MD_VELRELIN_Vars.Ar_StarDistance = New Object() {0, 10}
+        MD_VELRELIN_Vars.AzDBURegMarkets = 3
+        MD_VELRELIN_Vars.Ar_DBURegMarkets = New Object(3, 16) {}
+        MD_VELRELIN_Vars.Ar_DBURegMarkets(3, 2) = "LAVE STATION"
+        MD_VELRELIN_Vars.Ar_DBURegMarkets(3, 3) = 1
+        MD_VELRELIN_Vars.Ar_DBURegMarkets(3, 16) = 1001
+
+        Using panel As New Panel_Trade_Overview()
+            Field(panel, "FM_Rares").SetValue(panel, True)
+            panel.Calc_FMarket("LAVIAN BRANDY")
+            Dim found = CType(Field(panel, "Table_FMarket").GetValue(panel), Data.DataTable)
+
+            Assert.Equal("LAVE STATION", found.Rows(0)("StationName"))
+            Assert.Equal(-1, found.Rows(0)("Age"))
+        End Using
+    End Sub
+
 End Class
