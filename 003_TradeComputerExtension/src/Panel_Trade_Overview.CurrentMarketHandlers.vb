@@ -189,9 +189,10 @@ Partial Public Class Panel_Trade_Overview
             ' thread.
             System.Windows.Forms.Application.DoEvents()
             ' Column 22 of the market row holds the station note. The array is updated before the
-            ' two save calls run.
-            Ar_DBRegMarkets(Current.MarketID, 22) = POS_Note.Text
-            AddData_MarketData(Current.MarketID)
+            ' two save calls run, under Current_MarketID, the market whose note Show_POS_Notes
+            ' loaded.
+            Ar_DBRegMarkets(Current_MarketID, 22) = POS_Note.Text
+            AddData_MarketData(Current_MarketID)
             DB_RegMarkets_ModEntry()
             ' The button stays hidden until the note is edited again to differ from the stored
             ' text.
@@ -209,7 +210,7 @@ Partial Public Class Panel_Trade_Overview
         ' The save button appears only while the notes frame is shown and the text differs from
         ' the stored note. It is not hidden again if the text is edited back to match.
         If FRM_POS_Notes.Visible = True Then
-            If POS_Note.Text <> Ar_DBRegMarkets(Current.MarketID, 22) Then
+            If POS_Note.Text <> Ar_DBRegMarkets(Current_MarketID, 22) Then
                 BTN_POS_SaveNotes.Visible = True
             End If
         End If

@@ -189,9 +189,9 @@ Partial Public Class Panel_Trade_Overview
             ' queued input, which the caption check above absorbs.
             Application.DoEvents()
             ' Column 22 of Ar_DBRegMarkets holds the note text for a market, and the note is
-            ' stored under Current.MarketID.
-            Ar_DBRegMarkets(Current.MarketID, 22) = DES_Note.Text
-            AddData_MarketData(Current.MarketID)
+            ' stored under Destination_MarketID, the market whose note Show_DES_Notes loaded.
+            Ar_DBRegMarkets(Destination_MarketID, 22) = DES_Note.Text
+            AddData_MarketData(Destination_MarketID)
             DB_RegMarkets_ModEntry()
             ' The button stays hidden until DES_Note_TextChanged sees the text differ again. The
             ' caption is restored so the next save passes the check.
@@ -207,7 +207,7 @@ Partial Public Class Panel_Trade_Overview
         If FRM_DES_Notes.Visible Then
             ' Text changes made while the notes frame is hidden never show the save button. This
             ' is the only place it is shown.
-            If DES_Note.Text <> Ar_DBRegMarkets(Current.MarketID, 22) Then
+            If DES_Note.Text <> Ar_DBRegMarkets(Destination_MarketID, 22) Then
                 BTN_DES_SaveNotes.Visible = True
             End If
         End If

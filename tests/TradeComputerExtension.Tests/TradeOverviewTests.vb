@@ -115,4 +115,45 @@ Public Class TradeOverviewTests
         End Using
     End Sub
 
+    ' A note edited and saved in the destination panel, or in the position panel while it previews
+    ' another market: it is kept for the market whose note the panel showed (market 2), and the
+    ' current market's note (market 1) stays as it was.
+    <Theory>
+    <InlineData("DES", "Destination_MarketID")>
+    <InlineData("POS", "Current_MarketID")>
+    Sub SavedNote_GoesToTheMarketThePanelShows(side As String, shown As String)
+        Dim root = Path.Combine(Path.GetTempPath(), "tradeoverviewtest_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(root, "DB"))
+        File.Copy(Path.Combine(StartRulesTests.BuildDir(), "TDM", "VELRELIN_RMarkets.tdm"), Path.Combine(root, "DB", "VELRELIN_RMarkets.db"))
+        Dim db = "Data Source=" & Path.Combine(root, "DB", "VELRELIN_RMarkets.db") & ";"
+        Using con As New Data.SQLite.SQLiteConnection(db), cmd As New Data.SQLite.SQLiteCommand("INSERT INTO public_Markets (ID, Notes) VALUES (1, 'CURRENT NOTE'), (2, 'DESTINATION NOTE')", con)
+            con.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+        MD_VELRELIN_Vars.AppPath = root
+        MD_VELRELIN_Vars.DatabaseOpen.RMarkets = False
+        MD_VELRELIN_Vars.Ar_DBRegMarkets(1, 22) = "CURRENT NOTE"
+        MD_VELRELIN_Vars.Ar_DBRegMarkets(2, 22) = "DESTINATION NOTE"
+
+        Using panel As New Panel_Trade_Overview()
+            Field(panel, shown).SetValue(panel, 2)
+            CallByName(panel, "Show_" & side & "_Notes", CallType.Method)
+            panel.Controls.Find(side & "_Note", True)(0).Text = "NEW NOTE"
+            panel.Controls.Find("BTN_" & side & "_SaveNotes", True)(0).Text = MD_VELRELIN_Vars.CL_SC
+            CallByName(panel, "Save_" & side & "Notes", CallType.Method)
+        End Using
+
+        Dim notes As New List(Of String)
+        Using con As New Data.SQLite.SQLiteConnection(db), cmd As New Data.SQLite.SQLiteCommand("SELECT Notes FROM public_Markets ORDER BY ID", con)
+            con.Open()
+            Using r = cmd.ExecuteReader()
+                While r.Read()
+                    notes.Add(CStr(r.GetValue(0)))
+                End While
+            End Using
+        End Using
+        Assert.Equal({"CURRENT NOTE", "NEW NOTE"}, notes)
+        Assert.Equal("CURRENT NOTE", MD_VELRELIN_Vars.Ar_DBRegMarkets(1, 22))
+    End Sub
+
 End Class
