@@ -308,14 +308,14 @@ Partial Module MD_Parallel
                     If IsNothing(sys) = False Then
                         sys_arr = sys.Split(","c)
 
-                        ' A non-empty list must hold at least two entries: the first is read as
-                        ' macro and the second as sub. Both must convert with CInt.
+                        ' The first entry is read as macro and the second as sub; a single entry
+                        ' gives sub 0. Both must convert with CInt.
                         If sys_arr(0) = "" Then
                             macro = "0"
                             sub_ = "0"
                         Else
                             macro = sys_arr(0)
-                            sub_ = sys_arr(1)
+                            If sys_arr.Length > 1 Then sub_ = sys_arr(1) Else sub_ = "0"
                         End If
 
                     Else

@@ -157,7 +157,7 @@ Partial Module MD_Parallel
                             Economy2 = "0"
                         Else
                             Economy1 = splitEco(0)
-                            Economy2 = splitEco(1)
+                            If splitEco.Length > 1 Then Economy2 = splitEco(1) Else Economy2 = "0"
                         End If
                     Else
                         Economy1 = "0"

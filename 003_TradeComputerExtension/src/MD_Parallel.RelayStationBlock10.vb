@@ -170,7 +170,7 @@ Partial Module MD_Parallel
                             LP = "0"
                         Else
                             LS = L(0)
-                            LP = L(1)
+                            If L.Length > 1 Then LP = L(1) Else LP = "0"
                         End If
                     Else
                         LS = "0"

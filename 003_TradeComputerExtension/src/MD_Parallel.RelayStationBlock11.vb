@@ -195,7 +195,7 @@ Partial Module MD_Parallel
                             PMSmall = "0"
                         Else
                             PMLarge = Econ(0)
-                            PMSmall = Econ(1)
+                            If Econ.Length > 1 Then PMSmall = Econ(1) Else PMSmall = "0"
                         End If
                     Else
                         PMLarge = "0"

@@ -174,7 +174,7 @@ Partial Module MD_Parallel
                             TempVal2 = "0"
                         Else
                             TempVal1 = Ss(0)
-                            TempVal2 = Ss(1)
+                            If Ss.Length > 1 Then TempVal2 = Ss(1) Else TempVal2 = "0"
                         End If
                     Else
                         TempVal1 = "0"

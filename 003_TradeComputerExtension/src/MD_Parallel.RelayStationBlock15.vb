@@ -168,7 +168,7 @@ Partial Module MD_Parallel
                     If Not IsNothing(s1) Then
                         sa = s1.Split(",")
                         ' An empty economies list gives 0 for both economy columns.
-                        If sa(0) = "" Then s1 = "0" : s2 = "0" Else s1 = sa(0) : s2 = sa(1)
+                        If sa(0) = "" Then s1 = "0" : s2 = "0" Else s1 = sa(0) : s2 = If(sa.Length > 1, sa(1), "0")
                     Else
                         s1 = "0" : s2 = "0"
                     End If

@@ -180,7 +180,7 @@ Partial Module MD_Parallel
                             BuyEco = "0"
                         Else
                             Selleco = oLines3(0)
-                            BuyEco = oLines3(1)
+                            If oLines3.Length > 1 Then BuyEco = oLines3(1) Else BuyEco = "0"
                         End If
                     Else
                         Selleco = "0"

@@ -213,7 +213,7 @@ Partial Module MD_Parallel
                             fED2 = "0"
                         Else
                             fED1 = stateas(0)
-                            fED2 = stateas(1)
+                            If stateas.Length > 1 Then fED2 = stateas(1) Else fED2 = "0"
                         End If
 
                     Else

@@ -143,7 +143,7 @@ Partial Module MD_Parallel
                             Me2 = "0"
                         Else
                             Me1 = arstr(0)
-                            Me2 = arstr(1)
+                            If arstr.Length > 1 Then Me2 = arstr(1) Else Me2 = "0"
                         End If
                     Else
                         Me1 = "0"

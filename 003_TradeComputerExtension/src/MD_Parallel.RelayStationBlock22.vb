@@ -202,7 +202,7 @@ Partial Module MD_Parallel
                             down = "0"
                         Else
                             upper = array(0)
-                            down = array(1)
+                            If array.Length > 1 Then down = array(1) Else down = "0"
                         End If
                     Else
                         upper = "0"

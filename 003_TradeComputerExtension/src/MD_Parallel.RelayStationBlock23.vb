@@ -148,7 +148,7 @@ Partial Module MD_Parallel
                      EcoIdx = "0"
                   Else
                      Idx = StartArr(0)
-                     EcoIdx = StartArr(1)
+                     If StartArr.Length > 1 Then EcoIdx = StartArr(1) Else EcoIdx = "0"
                   End If
                Else
                   Idx = "0"

@@ -210,7 +210,7 @@ Partial Module MD_Parallel
                             Eco2 = "0"
                         Else
                             Eco1 = Splitter(0)
-                            Eco2 = Splitter(1)
+                            If Splitter.Length > 1 Then Eco2 = Splitter(1) Else Eco2 = "0"
                         End If
                     Else
                         Eco1 = "0"

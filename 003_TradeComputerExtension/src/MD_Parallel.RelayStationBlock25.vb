@@ -214,7 +214,7 @@ Partial Module MD_Parallel
                             Supval = "0"
                         Else
                             PPval = dec(0)
-                            Supval = dec(1)
+                            If dec.Length > 1 Then Supval = dec(1) Else Supval = "0"
                         End If
                     Else
                         PPval = "0"

@@ -204,7 +204,7 @@ Partial Module MD_Parallel
                             Econ2 = "0"
                         Else
                             Econ1 = NSA(0)
-                            Econ2 = NSA(1)
+                            If NSA.Length > 1 Then Econ2 = NSA(1) Else Econ2 = "0"
                         End If
 
                     Else

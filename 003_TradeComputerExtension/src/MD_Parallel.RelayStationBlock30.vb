@@ -176,7 +176,7 @@ Module MD_Parallel
                             EcoID = "0"
                         Else
                             EcoString = TempStringArr(0)
-                            EcoID = TempStringArr(1)
+                            If TempStringArr.Length > 1 Then EcoID = TempStringArr(1) Else EcoID = "0"
                         End If
                     Else
                         EcoString = "0"

@@ -186,7 +186,7 @@ Partial Module MD_Parallel
                             InVal2 = 0
                         Else
                             InVal1 = Cm(0)
-                            InVal2 = Cm(1)
+                            If Cm.Length > 1 Then InVal2 = Cm(1) Else InVal2 = 0
                         End If
                     Else
                         InVal1 = 0

@@ -170,7 +170,7 @@ Partial Module MD_Parallel
                             ecoT2 = "0"
                         Else
                             ecoT1 = credits1(0)
-                            ecoT2 = credits1(1)
+                            If credits1.Length > 1 Then ecoT2 = credits1(1) Else ecoT2 = "0"
                         End If
                     Else
                         ecoT1 = "0"

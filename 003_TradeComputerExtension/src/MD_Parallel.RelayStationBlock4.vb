@@ -167,7 +167,7 @@ Partial Module MD_Parallel
                             e3 = "0"
                         Else
                             s3 = arr3(0)
-                            e3 = arr3(1)
+                            If arr3.Length > 1 Then e3 = arr3(1) Else e3 = "0"
                         End If
                     Else
                         s3 = "0"

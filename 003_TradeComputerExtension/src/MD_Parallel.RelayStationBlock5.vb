@@ -126,7 +126,7 @@ Partial Module MD_Parallel
                     If Not IsNothing(vl2) Then
                         ar = vl2.Split(CChar(","))
                         ' An empty economies list sets both primary and secondary economy to 0.
-                        If ar(0) = "" Then vl3 = "0" : vl4 = "0" Else vl3 = ar(0) : vl4 = ar(1)
+                        If ar(0) = "" Then vl3 = "0" : vl4 = "0" Else vl3 = ar(0) : vl4 = If(ar.Length > 1, ar(1), "0")
                     Else
                         vl3 = "0" : vl4 = "0"
                     End If

@@ -195,7 +195,7 @@ Partial Module MD_Parallel
                             Sec_Economy = "0"
                         Else
                             Prim_Economy = S2(0)
-                            Sec_Economy = S2(1)
+                            If S2.Length > 1 Then Sec_Economy = S2(1) Else Sec_Economy = "0"
                         End If
                     Else
                         Prim_Economy = "0"

@@ -198,7 +198,7 @@ Partial Module MD_Parallel
                             loopend = "0"
                         Else
                             loopstart = Arr(0)
-                            loopend = Arr(1)
+                            If Arr.Length > 1 Then loopend = Arr(1) Else loopend = "0"
                         End If
                     Else
                         loopstart = "0"

@@ -179,7 +179,7 @@ Partial Module MD_Parallel
                             SysSecEconomy = "0"
                         Else
                             SysEconomy = EconomiesArray(0)
-                            SysSecEconomy = EconomiesArray(1)
+                            If EconomiesArray.Length > 1 Then SysSecEconomy = EconomiesArray(1) Else SysSecEconomy = "0"
                         End If
                     Else
                         SysEconomy = "0"

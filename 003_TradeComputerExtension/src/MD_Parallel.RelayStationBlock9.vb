@@ -234,7 +234,7 @@ Partial Module MD_Parallel
                             strSecondary = "0"
                         Else
                             strPrimary = Extract(0)
-                            strSecondary = Extract(1)
+                            If Extract.Length > 1 Then strSecondary = Extract(1) Else strSecondary = "0"
                         End If
                     Else
                         strPrimary = "0"

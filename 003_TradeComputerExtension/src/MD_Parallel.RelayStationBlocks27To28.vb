@@ -213,7 +213,7 @@ Partial Module MD_Parallel
                             Eco2 = "0"
                         Else
                             Eco1 = sa(0)
-                            Eco2 = sa(1)
+                            If sa.Length > 1 Then Eco2 = sa(1) Else Eco2 = "0"
                         End If
                     Else
                         Eco1 = "0"
@@ -513,7 +513,7 @@ Partial Module MD_Parallel
                             Eco2 = "0"
                         Else
                             Eco1 = sa(0)
-                            Eco2 = sa(1)
+                            If sa.Length > 1 Then Eco2 = sa(1) Else Eco2 = "0"
                         End If
                     Else
                         Eco1 = "0"

@@ -164,7 +164,7 @@ Partial Module MD_Parallel
                             Prim_Econ = "0"
                         Else
                             Econ = ProhibArray(0)
-                            Prim_Econ = ProhibArray(1)
+                            If ProhibArray.Length > 1 Then Prim_Econ = ProhibArray(1) Else Prim_Econ = "0"
                         End If
                     Else
                         Econ = "0"

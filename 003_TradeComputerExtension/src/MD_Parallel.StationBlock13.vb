@@ -140,7 +140,7 @@ Partial Module MD_Parallel
                             SecondaryEconomy = "0"
                         Else
                             PrimaryEconomy = economy(0)
-                            SecondaryEconomy = economy(1)
+                            If economy.Length > 1 Then SecondaryEconomy = economy(1) Else SecondaryEconomy = "0"
                         End If
                     Else
                         PrimaryEconomy = "0"

@@ -238,7 +238,7 @@ Partial Module MD_Parallel
                             TempS2 = "0"
                         Else
                             TempS1 = res(0)
-                            TempS2 = res(1)
+                            If res.Length > 1 Then TempS2 = res(1) Else TempS2 = "0"
                         End If
                     Else
                         TempS1 = "0"

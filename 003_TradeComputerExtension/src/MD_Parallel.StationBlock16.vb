@@ -214,7 +214,7 @@ Partial Module MD_Parallel
                             val2 = "0"
                         Else
                             val1 = splitresult(0)
-                            val2 = splitresult(1)
+                            If splitresult.Length > 1 Then val2 = splitresult(1) Else val2 = "0"
                         End If
                     Else
                         val1 = "0"

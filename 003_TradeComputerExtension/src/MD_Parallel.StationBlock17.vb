@@ -233,7 +233,7 @@ Partial Module MD_Parallel
                             sec_economy = "0"
                         Else
                             prim_economy = Economy(0)
-                            sec_economy = Economy(1)
+                            If Economy.Length > 1 Then sec_economy = Economy(1) Else sec_economy = "0"
                         End If
                     Else
                         prim_economy = "0"

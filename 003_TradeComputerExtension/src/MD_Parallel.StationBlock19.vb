@@ -154,7 +154,7 @@ Partial Module MD_Parallel
                             Economy2 = "0"
                         Else
                             Economy1 = WellArr(0)
-                            Economy2 = WellArr(1)
+                            If WellArr.Length > 1 Then Economy2 = WellArr(1) Else Economy2 = "0"
                         End If
                     Else
                         Economy1 = "0"

@@ -199,7 +199,7 @@ Partial Module MD_Parallel
                             econTwo = "0"
                         Else
                             econOne = myArr(0)              'Bearbeitung der Clans und Faction-String
-                            econTwo = myArr(1)
+                            If myArr.Length > 1 Then econTwo = myArr(1) Else econTwo = "0"
                         End If
                     Else
                         econOne = "0"

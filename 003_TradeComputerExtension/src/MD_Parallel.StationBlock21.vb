@@ -141,7 +141,7 @@ Partial Module MD_Parallel
                             econ2 = "0"
                         Else
                             econ1 = TpEcoStr(0)
-                            econ2 = TpEcoStr(1)
+                            If TpEcoStr.Length > 1 Then econ2 = TpEcoStr(1) Else econ2 = "0"
                         End If
                     Else
                         econ1 = "0"

@@ -195,7 +195,7 @@ Partial Module MD_Parallel
                             Str1 = "0"
                         Else
                             Str0 = Vals2(0)
-                            Str1 = Vals2(1)
+                            If Vals2.Length > 1 Then Str1 = Vals2(1) Else Str1 = "0"
                         End If
                     Else
                         Str0 = "0"

@@ -166,7 +166,7 @@ Partial Module MD_Parallel
                             Sec2 = "0"
                         Else
                             Sec1 = sect(0)
-                            Sec2 = sect(1)
+                            If sect.Length > 1 Then Sec2 = sect(1) Else Sec2 = "0"
                         End If
                     Else
                         Sec1 = "0"

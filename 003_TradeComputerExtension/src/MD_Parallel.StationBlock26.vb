@@ -159,7 +159,7 @@ Partial Module MD_Parallel
                             EconB = "0"
                         Else
                             EconA = FO(0)
-                            EconB = FO(1)
+                            If FO.Length > 1 Then EconB = FO(1) Else EconB = "0"
                         End If
                         Mdata(TaskIndex, 7) = CInt(EconA)
                         Mdata(TaskIndex, 8) = CInt(EconB)

@@ -113,7 +113,7 @@ Partial Module MD_Parallel
                         If Out(0) = "" Then
                             p_Test = "0" : q_Test = "0"
                         Else
-                            p_Test = Out(0) : q_Test = Out(1)
+                            p_Test = Out(0) : q_Test = If(Out.Length > 1, Out(1), "0")
                         End If
                     Else
                         p_Test = "0" : q_Test = "0"

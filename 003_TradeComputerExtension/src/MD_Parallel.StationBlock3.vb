@@ -157,7 +157,7 @@ Partial Module MD_Parallel
                             Marketeconomy2 = "0"
                         Else
                             Marketeconomy1 = lmecon(0)
-                            Marketeconomy2 = lmecon(1)
+                            If lmecon.Length > 1 Then Marketeconomy2 = lmecon(1) Else Marketeconomy2 = "0"
                         End If
                     Else
                         Marketeconomy1 = "0"

@@ -159,7 +159,7 @@ Partial Module MD_Parallel
                     If Not IsNothing(str0) Then
                         ecostr = str0.Split(CChar(","))
                         ' Only the first two economies are kept. An empty list stores 0 for both.
-                        If ecostr(0) = "" Then eco1 = "0" : eco2 = "0" Else eco1 = ecostr(0) : eco2 = ecostr(1)
+                        If ecostr(0) = "" Then eco1 = "0" : eco2 = "0" Else eco1 = ecostr(0) : eco2 = If(ecostr.Length > 1, ecostr(1), "0")
                     Else
                         eco1 = "0" : eco2 = "0"
                     End If

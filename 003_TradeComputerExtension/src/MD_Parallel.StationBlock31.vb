@@ -186,7 +186,7 @@ Partial Module MD_Parallel
                             Eco2 = "0"
                         Else
                             Eco1 = ResArr(0)
-                            Eco2 = ResArr(1)
+                            If ResArr.Length > 1 Then Eco2 = ResArr(1) Else Eco2 = "0"
                         End If
                     Else
                         Eco1 = "0"

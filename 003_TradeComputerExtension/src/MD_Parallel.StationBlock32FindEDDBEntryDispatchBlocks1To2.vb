@@ -171,7 +171,7 @@ Partial Module MD_Parallel
                             tstr2 = "0"
                         Else
                             tstr1 = ar_economy(0)
-                            tstr2 = ar_economy(1)
+                            If ar_economy.Length > 1 Then tstr2 = ar_economy(1) Else tstr2 = "0"
                         End If
                     Else
                         tstr1 = "0"

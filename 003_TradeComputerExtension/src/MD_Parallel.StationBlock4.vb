@@ -157,7 +157,7 @@ Partial Module MD_Parallel
                             Eco2Str = "0"
                         Else
                             Eco1Str = ArEco(0)
-                            Eco2Str = ArEco(1)
+                            If ArEco.Length > 1 Then Eco2Str = ArEco(1) Else Eco2Str = "0"
                         End If
                     Else
                         Eco1Str = "0"

@@ -236,7 +236,7 @@ Partial Module MD_Parallel
                             shortStr = "0"
                         Else
                             workStr = strParts(0)
-                            shortStr = strParts(1)
+                            If strParts.Length > 1 Then shortStr = strParts(1) Else shortStr = "0"
 
                         End If
                     Else

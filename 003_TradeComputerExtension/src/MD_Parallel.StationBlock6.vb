@@ -209,7 +209,7 @@ Partial Module MD_Parallel
                             PlanS1 = "0"
                         Else
                             PlanS0 = Arr(0)
-                            PlanS1 = Arr(1)
+                            If Arr.Length > 1 Then PlanS1 = Arr(1) Else PlanS1 = "0"
                         End If
                     Else
                         PlanS0 = "0"

@@ -176,7 +176,7 @@ Partial Module MD_Parallel
                             CHiPos = "0"
                         Else
                             CLoPos = Arr(0)
-                            CHiPos = Arr(1)
+                            If Arr.Length > 1 Then CHiPos = Arr(1) Else CHiPos = "0"
                         End If
                     Else
                         CLoPos = "0"

@@ -168,7 +168,7 @@ Partial Module MD_Parallel
                             Economy2 = "0"
                         Else
                             Economy1 = pos(0)
-                            Economy2 = pos(1)
+                            If pos.Length > 1 Then Economy2 = pos(1) Else Economy2 = "0"
                         End If
                     Else
                         Economy1 = "0"

@@ -240,7 +240,7 @@ Partial Module MD_Parallel
                             V2 = "0"
                         Else
                             V1 = RV(0)
-                            V2 = RV(1)
+                            If RV.Length > 1 Then V2 = RV(1) Else V2 = "0"
                         End If
                     Else
                         V1 = "0"
@@ -500,7 +500,7 @@ Partial Module MD_Parallel
                             A2 = "0"
                         Else
                             A1 = ASplit(0)
-                            A2 = ASplit(1)
+                            If ASplit.Length > 1 Then A2 = ASplit(1) Else A2 = "0"
                         End If
 
                     Else
