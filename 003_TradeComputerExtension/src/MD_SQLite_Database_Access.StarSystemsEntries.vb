@@ -401,9 +401,11 @@ Partial Module MD_SQLite_Database_Access
             If VELRELIN_Launcher_UI.Visible Then
                 ' Percentage of rows visited, rounded. For example, z = 150 of 600 gives 25, and
                 ' the last row gives 100. The bar is only touched while the launcher window is
-                ' visible.
+                ' visible. Only the bar is repainted: no messages are pumped while the flag is
+                ' held, as a click that started another star-database routine here would wait on
+                ' the flag for ever, and this loop resumes only after it.
                 VELRELIN_Launcher_UI.EDDB_Progressbar.Value = CInt((z / AzDBStars) * 100)
-                Application.DoEvents()
+                VELRELIN_Launcher_UI.EDDB_Progressbar.Update()
             End If
 
             ' Only rows marked for update are written. All other rows stay as they are, both in
