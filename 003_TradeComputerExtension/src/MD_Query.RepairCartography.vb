@@ -94,16 +94,16 @@ Partial Module MD_Query
                 Dim NewerStar As New StarSystem_Data
                 Dim ErrCode As String = "OK"
 
-                ' Retries once per second until the download succeeds, with no limit. The loop
-                ' ends only when DownloadString returns. DoEvents keeps the form responsive while
-                ' waiting.
+                ' A failed download (no network, or an HTTP error from the service) is no answer
+                ' of "not found": the cartography changes made so far are rolled back, the
+                ' connection is closed and the repair ends with the failure.
                 While ErrCode = "OK"
                     Try
                         DL = Webinput.DownloadString(URL)
                         ErrCode = ""
                     Catch ex As Exception
-                        Application.DoEvents()
-                        Threading.Thread.Sleep(1000)
+                        SQLcommand = New SQLiteCommand("rollback", SQLConnect) : SQLcommand.ExecuteNonQuery() : SQLConnect.Close()
+                        Throw
                     End Try
                 End While
 
@@ -253,8 +253,8 @@ Partial Module MD_Query
                         DL = Webinput.DownloadString(URL)
                         ErrCode = ""
                     Catch ex As Exception
-                        Application.DoEvents()
-                        Threading.Thread.Sleep(1000)
+                        SQLcommand = New SQLiteCommand("rollback", SQLConnect) : SQLcommand.ExecuteNonQuery() : SQLConnect.Close()
+                        Throw
                     End Try
                 End While
 
