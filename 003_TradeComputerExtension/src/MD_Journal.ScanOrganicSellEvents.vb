@@ -253,6 +253,12 @@ Partial Module MD_Journal
                 SystemID = Stars_FindID(SysName, 0)
             End If
 
+            ' The sold ship's type, found by the journal's ship type name.
+            Dim SellTypeID As Long = -1
+            For i = 1 To MD_VELRELIN_Vars.AzShips
+                If MD_VELRELIN_Vars.Ar_DBShips(i, 6) = ShipName Then SellTypeID = MD_VELRELIN_Vars.Ar_DBShips(i, 1) : Exit For
+            Next i
+
             'REMOVE SHIP FROM RESERVE TABLE
             If IsNothing(MD_VELRELIN_Vars.Ar_StationBubble) = False Then
                 For r As Integer = 0 To MD_VELRELIN_Vars.Ar_StationBubble.Count - 1
@@ -263,10 +269,10 @@ Partial Module MD_Journal
                     ' (8+4+1) drops to 5. Only the first station in the system with that bit set
                     ' is changed.
                     If SystemID = MD_VELRELIN_Vars.Ar_DBRegMarkets(lcStationID, 3) _
-                    And MD_VELRELIN_Vars.Ar_DBRegMarkets(lcStationID, 21) >= 2 ^ MD_VELRELIN_Vars.CurrentShip.ShipTypeID _
-                    AndAlso (Val(MD_VELRELIN_Vars.Ar_DBRegMarkets(lcStationID, 21)) And 2 ^ MD_VELRELIN_Vars.CurrentShip.ShipTypeID) Then
+                    And MD_VELRELIN_Vars.Ar_DBRegMarkets(lcStationID, 21) >= 2 ^ SellTypeID _
+                    AndAlso (Val(MD_VELRELIN_Vars.Ar_DBRegMarkets(lcStationID, 21)) And 2 ^ SellTypeID) Then
 
-                        MD_VELRELIN_Vars.Ar_DBRegMarkets(lcStationID, 21) -= 2 ^ MD_VELRELIN_Vars.CurrentShip.ShipTypeID
+                        MD_VELRELIN_Vars.Ar_DBRegMarkets(lcStationID, 21) -= 2 ^ SellTypeID
 
                         MD_SQLite_Database_Access.AddData_MarketData(lcStationID)
                         MD_SQLite_Database_Access.DB_RegMarkets_ModEntry()

@@ -262,6 +262,26 @@ Public Class JournalEventsTests
         Assert.Equal(9200D, MD_VELRELIN_Vars.Player.BalanceTotal)
     End Sub
 
+    ' On the rebuy screen in his Cobra, the commander sells his Adder stored at Galileo: the Adder's
+    ' bit leaves the station's mask and the Cobra's stays. The entry, as the reader parsed it, is
+    ' handed to its handler.
+    <Fact>
+    Sub SellShipOnRebuy_OfAStoredShip_ClearsTheSoldShipsType()
+        DatabasesWithGalileo(136)
+        MD_Import_DBs.IMP_ShipTypes()
+        MD_VELRELIN_Vars.VELRELIN_start = False
+        MD_VELRELIN_Vars.EveRep.SellItems = False
+        MD_VELRELIN_Vars.Current.StarID = 1
+        MD_VELRELIN_Vars.CurrentShip.ShipTypeID = 3
+        MD_VELRELIN_Vars.Ar_StationBubble = {1}
+        Feed("{ ""timestamp"":""2026-12-14T10:00:00Z"", ""event"":""SellShipOnRebuy"", ""ShipType"":""adder"", ""SellShipId"":2, ""ShipPrice"":200 }")
+        MD_Journal.Event_SellShipOnRebuy()
+
+        Assert.Equal(8D, CDec(MD_VELRELIN_Vars.Ar_DBRegMarkets(1, 21)))
+        MD_SQLite_Database_Access.DB_RegMarkets_IMPORT()
+        Assert.Equal(8D, CDec(MD_VELRELIN_Vars.Ar_DBRegMarkets(1, 21)))
+    End Sub
+
     ' The commander leaves his Cobra, stored in his ship list as its Loadout wrote it, and embarks
     ' again: the Embark entry names the ship by its ID alone, and the current ship takes its ID, name,
     ' ident, mass, cargo and jump range from the store.
