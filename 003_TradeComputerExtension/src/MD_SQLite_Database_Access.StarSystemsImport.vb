@@ -105,90 +105,94 @@ Partial Module MD_SQLite_Database_Access
 
         Dim zAZ As Integer = 0
         Dim zSp As Integer = 0
-        Using DBcon2 As SQLiteConnection = New SQLiteConnection(star_DS)
-            DBcon2.Open()
-            ' LIMIT 0 returns no rows, but the reader still reports FieldCount, which sets how
-            ' many columns are copied per row.
-            DBVerb = "SELECT * FROM public_Stars LIMIT 0"
-            Using DBcmd As SQLiteCommand = New SQLiteCommand(DBVerb, DBcon2)
-                Using DBread As SQLiteDataReader = DBcmd.ExecuteReader()
-                    DBread.Read()
+        Dim Ar_DBStarsB(,) As Object
+        Try
+            Using DBcon2 As SQLiteConnection = New SQLiteConnection(star_DS)
+                DBcon2.Open()
+                ' LIMIT 0 returns no rows, but the reader still reports FieldCount, which sets how
+                ' many columns are copied per row.
+                DBVerb = "SELECT * FROM public_Stars LIMIT 0"
+                Using DBcmd As SQLiteCommand = New SQLiteCommand(DBVerb, DBcon2)
+                    Using DBread As SQLiteDataReader = DBcmd.ExecuteReader()
+                        DBread.Read()
 
-                    Try
-                        zSp = DBread.FieldCount
-                    Catch ex As Exception
+                        Try
+                            zSp = DBread.FieldCount
+                        Catch ex As Exception
 
-                    End Try
+                        End Try
 
+                    End Using
+                End Using
+                DBcon2.Close()
+                DBcon2.Dispose()
+
+            End Using
+
+            Using DBcon3 As SQLiteConnection = New SQLiteConnection(star_DS)
+                DBcon3.Open()
+                DBVerb = "SELECT COUNT(*) FROM public_Stars"
+                Using DBcmd3 As SQLiteCommand = New SQLiteCommand(DBVerb, DBcon3)
+
+                    zAZ = Convert.ToInt32(DBcmd3.ExecuteScalar())
                 End Using
             End Using
-            DBcon2.Close()
-            DBcon2.Dispose()
 
-        End Using
+            ' Rows are zero-based and columns are sized from StarData, not from zSp. With zero rows,
+            ' zAZ - 1 is -1 and the first dimension is empty.
+            ReDim Ar_DBStarsB(zAZ - 1, UBound(StarData))
 
-        Using DBcon3 As SQLiteConnection = New SQLiteConnection(star_DS)
-            DBcon3.Open()
-            DBVerb = "SELECT COUNT(*) FROM public_Stars"
-            Using DBcmd3 As SQLiteCommand = New SQLiteCommand(DBVerb, DBcon3)
+            Dim DTs_Col(1) As DataColumn
 
-                zAZ = Convert.ToInt32(DBcmd3.ExecuteScalar())
-            End Using
-        End Using
+            DBVerb = "SELECT * FROM public_Stars ORDER BY ID"
+            Using DBcon4 As New SQLiteConnection(star_DS)
+                DBcon4.Open()
+                Using DBcmd4 As New SQLiteCommand(DBVerb, DBcon4)
+                    Using DBread4 As SQLiteDataReader = DBcmd4.ExecuteReader
+                        For r = 0 To zAZ - 1
 
-        ' Rows are zero-based and columns are sized from StarData, not from zSp. With zero rows,
-        ' zAZ - 1 is -1 and the first dimension is empty.
-        Dim Ar_DBStarsB(zAZ - 1, UBound(StarData)) As Object
+                            Application.DoEvents()
+                            If DBread4.HasRows Then
+                                DBread4.Read()
+                                For c = 0 To zSp - 1
 
-        Dim DTs_Col(1) As DataColumn
+                                    ' Columns 2 to 4 are the X, Y and Z coordinates and must end up as
+                                    ' Double.
+                                    If c >= 2 And c <= 4 Then
 
-        DBVerb = "SELECT * FROM public_Stars ORDER BY ID"
-        Using DBcon4 As New SQLiteConnection(star_DS)
-            DBcon4.Open()
-            Using DBcmd4 As New SQLiteCommand(DBVerb, DBcon4)
-                Using DBread4 As SQLiteDataReader = DBcmd4.ExecuteReader
-                    For r = 0 To zAZ - 1
-
-                        Application.DoEvents()
-                        If DBread4.HasRows Then
-                            DBread4.Read()
-                            For c = 0 To zSp - 1
-
-                                ' Columns 2 to 4 are the X, Y and Z coordinates and must end up as
-                                ' Double.
-                                If c >= 2 And c <= 4 Then
-
-                                    Try
-                                        Ar_DBStarsB(r, c) = DBread4.GetDouble(c)
-                                    Catch ex As Exception
                                         Try
+                                            Ar_DBStarsB(r, c) = DBread4.GetDouble(c)
+                                        Catch ex As Exception
+                                            Try
 
-                                            zz = DBread4.GetString(c)
-                                            Ar_DBStarsB(r, c) = Convert.ToDouble(zz.Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
-                                        Catch ex2 As Exception
-                                            ' A coordinate that cannot be read either way is
-                                            ' stored as 0 rather than failing the import.
-                                            Ar_DBStarsB(r, c) = 0
+                                                zz = DBread4.GetString(c)
+                                                Ar_DBStarsB(r, c) = Convert.ToDouble(zz.Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
+                                            Catch ex2 As Exception
+                                                ' A coordinate that cannot be read either way is
+                                                ' stored as 0 rather than failing the import.
+                                                Ar_DBStarsB(r, c) = 0
 
 
+                                            End Try
                                         End Try
-                                    End Try
-                                Else
+                                    Else
 
-                                    Ar_DBStarsB(r, c) = DBread4.GetValue(c)
-                                End If
-                            Next
+                                        Ar_DBStarsB(r, c) = DBread4.GetValue(c)
+                                    End If
+                                Next
 
-                        End If
+                            End If
 
-                    Next
+                        Next
+                    End Using
                 End Using
-            End Using
 
-        End Using
-        ' The flag is released before building the table, so other tasks can use the database
-        ' during Initialize_StarTable.
-        DatabaseOpen.Stars = False
+            End Using
+        Finally
+            ' The flag is released before building the table, so other tasks can use the database
+            ' during Initialize_StarTable, and also when a read throws.
+            DatabaseOpen.Stars = False
+        End Try
 
         Initialize_StarTable(Ar_DBStarsB)
         ' Set only after the table is built, so readers never see a half-filled table.
@@ -309,47 +313,56 @@ Partial Module MD_SQLite_Database_Access
         Dim Sys As Object() = StarData
         Dim CmdText As String
         Dim DBcon As New SQLiteConnection
-        DBcon.ConnectionString = "Data Source=" + AppPath + "\DB\VELRELIN_Stars.db;"
-        DBcon.Open()
+        Try
+            DBcon.ConnectionString = "Data Source=" + AppPath + "\DB\VELRELIN_Stars.db;"
+            DBcon.Open()
 
-        ' "begin" and "end" wrap the insert in an explicit SQLite transaction; "end" is SQLite's
-        ' synonym for COMMIT.
-        Dim PragCmd8 As New SQLiteCommand("begin", DBcon)
-        PragCmd8.ExecuteNonQuery()
+            ' "begin" and "end" wrap the insert in an explicit SQLite transaction; "end" is SQLite's
+            ' synonym for COMMIT.
+            Dim PragCmd8 As New SQLiteCommand("begin", DBcon)
+            PragCmd8.ExecuteNonQuery()
 
-        CmdText = "INSERT INTO public_Stars (ID, `StarName`,`X`,`Y`,`Z`,`State`,`Note`,`Class`,`Faction`,`FactionState`,`Government`,`Security`,`Economy`,`Allegiance`,`Population`,`LastUpdate`,`PowerID`,`SystemAddress`,`Visits`) VALUES (@colID,@colName,@colX,@colY,@colZ,@colState,@colNote,@colClass,@colFaction,@colFactionState,@colGov,@colSec,@colEco,@colAll,@colPop,@colLastUpdate,@colPID,@ColAddress,@colVisits)"
+            CmdText = "INSERT INTO public_Stars (ID, `StarName`,`X`,`Y`,`Z`,`State`,`Note`,`Class`,`Faction`,`FactionState`,`Government`,`Security`,`Economy`,`Allegiance`,`Population`,`LastUpdate`,`PowerID`,`SystemAddress`,`Visits`) VALUES (@colID,@colName,@colX,@colY,@colZ,@colState,@colNote,@colClass,@colFaction,@colFactionState,@colGov,@colSec,@colEco,@colAll,@colPop,@colLastUpdate,@colPID,@ColAddress,@colVisits)"
 
-        Dim DBcmd As SQLiteCommand = New SQLiteCommand(CmdText, DBcon)
-        ' Sys(k) binds to the k-th column in the INSERT list, from ID at 1 to Visits at 19.
-        DBcmd.Parameters.AddWithValue("@colID", Sys(1))
-        DBcmd.Parameters.AddWithValue("@colName", Sys(2))
-        DBcmd.Parameters.AddWithValue("@colX", Sys(3))
-        DBcmd.Parameters.AddWithValue("@colY", Sys(4))
-        DBcmd.Parameters.AddWithValue("@colZ", Sys(5))
-        DBcmd.Parameters.AddWithValue("@colState", Sys(6))
-        DBcmd.Parameters.AddWithValue("@colNote", Sys(7))
-        DBcmd.Parameters.AddWithValue("@colClass", Sys(8))
-        DBcmd.Parameters.AddWithValue("@colFaction", Sys(9))
-        DBcmd.Parameters.AddWithValue("@colFactionState", Sys(10))
-        DBcmd.Parameters.AddWithValue("@colGov", Sys(11))
-        DBcmd.Parameters.AddWithValue("@colSec", Sys(12))
-        DBcmd.Parameters.AddWithValue("@colEco", Sys(13))
-        DBcmd.Parameters.AddWithValue("@colAll", Sys(14))
-        DBcmd.Parameters.AddWithValue("@colPop", Sys(15))
-        DBcmd.Parameters.AddWithValue("@colLastUpdate", Sys(16))
-        DBcmd.Parameters.AddWithValue("@colPID", Sys(17))
-        DBcmd.Parameters.AddWithValue("@ColAddress", Sys(18))
-        DBcmd.Parameters.AddWithValue("@colVisits", Sys(19))
+            Dim DBcmd As SQLiteCommand = New SQLiteCommand(CmdText, DBcon)
+            ' Sys(k) binds to the k-th column in the INSERT list, from ID at 1 to Visits at 19.
+            DBcmd.Parameters.AddWithValue("@colID", Sys(1))
+            DBcmd.Parameters.AddWithValue("@colName", Sys(2))
+            DBcmd.Parameters.AddWithValue("@colX", Sys(3))
+            DBcmd.Parameters.AddWithValue("@colY", Sys(4))
+            DBcmd.Parameters.AddWithValue("@colZ", Sys(5))
+            DBcmd.Parameters.AddWithValue("@colState", Sys(6))
+            DBcmd.Parameters.AddWithValue("@colNote", Sys(7))
+            DBcmd.Parameters.AddWithValue("@colClass", Sys(8))
+            DBcmd.Parameters.AddWithValue("@colFaction", Sys(9))
+            DBcmd.Parameters.AddWithValue("@colFactionState", Sys(10))
+            DBcmd.Parameters.AddWithValue("@colGov", Sys(11))
+            DBcmd.Parameters.AddWithValue("@colSec", Sys(12))
+            DBcmd.Parameters.AddWithValue("@colEco", Sys(13))
+            DBcmd.Parameters.AddWithValue("@colAll", Sys(14))
+            DBcmd.Parameters.AddWithValue("@colPop", Sys(15))
+            DBcmd.Parameters.AddWithValue("@colLastUpdate", Sys(16))
+            DBcmd.Parameters.AddWithValue("@colPID", Sys(17))
+            DBcmd.Parameters.AddWithValue("@ColAddress", Sys(18))
+            DBcmd.Parameters.AddWithValue("@colVisits", Sys(19))
 
-        DBcmd.ExecuteNonQuery()
+            DBcmd.ExecuteNonQuery()
 
-        Dim PragCmd9 As New SQLiteCommand("end", DBcon)
-        PragCmd9.ExecuteNonQuery()
+            Dim PragCmd9 As New SQLiteCommand("end", DBcon)
+            PragCmd9.ExecuteNonQuery()
 
-        PragCmd9.Dispose()
-        DBcon.Close()
-        DBcon.Dispose()
-        DatabaseOpen.Stars = False
+            PragCmd9.Dispose()
+            DBcon.Close()
+            DBcon.Dispose()
+        Catch
+            ' A statement that throws leaves its transaction open: it is rolled back and the
+            ' connection closed, so the file is not left locked.
+            If DBcon.State = ConnectionState.Open AndAlso Not DBcon.AutoCommit Then Call New SQLiteCommand("rollback", DBcon).ExecuteNonQuery()
+            DBcon.Dispose()
+            Throw
+        Finally
+            DatabaseOpen.Stars = False
+        End Try
     End Sub
 
 
