@@ -272,6 +272,8 @@ Partial Module MD_Journal
                 Event_SellMicroResources()
             Case "SellOrganicData"
                 Event_SellOrganicData()
+            Case "SellShipOnRebuy"
+                Event_SellShipOnRebuy()
             Case "SellSuit"
                 Event_SellSuit()
             Case "SellWeapon"

@@ -263,8 +263,7 @@ Public Class JournalEventsTests
     End Sub
 
     ' On the rebuy screen in his Cobra, the commander sells his Adder stored at Galileo: the Adder's
-    ' bit leaves the station's mask and the Cobra's stays. The entry, as the reader parsed it, is
-    ' handed to its handler.
+    ' bit leaves the station's mask and the Cobra's stays.
     <Fact>
     Sub SellShipOnRebuy_OfAStoredShip_ClearsTheSoldShipsType()
         DatabasesWithGalileo(136)
@@ -275,7 +274,6 @@ Public Class JournalEventsTests
         MD_VELRELIN_Vars.CurrentShip.ShipTypeID = 3
         MD_VELRELIN_Vars.Ar_StationBubble = {1}
         Feed("{ ""timestamp"":""2026-12-14T10:00:00Z"", ""event"":""SellShipOnRebuy"", ""ShipType"":""adder"", ""SellShipId"":2, ""ShipPrice"":200 }")
-        MD_Journal.Event_SellShipOnRebuy()
 
         Assert.Equal(8D, CDec(MD_VELRELIN_Vars.Ar_DBRegMarkets(1, 21)))
         MD_SQLite_Database_Access.DB_RegMarkets_IMPORT()
