@@ -577,7 +577,8 @@ Public Class Panel_Minimap
                            Value_Rad.Text = Format(Current.PlanetRadius, "#,##0") & " KM"
                        End Sub)
 
-        For i As Integer = 0 To AzObjects - 1
+        ' CreateArray builds no slots for more than 99 objects, so then none is drawn.
+        For i As Integer = 0 To If(AzObjects > 99, 0, AzObjects) - 1
             ' This copy gives each queued lambda its own index instead of the shared loop
             ' variable.
             Dim ObjID = i

@@ -82,4 +82,36 @@ Public Class OverlayPanelsTests
         End Using
     End Sub
 
+    ' A body with 120 places, more than the 99 slots the minimap builds: no slot is built, and an
+    ' update draws none instead of failing on a slot that does not exist.
+    <Fact>
+    Sub Minimap_ABodyWithMoreThan99PlacesUpdatesWithoutSlots()
+        MD_VELRELIN_Vars.AzObjects = 120
+        MD_VELRELIN_Vars.Ar_Objects = New Object(119, 8) {}
+        For i = 0 To 119
+            MD_VELRELIN_Vars.Ar_Objects(i, 1) = 2
+            MD_VELRELIN_Vars.Ar_Objects(i, 2) = 1
+            MD_VELRELIN_Vars.Ar_Objects(i, 3) = "PLACE " & i
+            MD_VELRELIN_Vars.Ar_Objects(i, 4) = 30.0
+            MD_VELRELIN_Vars.Ar_Objects(i, 5) = 40.1
+            MD_VELRELIN_Vars.Ar_Objects(i, 7) = 10.0
+        Next
+        MD_VELRELIN_Vars.Ar_DBStore = New Object(1, 3) {}
+        MD_VELRELIN_Vars.Ar_DBStore(1, 3) = 0
+        MD_VELRELIN_Vars.ICO_Locations = {New System.Drawing.Bitmap(8, 8)}
+        MD_VELRELIN_Vars.Current.PlanetRadius = 3000
+        MD_VELRELIN_Vars.Current.Latitude = 30.0
+        MD_VELRELIN_Vars.Current.Longitude = 40.0
+
+        Using map As New Panel_Minimap()
+            Dim handle = map.Handle
+            map.MapRange = 400
+            map.AutoRange = False
+            map.CreateArray()
+            map.UpdateObjects()
+            Application.DoEvents()
+            Assert.Empty(map.Controls.Find("Obj1", True))
+        End Using
+    End Sub
+
 End Class
