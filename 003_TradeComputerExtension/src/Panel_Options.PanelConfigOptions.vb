@@ -355,6 +355,16 @@ Partial Public Class Panel_Options
             Value_X.Text = Panel_Factions.Left
             PID = 23
         End If
+        If PANEL = "SHOPPING" Then
+            Value_Y.Text = Panel_Shopping.Top
+            Value_X.Text = Panel_Shopping.Left
+            PID = 24
+        End If
+        If PANEL = "MISSIONS" Then
+            Value_Y.Text = Panel_Missions.Top
+            Value_X.Text = Panel_Missions.Left
+            PID = 25
+        End If
         ' Clearing the selection before hiding keeps a later pick of the same panel able to raise
         ' SelectedIndexChanged.
         LB_Panels.SelectedIndex = -1 : LB_Panels.Visible = False                 'End

@@ -1,7 +1,8 @@
 Imports System.Data.SQLite
 
 ' Panels of the overlay, through their own routines: the Notes panel's star system notes (a search
-' entered in TB_Enter, Setup_Notes building the tree, Save_Notes writing the note box back).
+' entered in TB_Enter, Setup_Notes building the tree, Save_Notes writing the note box back), and the
+' Options panel's panel positions (a panel chosen from LB_Panels, an X or Y typed into TB_Value).
 <Collection("Main program state")>
 Public Class OptionsTests
 
@@ -79,6 +80,19 @@ Public Class OptionsTests
 
         Assert.Equal({"alamo note", "lave note, sold here"}, Sqlite("DB/VELRELIN_Stars.db", "SELECT Note FROM public_Stars ORDER BY ID"))
         Assert.Equal("alamo note", MD_VELRELIN_Vars.Ar_DBStars(1, 7))
+    End Sub
+
+    ' The panel position list: choosing MISSIONS shows where the missions panel stands in X and Y.
+    <Fact>
+    Sub PanelPosition_ChoosingMissionsShowsItsPlace()
+        Global.Trade_Computer_Extension.My.MyProject.Forms.Panel_Missions.Location = New System.Drawing.Point(345, 123)
+
+        Using panel As New Panel_Options()
+            Raise(panel.BTN_PanelPosition, "OnClick", EventArgs.Empty)
+            panel.LB_Panels.SelectedItem = "MISSIONS"
+
+            Assert.Equal({"345", "123"}, {panel.Value_X.Text, panel.Value_Y.Text})
+        End Using
     End Sub
 
 End Class
