@@ -336,7 +336,7 @@ Partial Public Class Panel_Options
                 If PID <> 99 Then
                     Ar_DBPanel(PID, 3) = Value
                 Else
-                    My.Settings.CamTop = Value
+                    My.Settings.CamLeft = Value
                 End If
 
                 Panel_SetPosition(Value, PID)
@@ -348,7 +348,7 @@ Partial Public Class Panel_Options
                 If PID <> 99 Then
                     Ar_DBPanel(PID, 4) = Value
                 Else
-                    My.Settings.CamLeft = Value
+                    My.Settings.CamTop = Value
                 End If
 
                 Panel_SetPosition(Value, PID)

@@ -95,4 +95,22 @@ Public Class OptionsTests
         End Using
     End Sub
 
+    ' The camera's position in the same list: an X typed for it moves the camera across (its Left),
+    ' not down.
+    <Fact>
+    Sub PanelPosition_AnXTypedForTheCameraSetsItsLeft()
+        Global.Trade_Computer_Extension.My.MySettings.Default.CamLeft = 100
+        Global.Trade_Computer_Extension.My.MySettings.Default.CamTop = 200
+
+        Using panel As New Panel_Options()
+            Raise(panel.BTN_PanelPosition, "OnClick", EventArgs.Empty)
+            panel.LB_Panels.SelectedItem = "CAMERA"
+            Raise(panel.Value_X, "OnClick", EventArgs.Empty)
+            panel.TB_Value.Text = "500"
+            Raise(panel.TB_Value, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+        End Using
+
+        Assert.Equal({500, 200}, {Global.Trade_Computer_Extension.My.MySettings.Default.CamLeft, Global.Trade_Computer_Extension.My.MySettings.Default.CamTop})
+    End Sub
+
 End Class
