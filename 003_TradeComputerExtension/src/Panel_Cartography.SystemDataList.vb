@@ -165,21 +165,22 @@ Partial Public Class Panel_Cartography
         ' the end.
         Panel_SystemContent.Visible = False
         Panel_SystemContent.SuspendLayout()
+        ' The badges of the previous draw are disposed, which also takes them off their icon.
         For p = 0 To ContentPics.Length - 1
             Dim pb As PictureBox = ContentPics(p)
-            If pb.Controls.Count > 0 Then
-                pb.Controls.RemoveAt(0)
-            End If
+            Do While pb.Controls.Count > 0
+                pb.Controls(0).Dispose()
+            Loop
         Next
         Panel_SystemContent.Refresh()
-        ' Labels from the previous draw are removed in pairs by index. This relies on every
-        ' unselected icon adding exactly one "ObjName" and one "ObjType" label.
+        ' Labels from the previous draw are disposed (which also removes them) in pairs by index.
+        ' This relies on every unselected icon adding exactly one "ObjName" and one "ObjType" label.
         Dim ObjName() As Control = Panel_SystemContent.Controls.Find("ObjName", True)
         Dim ObjType() As Control = Panel_SystemContent.Controls.Find("ObjType", True)
 
         For e = 0 To ObjName.Length - 1
-            Panel_SystemContent.Controls.Remove(ObjName(e))
-            Panel_SystemContent.Controls.Remove(ObjType(e))
+            ObjName(e).Dispose()
+            ObjType(e).Dispose()
         Next
 
         If IDSelected <= 10 + startnumber And IDSelected >= 1 + startnumber Then

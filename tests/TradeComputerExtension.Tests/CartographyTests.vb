@@ -96,4 +96,34 @@ Public Class CartographyTests
         End Using
     End Sub
 
+    ' Twelve stars in the system list, re-sorted by name: the name and class labels of the first
+    ' draw are disposed, not only taken off the panel, so no window handles gather.
+    <Fact>
+    Sub SystemList_ReSortingDisposesTheLabelsOfTheLastDraw()
+        ScannedStars(Enumerable.Range(1, 12).SelectMany(Function(n) New Object() {"TEST " & ChrW(76 - n), n, "0"}).ToArray())
+        For s = 1 To 12
+            For c = 3 To 24
+                If c <> 4 AndAlso c <> 12 AndAlso c <> 16 AndAlso c <> 17 Then MD_VELRELIN_Vars.Ar_CartoStars(s, c) = 0
+            Next
+            MD_VELRELIN_Vars.Ar_CartoStars(s, 3) = CDec(s)
+        Next
+
+        Using panel As New Panel_Cartography()
+            Dim field = Function(name As String) GetType(Panel_Cartography).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            field("CL_Star").SetValue(panel, MD_VELRELIN_Functions.CheckLang("STAR"))
+            field("ContentPics").SetValue(panel, Enumerable.Range(1, 10).Select(Function(n) CType(panel.Controls.Find("PIC_Body" & n, True)(0), PictureBox)).ToArray())
+            panel.Create_Systemdata(1)
+            panel.Sort_SystemData()
+            panel.Show_SystemData()
+            Dim labels = panel.Controls.Find("ObjName", True).Concat(panel.Controls.Find("ObjType", True)).ToList()
+
+            MD_VELRELIN_Vars.VELRELIN_Color = System.Drawing.Color.Orange
+            panel.BTN_SortByDistance.BackColor = MD_VELRELIN_Vars.VELRELIN_Color
+            OptionsTests.Raise(panel.BTN_SortByName, "OnClick", EventArgs.Empty)
+
+            Assert.Equal(18, labels.Count)
+            Assert.All(labels, Sub(l) Assert.True(l.IsDisposed))
+        End Using
+    End Sub
+
 End Class
