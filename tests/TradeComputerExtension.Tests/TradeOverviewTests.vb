@@ -91,7 +91,7 @@ Public Class TradeOverviewTests
     <Fact>
     Sub RareFoundOnlyInUnregisteredMarkets_IsListedWithoutAge()
         MD_VELRELIN_Vars.AzRares = 1
-        MD_VELRELIN_Vars.Ar_DBRares = New Object(1, 4) {}
+        MD_VELRELIN_Vars.Ar_DBRares = New Object(1, 8) {}
         MD_VELRELIN_Vars.Ar_DBRares(1, 1) = 1001
         MD_VELRELIN_Vars.Ar_DBRares(1, 2) = "LAVIAN BRANDY"
         MD_VELRELIN_Vars.Ar_DBRares(1, 4) = 5000
