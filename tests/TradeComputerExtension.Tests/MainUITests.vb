@@ -59,7 +59,8 @@ Public Class MainUITests
         MD_VELRELIN_Vars.Show_Waypoint = True
         MD_VELRELIN_Vars.Saving = False
         MD_VELRELIN_Vars.HotKeystroke = False
-        ' The waypoints are closed.
+        ' The waypoints are closed, and the flight plan is empty.
+        MD_VELRELIN_Vars.Waypoints.Clear()
         Global.Trade_Computer_Extension.My.MyProject.Forms.Panel_Waypoints.FRM_FlightPlan.Visible = False
         Dim hotkey = Message.Create(panel.Handle, MD_VELRELIN_Vars.WM_HOTKEY, New IntPtr(12), IntPtr.Zero)
         ' The hotkeys act only while the main panel is shown; its own start is left out here.

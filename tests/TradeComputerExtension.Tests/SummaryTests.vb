@@ -43,21 +43,27 @@ Public Class SummaryTests
         MD_VELRELIN_Vars.Current.StarID = 1
         MD_VELRELIN_Vars.Ar_DBStars = New Object(1, 8) {}
         MD_VELRELIN_Vars.Ar_DBStars(1, 8) = 0
+        ' The star types the other tests loaded are put back afterwards.
+        Dim starTypes = MD_VELRELIN_Vars.Ar_DBStarTypes
         MD_VELRELIN_Vars.Ar_DBStarTypes = New Object(0, 3) {}
         MD_VELRELIN_Vars.Ar_DBStarTypes(0, 3) = 0
         Dim shown = GetType(Control).GetField("is_visible", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
 
+        Dim afterScroll, afterReopen As Boolean
         Using panel As New Panel_Sum2()
             shown.SetValue(panel, True)
             panel.Show_Summary()
             For i = 1 To pagesDown
                 GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(panel.BTN_ScrollDown, {EventArgs.Empty})
             Next
-            Dim afterScroll = SetToShow(panel.BTN_ScrollDown)
+            afterScroll = SetToShow(panel.BTN_ScrollDown)
             panel.Show_Panel()
-            Assert.Equal({expected, expected}, {afterScroll, SetToShow(panel.BTN_ScrollDown)})
+            afterReopen = SetToShow(panel.BTN_ScrollDown)
             shown.SetValue(panel, False)
         End Using
+        MD_VELRELIN_Vars.Ar_DBStarTypes = starTypes
+
+        Assert.Equal({expected, expected}, {afterScroll, afterReopen})
     End Sub
 
     ' The locations block shows the body's temperature, gravity and pressure in K, G and atmospheres.
