@@ -247,9 +247,9 @@ Public Class Setup
     Private Sub TextBox_StationsFile_TextChanged(sender As Object, e As EventArgs) Handles TextBox_StationsFile.TextChanged
         If UpdateUI = True Then Exit Sub
         DownloadServerAddressStations(If(ComboBox_ServerSelect.Visible, SelectedServerID, DownloadServerAddressStations.Count - 1)) = TextBox_StationsFile.Text
-        ' When the name box is hidden, an existing entry is being edited and is saved at once.
-        ' While it shows, only the Verify button's visibility is updated.
-        If TextBox_ServerName.Visible = False Then
+        ' While the combo box shows, an existing entry is being edited and is saved at once.
+        ' While adding, only the Verify button's visibility is updated.
+        If ComboBox_ServerSelect.Visible = True Then
             Save_AppConfig()
             Exit Sub
         End If
@@ -263,7 +263,7 @@ Public Class Setup
     Private Sub TextBox_SystemsFile_TextChanged(sender As Object, e As EventArgs) Handles TextBox_SystemsFile.TextChanged
         If UpdateUI = True Then Exit Sub
         DownloadServerAddressSystems(If(ComboBox_ServerSelect.Visible, SelectedServerID, DownloadServerAddressSystems.Count - 1)) = TextBox_SystemsFile.Text
-        If TextBox_ServerName.Visible = False Then
+        If ComboBox_ServerSelect.Visible = True Then
             Save_AppConfig()
             Exit Sub
         End If

@@ -1,7 +1,7 @@
 Imports NorriVan
 Imports Newtonsoft.Json.Linq
 
-' The relay's download retry, a server added or removed in Setup, and the power and z of every system in
+' The relay's download retry, a server added, removed or edited in Setup, and the power and z of every system in
 ' Systems.jsonl (issue 15). Needs MONO_IOMAP=all and a display (xvfb-run), see the README.
 Public Class RelayRetryAndSystemsTests
     Inherits RelayFixture
@@ -98,6 +98,28 @@ Public Class RelayRetryAndSystemsTests
         Assert.Equal("Download by Browser", selected)
         LoadRelay(Main)
         Assert.Equal("Download by Browser", Files.DownloadServerNames(Launch.SelectedServerID))
+    End Sub
+
+    <Fact>
+    Sub Setup_ALinkEditedAfterACancelledAddIsSaved()
+        WriteRelayConfig(Main, 1)
+        LoadRelay(Main)
+        Launch.SetupOnly = True
+        Dim f As New Setup()
+        Try
+            f.Show()
+            f.Button_ServerConfig.PerformClick()
+            f.Button_ServerAdd.PerformClick() ' Add Server
+            f.Button_ServerAdd.PerformClick() ' Cancel
+            f.TextBox_StationsFile.Text = "http://127.0.0.1:1/moved/galaxy_stations.json.gz"
+        Finally
+            f.Hide()
+            f.Dispose()
+            Launch.SetupOnly = False
+        End Try
+
+        LoadRelay(Main)
+        Assert.Equal("http://127.0.0.1:1/moved/galaxy_stations.json.gz", Files.DownloadServerAddressStations(0))
     End Sub
 
     ''' <summary>A populated system of the dump, with no factions, bodies or stations.</summary>
