@@ -494,14 +494,14 @@ Public Class Setup
     End Sub
 
     ''' <summary>
-    ''' Sends a HEAD request and returns True only for status OK. GetResponse throws on error
-    ''' statuses and network failures, and a response that is not HTTP fails the cast; both land in
-    ''' the Catch and return False.
+    ''' Sends a HEAD request and returns True only for status OK. A malformed or unsupported
+    ''' address, error statuses and network failures throw, and a response that is not HTTP fails
+    ''' the cast; all land in the Catch and return False.
     ''' </summary>
     Public Function URLExists(url As String) As Boolean
-        Dim request As WebRequest = WebRequest.Create(url)
-        request.Method = "HEAD"
         Try
+            Dim request As WebRequest = WebRequest.Create(url)
+            request.Method = "HEAD"
             Using response As HttpWebResponse = DirectCast(request.GetResponse, HttpWebResponse)
                 If response.StatusCode.ToString = "OK" Then
                     Return True

@@ -1,7 +1,7 @@
 Imports NorriVan
 Imports Newtonsoft.Json.Linq
 
-' The relay's download retry, a server added, removed or edited in Setup, and the power and z of every system in
+' The relay's download retry, a server added, removed, edited or verified in Setup, and the power and z of every system in
 ' Systems.jsonl (issue 15). Needs MONO_IOMAP=all and a display (xvfb-run), see the README.
 Public Class RelayRetryAndSystemsTests
     Inherits RelayFixture
@@ -120,6 +120,35 @@ Public Class RelayRetryAndSystemsTests
 
         LoadRelay(Main)
         Assert.Equal("http://127.0.0.1:1/moved/galaxy_stations.json.gz", Files.DownloadServerAddressStations(0))
+    End Sub
+
+    <Fact>
+    Sub Setup_VerifyMarksLinksOfAnUnsupportedAddressRed()
+        Server = StartServer(Port)
+        WriteRelayConfig(Main, Port)
+        LoadRelay(Main)
+        Launch.SetupOnly = True
+        Dim f As New Setup()
+        Try
+            f.Show()
+            f.Button_ServerConfig.PerformClick()
+            f.Button_ServerAdd.PerformClick()
+            f.TextBox_ServerName.Text = "Typed server"
+            ' A link typed without its scheme, then one of a scheme that has no HEAD.
+            f.TextBox_StationsFile.Text = "www.example.com/galaxy_stations.json.gz"
+            f.TextBox_SystemsFile.Text = "http://127.0.0.1:" & Port & "/dump/systemsPopulated.json.gz"
+            f.Button_ServerConfig_Exit.PerformClick() ' Verify Links
+            Assert.Equal(Drawing.Color.Red, f.TextBox_StationsFile.ForeColor)
+            Assert.Equal(Drawing.Color.LimeGreen, f.TextBox_SystemsFile.ForeColor)
+            f.TextBox_SystemsFile.Text = "ftp://127.0.0.1:" & Port & "/dump/systemsPopulated.json.gz"
+            f.Button_ServerConfig_Exit.PerformClick()
+            Assert.Equal(Drawing.Color.Red, f.TextBox_SystemsFile.ForeColor)
+            Assert.False(f.Button_ServerRemove.Visible)
+        Finally
+            f.Hide()
+            f.Dispose()
+            Launch.SetupOnly = False
+        End Try
     End Sub
 
     ''' <summary>A populated system of the dump, with no factions, bodies or stations.</summary>
