@@ -290,7 +290,7 @@ Partial Module MD_Journal
         If ClassicUI = True Then
             If Auto_Main_hide = True And Panel_Classic.Opacity = 0 Then Show_MainUI()
         Else
-            If Auto_Main_hide = True And Not (Panel_MainUI.Opacity = 0) Then Show_MainUI()
+            If Auto_Main_hide = True And Panel_MainUI.Opacity = 0 Then Show_MainUI()
         End If
 
     End Sub

@@ -342,6 +342,40 @@ Public Class JournalEventsTests
         Assert.Equal(notes, CStr(MD_Query.Get_ExplorationData("TRIP")(1, 18)))
     End Sub
 
+    ' The interface hidden by the program (not by the commander) on the main panel, with auto hide on:
+    ' an interdiction escaped shows it again, as on the classic panel.
+    <Fact>
+    Sub EscapeInterdiction_WithTheInterfaceHiddenByAutoHide_ShowsItAgain()
+        Dim mainUI = Global.Trade_Computer_Extension.My.MyProject.Forms.Panel_MainUI
+        Dim kept = {MD_VELRELIN_Vars.AutoHide_UI, MD_VELRELIN_Vars.Show_Summary, MD_VELRELIN_Vars.Show_Cargo, MD_VELRELIN_Vars.Show_Waypoint}
+        Dim keptPanels = MD_VELRELIN_Vars.Ar_DBPanel
+        ' The panel counts as shown; its own start is left out here.
+        Dim shown = GetType(Control).GetField("is_visible", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        MD_VELRELIN_Vars.Ar_DBPanel = New Object(20, 7) {}
+        MD_VELRELIN_Vars.Ar_DBPanel(1, 6) = 100
+        MD_VELRELIN_Vars.ClassicUI = False
+        MD_VELRELIN_Vars.VELRELIN_start = False
+        MD_VELRELIN_Vars.EveRep.Flight = False
+        MD_VELRELIN_Vars.Show_Summary = False : MD_VELRELIN_Vars.Show_Cargo = False : MD_VELRELIN_Vars.Show_Waypoint = False
+        MD_VELRELIN_Vars.AutoHide_UI = True
+        MD_VELRELIN_Vars.Main_Hide = True : MD_VELRELIN_Vars.Auto_Main_hide = True
+        mainUI.Opacity = 0
+        shown.SetValue(mainUI, True)
+        Dim stillHidden As Boolean
+        Try
+            Feed("{ ""timestamp"":""2026-12-14T10:00:00Z"", ""event"":""EscapeInterdiction"", ""Interdictor"":""Jet Corp."", ""IsPlayer"":false }")
+            stillHidden = MD_VELRELIN_Vars.Auto_Main_hide
+        Finally
+            shown.SetValue(mainUI, False)
+            MD_VELRELIN_Vars.AutoHide_UI = kept(0) : MD_VELRELIN_Vars.Show_Summary = kept(1) : MD_VELRELIN_Vars.Show_Cargo = kept(2) : MD_VELRELIN_Vars.Show_Waypoint = kept(3)
+            MD_VELRELIN_Vars.Ar_DBPanel = keptPanels
+            MD_VELRELIN_Vars.Main_Hide = False : MD_VELRELIN_Vars.Auto_Main_hide = False
+        End Try
+
+        Assert.Equal(1.0, mainUI.Opacity, 2)
+        Assert.False(stillHidden)
+    End Sub
+
     ' At the start, the journals begun at or after the last processed time are replayed once the
     ' commander agrees, from the oldest of them to the newest, here the second part of a session
     ' named in the dated form; the journal processed before is not read again.
