@@ -237,12 +237,12 @@ Partial Module MD_Journal
 
                 ListNames.Add(UCase(JList(a)("Name")))
                 ListAmount.Add(JList(a)("Count"))
-                ListAmountSum += ListAmount(a)
 
                 Dim MatID As Int64 = Cargo_FindGoodID(ListNames(a))
 
                 ' Only ingredients for which IsMaterial is True after the lookup are deducted, and
-                ' the flag is reset before the next ingredient.
+                ' the flag is reset before the next ingredient. The others are summed as cargo.
+                If IsMaterial = False Then ListAmountSum += ListAmount(a)
                 If IsMaterial = True Then
                     IsMaterial = False
                     For b As Integer = 0 To AzCargoMats - 1
@@ -261,8 +261,8 @@ Partial Module MD_Journal
             Next
 
             If EveRep.Cargo = True Then Panel_EventReporter.EventBar(CheckLang("CARGO REMOVED"), 3, 2, 1000)
-            ' The sum covers every ingredient, material or not; for example, Iron 3 and Nickel 2
-            ' lower CargoUsed by 5.
+            ' The sum covers the ingredients that are no materials, as materials take no cargo
+            ' space; for example, Iron 3 and Nickel 2 leave CargoUsed as it is.
             CurrentShip.CargoUsed -= ListAmountSum
 
         Catch ex As Exception

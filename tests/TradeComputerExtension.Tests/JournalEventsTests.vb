@@ -342,6 +342,36 @@ Public Class JournalEventsTests
         Assert.Equal(notes, CStr(MD_Query.Get_ExplorationData("TRIP")(1, 18)))
     End Sub
 
+    ' An engineer's craft with Iron 3 and Nickel 2, materials the commander holds 5 of each: the
+    ' materials go down by their counts and the cargo in use stays, as materials take no cargo space.
+    <Fact>
+    Sub EngineerCraft_WithMaterialIngredients_LowersTheMaterialsAndNotTheCargo()
+        Dim kept = {MD_VELRELIN_Vars.Ar_Materials, MD_VELRELIN_Vars.Ar_CargoMats}
+        Dim keptCounts = {MD_VELRELIN_Vars.AzGoods, MD_VELRELIN_Vars.AzRares, MD_VELRELIN_Vars.AzMaterials, MD_VELRELIN_Vars.AzCargoMats}
+        Try
+            MD_VELRELIN_Vars.AzGoods = 0 : MD_VELRELIN_Vars.AzRares = 0
+            MD_VELRELIN_Vars.Ar_Materials = New Object(2, 3) {}
+            MD_VELRELIN_Vars.Ar_Materials(1, 1) = 26 : MD_VELRELIN_Vars.Ar_Materials(1, 3) = "Iron"
+            MD_VELRELIN_Vars.Ar_Materials(2, 1) = 29 : MD_VELRELIN_Vars.Ar_Materials(2, 3) = "Nickel"
+            MD_VELRELIN_Vars.AzMaterials = 2
+            MD_VELRELIN_Vars.Ar_CargoMats = New Object(1, 3) {}
+            MD_VELRELIN_Vars.Ar_CargoMats(0, 1) = 26 : MD_VELRELIN_Vars.Ar_CargoMats(0, 3) = 5
+            MD_VELRELIN_Vars.Ar_CargoMats(1, 1) = 29 : MD_VELRELIN_Vars.Ar_CargoMats(1, 3) = 5
+            MD_VELRELIN_Vars.AzCargoMats = 2
+            MD_VELRELIN_Vars.VELRELIN_start = True
+            MD_VELRELIN_Vars.EveRep.Cargo = False
+            MD_VELRELIN_Vars.CurrentShip.CargoUsed = 8
+            Feed("{ ""timestamp"":""2026-12-14T10:00:00Z"", ""event"":""EngineerCraft"", ""Engineer"":""Felicity Farseer"", ""EngineerID"":300100, ""Blueprint"":""FSD_LongRange"", ""Level"":1, ""Ingredients"":[ { ""Name"":""iron"", ""Count"":3 }, { ""Name"":""nickel"", ""Count"":2 } ] }")
+
+            Assert.Equal({2, 3}, {CInt(MD_VELRELIN_Vars.Ar_CargoMats(0, 3)), CInt(MD_VELRELIN_Vars.Ar_CargoMats(1, 3))})
+            Assert.Equal(8, CInt(MD_VELRELIN_Vars.CurrentShip.CargoUsed))
+        Finally
+            MD_VELRELIN_Vars.Ar_Materials = kept(0) : MD_VELRELIN_Vars.Ar_CargoMats = kept(1)
+            MD_VELRELIN_Vars.AzGoods = keptCounts(0) : MD_VELRELIN_Vars.AzRares = keptCounts(1) : MD_VELRELIN_Vars.AzMaterials = keptCounts(2) : MD_VELRELIN_Vars.AzCargoMats = keptCounts(3)
+            MD_VELRELIN_Vars.VELRELIN_start = False
+        End Try
+    End Sub
+
     ' The interface hidden by the program (not by the commander) on the main panel, with auto hide on:
     ' an interdiction escaped shows it again, as on the classic panel.
     <Fact>
