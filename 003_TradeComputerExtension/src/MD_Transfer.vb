@@ -18,8 +18,8 @@ Module MD_Transfer
         Dim AzDatabase As Integer = 0
         Dim AzColumns As Integer = 0
 
-        ' Any exception in this routine ends in the empty Catch at the end. The caller gets no
-        ' signal, and the target arrays keep whatever had been written up to that point.
+        ' Any exception in this routine ends in the Catch at the end, which stops the transfer as
+        ' a halt does, so the partial or earlier arrays never reach the live databases.
         Try
             'SQLite Version
             Dim Z, X As Long
@@ -459,6 +459,7 @@ Module MD_Transfer
             End If
 
         Catch ex As Exception
+            Transfer_Halted = True
         End Try
     End Sub
 
