@@ -409,46 +409,50 @@ Partial Module MD_SQLite_Database_Access
         ' RouteFolder is used as the whole Data Source, so it must be the path of the database
         ' file itself.
         Routedb = New SQLiteConnection("Data Source=" & RouteFolder & ";")
-        Routedb.Open()
+        ' A failed insert still closes the file, which drops its open transaction, and frees the
+        ' routes, so later saves do not wait on this one for ever.
+        Try
+            Routedb.Open()
 
-        Dim myCommand = New SQLiteCommand("begin", Routedb)
-        myCommand.ExecuteNonQuery()
-
-        For L = 1 To AzTradeReg
-
-            ' A missing distance is stored as 0. The 0 is also written back into Ar_TradeReg, so
-            ' later readers of the array see it too.
-            If IsNothing(Ar_TradeReg(L, 4)) Then Ar_TradeReg(L, 4) = 0
-
-            ' Parameters take Ar_TradeReg columns 1 to 10 in the order of this column list.
-            sql = "INSERT INTO public_RouteData (ID, `StationID`,`StarID`,`Distance`, `SGoodID`,`SPrice`,`BGoodID`, `BPrice`,`Balance`,`Profit`) VALUES (@colID,@colStationID,@colStarID,@colDistance,@colSGoodID,@colSPrice,@colBGoodID,@colBPrice,@colBalance,@colProfit)"
-
-            myCommand = New SQLiteCommand(sql, Routedb)
-            myCommand.Parameters.AddWithValue("@colID", Ar_TradeReg(L, 1))
-            myCommand.Parameters.AddWithValue("@colStationID", Ar_TradeReg(L, 2))
-            myCommand.Parameters.AddWithValue("@colStarID", Ar_TradeReg(L, 3))
-            myCommand.Parameters.AddWithValue("@colDistance", Ar_TradeReg(L, 4))
-            myCommand.Parameters.AddWithValue("@colSGoodID", Ar_TradeReg(L, 5))
-            myCommand.Parameters.AddWithValue("@colSPrice", Ar_TradeReg(L, 6))
-            myCommand.Parameters.AddWithValue("@colBGoodID", Ar_TradeReg(L, 7))
-            myCommand.Parameters.AddWithValue("@colBPrice", Ar_TradeReg(L, 8))
-            myCommand.Parameters.AddWithValue("@colBalance", Ar_TradeReg(L, 9))
-            myCommand.Parameters.AddWithValue("@colProfit", Ar_TradeReg(L, 10))
-
-
+            Dim myCommand = New SQLiteCommand("begin", Routedb)
             myCommand.ExecuteNonQuery()
 
-        Next
+            For L = 1 To AzTradeReg
 
-        ' Commits all route rows at once. When AzTradeReg is 0, nothing is added.
-        myCommand = New SQLiteCommand("end", Routedb)
-        myCommand.ExecuteNonQuery()
-        myCommand.Dispose()
+                ' A missing distance is stored as 0. The 0 is also written back into Ar_TradeReg, so
+                ' later readers of the array see it too.
+                If IsNothing(Ar_TradeReg(L, 4)) Then Ar_TradeReg(L, 4) = 0
 
-        Routedb.Close()
-        Routedb.Dispose()
+                ' Parameters take Ar_TradeReg columns 1 to 10 in the order of this column list.
+                sql = "INSERT INTO public_RouteData (ID, `StationID`,`StarID`,`Distance`, `SGoodID`,`SPrice`,`BGoodID`, `BPrice`,`Balance`,`Profit`) VALUES (@colID,@colStationID,@colStarID,@colDistance,@colSGoodID,@colSPrice,@colBGoodID,@colBPrice,@colBalance,@colProfit)"
 
-        DatabaseOpen.Routes = False
+                myCommand = New SQLiteCommand(sql, Routedb)
+                myCommand.Parameters.AddWithValue("@colID", Ar_TradeReg(L, 1))
+                myCommand.Parameters.AddWithValue("@colStationID", Ar_TradeReg(L, 2))
+                myCommand.Parameters.AddWithValue("@colStarID", Ar_TradeReg(L, 3))
+                myCommand.Parameters.AddWithValue("@colDistance", Ar_TradeReg(L, 4))
+                myCommand.Parameters.AddWithValue("@colSGoodID", Ar_TradeReg(L, 5))
+                myCommand.Parameters.AddWithValue("@colSPrice", Ar_TradeReg(L, 6))
+                myCommand.Parameters.AddWithValue("@colBGoodID", Ar_TradeReg(L, 7))
+                myCommand.Parameters.AddWithValue("@colBPrice", Ar_TradeReg(L, 8))
+                myCommand.Parameters.AddWithValue("@colBalance", Ar_TradeReg(L, 9))
+                myCommand.Parameters.AddWithValue("@colProfit", Ar_TradeReg(L, 10))
+
+
+                myCommand.ExecuteNonQuery()
+
+            Next
+
+            ' Commits all route rows at once. When AzTradeReg is 0, nothing is added.
+            myCommand = New SQLiteCommand("end", Routedb)
+            myCommand.ExecuteNonQuery()
+            myCommand.Dispose()
+        Finally
+            Routedb.Close()
+            Routedb.Dispose()
+
+            DatabaseOpen.Routes = False
+        End Try
 
     End Sub
 
