@@ -341,7 +341,7 @@ Module MD_VELRELIN_Functions
         Dim bearing As Double
 
         ' A Double converts to True for any nonzero value, so y = 0 gives a bearing of 0.
-        If y Then bearing = Math.PI / 2 - y Else bearing = 0
+        If y Then bearing = (Math.PI / 2 - y) * 180 / Math.PI Else bearing = 0
         If (bearing < 0) Then bearing += 360
         Return bearing
 

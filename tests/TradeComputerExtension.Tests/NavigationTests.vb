@@ -139,4 +139,19 @@ Public Class NavigationTests
         Assert.Equal({0, 0, 0, 1}, {MD_VELRELIN_Vars.Ar_SystemContent(2, 0), MD_VELRELIN_Vars.Ar_SystemContent(2, 21), MD_VELRELIN_Vars.Ar_SystemContent(2, 5), MD_VELRELIN_Vars.Ar_SystemContent(2, 3)})
     End Sub
 
+    ' The bearing to a stored place, in degrees clockwise from north, from a ship at 0,0: a place
+    ' north-east is at 45, south at 180 and west at 270.
+    <Fact>
+    Sub Bearing_IsInDegreesFromNorth()
+        Dim lat = MD_VELRELIN_Vars.Current.Latitude, lon = MD_VELRELIN_Vars.Current.Longitude
+        Try
+            MD_VELRELIN_Vars.Current.Latitude = 0
+            MD_VELRELIN_Vars.Current.Longitude = 0
+            Assert.Equal({45.0, 180.0, 270.0}, {Math.Round(MD_VELRELIN_Functions.GetBearing(10, 10), 6), Math.Round(MD_VELRELIN_Functions.GetBearing(-10, 0), 6), Math.Round(MD_VELRELIN_Functions.GetBearing(0, -10), 6)})
+        Finally
+            MD_VELRELIN_Vars.Current.Latitude = lat
+            MD_VELRELIN_Vars.Current.Longitude = lon
+        End Try
+    End Sub
+
 End Class
