@@ -2075,9 +2075,9 @@ Module MD_VELRELIN_Functions
     End Function
 
     ''' <summary>
-    ''' Three outcomes: 0 when the request fails; -1 when the reply has no valuableBodies or the
-    ''' body is not listed; otherwise valueMax of the first body whose uppercased name equals iBody,
-    ''' so iBody must be uppercase.
+    ''' Three outcomes: 0 when the request fails; -1 when the reply has no valuableBodies (as the
+    ''' empty array for an unknown system) or the body is not listed; otherwise valueMax of the
+    ''' first body whose uppercased name equals iBody, so iBody must be uppercase.
     ''' </summary>
     Function Get_EDSM_EstimatedValue(iSystem As String, iBody As String) As Decimal
         ' 27.09.23
@@ -2094,7 +2094,7 @@ Module MD_VELRELIN_Functions
         End Try
 
         Dim jobj As Object = JsonConvert.DeserializeObject(Of Object)(json)
-        Dim obj As Object = jobj("valuableBodies")
+        Dim obj As Object = If(TypeOf jobj Is Newtonsoft.Json.Linq.JObject, jobj("valuableBodies"), Nothing)
 
         If Not IsNothing(obj) Then
             For i As Integer = 0 To obj.count - 1

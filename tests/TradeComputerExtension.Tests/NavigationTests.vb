@@ -154,4 +154,34 @@ Public Class NavigationTests
         End Try
     End Sub
 
+    ' The star database's estimated value of a body: a listed body gives its valueMax, and the
+    ' empty array that the database answers for an unknown system gives -1.
+    <Theory>
+    <InlineData("{""valuableBodies"":[{""bodyName"":""Sol 3"",""valueMax"":1234}]}", 1234)>
+    <InlineData("[]", -1)>
+    Sub EstimatedValue_OfAListedBodyAndOfAnUnknownSystem(reply As String, expected As Integer)
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Dim url = Config_File.EDSM_URL
+        Using listener As New Net.HttpListener
+            listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
+            listener.Start()
+            Dim answer = Threading.Tasks.Task.Run(Sub()
+                                                      Dim ctx = listener.GetContext()
+                                                      Dim body = Text.Encoding.UTF8.GetBytes(reply)
+                                                      ctx.Response.OutputStream.Write(body, 0, body.Length)
+                                                      ctx.Response.Close()
+                                                  End Sub)
+            Try
+                Config_File.EDSM_URL = "http://127.0.0.1:" & port
+                Assert.Equal(CDec(expected), MD_VELRELIN_Functions.Get_EDSM_EstimatedValue("SOL", "SOL 3"))
+            Finally
+                Config_File.EDSM_URL = url
+            End Try
+            answer.Wait(5000)
+        End Using
+    End Sub
+
 End Class
