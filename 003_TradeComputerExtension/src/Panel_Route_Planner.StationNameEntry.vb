@@ -131,9 +131,9 @@ Partial Public Class Panel_Route_Planner
                 ' DefaultView is one shared view of the table, so this filter and sort stay on it
                 ' after the handler ends.
                 dv_stand = Database_Markets.DefaultView 'set dataview = free searchable dataview in memory
-                ' Quotes are doubled to stay inside the filter literal, and a typed * is bracketed
-                ' to match literally. For example, O'Neil* becomes StarName LIKE '*O''Neil[*]*'.
-                dv_stand.RowFilter = "StarName LIKE '*" & Replace(Replace(TB_Name.Text, "'", "''"), "*", "[*]") & "*'" 'enter criteria in the dataview to extract rows from original datatable
+                ' Quotes are doubled to stay inside the filter literal, and a typed [, ], * or % is
+                ' bracketed to match literally. For example, O'Neil* becomes StarName LIKE '*O''Neil[*]*'.
+                dv_stand.RowFilter = "StarName LIKE '*" & Replace(System.Text.RegularExpressions.Regex.Replace(TB_Name.Text, "[\[\]*%]", "[$0]"), "'", "''") & "*'" 'enter criteria in the dataview to extract rows from original datatable
                 dv_stand.Sort = "StarName ASC"
                 If dv_stand.Count > 0 Then
                     ''''having set the rowfilter and appointed the sort column -> insert matching starnames in a new datatable
@@ -163,7 +163,7 @@ Partial Public Class Panel_Route_Planner
             '###################################################################################
             If Len(TB_Name.Text) > 1 And TB_Name.Text <> CL_EnterStationName Then 'check if a search is required
                 dv_stand = Database_Markets.DefaultView 'set dataview = free searchable dataview in memory
-                dv_stand.RowFilter = "MarketName LIKE '*" & Replace(Replace(TB_Name.Text, "'", "''"), "*", "[*]") & "*'" 'enter criteria in the dataview to extract rows from original datatable
+                dv_stand.RowFilter = "MarketName LIKE '*" & Replace(System.Text.RegularExpressions.Regex.Replace(TB_Name.Text, "[\[\]*%]", "[$0]"), "'", "''") & "*'" 'enter criteria in the dataview to extract rows from original datatable
                 dv_stand.Sort = "MarketName ASC"
                 If dv_stand.Count > 0 Then
                     ''''having set the rowfilter and appointed the sort column -> insert matching starnames in a new datatable

@@ -73,4 +73,27 @@ Public Class RoutePlannerTests
         Assert.Equal(before, Sqlite(file, "SELECT * FROM public_RouteData ORDER BY ID"))
     End Sub
 
+    ' The name search with a square bracket typed into it, for a star and for a station: the names
+    ' holding the typed text are offered.
+    <Fact>
+    Sub NameSearch_ABracketTypedIsReadAsItself()
+        MD_VELRELIN_Vars.VELRELIN_start = False
+        MD_VELRELIN_Vars.Saving = False
+        Using panel As New Panel_Route_Planner()
+            Dim markets As New DataTable
+            markets.Columns.Add("MarketName")
+            markets.Columns.Add("StarName")
+            markets.Rows.Add("HUB [2]", "LAVE [2]")
+            markets.Rows.Add("RAY GATEWAY", "DIAGUANDRI")
+            GetType(Panel_Route_Planner).GetField("Database_Markets", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(panel, markets)
+            Dim offered = Function(label As String, typed As String)
+                              panel.Show_TB_Name(panel.Controls.Find(label, True)(0))
+                              panel.TB_Name.Text = typed
+                              Return panel.LV_Names.Items.Cast(Of Object)().Select(Function(o) CStr(o)).ToArray()
+                          End Function
+            Assert.Equal({"LAVE [2]"}, offered("Value_StarName1", "E [2"))
+            Assert.Equal({"HUB [2]"}, offered("Value_StationName1", "B [2]"))
+        End Using
+    End Sub
+
 End Class
