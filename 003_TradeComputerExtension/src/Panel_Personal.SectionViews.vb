@@ -55,7 +55,7 @@ Partial Public Class Panel_Personal
         Value_GreatestDistance.Text = Format(Stats.HighestDistance, "#,##0.00") & " " & CL_ly
 
         ' Each duration below is turned into days, hours and minutes by adding its seconds to a
-        ' fresh DateTime, which starts on day 1. Day - 1 therefore gives whole elapsed days, and
+        ' fresh DateTime. The days from a fresh DateTime to it are the whole elapsed days, and
         ' leftover seconds are dropped. For example, 93784 seconds (1 d 2 h 3 min 4 s) shows as
         ' "01:02:03".
         Dim Stamp2 As New DateTime
@@ -65,7 +65,7 @@ Partial Public Class Panel_Personal
         Stamp2 = Stamp2.AddSeconds(Stats.TimePlayed)
 
         ' Each part is padded to two digits by hand. A value of 10 or more is shown as it is.
-        If Stamp2.Day - 1 < 10 Then Day = "0" & CStr(Stamp2.Day - 1) Else Day = CStr(Stamp2.Day - 1)
+        If (Stamp2 - New DateTime).Days < 10 Then Day = "0" & CStr((Stamp2 - New DateTime).Days) Else Day = CStr((Stamp2 - New DateTime).Days)
         If Stamp2.Hour < 10 Then Hour = "0" & Stamp2.Hour.ToString Else Hour = Stamp2.Hour.ToString
         If Stamp2.Minute < 10 Then Min = "0" & Stamp2.Minute.ToString Else Min = Stamp2.Minute.ToString
 
@@ -94,7 +94,7 @@ Partial Public Class Panel_Personal
         Stamp2 = New DateTime
         Stamp2 = Stamp2.AddSeconds(Stats.MultiCrewTotal)
 
-        If Stamp2.Day - 1 < 10 Then Day = "0" & CStr(Stamp2.Day - 1) Else Day = CStr(Stamp2.Day - 1)
+        If (Stamp2 - New DateTime).Days < 10 Then Day = "0" & CStr((Stamp2 - New DateTime).Days) Else Day = CStr((Stamp2 - New DateTime).Days)
         If Stamp2.Hour < 10 Then Hour = "0" & Stamp2.Hour.ToString Else Hour = Stamp2.Hour.ToString
         If Stamp2.Minute < 10 Then Min = "0" & Stamp2.Minute.ToString Else Min = Stamp2.Minute.ToString
 
@@ -103,7 +103,7 @@ Partial Public Class Panel_Personal
         Stamp2 = New DateTime
         Stamp2 = Stamp2.AddSeconds(Stats.MultiCrewGunner)
 
-        If Stamp2.Day - 1 < 10 Then Day = "0" & CStr(Stamp2.Day - 1) Else Day = CStr(Stamp2.Day - 1)
+        If (Stamp2 - New DateTime).Days < 10 Then Day = "0" & CStr((Stamp2 - New DateTime).Days) Else Day = CStr((Stamp2 - New DateTime).Days)
         If Stamp2.Hour < 10 Then Hour = "0" & Stamp2.Hour.ToString Else Hour = Stamp2.Hour.ToString
         If Stamp2.Minute < 10 Then Min = "0" & Stamp2.Minute.ToString Else Min = Stamp2.Minute.ToString
 
@@ -112,7 +112,7 @@ Partial Public Class Panel_Personal
         Stamp2 = New DateTime
         Stamp2 = Stamp2.AddSeconds(Stats.MultiCrewFighter)
 
-        If Stamp2.Day - 1 < 10 Then Day = "0" & CStr(Stamp2.Day - 1) Else Day = CStr(Stamp2.Day - 1)
+        If (Stamp2 - New DateTime).Days < 10 Then Day = "0" & CStr((Stamp2 - New DateTime).Days) Else Day = CStr((Stamp2 - New DateTime).Days)
         If Stamp2.Hour < 10 Then Hour = "0" & Stamp2.Hour.ToString Else Hour = Stamp2.Hour.ToString
         If Stamp2.Minute < 10 Then Min = "0" & Stamp2.Minute.ToString Else Min = Stamp2.Minute.ToString
 

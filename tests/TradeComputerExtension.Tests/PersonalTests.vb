@@ -145,6 +145,18 @@ Public Class PersonalTests
         MD_VELRELIN_Vars.Stats = New Statistics
     End Sub
 
+    ' Play time of 40 days, 2 hours and 3 minutes and crew time of 35 days and 4 hours: the days
+    ' are counted past a month.
+    <Fact>
+    Sub Statistics_ShowTimesOfMoreThanAMonthInWholeDays()
+        MD_VELRELIN_Vars.Stats = New Statistics With {.TimePlayed = 40D * 86400 + 7380, .MultiCrewTotal = 35D * 86400 + 14400}
+        Using panel As New Panel_Personal()
+            panel.Show_Statistics()
+            Assert.Equal({"40:02:03", "35:04:00"}, {panel.Value_TimePlayed.Text, panel.Value_TotalTime.Text})
+        End Using
+        MD_VELRELIN_Vars.Stats = New Statistics
+    End Sub
+
     ' A wage copied from the label ("12,500 CR.") is pasted into the wage box of a new crew member
     ' and Enter is pressed: the wage shown stays as it was.
     <Fact>
