@@ -872,9 +872,12 @@ Module MD_L0_StarSystems
         ReDim SystemContentBlockReady(4)
 
         'First Start processes of U, R Markets, Locations and Planetary List
-        Call New Action(AddressOf C4_SystemContent_UMarkets).BeginInvoke(Nothing, Nothing)
-        Call New Action(AddressOf C4_SystemContent_RMarkets).BeginInvoke(Nothing, Nothing)
-        Call New Action(AddressOf C4_SystemContent_Locations).BeginInvoke(Nothing, Nothing)
+        ' The market and location passes add to the same cells of a star (its total in column 21,
+        ' its station types), so they run one after another on this thread. The planets pass writes
+        ' columns of its own and runs on the thread pool.
+        C4_SystemContent_UMarkets()
+        C4_SystemContent_RMarkets()
+        C4_SystemContent_Locations()
         Call New Action(AddressOf C4_SystemContent_Planets).BeginInvoke(Nothing, Nothing)
 
         ' This wait spins without Application.DoEvents, unlike the distance waits. The UI thread

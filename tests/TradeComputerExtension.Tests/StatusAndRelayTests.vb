@@ -73,6 +73,37 @@ Public Class StatusAndRelayTests
         Assert.Equal(price, MD_VELRELIN_Vars.PriceStr(1))
     End Sub
 
+    ' The content of the star systems, as the relay's processing counts it again after an import:
+    ' many stations (universal and regional markets) and locations in one system are all counted.
+    <Fact>
+    Sub SystemContent_CountsEveryMarketAndLocationOfASystem()
+        Dim saved = {MD_VELRELIN_Vars.Ar_DBURegMarkets, MD_VELRELIN_Vars.Ar_DBRegMarkets, MD_VELRELIN_Vars.Ar_DBStore, MD_VELRELIN_Vars.Ar_SystemContent}
+        Dim savedCounts = {MD_VELRELIN_Vars.AzDBURegMarkets, MD_VELRELIN_Vars.AzDBRegMarkets, MD_VELRELIN_Vars.AzStore, MD_VELRELIN_Vars.AzCartoBodies, MD_VELRELIN_Vars.AzDBStars}
+        Const N = 20000
+        Try
+            MD_VELRELIN_Vars.AzDBStars = 4
+            MD_VELRELIN_Vars.AzCartoBodies = 0
+            MD_VELRELIN_Vars.AzDBURegMarkets = N : MD_VELRELIN_Vars.Ar_DBURegMarkets = New Object(N, 15) {}
+            MD_VELRELIN_Vars.AzDBRegMarkets = N : MD_VELRELIN_Vars.Ar_DBRegMarkets = New Object(N, 36) {}
+            MD_VELRELIN_Vars.AzStore = N : MD_VELRELIN_Vars.Ar_DBStore = New Object(N, 4) {}
+            For j = 1 To N ' all in star 1, the markets Coriolis stations (type 1)
+                MD_VELRELIN_Vars.Ar_DBURegMarkets(j, 3) = 1 : MD_VELRELIN_Vars.Ar_DBURegMarkets(j, 9) = 1
+                MD_VELRELIN_Vars.Ar_DBRegMarkets(j, 3) = 1 : MD_VELRELIN_Vars.Ar_DBRegMarkets(j, 12) = 1
+                MD_VELRELIN_Vars.Ar_DBStore(j, 4) = 1
+            Next
+
+            MD_L0_StarSystems.L0_Calc_StarSystem_Content()
+
+            Dim c = MD_VELRELIN_Vars.Ar_SystemContent
+            ' Unregistered, stations, regional markets, locations, all.
+            Assert.Equal({N, 2 * N, N, N, 3 * N}, {CInt(c(1, 0)), CInt(c(1, 1)), CInt(c(1, 9)), CInt(c(1, 7)), CInt(c(1, 21))})
+        Finally
+            MD_VELRELIN_Vars.Ar_DBURegMarkets = saved(0) : MD_VELRELIN_Vars.Ar_DBRegMarkets = saved(1) : MD_VELRELIN_Vars.Ar_DBStore = saved(2) : MD_VELRELIN_Vars.Ar_SystemContent = saved(3)
+            MD_VELRELIN_Vars.AzDBURegMarkets = savedCounts(0) : MD_VELRELIN_Vars.AzDBRegMarkets = savedCounts(1) : MD_VELRELIN_Vars.AzStore = savedCounts(2)
+            MD_VELRELIN_Vars.AzCartoBodies = savedCounts(3) : MD_VELRELIN_Vars.AzDBStars = CInt(savedCounts(4))
+        End Try
+    End Sub
+
     Sub WriteTimestamp(at As Date)
         File.WriteAllLines(Path.Combine(Dump, "Timestamp.velrelin"), {at.ToOADate().ToString()}) ' as the relay writes it
     End Sub
