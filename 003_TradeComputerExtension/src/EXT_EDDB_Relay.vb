@@ -1124,6 +1124,7 @@ Module EXT_NorriVan
 
             Dim SuchText As String = Replace(CStr(Ar_TrackFaction(Sdate)), "'", "''", 1, -1, CompareMethod.Binary)
             dvView.RowFilter = "Factionname = '" & SuchText & "'"
+            If dvView.Count = 0 Then Continue For
             EDDB_fVal = CInt(dvView(0).Item("FactionID"))
 
             SuchText = suchString_OS & Chr(34) & ":" & EDDB_fVal

@@ -134,6 +134,41 @@ Public Class FactionsTests
         End Using
     End Sub
 
+    ' The faction update from the downloaded faction list: a tracked faction the list does not hold
+    ' (newly formed) is passed over, and the update goes on to the next one and ends by reading the
+    ' stored factions back.
+    <Fact>
+    Sub FactionUpdate_ATrackedFactionMissingFromTheList_IsPassedOver()
+        MD_VELRELIN_Vars.FactionData = {Nothing, "LAVE RADIO", 2, "LAVE", "BOOM", "DEMOCRACY", 0.55D, "INDEPENDENT", 516073L, "10:00:00", 0}
+        MD_SQLite_Database_Access.DB_Factions_AddEntry()
+        Dim saved = {EXT_NorriVan.REF_FacID, EXT_NorriVan.REF_FacName, EXT_NorriVan.REF_FacGov, EXT_NorriVan.REF_FacAll, EXT_NorriVan.REF_FacUpdate}
+        Dim savedStardata = EXT_NorriVan.Ar_REF_Stardata
+        Try
+            ' The list's header line, then LAVE RADIO; no system of the dump has it as a presence.
+            EXT_NorriVan.REF_FacID = New List(Of String) From {"id", "7"}
+            EXT_NorriVan.REF_FacName = New List(Of String) From {"name", "LAVE RADIO"}
+            EXT_NorriVan.REF_FacGov = New List(Of String) From {"government", "Democracy"}
+            EXT_NorriVan.REF_FacAll = New List(Of String) From {"allegiance", "Independent"}
+            EXT_NorriVan.REF_FacUpdate = New List(Of String) From {"updated_at", "1797156900"}
+            EXT_NorriVan.Ar_REF_Stardata = New Object() {"{""id"":1,""name"":""Lave"",""minor_faction_presences"":[]}"}
+            MD_VELRELIN_Vars.Ar_TrackFaction(1) = "NEW ALLIANCE"
+            MD_VELRELIN_Vars.Ar_TrackFaction(2) = "LAVE RADIO"
+            MD_VELRELIN_Vars.AzTrackFaction = 2
+            MD_VELRELIN_Vars.AbortUpdate = False
+            MD_VELRELIN_Vars.AzDBFactions = 0
+
+            EXT_NorriVan.Update_Relay_FactionDatabase()
+
+            Assert.Equal(1, MD_VELRELIN_Vars.AzDBFactions)
+            Assert.Equal("LAVE RADIO", MD_VELRELIN_Vars.Ar_DBFactions(1, 1))
+        Finally
+            EXT_NorriVan.REF_FacID = saved(0) : EXT_NorriVan.REF_FacName = saved(1) : EXT_NorriVan.REF_FacGov = saved(2)
+            EXT_NorriVan.REF_FacAll = saved(3) : EXT_NorriVan.REF_FacUpdate = saved(4)
+            EXT_NorriVan.Ar_REF_Stardata = savedStardata
+            MD_VELRELIN_Vars.AzTrackFaction = 0
+        End Try
+    End Sub
+
     ' A newly tracked faction no jump has stored yet: its list is empty and no system is selected,
     ' so notes typed and saved there are not stored on any system, and saving does not throw.
     <Fact>
