@@ -159,7 +159,7 @@ Module Files
 
     ''' <summary>
     ''' Only the station download reports progress here. At 100% it clears both busy flags and
-    ''' records stage 1.
+    ''' records stage 1; FileControl still waits for the systems download itself.
     ''' </summary>
     Private Sub Downloader_DownloadProgressChanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs) Handles Downloader.DownloadProgressChanged
 
@@ -371,8 +371,9 @@ Module Files
         If DownloadServerNames.Item(Launch.SelectedServerID) <> "Download by Browser" Then
 
             ' Keeps the UI responsive while the station download finishes, since its progress
-            ' handler clears the flag (as does a failed download).
-            While Launch.IsDownloading1 = True
+            ' handler clears the flag (as does a failed download), and while the systems download,
+            ' which has no handler, is still running.
+            While Launch.IsDownloading1 = True Or (Downloader2 IsNot Nothing AndAlso Downloader2.IsBusy)
 
                 Application.DoEvents()
 

@@ -104,6 +104,22 @@ Public Class RelayTests
     End Sub
 
     <Fact>
+    Sub Download_UnpacksTheSystemsDumpOnlyOnceItHasArrived()
+        Server = StartServer(Port)
+        WriteRelayConfig(Main, Port)
+        ' The systems dump comes from a slow server, once: its first half, then the rest 8 s later,
+        ' long after the station dump.
+        Dim gz As Byte() = New Net.WebClient().DownloadData("http://127.0.0.1:" & Port & "/dump/systemsPopulated.json.gz")
+        Dim head = Text.Encoding.ASCII.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Content-Length: " & gz.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
+        Dim slow = ServeOnce(8000, head.Concat(gz.Take(gz.Length \ 2)).ToArray(), gz.Skip(gz.Length \ 2).ToArray())
+        Dim config As String = Path.Combine(Main, "VELRELIN-RELAY", "VELRELIN-Relay.config")
+        File.WriteAllText(config, File.ReadAllText(config).Replace(":" & Port & "/dump/systemsPopulated", ":" & slow & "/dump/systemsPopulated"))
+        RunRelay(Main, "", 120)
+        Assert.Equal(4, File.ReadAllLines(Path.Combine(Dump, "Systems.jsonl")).Length)
+        Assert.Equal("COMPLETED", File.ReadAllLines(Path.Combine(Dump, "Relay.activity"))(0))
+    End Sub
+
+    <Fact>
     Sub TimestampRule_OneDownloadADayAfter0401UTC()
         Server = StartServer(Port)
         WriteRelayConfig(Main, Port)
