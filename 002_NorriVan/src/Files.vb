@@ -206,6 +206,10 @@ Module Files
         ' a message.
         If Not IsNothing(e.Error) Then
 
+            ' The check timer is paused while a message is open, so that FileControl does not
+            ' start waiting inside it for the busy flags cleared below.
+            t.Enabled = False
+
             If DL_Processed = False Then
 
                 Select Case GetHttpStatusCode(e.Error)
@@ -220,13 +224,13 @@ Module Files
 
                     Case Else
 
-                        MsgBox(e.Error.InnerException.ToString, 16, "VELRELIN-Relay Error")
+                        MsgBox(If(e.Error.InnerException, e.Error).ToString, 16, "VELRELIN-Relay Error")
 
                 End Select
 
             Else
 
-                MsgBox(e.Error.InnerException.ToString, 16, "VELRELIN-Relay Error")
+                MsgBox(If(e.Error.InnerException, e.Error).ToString, 16, "VELRELIN-Relay Error")
 
             End If
 
@@ -235,6 +239,7 @@ Module Files
             DL_Blocked = True
             Launch.IsDownloading1 = False
             Launch.IsDownloading2 = False
+            t.Enabled = True
 
         End If
 

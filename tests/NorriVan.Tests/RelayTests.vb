@@ -120,6 +120,40 @@ Public Class RelayTests
     End Sub
 
     <Fact>
+    Sub Download_AServerErrorIsShownAndTheDownloadTriedAgain()
+        ' A server error (500) carries no inner exception.
+        Dim port500 = ServeOnce(0, Text.Encoding.ASCII.GetBytes("HTTP/1.1 500 Internal Server Error" & vbCrLf & "Content-Length: 0" & vbCrLf & "Connection: close" & vbCrLf & vbCrLf))
+        Dim err = Assert.Throws(Of Net.WebException)(Sub() Call New Net.WebClient().DownloadData("http://127.0.0.1:" & port500 & "/"))
+        WriteRelayConfig(Main, 1)
+        LoadRelay(Main)
+        ' OK in the error message, pressed once it shows; the check timer (FileControl) is paused
+        ' meanwhile.
+        Dim shown, paused As Boolean
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(o) o.Visible AndAlso o.Text = "VELRELIN-Relay Error")
+                               If box IsNot Nothing Then
+                                   t.Stop()
+                                   shown = True
+                                   paused = Not Files.t.Enabled
+                                   box.BeginInvoke(New Action(AddressOf box.Controls.OfType(Of Button)().First().PerformClick))
+                               End If
+                           End Sub
+        t.Start()
+        Files.DL_Processed = False
+        Files.DL_Blocked = False
+        Files.t.Start() ' running, as DownloadControl leaves it
+        GetType(Files).GetMethod("Downloader_DownloadFileCompleted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {Nothing, New ComponentModel.AsyncCompletedEventArgs(err, False, Nothing)})
+        t.Stop()
+        Dim resumed As Boolean = Files.t.Enabled
+        Files.t.Stop()
+        Assert.True(shown)
+        Assert.True(paused)
+        Assert.True(resumed)
+        Assert.True(Files.DL_Blocked)
+    End Sub
+
+    <Fact>
     Sub TimestampRule_OneDownloadADayAfter0401UTC()
         Server = StartServer(Port)
         WriteRelayConfig(Main, Port)
