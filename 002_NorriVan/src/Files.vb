@@ -1740,7 +1740,7 @@ Module Files
                 Dim StarID As Long, StarPos, AzEDDBSystem As Integer, StarAdr As String, LDate As Date, LTime As String
 
                 StarID = REF_FacStarID(n)
-                StarPos = StarNames.IndexOf(StarID)
+                StarPos = StarNames.IndexOf(StarID) + 1 ' StarNames starts at 0, the star rows at 1
                 AzEDDBSystem = Launch.Ar_DBStars(StarPos, 1)
                 StarAdr = Launch.Ar_DBStars(StarPos, 2)
 
@@ -1754,16 +1754,15 @@ Module Files
                 For k = 1 To Launch.AzDBFactions
 
                     Application.DoEvents()
-                    If Launch.Ar_DBFactions(k, 2) = AzEDDBSystem And Launch.Ar_DBFactions(k, 1) = Launch.Ar_TrackFaction(i) Then
+                    If Launch.Ar_DBFactions(k, 2) = AzEDDBSystem And Launch.Ar_DBFactions(k, 1) = REF_FacName(n) Then
 
                         Dim AzLDate As Decimal = Date.Parse(Launch.Ar_DBFactions(k, 9)).ToOADate
                         Dim LDate1 As Date = Date.FromOADate(CDec(Launch.Ar_DBFactions(k, 8)))
 
-                        ' Data that is not newer than the stored entry leaves DoUpdate False and
-                        ' CID at 0.
+                        ' Data that is not newer than the stored entry leaves DoUpdate False.
+                        CID = k
                         If LDate <= LDate1 Then Exit For
                         DoUpdate = True
-                        CID = k
                         Exit For
 
                     End If
@@ -1772,8 +1771,8 @@ Module Files
 
                 Dim AzInf As Double = CType(TryCDec(REF_FacInf(n), 0), Double)
 
-                ' Entries with positive influence are written even when they are not newer.
-                If DoUpdate = True Or AzInf > 0 Then ' Wenn DoUpdate = True, dann Datensatz erzeugen bzw. aktualisieren
+                ' Entries not stored yet are written when their influence is positive.
+                If DoUpdate = True Or (CID = 0 And AzInf > 0) Then ' Wenn DoUpdate = True, dann Datensatz erzeugen bzw. aktualisieren
 
                     Indx = Indx + 1
                     EDDB_SystemFactions(Indx, 1) = REF_FacName(n)

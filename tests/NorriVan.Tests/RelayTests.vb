@@ -1,3 +1,4 @@
+Imports System.Data.SQLite
 Imports NorriVan
 
 ' One short test per job of the relay (VELRELIN-Relay.exe), run as the program joins it, and tests of
@@ -151,6 +152,55 @@ Public Class RelayTests
         Assert.True(paused)
         Assert.True(resumed)
         Assert.True(Files.DL_Blocked)
+    End Sub
+
+    <Fact>
+    Sub FactionUpdate_WritesEachFactionOfATrackedFactionsSystemAgainstItsOwnRow()
+        WriteRelayConfig(Main, 1, limited:=True)
+        LoadRelay(Main)
+        Launch.Import_Databases()
+        ' Stored in Alpha Centauri (star 2): the tracked faction a day older than the dump, another
+        ' faction a day newer.
+        Dim dumpDate As New Date(2026, 12, 13, 12, 0, 0)
+        Dim db As String = Path.Combine(Main, "DB", "VELRELIN_Factions.db")
+        Exec(db, "CREATE TABLE public_Factions (`FactionName` TEXT, `StarID` INTEGER, `StarName` TEXT, `FactionState` TEXT, `Government` TEXT, `Influence` REAL, `Allegiance` TEXT, `LastDate` INTEGER, `LastTime` TEXT, `Progress` INTEGER)",
+             "CREATE TABLE public_FactionsHistory (`FactionName` TEXT, `StarID` INTEGER, `StarName` TEXT, `Influence` REAL, `LastDate` INTEGER)")
+        Launch.AzDBFactions = 2
+        Launch.Ar_DBFactions = New Object(2, 10) {}
+        For k = 1 To 2
+            Dim row As Object() = {If(k = 1, "MOTHER GAIA", "SOL WORKERS"), 2, "ALPHA CENTAURI", "NONE", "DEMOCRACY", If(k = 1, 0.5, 0.3), "FEDERATION", CLng(Fix(dumpDate.AddYears(1286).AddDays(If(k = 1, -1, 1)).ToOADate)), "10:00:00", 0}
+            Insert(db, "INSERT INTO public_Factions VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9)", row)
+            For z = 1 To 10
+                Launch.Ar_DBFactions(k, z) = row(z - 1)
+            Next
+        Next
+        ' The dump's Factions.csv: a system unknown here, then both factions in Alpha Centauri.
+        Directory.CreateDirectory(Dump)
+        File.WriteAllLines(Path.Combine(Dump, "Factions.csv"), {
+            "999:Nobody;None;Anarchy;1;Independent;" & dumpDate.ToOADate,
+            "1458376315610:Mother Gaia;Boom;Democracy;0.6;Federation;" & dumpDate.ToOADate,
+            "1458376315610:Sol Workers;None;Democracy;0.4;Federation;" & dumpDate.ToOADate})
+        Launch.Ar_TrackFaction(1) = "MOTHER GAIA"
+        Launch.AzTrackFaction = 1
+        Try
+            Files.Update_Factions()
+        Finally
+            Launch.AzTrackFaction = 0
+            Launch.AzDBFactions = 0
+        End Try
+
+        ' The tracked faction is updated in its own system with its trend; the other faction's newer
+        ' row stays as it is, once.
+        Dim rows As New List(Of String)
+        Using con As New SQLiteConnection("Data Source=" & db & ";"), cmd As New SQLiteCommand("SELECT FactionName || '|' || StarID || '|' || StarName || '|' || Influence || '|' || Progress FROM public_Factions ORDER BY FactionName", con)
+            con.Open()
+            Using r = cmd.ExecuteReader()
+                While r.Read()
+                    rows.Add(r.GetString(0))
+                End While
+            End Using
+        End Using
+        Assert.Equal(New List(Of String) From {"MOTHER GAIA|2|ALPHA CENTAURI|0.6|1", "SOL WORKERS|2|ALPHA CENTAURI|0.3|0"}, rows)
     End Sub
 
     <Fact>
