@@ -35,9 +35,9 @@ Partial Public Class Panel_Database
                         dv_stand = Database_StarSystems.DefaultView
                         ' The typed text sits inside a quoted RowFilter literal. Doubling each
                         ' single quote keeps a name such as O'Brien from ending the literal, and
-                        ' wrapping * in brackets makes a typed asterisk match itself rather than
-                        ' act as a wildcard.
-                        dv_stand.RowFilter = "StarName LIKE '*" & (Replace(Replace(TB_Data.Text, "'", "''"), "*", "[*]")) & "*'"
+                        ' wrapping [, ], * and % in brackets makes each typed one match itself
+                        ' rather than act as a wildcard or bracket.
+                        dv_stand.RowFilter = "StarName LIKE '*" & (Replace(System.Text.RegularExpressions.Regex.Replace(TB_Data.Text, "[\[\]*%]", "[$0]"), "'", "''")) & "*'"
                         dv_stand.Sort = "StarName ASC"
 
                         If dv_stand.Count > 0 Then
@@ -77,7 +77,7 @@ Partial Public Class Panel_Database
                        Len(Me.TB_Data.Text) > 1 Then
 
                         dv_stand = Database_StarSystems.DefaultView
-                        dv_stand.RowFilter = "StarName LIKE '*" & (Replace(Replace(TB_Data.Text, "'", "''"), "*", "[*]")) & "*'"
+                        dv_stand.RowFilter = "StarName LIKE '*" & (Replace(System.Text.RegularExpressions.Regex.Replace(TB_Data.Text, "[\[\]*%]", "[$0]"), "'", "''")) & "*'"
                         dv_stand.Sort = "StarName ASC"
 
                         If dv_stand.Count > 0 Then
@@ -107,7 +107,7 @@ Partial Public Class Panel_Database
 
 
                         dv_stand = Database_Markets.DefaultView
-                        dv_stand.RowFilter = "MarketName LIKE '*" & (Replace(Replace(TB_Data.Text, "'", "''"), "*", "[*]")) & "*'"
+                        dv_stand.RowFilter = "MarketName LIKE '*" & (Replace(System.Text.RegularExpressions.Regex.Replace(TB_Data.Text, "[\[\]*%]", "[$0]"), "'", "''")) & "*'"
                         dv_stand.Sort = "MarketName ASC"
 
                         If dv_stand.Count > 0 Then
@@ -137,7 +137,7 @@ Partial Public Class Panel_Database
                        Len(Me.TB_Data.Text) > 1 Then
 
                         dv_stand = Database_StarSystems.DefaultView
-                        dv_stand.RowFilter = "StarName LIKE '*" & (Replace(Replace(TB_Data.Text, "'", "''"), "*", "[*]")) & "*'"
+                        dv_stand.RowFilter = "StarName LIKE '*" & (Replace(System.Text.RegularExpressions.Regex.Replace(TB_Data.Text, "[\[\]*%]", "[$0]"), "'", "''")) & "*'"
                         dv_stand.Sort = "StarName ASC"
 
                         If dv_stand.Count > 0 Then
@@ -179,7 +179,7 @@ Partial Public Class Panel_Database
                        Len(Me.TB_Data.Text) > 0 Then
 
                         dv_stand = Database_Locations.DefaultView
-                        dv_stand.RowFilter = "LocName LIKE '*" & (Replace(Replace(TB_Data.Text, "'", "''"), "*", "[*]")) & "*'"
+                        dv_stand.RowFilter = "LocName LIKE '*" & (Replace(System.Text.RegularExpressions.Regex.Replace(TB_Data.Text, "[\[\]*%]", "[$0]"), "'", "''")) & "*'"
                         dv_stand.Sort = "LocName ASC"
 
                         If dv_stand.Count > 0 Then
@@ -208,7 +208,7 @@ Partial Public Class Panel_Database
                        Len(Me.TB_Data.Text) > 0 Then
 
                         dv_stand = Database_Commodity.DefaultView
-                        dv_stand.RowFilter = "ComName LIKE '*" & (Replace(Replace(TB_Data.Text, "'", "''"), "*", "[*]")) & "*'"
+                        dv_stand.RowFilter = "ComName LIKE '*" & (Replace(System.Text.RegularExpressions.Regex.Replace(TB_Data.Text, "[\[\]*%]", "[$0]"), "'", "''")) & "*'"
                         dv_stand.Sort = "ComName ASC"
 
                         If dv_stand.Count > 0 Then

@@ -126,13 +126,14 @@ Partial Public Class Panel_Navigation
         Dim SQL_Filter As String = ""
 
         If NAV_Filter.TMF_MarketNameActive Then
-            SQL_Filter &= "MarketName LIKE '*" & Replace(Replace(NAV_Filter.TMF_MarketNameValue, "'", "''"), "*", "[*]") & "*'"
+            SQL_Filter &= "MarketName LIKE '*" & Replace(System.Text.RegularExpressions.Regex.Replace(NAV_Filter.TMF_MarketNameValue, "[\[\]*%]", "[$0]"), "'", "''") & "*'"
         End If
         If NAV_Filter.TMF_StarNameActive Then
             If SQL_Filter <> "" Then SQL_Filter &= " AND "
-            ' In a DataView LIKE, * is a wildcard, so a literal asterisk is bracketed. Doubled
-            ' quotes keep names like Sol's inside the literal as 'Sol''s'.
-            SQL_Filter &= "StarName LIKE '*" & Replace(Replace(NAV_Filter.TMF_StarNameValue, "'", "''"), "*", "[*]") & "*'"
+            ' In a DataView LIKE, * and % are wildcards and [ ] bracket a character, so each typed
+            ' one is bracketed to match itself. Doubled quotes keep names like Sol's inside the
+            ' literal as 'Sol''s'.
+            SQL_Filter &= "StarName LIKE '*" & Replace(System.Text.RegularExpressions.Regex.Replace(NAV_Filter.TMF_StarNameValue, "[\[\]*%]", "[$0]"), "'", "''") & "*'"
         End If
         If NAV_Filter.TMF_StationTypeActive Then
             If SQL_Filter <> "" Then SQL_Filter &= " AND "
@@ -148,7 +149,7 @@ Partial Public Class Panel_Navigation
         End If
         If NAV_Filter.TMF_FactionActive Then
             If SQL_Filter <> "" Then SQL_Filter &= " AND "
-            SQL_Filter &= "FactionName LIKE '*" & Replace(Replace(NAV_Filter.TMF_FactionValue, "'", "''"), "*", "[*]") & "*'"
+            SQL_Filter &= "FactionName LIKE '*" & Replace(System.Text.RegularExpressions.Regex.Replace(NAV_Filter.TMF_FactionValue, "[\[\]*%]", "[$0]"), "'", "''") & "*'"
         End If
         If NAV_Filter.TMF_FactionStateActive Then
             If SQL_Filter <> "" Then SQL_Filter &= " AND "
@@ -200,7 +201,7 @@ Partial Public Class Panel_Navigation
         End If
         If NAV_Filter.TMF_MarketNoteActive Then
             If SQL_Filter <> "" Then SQL_Filter &= " AND "
-            SQL_Filter &= "Notes LIKE '*" & Replace(Replace(NAV_Filter.TMF_MarketNoteValue, "'", "''"), "*", "[*]") & "*'"
+            SQL_Filter &= "Notes LIKE '*" & Replace(System.Text.RegularExpressions.Regex.Replace(NAV_Filter.TMF_MarketNoteValue, "[\[\]*%]", "[$0]"), "'", "''") & "*'"
         End If
         If NAV_Filter.TMF_HasHangarActive Then
             If SQL_Filter <> "" Then SQL_Filter &= " AND "

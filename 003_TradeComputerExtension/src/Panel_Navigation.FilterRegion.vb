@@ -107,9 +107,9 @@ Partial Public Class Panel_Navigation
             Filter = ""
 
             If NAV_Filter.RGF_StarNameActive = True Then
-                ' Quotes are doubled and * is wrapped in brackets, so the typed name is matched
-                ' literally between the leading and trailing wildcards.
-                Filter = Filter & "StarName LIKE '*" & Replace(Replace(NAV_Filter.RGF_StarNameValue, "'", "''"), "*", "[*]") & "*'"
+                ' Quotes are doubled and [, ], * and % are wrapped in brackets, so the typed name
+                ' is matched literally between the leading and trailing wildcards.
+                Filter = Filter & "StarName LIKE '*" & Replace(System.Text.RegularExpressions.Regex.Replace(NAV_Filter.RGF_StarNameValue, "[\[\]*%]", "[$0]"), "'", "''") & "*'"
             End If
 
             If NAV_Filter.RGF_SystemStateActive = True Then
@@ -147,7 +147,7 @@ Partial Public Class Panel_Navigation
                     Filter = Filter & " AND "
                 End If
 
-                Filter = Filter & "Faction LIKE '*" & Replace(Replace(NAV_Filter.RGF_FactionValue, "'", "''"), "*", "[*]") & "*'"
+                Filter = Filter & "Faction LIKE '*" & Replace(System.Text.RegularExpressions.Regex.Replace(NAV_Filter.RGF_FactionValue, "[\[\]*%]", "[$0]"), "'", "''") & "*'"
 
             End If
 
@@ -243,7 +243,7 @@ Partial Public Class Panel_Navigation
                     Filter = Filter & " AND "
                 End If
 
-                Filter = Filter & "Note LIKE '*" & Replace(Replace(NAV_Filter.RGF_StarNoteValue, "'", "''"), "*", "[*]") & "*'"
+                Filter = Filter & "Note LIKE '*" & Replace(System.Text.RegularExpressions.Regex.Replace(NAV_Filter.RGF_StarNoteValue, "[\[\]*%]", "[$0]"), "'", "''") & "*'"
 
             End If
 

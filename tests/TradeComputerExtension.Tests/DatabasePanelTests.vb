@@ -1,6 +1,7 @@
 ' The database panel's forms, on databases made from the program's templates: a star system picked
 ' for modifying and saved, a rare commodity's form read for saving with its optional game ID left empty,
-' and a planetary location's form read for saving and filled again from the stored row.
+' a planetary location's form read for saving and filled again from the stored row, and the names
+' its search box lists.
 <Collection("Main program state")>
 Public Class DatabasePanelTests
 
@@ -115,6 +116,36 @@ Public Class DatabasePanelTests
             panel.FRM_Location_Init()
             panel.FRM_Location_Update(1)
             Assert.Equal({"EARTH", "12.5", "-45.25"}, {panel.Value_LocationPlanet.Text, panel.Value_LocationLatitude.Text, panel.Value_LocationLongitude.Text})
+        End Using
+    End Sub
+
+    ' The search box with a square bracket typed into it, for a star system and for a market: the
+    ' names holding the typed text are listed.
+    <Fact>
+    Sub TextSearch_ABracketTypedIsReadAsItself()
+        Using panel As New Panel_Database
+            Dim stars As New DataTable, markets As New DataTable
+            stars.Columns.Add("StarID")
+            stars.Columns.Add("StarName")
+            stars.Rows.Add(1, "LAVE [2]")
+            stars.Rows.Add(2, "DIAGUANDRI")
+            markets.Columns.Add("MarketName")
+            markets.Columns.Add("StarName")
+            markets.Rows.Add("HUB [2]", "LAVE [2]")
+            markets.Rows.Add("RAY GATEWAY", "DIAGUANDRI")
+            Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+            GetType(Panel_Database).GetField("Database_StarSystems", flags).SetValue(panel, stars)
+            GetType(Panel_Database).GetField("Database_Markets", flags).SetValue(panel, markets)
+            Dim listed = Function(field As Control, typed As String)
+                             field.BackColor = MD_VELRELIN_Vars.VELRELIN_Color
+                             panel.TB_Data.Text = typed
+                             Return panel.LB_Data.Items.Cast(Of Object)().Select(Function(o) CStr(o)).ToArray()
+                         End Function
+            panel.Selected_StarSystems = True
+            Assert.Equal({"LAVE [2]"}, listed(panel.Value_StarSystem, "E [2"))
+            panel.Selected_StarSystems = False
+            panel.Selected_TradeMarkets = True
+            Assert.Equal({"HUB [2] : LAVE [2]"}, listed(panel.Value_MarketName, "B [2]"))
         End Using
     End Sub
 

@@ -2,7 +2,8 @@
 ' (Ar_DBLogbook: 1 the entry, 2 its day number on the program's shifted calendar, 3 the time, 4 the
 ' system, 5 the location, 6 the distance, 7 the note) and Filter_Locations over the stored locations
 ' of the location bubble (Ar_DBStore: 3 the type, 4 the system, 7 the distance, 8 the name, 9 the note),
-' and the delete button of a star system's details, on databases made from the program's templates.
+' the delete button of a star system's details, on databases made from the program's templates, and
+' Filter_Markets and Filter_Region over a small market list (Ar_DBRegMarkets) and star list.
 <Collection("Main program state")>
 Public Class NavigationTests
 
@@ -182,6 +183,64 @@ Public Class NavigationTests
             End Try
             answer.Wait(5000)
         End Using
+    End Sub
+
+    ' The market and region filters with a square bracket typed into each of their name, faction
+    ' and note boxes: only the market or system whose texts hold it is kept.
+    <Fact>
+    Sub MarketAndRegionFilters_ABracketTypedIsReadAsItself()
+        Dim tables = {MD_VELRELIN_Vars.Ar_DBType, MD_VELRELIN_Vars.Ar_DBEconomy, MD_VELRELIN_Vars.Ar_DBAllegiance, MD_VELRELIN_Vars.Ar_DBStarTypes}
+        Dim star = MD_VELRELIN_Vars.Current.StarID, region = MD_VELRELIN_Vars.Player.Region_StarID
+        Try
+            MD_VELRELIN_Vars.Current.StarID = 0
+            MD_VELRELIN_Vars.Player.Region_StarID = 1
+            MD_VELRELIN_Vars.Ar_DBType = New Object(0, 4) {}
+            MD_VELRELIN_Vars.Ar_DBEconomy = New Object(0, 2) {}
+            MD_VELRELIN_Vars.Ar_DBAllegiance = New Object(0, 2) {}
+            MD_VELRELIN_Vars.Ar_DBStarTypes = New Object(0, 4) {}
+            MD_VELRELIN_Vars.Ar_StarDistance = New Object() {0D}
+            MD_VELRELIN_Vars.Ar_RegionDistance = New Object() {0D, 0D, 0D}
+            MD_VELRELIN_Vars.Ar_SystemContent = New Object(2, 23) {}
+            MD_VELRELIN_Vars.AzDBRegMarkets = 2
+            MD_VELRELIN_Vars.Ar_DBRegMarkets = New Object(2, 36) {}
+            MD_VELRELIN_Vars.AzDBStars = 2
+            MD_VELRELIN_Vars.Ar_DBStars = New Object(2, 19) {}
+            ' Each market's name, system, notes and faction, and each system's name, note and faction.
+            Dim texts = {"A [2]", "B 2"}
+            For i = 1 To 2
+                For Each c In {2, 4, 22, 26}
+                    MD_VELRELIN_Vars.Ar_DBRegMarkets(i, c) = texts(i - 1)
+                Next
+                MD_VELRELIN_Vars.Ar_DBRegMarkets(i, 1) = i
+                For Each c In {2, 7, 9}
+                    MD_VELRELIN_Vars.Ar_DBStars(i, c) = texts(i - 1)
+                Next
+            Next
+            MD_VELRELIN_Vars.Ar_StationBubble = {1, 2}
+            MD_VELRELIN_Vars.Ar_RegionBubble = {1, 2}
+            MD_VELRELIN_Vars.MD_RowID = 0
+            MD_VELRELIN_Vars.RG_RowID = 0
+            With MD_VELRELIN_Vars.NAV_Filter
+                .TMF_MarketNameActive = True : .TMF_StarNameActive = True : .TMF_FactionActive = True : .TMF_MarketNoteActive = True
+                .TMF_MarketNameValue = "[2" : .TMF_StarNameValue = "[2" : .TMF_FactionValue = "[2" : .TMF_MarketNoteValue = "[2"
+                .RGF_StarNameActive = True : .RGF_FactionActive = True : .RGF_StarNoteActive = True
+                .RGF_StarNameValue = "[2" : .RGF_FactionValue = "[2" : .RGF_StarNoteValue = "[2"
+            End With
+
+            Using panel As New Panel_Navigation()
+                panel.Filter_Markets()
+                panel.Filter_Region()
+            End Using
+            Assert.Equal({1L, 1L}, {MD_VELRELIN_Vars.AzFTRMarkets, MD_VELRELIN_Vars.AzFTRRegion})
+            Assert.Equal({"A [2]", "A [2]"}, {MD_VELRELIN_Vars.Ar_FTRMarkets(0, 2), MD_VELRELIN_Vars.Ar_FTRRegion(0, 2)})
+        Finally
+            MD_VELRELIN_Vars.Ar_DBType = tables(0)
+            MD_VELRELIN_Vars.Ar_DBEconomy = tables(1)
+            MD_VELRELIN_Vars.Ar_DBAllegiance = tables(2)
+            MD_VELRELIN_Vars.Ar_DBStarTypes = tables(3)
+            MD_VELRELIN_Vars.Current.StarID = star
+            MD_VELRELIN_Vars.Player.Region_StarID = region
+        End Try
     End Sub
 
 End Class
