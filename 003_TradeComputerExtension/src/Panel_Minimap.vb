@@ -617,89 +617,91 @@ Public Class Panel_Minimap
     End Sub
 
     Sub Player_Dir()
-        PWinkel = Current.Heading
-        ' The heading 0..360 becomes a signed -180..180, so 270 becomes -90. Current.Bearing
-        ' receives the signed value.
-        If PWinkel > 180 Then PWinkel -= 360
+        Me.BeginInvoke(Sub()
+                           PWinkel = Current.Heading
+                           ' The heading 0..360 becomes a signed -180..180, so 270 becomes -90. Current.Bearing
+                           ' receives the signed value.
+                           If PWinkel > 180 Then PWinkel -= 360
 
-        Current.Bearing = PWinkel
+                           Current.Bearing = PWinkel
 
-        ' Icons come in 5° steps. Each window overlaps its neighbour by 1°, and the later test
-        ' wins. So 2.5° matches both Icon_000 and Icon_005 and ends on Icon_005, and -2.5° ends on
-        ' Icon_355. Beyond ±177° the icon is Icon_180.
-        If PWinkel > -3 And PWinkel < 3 Then Player_Pic.Image = My.Resources.Icon_000
-        If PWinkel > -8 And PWinkel < -2 Then Player_Pic.Image = My.Resources.Icon_355
-        If PWinkel > -13 And PWinkel < -7 Then Player_Pic.Image = My.Resources.Icon_350
-        If PWinkel > -18 And PWinkel < -12 Then Player_Pic.Image = My.Resources.Icon_345
-        If PWinkel > -23 And PWinkel < -17 Then Player_Pic.Image = My.Resources.Icon_340
-        If PWinkel > -28 And PWinkel < -22 Then Player_Pic.Image = My.Resources.Icon_335
-        If PWinkel > -33 And PWinkel < -27 Then Player_Pic.Image = My.Resources.Icon_330
-        If PWinkel > -38 And PWinkel < -32 Then Player_Pic.Image = My.Resources.Icon_325
-        If PWinkel > -43 And PWinkel < -37 Then Player_Pic.Image = My.Resources.Icon_320
-        If PWinkel > -48 And PWinkel < -42 Then Player_Pic.Image = My.Resources.Icon_315
-        If PWinkel > -53 And PWinkel < -47 Then Player_Pic.Image = My.Resources.Icon_310
-        If PWinkel > -58 And PWinkel < -52 Then Player_Pic.Image = My.Resources.Icon_305
-        If PWinkel > -63 And PWinkel < -57 Then Player_Pic.Image = My.Resources.Icon_300
-        If PWinkel > -68 And PWinkel < -62 Then Player_Pic.Image = My.Resources.Icon_295
-        If PWinkel > -73 And PWinkel < -67 Then Player_Pic.Image = My.Resources.Icon_290
-        If PWinkel > -78 And PWinkel < -72 Then Player_Pic.Image = My.Resources.Icon_285
-        If PWinkel > -83 And PWinkel < -77 Then Player_Pic.Image = My.Resources.Icon_280
-        If PWinkel > -88 And PWinkel < -82 Then Player_Pic.Image = My.Resources.Icon_275
-        If PWinkel > -93 And PWinkel < -87 Then Player_Pic.Image = My.Resources.Icon_270
-        If PWinkel > -98 And PWinkel < -92 Then Player_Pic.Image = My.Resources.Icon_265
-        If PWinkel > -103 And PWinkel < -97 Then Player_Pic.Image = My.Resources.Icon_260
-        If PWinkel > -108 And PWinkel < -102 Then Player_Pic.Image = My.Resources.Icon_255
-        If PWinkel > -113 And PWinkel < -107 Then Player_Pic.Image = My.Resources.Icon_250
-        If PWinkel > -118 And PWinkel < -112 Then Player_Pic.Image = My.Resources.Icon_245
-        If PWinkel > -123 And PWinkel < -117 Then Player_Pic.Image = My.Resources.Icon_240
-        If PWinkel > -128 And PWinkel < -122 Then Player_Pic.Image = My.Resources.Icon_235
-        If PWinkel > -133 And PWinkel < -127 Then Player_Pic.Image = My.Resources.Icon_230
-        If PWinkel > -138 And PWinkel < -132 Then Player_Pic.Image = My.Resources.Icon_225
-        If PWinkel > -143 And PWinkel < -137 Then Player_Pic.Image = My.Resources.Icon_220
-        If PWinkel > -148 And PWinkel < -142 Then Player_Pic.Image = My.Resources.Icon_215
-        If PWinkel > -153 And PWinkel < -147 Then Player_Pic.Image = My.Resources.Icon_210
-        If PWinkel > -158 And PWinkel < -152 Then Player_Pic.Image = My.Resources.Icon_205
-        If PWinkel > -163 And PWinkel < -157 Then Player_Pic.Image = My.Resources.Icon_200
-        If PWinkel > -168 And PWinkel < -162 Then Player_Pic.Image = My.Resources.Icon_195
-        If PWinkel > -173 And PWinkel < -167 Then Player_Pic.Image = My.Resources.Icon_190
-        If PWinkel > -178 And PWinkel < -172 Then Player_Pic.Image = My.Resources.Icon_185
-        If PWinkel < -177 Then Player_Pic.Image = My.Resources.Icon_180
-        If PWinkel < 8 And PWinkel > 2 Then Player_Pic.Image = My.Resources.Icon_005
-        If PWinkel < 13 And PWinkel > 7 Then Player_Pic.Image = My.Resources.Icon_010
-        If PWinkel < 18 And PWinkel > 12 Then Player_Pic.Image = My.Resources.Icon_015
-        If PWinkel < 23 And PWinkel > 17 Then Player_Pic.Image = My.Resources.Icon_020
-        If PWinkel < 28 And PWinkel > 22 Then Player_Pic.Image = My.Resources.Icon_025
-        If PWinkel < 33 And PWinkel > 27 Then Player_Pic.Image = My.Resources.Icon_030
-        If PWinkel < 38 And PWinkel > 32 Then Player_Pic.Image = My.Resources.Icon_035
-        If PWinkel < 43 And PWinkel > 37 Then Player_Pic.Image = My.Resources.Icon_040
-        If PWinkel < 48 And PWinkel > 42 Then Player_Pic.Image = My.Resources.Icon_045
-        If PWinkel < 53 And PWinkel > 47 Then Player_Pic.Image = My.Resources.Icon_050
-        If PWinkel < 58 And PWinkel > 52 Then Player_Pic.Image = My.Resources.Icon_055
-        If PWinkel < 63 And PWinkel > 57 Then Player_Pic.Image = My.Resources.Icon_060
-        If PWinkel < 68 And PWinkel > 62 Then Player_Pic.Image = My.Resources.Icon_065
-        If PWinkel < 73 And PWinkel > 67 Then Player_Pic.Image = My.Resources.Icon_070
-        If PWinkel < 78 And PWinkel > 72 Then Player_Pic.Image = My.Resources.Icon_075
-        If PWinkel < 83 And PWinkel > 77 Then Player_Pic.Image = My.Resources.Icon_080
-        If PWinkel < 88 And PWinkel > 82 Then Player_Pic.Image = My.Resources.Icon_085
-        If PWinkel < 93 And PWinkel > 87 Then Player_Pic.Image = My.Resources.Icon_090
-        If PWinkel < 98 And PWinkel > 92 Then Player_Pic.Image = My.Resources.Icon_095
-        If PWinkel < 103 And PWinkel > 97 Then Player_Pic.Image = My.Resources.Icon_100
-        If PWinkel < 108 And PWinkel > 102 Then Player_Pic.Image = My.Resources.Icon_105
-        If PWinkel < 113 And PWinkel > 107 Then Player_Pic.Image = My.Resources.Icon_110
-        If PWinkel < 118 And PWinkel > 112 Then Player_Pic.Image = My.Resources.Icon_115
-        If PWinkel < 123 And PWinkel > 117 Then Player_Pic.Image = My.Resources.Icon_120
-        If PWinkel < 128 And PWinkel > 122 Then Player_Pic.Image = My.Resources.Icon_125
-        If PWinkel < 133 And PWinkel > 127 Then Player_Pic.Image = My.Resources.Icon_130
-        If PWinkel < 138 And PWinkel > 132 Then Player_Pic.Image = My.Resources.Icon_135
-        If PWinkel < 143 And PWinkel > 137 Then Player_Pic.Image = My.Resources.Icon_140
-        If PWinkel < 148 And PWinkel > 142 Then Player_Pic.Image = My.Resources.Icon_145
-        If PWinkel < 153 And PWinkel > 147 Then Player_Pic.Image = My.Resources.Icon_150
-        If PWinkel < 158 And PWinkel > 152 Then Player_Pic.Image = My.Resources.Icon_155
-        If PWinkel < 163 And PWinkel > 157 Then Player_Pic.Image = My.Resources.Icon_160
-        If PWinkel < 168 And PWinkel > 162 Then Player_Pic.Image = My.Resources.Icon_165
-        If PWinkel < 173 And PWinkel > 167 Then Player_Pic.Image = My.Resources.Icon_170
-        If PWinkel < 178 And PWinkel > 172 Then Player_Pic.Image = My.Resources.Icon_175
-        If PWinkel > 177 Then Player_Pic.Image = My.Resources.Icon_180
+                           ' Icons come in 5° steps. Each window overlaps its neighbour by 1°, and the later test
+                           ' wins. So 2.5° matches both Icon_000 and Icon_005 and ends on Icon_005, and -2.5° ends on
+                           ' Icon_355. Beyond ±177° the icon is Icon_180.
+                           If PWinkel > -3 And PWinkel < 3 Then Player_Pic.Image = My.Resources.Icon_000
+                           If PWinkel > -8 And PWinkel < -2 Then Player_Pic.Image = My.Resources.Icon_355
+                           If PWinkel > -13 And PWinkel < -7 Then Player_Pic.Image = My.Resources.Icon_350
+                           If PWinkel > -18 And PWinkel < -12 Then Player_Pic.Image = My.Resources.Icon_345
+                           If PWinkel > -23 And PWinkel < -17 Then Player_Pic.Image = My.Resources.Icon_340
+                           If PWinkel > -28 And PWinkel < -22 Then Player_Pic.Image = My.Resources.Icon_335
+                           If PWinkel > -33 And PWinkel < -27 Then Player_Pic.Image = My.Resources.Icon_330
+                           If PWinkel > -38 And PWinkel < -32 Then Player_Pic.Image = My.Resources.Icon_325
+                           If PWinkel > -43 And PWinkel < -37 Then Player_Pic.Image = My.Resources.Icon_320
+                           If PWinkel > -48 And PWinkel < -42 Then Player_Pic.Image = My.Resources.Icon_315
+                           If PWinkel > -53 And PWinkel < -47 Then Player_Pic.Image = My.Resources.Icon_310
+                           If PWinkel > -58 And PWinkel < -52 Then Player_Pic.Image = My.Resources.Icon_305
+                           If PWinkel > -63 And PWinkel < -57 Then Player_Pic.Image = My.Resources.Icon_300
+                           If PWinkel > -68 And PWinkel < -62 Then Player_Pic.Image = My.Resources.Icon_295
+                           If PWinkel > -73 And PWinkel < -67 Then Player_Pic.Image = My.Resources.Icon_290
+                           If PWinkel > -78 And PWinkel < -72 Then Player_Pic.Image = My.Resources.Icon_285
+                           If PWinkel > -83 And PWinkel < -77 Then Player_Pic.Image = My.Resources.Icon_280
+                           If PWinkel > -88 And PWinkel < -82 Then Player_Pic.Image = My.Resources.Icon_275
+                           If PWinkel > -93 And PWinkel < -87 Then Player_Pic.Image = My.Resources.Icon_270
+                           If PWinkel > -98 And PWinkel < -92 Then Player_Pic.Image = My.Resources.Icon_265
+                           If PWinkel > -103 And PWinkel < -97 Then Player_Pic.Image = My.Resources.Icon_260
+                           If PWinkel > -108 And PWinkel < -102 Then Player_Pic.Image = My.Resources.Icon_255
+                           If PWinkel > -113 And PWinkel < -107 Then Player_Pic.Image = My.Resources.Icon_250
+                           If PWinkel > -118 And PWinkel < -112 Then Player_Pic.Image = My.Resources.Icon_245
+                           If PWinkel > -123 And PWinkel < -117 Then Player_Pic.Image = My.Resources.Icon_240
+                           If PWinkel > -128 And PWinkel < -122 Then Player_Pic.Image = My.Resources.Icon_235
+                           If PWinkel > -133 And PWinkel < -127 Then Player_Pic.Image = My.Resources.Icon_230
+                           If PWinkel > -138 And PWinkel < -132 Then Player_Pic.Image = My.Resources.Icon_225
+                           If PWinkel > -143 And PWinkel < -137 Then Player_Pic.Image = My.Resources.Icon_220
+                           If PWinkel > -148 And PWinkel < -142 Then Player_Pic.Image = My.Resources.Icon_215
+                           If PWinkel > -153 And PWinkel < -147 Then Player_Pic.Image = My.Resources.Icon_210
+                           If PWinkel > -158 And PWinkel < -152 Then Player_Pic.Image = My.Resources.Icon_205
+                           If PWinkel > -163 And PWinkel < -157 Then Player_Pic.Image = My.Resources.Icon_200
+                           If PWinkel > -168 And PWinkel < -162 Then Player_Pic.Image = My.Resources.Icon_195
+                           If PWinkel > -173 And PWinkel < -167 Then Player_Pic.Image = My.Resources.Icon_190
+                           If PWinkel > -178 And PWinkel < -172 Then Player_Pic.Image = My.Resources.Icon_185
+                           If PWinkel < -177 Then Player_Pic.Image = My.Resources.Icon_180
+                           If PWinkel < 8 And PWinkel > 2 Then Player_Pic.Image = My.Resources.Icon_005
+                           If PWinkel < 13 And PWinkel > 7 Then Player_Pic.Image = My.Resources.Icon_010
+                           If PWinkel < 18 And PWinkel > 12 Then Player_Pic.Image = My.Resources.Icon_015
+                           If PWinkel < 23 And PWinkel > 17 Then Player_Pic.Image = My.Resources.Icon_020
+                           If PWinkel < 28 And PWinkel > 22 Then Player_Pic.Image = My.Resources.Icon_025
+                           If PWinkel < 33 And PWinkel > 27 Then Player_Pic.Image = My.Resources.Icon_030
+                           If PWinkel < 38 And PWinkel > 32 Then Player_Pic.Image = My.Resources.Icon_035
+                           If PWinkel < 43 And PWinkel > 37 Then Player_Pic.Image = My.Resources.Icon_040
+                           If PWinkel < 48 And PWinkel > 42 Then Player_Pic.Image = My.Resources.Icon_045
+                           If PWinkel < 53 And PWinkel > 47 Then Player_Pic.Image = My.Resources.Icon_050
+                           If PWinkel < 58 And PWinkel > 52 Then Player_Pic.Image = My.Resources.Icon_055
+                           If PWinkel < 63 And PWinkel > 57 Then Player_Pic.Image = My.Resources.Icon_060
+                           If PWinkel < 68 And PWinkel > 62 Then Player_Pic.Image = My.Resources.Icon_065
+                           If PWinkel < 73 And PWinkel > 67 Then Player_Pic.Image = My.Resources.Icon_070
+                           If PWinkel < 78 And PWinkel > 72 Then Player_Pic.Image = My.Resources.Icon_075
+                           If PWinkel < 83 And PWinkel > 77 Then Player_Pic.Image = My.Resources.Icon_080
+                           If PWinkel < 88 And PWinkel > 82 Then Player_Pic.Image = My.Resources.Icon_085
+                           If PWinkel < 93 And PWinkel > 87 Then Player_Pic.Image = My.Resources.Icon_090
+                           If PWinkel < 98 And PWinkel > 92 Then Player_Pic.Image = My.Resources.Icon_095
+                           If PWinkel < 103 And PWinkel > 97 Then Player_Pic.Image = My.Resources.Icon_100
+                           If PWinkel < 108 And PWinkel > 102 Then Player_Pic.Image = My.Resources.Icon_105
+                           If PWinkel < 113 And PWinkel > 107 Then Player_Pic.Image = My.Resources.Icon_110
+                           If PWinkel < 118 And PWinkel > 112 Then Player_Pic.Image = My.Resources.Icon_115
+                           If PWinkel < 123 And PWinkel > 117 Then Player_Pic.Image = My.Resources.Icon_120
+                           If PWinkel < 128 And PWinkel > 122 Then Player_Pic.Image = My.Resources.Icon_125
+                           If PWinkel < 133 And PWinkel > 127 Then Player_Pic.Image = My.Resources.Icon_130
+                           If PWinkel < 138 And PWinkel > 132 Then Player_Pic.Image = My.Resources.Icon_135
+                           If PWinkel < 143 And PWinkel > 137 Then Player_Pic.Image = My.Resources.Icon_140
+                           If PWinkel < 148 And PWinkel > 142 Then Player_Pic.Image = My.Resources.Icon_145
+                           If PWinkel < 153 And PWinkel > 147 Then Player_Pic.Image = My.Resources.Icon_150
+                           If PWinkel < 158 And PWinkel > 152 Then Player_Pic.Image = My.Resources.Icon_155
+                           If PWinkel < 163 And PWinkel > 157 Then Player_Pic.Image = My.Resources.Icon_160
+                           If PWinkel < 168 And PWinkel > 162 Then Player_Pic.Image = My.Resources.Icon_165
+                           If PWinkel < 173 And PWinkel > 167 Then Player_Pic.Image = My.Resources.Icon_170
+                           If PWinkel < 178 And PWinkel > 172 Then Player_Pic.Image = My.Resources.Icon_175
+                           If PWinkel > 177 Then Player_Pic.Image = My.Resources.Icon_180
+                       End Sub)
 
         Player_Pic.BeginInvoke(Sub() Player_Pic.Visible = True)
     End Sub
@@ -826,40 +828,42 @@ Public Class Panel_Minimap
 
         ' Only the locked target gets its full-colour icon and is raised. Every other object gets
         ' a dark or shadow icon and is lowered, so nothing covers the target.
-        If TargetLocked Then
-            If TargetID = tmpI + 1 Then
-                If Ar_Objects(tmpI, 1) = 1 Then bit = GFX_StationTypes(Ar_DBRegMarkets(Ar_Objects(tmpI, 2), 12))
+        Me.BeginInvoke(Sub()
+                           If TargetLocked Then
+                               If TargetID = tmpI + 1 Then
+                                   If Ar_Objects(tmpI, 1) = 1 Then bit = GFX_StationTypes(Ar_DBRegMarkets(Ar_Objects(tmpI, 2), 12))
 
-                If Ar_Objects(tmpI, 1) = 2 Then bit = New Bitmap(ICO_Locations(Ar_DBStore(Ar_Objects(tmpI, 2), 3)))
+                                   If Ar_Objects(tmpI, 1) = 2 Then bit = New Bitmap(ICO_Locations(Ar_DBStore(Ar_Objects(tmpI, 2), 3)))
 
-                ObjPics(tmpI).BringToFront()
-                ObjHPics(tmpI).BringToFront()
-            Else
-                If Ar_Objects(tmpI, 1) = 1 Then
-                    If Ar_DBRegMarkets(Ar_Objects(tmpI, 2), 12) = 13 Then
-                        bit = My.Resources.Port_dark
-                    Else
-                        bit = My.Resources.poi_dark
-                    End If
-                End If
+                                   ObjPics(tmpI).BringToFront()
+                                   ObjHPics(tmpI).BringToFront()
+                               Else
+                                   If Ar_Objects(tmpI, 1) = 1 Then
+                                       If Ar_DBRegMarkets(Ar_Objects(tmpI, 2), 12) = 13 Then
+                                           bit = My.Resources.Port_dark
+                                       Else
+                                           bit = My.Resources.poi_dark
+                                       End If
+                                   End If
 
-                If Ar_Objects(tmpI, 1) = 2 Then bit = New Bitmap(ICO_Locations_Shadow(Ar_DBStore(Ar_Objects(tmpI, 2), 3)))
+                                   If Ar_Objects(tmpI, 1) = 2 Then bit = New Bitmap(ICO_Locations_Shadow(Ar_DBStore(Ar_Objects(tmpI, 2), 3)))
 
-                ObjPics(tmpI).SendToBack()
-                ObjHPics(tmpI).SendToBack()
-            End If
-        Else
-            If Ar_Objects(tmpI, 1) = 1 Then bit = GFX_StationTypes(Ar_DBRegMarkets(Ar_Objects(tmpI, 2), 12))
+                                   ObjPics(tmpI).SendToBack()
+                                   ObjHPics(tmpI).SendToBack()
+                               End If
+                           Else
+                               If Ar_Objects(tmpI, 1) = 1 Then bit = GFX_StationTypes(Ar_DBRegMarkets(Ar_Objects(tmpI, 2), 12))
 
-            If Ar_Objects(tmpI, 1) = 2 Then bit = New Bitmap(ICO_Locations(Ar_DBStore(Ar_Objects(tmpI, 2), 3)))
+                               If Ar_Objects(tmpI, 1) = 2 Then bit = New Bitmap(ICO_Locations(Ar_DBStore(Ar_Objects(tmpI, 2), 3)))
 
-            ObjPics(tmpI).SendToBack()
-            ObjHPics(tmpI).SendToBack()
-        End If
+                               ObjPics(tmpI).SendToBack()
+                               ObjHPics(tmpI).SendToBack()
+                           End If
 
-        ' Each control gets its own copy, so the two pictures never share one image.
-        ObjPics(tmpI).Image = New Bitmap(bit)
-        ObjHPics(tmpI).Image = New Bitmap(bit)
+                           ' Each control gets its own copy, so the two pictures never share one image.
+                           ObjPics(tmpI).Image = New Bitmap(bit)
+                           ObjHPics(tmpI).Image = New Bitmap(bit)
+                       End Sub)
     End Sub
 
     Private Sub BTN_OpacityUp_Click(sender As Object, e As EventArgs) Handles BTN_OpacityUp.Click

@@ -114,4 +114,54 @@ Public Class OverlayPanelsTests
         End Using
     End Sub
 
+    ' A status update runs UpdateTick on a pool thread, as the panel's file watcher does: the ship's
+    ' heading icon and a place's markers are set on the panel's own thread, so with cross-thread calls
+    ' checked the update ends without error and the place's marker has its icon.
+    <Fact>
+    Sub Minimap_AnUpdateOnAPoolThreadSetsTheIconsOnThePanelThread()
+        MD_VELRELIN_Vars.AzObjects = 1
+        MD_VELRELIN_Vars.Ar_Objects = New Object(0, 7) {}
+        MD_VELRELIN_Vars.Ar_Objects(0, 1) = 2
+        MD_VELRELIN_Vars.Ar_Objects(0, 2) = 1
+        MD_VELRELIN_Vars.Ar_Objects(0, 3) = "EAST POINT"
+        MD_VELRELIN_Vars.Ar_Objects(0, 4) = 30.0
+        MD_VELRELIN_Vars.Ar_Objects(0, 5) = 40.1
+        MD_VELRELIN_Vars.Ar_Objects(0, 7) = 10.0
+        MD_VELRELIN_Vars.Ar_DBStore = New Object(1, 3) {}
+        MD_VELRELIN_Vars.Ar_DBStore(1, 3) = 0
+        MD_VELRELIN_Vars.ICO_Locations = {New System.Drawing.Bitmap(8, 8)}
+        MD_VELRELIN_Vars.Current.PlanetRadius = 3000
+        MD_VELRELIN_Vars.Current.Latitude = 30.0
+        MD_VELRELIN_Vars.Current.Longitude = 40.0
+        MD_VELRELIN_Vars.Current.Altitude = 2000
+        MD_VELRELIN_Vars.Current.Heading = 90
+
+        Using map As New Panel_Minimap()
+            Dim handle = map.Handle
+            map.MapRange = 400
+            map.AutoRange = False
+            map.CreateArray()
+            Application.DoEvents()
+            ' The panel counts as shown and the pictures have their windows, as on the screen.
+            Dim shown = GetType(Control).GetField("is_visible", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            shown.SetValue(map, True)
+            For Each picture In {"Player_Pic", "Obj1", "HObj1"}
+                handle = map.Controls.Find(picture, True)(0).Handle
+            Next
+            Dim loaded = MD_VELRELIN_Vars.PanelState.Minimap_Loaded
+            MD_VELRELIN_Vars.PanelState.Minimap_Loaded = True
+            Control.CheckForIllegalCrossThreadCalls = True
+            Try
+                Dim tick = New Action(AddressOf map.UpdateTick)
+                tick.EndInvoke(tick.BeginInvoke(Nothing, Nothing))
+                Application.DoEvents()
+            Finally
+                Control.CheckForIllegalCrossThreadCalls = False
+                MD_VELRELIN_Vars.PanelState.Minimap_Loaded = loaded
+                shown.SetValue(map, False)
+            End Try
+            Assert.NotNull(CType(map.Controls.Find("Obj1", True)(0), PictureBox).Image)
+        End Using
+    End Sub
+
 End Class
