@@ -491,10 +491,10 @@ Public Class Panel_Cont
 
                             If ClassicUI Then
                                 If CHK_Zoom Then
-                                    ' The base height is scaled in place, so every size commit
-                                    ' multiplies the previous result again: 40 at 120 % becomes
-                                    ' 48.
-                                    HUD_BaseHeight = HUD_BaseHeight * (Ar_DBPanel(1, 5) / 100)
+                                    ' The base height is read from the display that Setup_Panel
+                                    ' has just sized from its stored height, so commits never
+                                    ' compound: a stored 40 at 120 % gives 48 on every commit.
+                                    HUD_BaseHeight = Panel_Classic.Panel_PositionDisplay.Height
                                     ' HUD_Size below 0 uses 0.6 of the base height and above 0
                                     ' uses 1.5; at 0 the display heights stay as they are.
                                     If HUD_Size <> 0 Then
@@ -518,7 +518,7 @@ Public Class Panel_Cont
                                 End If
                             Else
                                 If CHK_Zoom Then
-                                    HUD_BaseHeight = HUD_BaseHeight * (Ar_DBPanel(1, 5) / 100)
+                                    HUD_BaseHeight = Panel_MainUI.Panel_PositionDisplay.Height
                                     If HUD_Size <> 0 Then
                                         If HUD_Size < 0 Then
                                             Panel_MainUI.Panel_PositionDisplay.Height = HUD_BaseHeight * 0.6

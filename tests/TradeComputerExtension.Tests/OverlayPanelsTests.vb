@@ -1,7 +1,8 @@
 ' The overlay panels' drawing, through their own routines: the classic HUD's position and destination
 ' lines (system name and location, shrunk until both fit the panel, at the panel font percent the
 ' user set), and the minimap's heading strip, where an object sits at its bearing relative to the
-' ship's heading (-90 at 100 px left of the centre, +90 at 100 px right of it).
+' ship's heading (-90 at 100 px left of the centre, +90 at 100 px right of it); the HUD's panel
+' size committed in the panel control.
 <Collection("Main program state")>
 Public Class OverlayPanelsTests
 
@@ -45,6 +46,59 @@ Public Class OverlayPanelsTests
                 Assert.True(name(0) > 0 AndAlso name(1) < location(0) AndAlso location(1) < picture.Width - 1, show & ": " & String.Join("..", name) & " / " & String.Join("..", location) & " of " & picture.Width)
             Next
         End Using
+    End Sub
+
+    ' The HUD, classic and main, at its large size: its panel size committed as 120 % in the panel
+    ' control, and then once more as 120 %, leaves the displays at the height of the first commit.
+    <Theory>
+    <InlineData("Panel_Classic", "Panel_Classic_top")>
+    <InlineData("Panel_MainUI", "Panel_MainUI_top")>
+    Sub HUDSize_CommittedTwiceAt120Percent_KeepsTheDisplaysAtOneHeight(panelName As String, templateName As String)
+        Dim forms = Global.Trade_Computer_Extension.My.MyProject.Forms
+        Dim panel = CType(GetType(Global.Trade_Computer_Extension.My.MyProject.MyForms).GetProperty(panelName).GetValue(forms), Form)
+        Dim template = CType(GetType(Global.Trade_Computer_Extension.My.MyProject.MyForms).GetProperty(templateName).GetValue(forms), Form)
+        Dim display = panel.Controls.Find("Panel_PositionDisplay", True)(0)
+        Dim saved = {MD_VELRELIN_Vars.Ar_CtrlData, MD_VELRELIN_Vars.ClassicUI, MD_VELRELIN_Vars.HUD_Size, MD_VELRELIN_Vars.HUD_BaseHeight, MD_VELRELIN_Vars.AppPath, MD_VELRELIN_Vars.FreePanelPos}
+        MD_VELRELIN_Vars.AppPath = Path.Combine(Path.GetTempPath(), "hudsizetest_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(MD_VELRELIN_Vars.AppPath)
+        MD_VELRELIN_Vars.ClassicUI = (panelName = "Panel_Classic")
+        ' Panels set free stay where they are, so no other panel is checked or moved.
+        MD_VELRELIN_Vars.FreePanelPos = True
+        MD_VELRELIN_Vars.ScreenSize = New System.Drawing.Rectangle(0, 0, 2560, 1440)
+        ' No game yet: the displays show that they wait for it. Each size is saved with the settings.
+        MD_VELRELIN_Vars.Game_Path = "" : MD_VELRELIN_Vars.Current.StarName = ""
+        MD_VELRELIN_Vars.POSData = New POSState : MD_VELRELIN_Vars.DESData = New DESState
+        MD_VELRELIN_Vars.Manual_Commodities = New List(Of Long)
+        MD_VELRELIN_Vars.Ar_DBPanel = New Object(30, 7) {}
+        For column = 5 To 7
+            MD_VELRELIN_Vars.Ar_DBPanel(1, column) = 100
+        Next
+        MD_VELRELIN_Vars.Ar_DBPanel(1, 3) = 0 : MD_VELRELIN_Vars.Ar_DBPanel(1, 4) = 0
+        ' The HUD as it starts: its layout taken from the top template, its base height that of the
+        ' displays at 100 %.
+        MD_VELRELIN_Vars.Ar_CtrlData = New Object(26, 7, 250, 290) {}
+        MD_Panel_Positions.Store_PanelData(template, 1)
+        MD_Panel_Positions.Setup_Panel(panel, 1, False, 0)
+        MD_VELRELIN_Vars.HUD_BaseHeight = display.Height
+        MD_VELRELIN_Vars.HUD_Size = 1
+        MD_VELRELIN_Vars.CTRPanel = panel : MD_VELRELIN_Vars.CTRPN = 1
+        Try
+            Using control As New Panel_Cont()
+                Dim heights As New List(Of Integer)
+                For Each commit In {"120", "120"}
+                    control.TB_Data.Top = control.Value_PanelSize.Top
+                    control.TB_Data.Text = commit
+                    GetType(Panel_Cont).GetMethod("TB_Data_KeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {control.TB_Data, New KeyPressEventArgs(ChrW(13))})
+                    heights.Add(display.Height)
+                Next
+                Assert.Equal(heights(0), heights(1))
+            End Using
+        Finally
+            Directory.Delete(MD_VELRELIN_Vars.AppPath, True)
+            MD_VELRELIN_Vars.Ar_CtrlData = saved(0) : MD_VELRELIN_Vars.ClassicUI = CBool(saved(1))
+            MD_VELRELIN_Vars.HUD_Size = CInt(saved(2)) : MD_VELRELIN_Vars.HUD_BaseHeight = CInt(saved(3))
+            MD_VELRELIN_Vars.AppPath = CStr(saved(4)) : MD_VELRELIN_Vars.FreePanelPos = CBool(saved(5))
+        End Try
     End Sub
 
     ' Near a planet at latitude 30, longitude 40, facing north: a place due east (same latitude,
