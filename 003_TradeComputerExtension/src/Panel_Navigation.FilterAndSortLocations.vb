@@ -54,16 +54,17 @@ Partial Public Class Panel_Navigation
         End If
 
         tsql = ""
-        If NAV_Filter.SLF_LocNameActive = True Then tsql = tsql & "LocName LIKE '*" & Replace(Replace(NAV_Filter.SLF_LocNameValue, "'", "''"), "*", "[*]") & "*'"
+        If NAV_Filter.SLF_LocNameActive = True Then tsql = tsql & "LocName LIKE '*" & Replace(System.Text.RegularExpressions.Regex.Replace(NAV_Filter.SLF_LocNameValue, "[\[\]*%]", "[$0]"), "'", "''") & "*'"
         If NAV_Filter.SLF_StarNameActive = True Then
             If tsql <> "" Then tsql = tsql & " AND "
-            ' In DataColumn expressions, brackets make a literal '*' match itself instead of
-            ' acting as a wildcard. Single quotes are doubled so the string literal stays closed.
-            tsql = tsql & "StarName LIKE '*" & Replace(Replace(NAV_Filter.SLF_StarNameValue, "'", "''"), "*", "[*]") & "*'"
+            ' In DataColumn expressions, brackets make a literal '[', ']', '*' or '%' match itself
+            ' instead of acting as a wildcard or bracket. Single quotes are doubled so the string
+            ' literal stays closed.
+            tsql = tsql & "StarName LIKE '*" & Replace(System.Text.RegularExpressions.Regex.Replace(NAV_Filter.SLF_StarNameValue, "[\[\]*%]", "[$0]"), "'", "''") & "*'"
         End If
         If NAV_Filter.SLF_PlanetNameActive = True Then
             If tsql <> "" Then tsql = tsql & " AND "
-            tsql = tsql & "Planetary LIKE '*" & Replace(Replace(NAV_Filter.SLF_PlanetNameValue, "'", "''"), "*", "[*]") & "*'"
+            tsql = tsql & "Planetary LIKE '*" & Replace(System.Text.RegularExpressions.Regex.Replace(NAV_Filter.SLF_PlanetNameValue, "[\[\]*%]", "[$0]"), "'", "''") & "*'"
         End If
         If NAV_Filter.SLF_TypeActive = True Then
             If tsql <> "" Then tsql = tsql & " AND "
@@ -75,7 +76,7 @@ Partial Public Class Panel_Navigation
         End If
         If NAV_Filter.SLF_NoteActive = True Then
             If tsql <> "" Then tsql = tsql & " AND "
-            tsql = tsql & "Note LIKE '*" & Replace(Replace(NAV_Filter.SLF_NoteValue, "'", "''"), "*", "[*]") & "*'"
+            tsql = tsql & "Note LIKE '*" & Replace(System.Text.RegularExpressions.Regex.Replace(NAV_Filter.SLF_NoteValue, "[\[\]*%]", "[$0]"), "'", "''") & "*'"
         End If
         If NAV_Filter.SLF_HasNotesActive = True Then
             If tsql <> "" Then tsql = tsql & " AND "

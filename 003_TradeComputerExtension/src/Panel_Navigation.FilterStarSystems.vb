@@ -52,9 +52,9 @@ Partial Public Class Panel_Navigation
             f = ""
 
             If NAV_Filter.SSF_StarNameActive = True Then
-                ' Quotes are doubled and * is wrapped as [*], so the typed text is matched
-                ' literally anywhere in the name.
-                f = f & "StarName LIKE '*" & Replace(Replace(NAV_Filter.SSF_StarNameValue, "'", "''"), "*", "[*]") & "*'"
+                ' Quotes are doubled and [, ], * and % are wrapped in brackets, so the typed text
+                ' is matched literally anywhere in the name.
+                f = f & "StarName LIKE '*" & Replace(System.Text.RegularExpressions.Regex.Replace(NAV_Filter.SSF_StarNameValue, "[\[\]*%]", "[$0]"), "'", "''") & "*'"
             End If
 
             If NAV_Filter.SSF_SystemStateActive = True Then
@@ -81,7 +81,7 @@ Partial Public Class Panel_Navigation
 
             If NAV_Filter.SSF_FactionActive = True Then
                 If f <> "" Then f = f & " AND "
-                f = f & "Faction LIKE '*" & Replace(Replace(NAV_Filter.SSF_FactionValue, "'", "''"), "*", "[*]") & "*'"
+                f = f & "Faction LIKE '*" & Replace(System.Text.RegularExpressions.Regex.Replace(NAV_Filter.SSF_FactionValue, "[\[\]*%]", "[$0]"), "'", "''") & "*'"
             End If
 
             If NAV_Filter.SSF_FactionStateActive = True Then
@@ -147,7 +147,7 @@ Partial Public Class Panel_Navigation
 
             If NAV_Filter.SSF_StarNoteActive = True Then
                 If f <> "" Then f = f & " AND "
-                f = f & "Note LIKE '*" & Replace(Replace(NAV_Filter.SSF_StarNoteValue, "'", "''"), "*", "[*]") & "*'"
+                f = f & "Note LIKE '*" & Replace(System.Text.RegularExpressions.Regex.Replace(NAV_Filter.SSF_StarNoteValue, "[\[\]*%]", "[$0]"), "'", "''") & "*'"
             End If
 
             If NAV_Filter.SSF_HasExploredActive = True Then

@@ -3,7 +3,8 @@
 ' system, 5 the location, 6 the distance, 7 the note) and Filter_Locations over the stored locations
 ' of the location bubble (Ar_DBStore: 3 the type, 4 the system, 7 the distance, 8 the name, 9 the note),
 ' the delete button of a star system's details, on databases made from the program's templates, and
-' Filter_Markets and Filter_Region over a small market list (Ar_DBRegMarkets) and star list.
+' Filter_Markets, Filter_Region, Filter_StarSystems and Filter_Locations over a small market list
+' (Ar_DBRegMarkets), star list and location list.
 <Collection("Main program state")>
 Public Class NavigationTests
 
@@ -185,8 +186,9 @@ Public Class NavigationTests
         End Using
     End Sub
 
-    ' The market and region filters with a square bracket typed into each of their name, faction
-    ' and note boxes: only the market or system whose texts hold it is kept.
+    ' The market, region, star system and location filters with a square bracket typed into each of
+    ' their name, system, planet, faction and note boxes: only the market, system or location whose
+    ' texts hold it is kept.
     <Fact>
     Sub MarketAndRegionFilters_ABracketTypedIsReadAsItself()
         Dim tables = {MD_VELRELIN_Vars.Ar_DBType, MD_VELRELIN_Vars.Ar_DBEconomy, MD_VELRELIN_Vars.Ar_DBAllegiance, MD_VELRELIN_Vars.Ar_DBStarTypes}
@@ -198,14 +200,17 @@ Public Class NavigationTests
             MD_VELRELIN_Vars.Ar_DBEconomy = New Object(0, 2) {}
             MD_VELRELIN_Vars.Ar_DBAllegiance = New Object(0, 2) {}
             MD_VELRELIN_Vars.Ar_DBStarTypes = New Object(0, 4) {}
-            MD_VELRELIN_Vars.Ar_StarDistance = New Object() {0D}
+            MD_VELRELIN_Vars.Ar_StarDistance = New Object() {0D, 0D, 0D}
             MD_VELRELIN_Vars.Ar_RegionDistance = New Object() {0D, 0D, 0D}
             MD_VELRELIN_Vars.Ar_SystemContent = New Object(2, 23) {}
             MD_VELRELIN_Vars.AzDBRegMarkets = 2
             MD_VELRELIN_Vars.Ar_DBRegMarkets = New Object(2, 36) {}
             MD_VELRELIN_Vars.AzDBStars = 2
             MD_VELRELIN_Vars.Ar_DBStars = New Object(2, 19) {}
-            ' Each market's name, system, notes and faction, and each system's name, note and faction.
+            MD_VELRELIN_Vars.AzStore = 2
+            MD_VELRELIN_Vars.Ar_DBStore = New Object(2, 15) {}
+            ' Each market's name, system, notes and faction, each system's name, note and faction, and
+            ' each location's name, note and planet, in the system of the same text.
             Dim texts = {"A [2]", "B 2"}
             For i = 1 To 2
                 For Each c In {2, 4, 22, 26}
@@ -215,24 +220,41 @@ Public Class NavigationTests
                 For Each c In {2, 7, 9}
                     MD_VELRELIN_Vars.Ar_DBStars(i, c) = texts(i - 1)
                 Next
+                For Each c In {8, 9, 14}
+                    MD_VELRELIN_Vars.Ar_DBStore(i, c) = texts(i - 1)
+                Next
+                MD_VELRELIN_Vars.Ar_DBStore(i, 3) = 0 : MD_VELRELIN_Vars.Ar_DBStore(i, 4) = i : MD_VELRELIN_Vars.Ar_DBStore(i, 15) = 0
             Next
             MD_VELRELIN_Vars.Ar_StationBubble = {1, 2}
             MD_VELRELIN_Vars.Ar_RegionBubble = {1, 2}
+            MD_VELRELIN_Vars.Ar_StarBubble = {1, 2}
+            MD_VELRELIN_Vars.Ar_LocationBubble = {1, 2}
             MD_VELRELIN_Vars.MD_RowID = 0
             MD_VELRELIN_Vars.RG_RowID = 0
+            MD_VELRELIN_Vars.SS_RowID = 0
+            MD_VELRELIN_Vars.SL_RowID = 0
             With MD_VELRELIN_Vars.NAV_Filter
                 .TMF_MarketNameActive = True : .TMF_StarNameActive = True : .TMF_FactionActive = True : .TMF_MarketNoteActive = True
                 .TMF_MarketNameValue = "[2" : .TMF_StarNameValue = "[2" : .TMF_FactionValue = "[2" : .TMF_MarketNoteValue = "[2"
                 .RGF_StarNameActive = True : .RGF_FactionActive = True : .RGF_StarNoteActive = True
                 .RGF_StarNameValue = "[2" : .RGF_FactionValue = "[2" : .RGF_StarNoteValue = "[2"
+                .SSF_StarNameActive = True : .SSF_FactionActive = True : .SSF_StarNoteActive = True
+                .SSF_StarNameValue = "[2" : .SSF_FactionValue = "[2" : .SSF_StarNoteValue = "[2"
+                .SLF_LocNameActive = True : .SLF_StarNameActive = True : .SLF_PlanetNameActive = True : .SLF_NoteActive = True
+                .SLF_LocNameValue = "[2" : .SLF_StarNameValue = "[2" : .SLF_PlanetNameValue = "[2" : .SLF_NoteValue = "[2"
             End With
 
             Using panel As New Panel_Navigation()
                 panel.Filter_Markets()
                 panel.Filter_Region()
+                ' The star system list is built only with a current star and a changed filter.
+                MD_VELRELIN_Vars.Current.StarID = 1
+                panel.StarSystemFilterchanged = True
+                panel.Filter_StarSystems()
+                panel.Filter_Locations()
             End Using
-            Assert.Equal({1L, 1L}, {MD_VELRELIN_Vars.AzFTRMarkets, MD_VELRELIN_Vars.AzFTRRegion})
-            Assert.Equal({"A [2]", "A [2]"}, {MD_VELRELIN_Vars.Ar_FTRMarkets(0, 2), MD_VELRELIN_Vars.Ar_FTRRegion(0, 2)})
+            Assert.Equal({1L, 1L, 1L, 1L}, {MD_VELRELIN_Vars.AzFTRMarkets, MD_VELRELIN_Vars.AzFTRRegion, MD_VELRELIN_Vars.AzFTRStarSystems, MD_VELRELIN_Vars.AzFTRLocations})
+            Assert.Equal({"A [2]", "A [2]", "A [2]", "A [2]"}, {MD_VELRELIN_Vars.Ar_FTRMarkets(0, 2), MD_VELRELIN_Vars.Ar_FTRRegion(0, 2), MD_VELRELIN_Vars.Ar_FTRStarSystems(0, 2), MD_VELRELIN_Vars.Ar_FTRLocations(0, 2)})
         Finally
             MD_VELRELIN_Vars.Ar_DBType = tables(0)
             MD_VELRELIN_Vars.Ar_DBEconomy = tables(1)
