@@ -87,7 +87,13 @@ Module MD_StatusTracker
             Exit Sub
         End Try
 
-        Dim data As Object = Newtonsoft.Json.JsonConvert.DeserializeObject(Of Object)(memStr)
+        ' A file read while the game is still writing it does not parse, and is dropped the same way.
+        Dim data As Object
+        Try
+            data = Newtonsoft.Json.JsonConvert.DeserializeObject(Of Object)(memStr)
+        Catch ex As Newtonsoft.Json.JsonException
+            Exit Sub
+        End Try
         ' An empty file deserializes to Nothing, and the previous state stays.
         If IsNothing(data) Then Exit Sub
 

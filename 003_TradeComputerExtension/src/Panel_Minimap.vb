@@ -1041,8 +1041,14 @@ Public Class Panel_Minimap
         jsonString.Close()
 
         ' Deserializing as Object yields a JSON token, so fields are read by name and a missing
-        ' field comes back Nothing.
-        Dim data As Object = JsonConvert.DeserializeObject(Of Object)(memStr)
+        ' field comes back Nothing. A file read while the game is still writing it does not parse;
+        ' that read is dropped, and the game's next write raises another event.
+        Dim data As Object
+        Try
+            data = JsonConvert.DeserializeObject(Of Object)(memStr)
+        Catch ex As JsonException
+            Exit Sub
+        End Try
 
         ' An empty file deserializes to Nothing, so that read is dropped and the previous state
         ' stays.

@@ -20,7 +20,7 @@ Public Class StatusAndRelayTests
     End Sub
 
     <Fact>
-    Sub ShipStatus_DecodesTheFlags_JumpClearsSupercruise_AndAnEmptyFileKeepsTheState()
+    Sub ShipStatus_DecodesTheFlags_JumpClearsSupercruise_AndAnEmptyOrPartlyWrittenFileKeepsTheState()
         ' Docked, landing gear, shields, planet near; on foot, in station.
         WriteStatus("{ ""timestamp"":""2026-12-14T10:00:00Z"", ""event"":""Status"", ""Flags"":" & (1 + 4 + 8 + 2 ^ 21) & ", ""Flags2"":9, ""LegalState"":""Clean"" }")
         Dim s = MD_VELRELIN_Vars.ShipState
@@ -38,6 +38,16 @@ Public Class StatusAndRelayTests
         Assert.False(MD_VELRELIN_Vars.Current.Planetary)
 
         WriteStatus("")
+        Assert.True(s.FSD_Jump)
+
+        ' A file read while the game is still writing it is dropped too, by this reader and the
+        ' minimap's, which the watchers call on a pool thread.
+        WriteStatus("{ ""timestamp"":""2026-12-14T10:00:01Z"", ""event"":""Status"", ""Flags"":1677")
+        Assert.True(s.FSD_Jump)
+        Using map As New Panel_Minimap()
+            map.Tracker_Minimap = New FileSystemWatcher()
+            map.MiniMapTracker_ReadFile()
+        End Using
         Assert.True(s.FSD_Jump)
     End Sub
 
