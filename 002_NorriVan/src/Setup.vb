@@ -319,6 +319,7 @@ Public Class Setup
             Label_SelectedServer.Visible = False
             TextBox_ServerName.Text = ""
             TextBox_ServerName.Visible = True
+            TextBox_ServerName.Enabled = True
             TextBox_StationsFile.Text = "https://"
             TextBox_SystemsFile.Text = "https://"
             TextBox_ServerName.Focus()
