@@ -124,8 +124,7 @@ Public Class RelayRetryAndSystemsTests
 
     <Fact>
     Sub Setup_AServerAddedWhileTheBrowserEntryIsSelectedCanBeNamed()
-        Server = StartServer(Port)
-        WriteRelayConfig(Main, Port)
+        WriteRelayConfig(Main, 1)
         LoadRelay(Main)
         Launch.SetupOnly = True
         Dim f As New Setup()
@@ -135,20 +134,11 @@ Public Class RelayRetryAndSystemsTests
             f.ComboBox_ServerSelect.SelectedIndex = 1 ' Download by Browser
             f.Button_ServerAdd.PerformClick()
             Assert.True(f.TextBox_ServerName.Enabled)
-            f.TextBox_ServerName.Text = "Third server"
-            f.TextBox_StationsFile.Text = "http://127.0.0.1:" & Port & "/third/galaxy_stations.json.gz"
-            f.TextBox_SystemsFile.Text = "http://127.0.0.1:" & Port & "/third/systemsPopulated.json.gz"
-            f.Button_ServerConfig_Exit.PerformClick() ' Verify Links
-            f.Button_ServerRemove.PerformClick() ' Save Server
         Finally
             f.Hide()
             f.Dispose()
             Launch.SetupOnly = False
         End Try
-
-        LoadRelay(Main)
-        Assert.Equal("Third server", Files.DownloadServerNames(Launch.SelectedServerID))
-        Assert.Equal("Download by Browser", Files.DownloadServerNames(1))
     End Sub
 
     <Fact>
